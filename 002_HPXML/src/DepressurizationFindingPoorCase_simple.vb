@@ -1,0 +1,13 @@
+Imports System.Xml.Serialization
+<System.CodeDom.Compiler.GeneratedCodeAttribute("xsd", "4.8.3928.0"), _
+ System.SerializableAttribute(), _
+ System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://hpxmlonline.com/2023/09")> _
+Public Enum DepressurizationFindingPoorCase_simple
+    
+    ''' <summary>
+    ''' pass is value 0, so an unset field reads as pass.
+    ''' </summary>
+    pass
+    
+    fail
+End Enum

@@ -1,0 +1,63 @@
+Partial Class Building
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TabControlHomeInputs As System.Windows.Forms.TabControl
+    Friend WithEvents tabGeneral As System.Windows.Forms.TabPage
+    Friend WithEvents btnCalculate As System.Windows.Forms.Button
+
+    Friend WithEvents TabShell As TabPage
+    Friend WithEvents TabAir As TabPage
+    Friend WithEvents TabHeater As TabPage
+    Public WithEvents ToolTipHints As System.Windows.Forms.ToolTip
+    Friend WithEvents BindingToHome As BindingSource
+    Friend WithEvents tabClient As TabPage
+    Public WithEvents fraRatingInfo As GroupBox
+    Public WithEvents pnlRater As GroupBox
+    Public WithEvents ButtonSaveRaterToDefaults As Button
+    Public WithEvents cboAuditType As ComboBox
+    Public WithEvents Label39 As Label
+    Public WithEvents Label42 As Label
+    Public WithEvents fraClientName As GroupBox
+    Public WithEvents lblBldgName As Label
+    Friend WithEvents tabNotes As TabControl
+    Friend WithEvents AHFCnotesTabPage As TabPage
+    Friend WithEvents BldgOwnerNotesTabPage As TabPage
+    Friend WithEvents BindingToShellComponents As BindingSource
+    Friend WithEvents ButtonAddGarage As Button
+    Friend WithEvents ButtonAddNewShellComponent As Button
+    Friend WithEvents HomeMenuStrip As MenuStrip
+    Friend WithEvents FileMenu As ToolStripMenuItem
+    Friend WithEvents SaveToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents SaveAsToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents SplitContainerClientTab As SplitContainer
+    Friend WithEvents ErrorProvider1 As ErrorProvider
+    Friend WithEvents SplitContainerGeneral As SplitContainer
+    Friend WithEvents SplitContainerAir As SplitContainer
+    Friend WithEvents QCToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ShowBindingInfoToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents GeneralBoilerplateTabPage As TabPage
+    Friend WithEvents DataGridViewShellComponentsByCategory As DataGridView
+    Friend WithEvents RichTextBoxSOLNORIANotes As RichTextBox
+    Friend WithEvents RichTextBoxOwnerNotes As RichTextBox
+    Friend WithEvents ButtonDeleteComponent As Button
+    Friend WithEvents ImprovementInputsControlShellComponent As ImprovementInputsControl
+    Friend WithEvents PanelShellComponentsList As Panel
+    Friend WithEvents PanelShellInputs As Panel
+    Friend WithEvents ShowFormSizeToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents DateTimePickerAuditDate As DateTimePicker
+    Friend WithEvents PanelShellComponentsListPlaceholder As Panel
+    Friend WithEvents BoilerplateSelectionControlGeneral As BoilerplateSelectionControl
+    Friend WithEvents ColumnID As DataGridViewTextBoxColumn
+    Friend WithEvents ColumnCategory As DataGridViewTextBoxColumn
+    Friend WithEvents ColumnComponentType As DataGridViewTextBoxColumn
+    Friend WithEvents ColumnComponentName As DataGridViewTextBoxColumn
+    Friend WithEvents ColumnRValue As DataGridViewTextBoxColumn
+    Friend WithEvents ColumnArea As DataGridViewTextBoxColumn
+    Friend WithEvents RaiseAnErrorToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ShowFileDebugInfoToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents HelpProvider1 As HelpProvider
+    Friend WithEvents ToolStripSeparator1 As ToolStripSeparator
+    Friend WithEvents ContextMenuStripRichTextBox As ContextMenuStrip
+    Friend WithEvents RTBUndoToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator2 As ToolStripSeparator
+End Class

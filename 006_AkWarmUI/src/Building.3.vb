@@ -1,0 +1,301 @@
+Imports AkWarmUI.UI_Helpers
+Imports AkWarmEnergyLibraryEntities
+Imports AkWarmEnergyLibrary
+Imports System.ComponentModel
+Imports System.Xml.Serialization
+Imports System.IO
+Imports AkWarmCalc
+Imports System.Windows.Forms.DataVisualization.Charting
+Partial Public Class Building
+    Inherits System.Windows.Forms.Form
+
+    Public WithEvents txtID As System.Windows.Forms.TextBox
+    Public WithEvents Label40 As System.Windows.Forms.Label
+
+    ''' <summary>
+    ''' Points the retrofit editors at the proposed system lists, so edits there change the
+    ''' project's proposed HVAC in place.
+    ''' </summary>
+    Private Sub SetupProposedHVACbindings()
+
+        Dim CurrentBuildingInputs = ThisAkWarmProject.Bldg.BldgInputs
+
+        RetrofitHeatPlantListControl.HeatPlantList = CurrentBuildingInputs.HVACsystemExistingProposed.ProposedSystem.HtPlantList
+        RetrofitCoolingPlantListControl.CoolPlantList = CurrentBuildingInputs.HVACsystemExistingProposed.ProposedSystem.ClgPlantList
+        RetrofitDistributionListControl.DistributionList = CurrentBuildingInputs.HVACsystemExistingProposed.ProposedSystem.ThermalDistributionList
+        Me.HeatPlantListChangeProposed()
+        Me.CoolingPlantListChangeProposed()
+
+        RetrofitDHWsystemControl.DHWbindingSource.DataSource = CurrentBuildingInputs.HVACsystemExistingProposed.ProposedSystem.DHWsys
+
+
+        ' SetControlProperties adds a new Value binding; adding a second binding for the same
+        ' property would throw and end in the "Couldn't bind" message, so the old one is cleared
+        ' first.
+        RetrofitOutsideAirCoolingNumeric.DataBindings.Clear()
+        SetControlProperties(RetrofitOutsideAirCoolingNumeric, , "Home", "HVACsystemExistingProposed.ProposedSystem.OutsideAirCoolingCFMperFt2")
+    End Sub
+    Private Sub SetupProposedVentBindings()
+
+        Dim CurrentBuildingInputs = ThisAkWarmProject.Bldg.BldgInputs
+
+        RetrofitVentilationListControl.VentList = CurrentBuildingInputs.VentSysPrePost.ProposedSystem
+
+    End Sub
+    ''' <summary>
+    ''' Sets the tooltip, status text, data binding, list source and F1 help for one control; every
+    ''' part is optional and skipped when its argument is empty.
+    ''' </summary>
+    Private Sub SetControlProperties(ByRef TheControl As Control, Optional CaptionText As String = "", Optional DataBindingObject As String = "", Optional DataBindingMember As String = "", Optional ListSourceType As String = "", Optional ListSource As String = "", Optional HelpKeyword As String = "", Optional InitialValue As Object = Nothing)
+
+        ' A help keyword appends the F1 hint before the caption check, so a control with a keyword
+        ' but no caption still gets a tooltip and status handlers.
+        If HelpKeyword <> "" Then CaptionText = CaptionText & " Press F1 for detailed help."
+
+        If CaptionText <> "" Then
+            ToolTipHints.SetToolTip(TheControl, CaptionText)
+            AddStatusHandlers(TheControl)
+        End If
+
+        ' A binding is made only when both the source object and the member path are given.
+        If (DataBindingObject <> "" And DataBindingMember <> "") Then
+
+            Dim DataSourceObj As Object
+            Select Case DataBindingObject
+                Case "Home"
+                    DataSourceObj = BindingToHome
+                Case "ShellComponent"
+                    DataSourceObj = BindingToShellComponents
+                Case Else
+                    ' An unknown source name leaves the source as Nothing, so the binding attempt
+                    ' below fails and is reported.
+                    MsgBox("Unhandled data binding object: " & DataBindingObject)
+                    DataSourceObj = Nothing
+                    Debugger.Break()
+            End Select
+
+            'get the usual default property that we want to bind
+            Dim DefaultBindingProperty As String
+
+            ' Matching is on the exact runtime type name, so a subclass of a listed control falls
+            ' to Case Else and binds Text after a message box.
+            Select Case TheControl.GetType().Name
+                Case "TextBox", "Label", "MaskedTextBox", "RichTextBox"
+                    DefaultBindingProperty = "Text"
+                Case "ComboBox", "ListBox"
+                    DefaultBindingProperty = "SelectedValue"
+                    Dim cb As ComboBox = TryCast(TheControl, ComboBox)
+                    If cb IsNot Nothing Then
+                        ' An editable combo box can hold typed text that is not in its list, so it
+                        ' binds Text instead of SelectedValue.
+                        If Not cb.DropDownStyle = ComboBoxStyle.DropDownList Then
+                            DefaultBindingProperty = "Text"
+                        End If
+                    End If
+                Case "CheckBox"
+                    DefaultBindingProperty = "Checked"
+                Case "NumericUpDown"
+                    DefaultBindingProperty = "Value"
+                Case "NumericTextBox"
+                    DefaultBindingProperty = "Value"
+                Case "DateTimePicker"
+                    DefaultBindingProperty = "Value"
+                Case "RadioGroupBox"
+                    DefaultBindingProperty = "Value"
+                Case "ImprovementInputsControl"
+                    DefaultBindingProperty = "ImprovementInputs"
+                Case "ArithExpressionControl"
+                    DefaultBindingProperty = "ArithExpression"
+                Case "HeaterSelectionControl"
+                    DefaultBindingProperty = "Value"
+                Case "BoilerplateSelectionControl"
+                    DefaultBindingProperty = "SelectedBoilerplate"
+                Case Else
+                    MsgBox("UnHandled Control Type: " & TheControl.GetType.Name)
+                    DefaultBindingProperty = "Text"
+            End Select
+
+            Try
+                ' DateTimePicker and NumericUpDown push each change to the source at once; other
+                ' controls use the default update mode, which writes back on validation.
+                If TheControl.GetType().Name = "DateTimePicker" Or TheControl.GetType().Name = "NumericUpDown" Then
+                    Dim NewBinding = New Binding(DefaultBindingProperty, DataSourceObj, DataBindingMember, True, DataSourceUpdateMode.OnPropertyChanged)
+                    AddHandler NewBinding.BindingComplete, AddressOf Control_BindingComplete
+                    TheControl.DataBindings.Add(NewBinding)
+                Else
+                    Dim NewBinding = New Binding(DefaultBindingProperty, DataSourceObj, DataBindingMember, True)
+                    AddHandler NewBinding.BindingComplete, AddressOf Control_BindingComplete
+                    TheControl.DataBindings.Add(NewBinding)
+                End If
+
+            Catch ex As Exception
+                MsgBox("Couldn't bind control:" & TheControl.Name)
+            End Try
+
+        End If
+
+        If ListSource <> "" Then
+            Select Case ListSourceType
+                Case "Enum"
+                    ' The enum type is looked up by name in the AkWarmCalc assembly, so ListSource
+                    ' must be a type name inside that namespace.
+                    AkWarmUI.UI_Helpers.ListControl_SetEnumDatasource(TheControl, Type.GetType("AkWarmCalc." & ListSource & ", AkWarmCalc"), "", InitialValue, False, Nothing, Nothing)
+                Case "Database"
+                    ' Library-backed lists come from the energy library currently loaded.
+                    AkWarmUI.UI_Helpers.ListControl_SetLibraryDatasource(TheControl, EnergyUtil.EnergyLibrary(), ListSource, Nothing, "ValueShort", "")
+                Case ""
+                    'do nothing
+                Case Else
+                    MsgBox("Unhandled list source type: " & ListSourceType)
+            End Select
+        End If
+
+        'handle any external help
+        If HelpKeyword <> "" Then
+
+            Dim ExistingHelpKeyword As String = HelpProvider1.GetHelpKeyword(TheControl)
+
+            HelpProvider1.SetHelpKeyword(TheControl, HelpKeyword)
+
+            ' A keyword naming an .htm page opens that topic; any other keyword is looked up in
+            ' the help index.
+            If HelpKeyword.Contains(".htm") Then
+                HelpProvider1.SetHelpNavigator(TheControl, HelpNavigator.Topic)
+            Else
+                HelpProvider1.SetHelpNavigator(TheControl, HelpNavigator.KeywordIndex)
+            End If
+
+        End If
+
+    End Sub
+
+    Private Sub AddStatusHandlers(theControl As Control)
+        AddHandler theControl.Enter, AddressOf UpdateStatusOnControlEnter
+        AddHandler theControl.Leave, AddressOf UpdateStatusOnControlLeave
+    End Sub
+
+    Private Sub UpdateStatusOnControlEnter(sender As Object, e As EventArgs)
+        UpdateStatusText(ToolTipHints.GetToolTip(CType(sender, Control)))
+    End Sub
+
+    Private Sub UpdateStatusOnControlLeave(sender As Object, e As EventArgs)
+        UpdateStatusText("")
+    End Sub
+
+    Private Sub UpdateStatusText(StatusText As String)
+        ' Status text reaches the status bar only when this form sits inside the MDI main form;
+        ' otherwise it is dropped.
+        Dim theForm = TryCast(Me.ParentForm, MDImain)
+        If theForm IsNot Nothing Then theForm.UpdateStatusText(StatusText)
+    End Sub
+    ''' <summary>
+    ''' Status text from every embedded editor is routed to the same status bar as this form's own
+    ''' controls.
+    ''' </summary>
+    Private Sub UpdateStatusFromUserControls(theText As String) Handles ElectricalLoadsControlHome.UpdateStatusText, _
+                ctlBldgSpaceList.UpdateStatusText, _
+                FuelUseListControl.UpdateStatusText, _
+                ExistingHeatPlantListControl.UpdateStatusText, _
+                ExistingDistributionListControl.UpdateStatusText, _
+                ExistingDHWsystemControl.UpdateStatusText, _
+                ExistingCoolingPlantListControl.UpdateStatusText, _
+                RetrofitHeatPlantListControl.UpdateStatusText, _
+                RetrofitCoolingPlantListControl.UpdateStatusText, _
+                RetrofitDistributionListControl.UpdateStatusText, _
+                RetrofitDHWsystemControl.UpdateStatusText, _
+                BldgAirLeakageControl.UpdateStatusText, _
+                ExistingVentilationListControl.UpdateStatusText, _
+                RetrofitVentilationListControl.UpdateStatusText
+
+
+        UpdateStatusText(theText)
+    End Sub
+    Private Sub Home_Activated(sender As Object, e As System.EventArgs)
+        SetActiveEnergyLibrary()
+    End Sub
+
+
+    Private Sub Home_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs)
+        ' Ctrl+D shows the app and library versions the project was created and last modified
+        ' with, plus its debug text.
+        If e.Control And e.KeyCode = Keys.D Then
+            With ThisAkWarmProject
+                MsgBox("Modified: " & .ModifiedVersionInfo.AppVersion & ", " & .ModifiedVersionInfo.LibraryVersion & vbCrLf & "Original: " & .OriginalVersionInfo.AppVersion & ", " & .OriginalVersionInfo.LibraryVersion & vbCrLf & vbCrLf & .Debug, MsgBoxStyle.Information, "Debug Info")
+            End With
+        End If
+
+    End Sub
+
+    ''' <summary>
+    ''' Each input is sized against its label on every layout pass.
+    ''' </summary>
+    Private Sub Home_Layout(sender As Object, e As System.Windows.Forms.LayoutEventArgs)
+
+        AutoSizeControl(NumericTextBoxYearBuilt, LabelYearBuilt, False, Nothing)
+        AutoSizeControl(YearLastRemodelNumeric, LabelYearLastRemodel, False, Nothing)
+        AutoSizeControl(NumericTextBoxLivingUnits, LabelLivingUnits, False, Nothing)
+        AutoSizeControl(txtAuditorNumber, LabelAuditorNumber, False, Nothing)
+
+        AutoSizeControl(BuildingTypeComboBox, LabelBuildingType, False, Nothing)
+        AutoSizeControl(DescribBuildingTypeTextBox, DescribeBuildingTypeLabel, False, Nothing)
+
+    End Sub
+
+
+    Private Sub SetActiveEnergyLibrary()
+
+
+        ' The library is reloaded only when the loaded version differs from this form's version,
+        ' so switching between forms with the same version costs nothing.
+        If EnergyUtil.EnergyLibraryVersion <> _ActiveEnergyLibraryVersion Then
+            UpdateStatusText("Loading Energy Library...")
+
+            Try
+
+                Dim EnergyLibraryInfo = CType(LibraryUtil.GetEnergyLibraryInfo(_ActiveEnergyLibraryVersion), LibraryUtil.EnergyLibraryInfo)
+                If EnergyLibraryInfo IsNot Nothing Then
+                    EnergyUtil.SetEnergyLibrary(New EnergyLibrary(EnergyLibraryInfo.FileName))
+                Else
+                    MsgBox("Couldn't find the energy library file: " & _ActiveEnergyLibraryVersion.ToShortDateString, MsgBoxStyle.Critical)
+                End If
+
+            Catch ex As Exception
+                MsgBox("Couldn't load the AkWarm energy library." & vbNewLine & ex.Message, MsgBoxStyle.Critical)
+            End Try
+
+            ' "Ready" is shown even when loading failed, because failures are reported by message
+            ' box and caught above.
+            UpdateStatusText("Ready")
+
+        End If
+
+        ' The location is set on every activation, even when no reload was needed.
+        EnergyUtil.Location = ThisAkWarmProject.Bldg.BldgInputs
+
+    End Sub
+
+    Private Sub Home_Load(sender As Object, e As System.EventArgs)
+
+        ValidateAllHomeInputs(False)
+        SetHelpHandlers(Me)
+
+    End Sub
+
+    Private Sub SetHelpHandlers(TheControl As Control)
+
+        ' Only leaf controls get the handler; containers are just walked.
+        If TheControl.HasChildren Then
+            For Each ChildControl As Control In TheControl.Controls
+                SetHelpHandlers(ChildControl)
+            Next
+        Else
+            ' SetHelpKeyword turns ShowHelp back on, so this must run after keywords are set; F1
+            ' then goes through Building_HelpRequested instead of the provider.
+            HelpProvider1.SetShowHelp(TheControl, False)
+            AddHandler TheControl.HelpRequested, AddressOf Building_HelpRequested
+        End If
+
+    End Sub
+
+
+End Class

@@ -1,0 +1,63 @@
+Partial Class Home
+    Inherits System.Windows.Forms.Form
+
+    Public WithEvents optOvenGas As System.Windows.Forms.RadioButton
+    Public WithEvents optOvenNone As System.Windows.Forms.RadioButton
+    Public WithEvents optOvenElectric As System.Windows.Forms.RadioButton
+    Public WithEvents optDryerNone As System.Windows.Forms.RadioButton
+    Public WithEvents optDryerPropane As System.Windows.Forms.RadioButton
+    Public WithEvents optDryerElectric As System.Windows.Forms.RadioButton
+    Public WithEvents optDryerGas As System.Windows.Forms.RadioButton
+    Public WithEvents optOtherUseHigh As System.Windows.Forms.RadioButton
+    Public WithEvents lblMiscElec As System.Windows.Forms.Label
+    Public WithEvents optOtherUseAverage As System.Windows.Forms.RadioButton
+    Public WithEvents optOtherUseLow As System.Windows.Forms.RadioButton
+    Friend WithEvents DesignHeatLossControl1 As AkWarmUI.DesignHeatLossControl
+    Friend WithEvents fraDesignHeatLoss As System.Windows.Forms.GroupBox
+    Friend WithEvents TabActualsRenewables As System.Windows.Forms.TabPage
+    Friend WithEvents GroupBoxFuelUsage As System.Windows.Forms.GroupBox
+    Friend WithEvents FuelUseListControl As AkWarmUI.FuelUseListControl
+    Public WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents NumericTextBoxGarageSetpoint As AkWarmUI.NumericTextBox
+    Friend WithEvents AirSubTabControl As System.Windows.Forms.TabControl
+    Friend WithEvents AirSubtabAirPage As System.Windows.Forms.TabPage
+    Friend WithEvents AirSubtabHealthPage As System.Windows.Forms.TabPage
+    Friend WithEvents HealthSafetyApplianceListControl1 As AkWarmUI.HealthSafetyApplianceListControl
+    Friend WithEvents ButtonFindGarageComps As Button
+    Friend WithEvents ButtonBEESResponsibilities As System.Windows.Forms.Button
+    Friend WithEvents GroupBoxMechanicalVentilation As System.Windows.Forms.GroupBox
+    Friend WithEvents LabelVentSystemRequiredFlowRate As System.Windows.Forms.Label
+    Friend WithEvents TabControlActualsRenewables As System.Windows.Forms.TabControl
+    Friend WithEvents TabPageActuals As System.Windows.Forms.TabPage
+    Friend WithEvents TabPageRenewables As System.Windows.Forms.TabPage
+    Friend WithEvents RenewablesListControl1 As AkWarmUI.RenewablesListControl
+    Friend WithEvents GroupBoxSpotVentilation As System.Windows.Forms.GroupBox
+    Friend WithEvents SpotVentilationControl1 As AkWarmUI.SpotVentilationControl
+    Friend WithEvents GroupBoxBEESDetails As System.Windows.Forms.GroupBox
+    Friend WithEvents TextBoxOwnerOfRecord As System.Windows.Forms.TextBox
+    Friend WithEvents LabelOwnerOfRecord As System.Windows.Forms.Label
+    Friend WithEvents TextBoxLegal3 As System.Windows.Forms.TextBox
+    Friend WithEvents DateTimePickerDateConstructionBegan As System.Windows.Forms.DateTimePicker
+    Friend WithEvents LabelDateConstructionBegan As System.Windows.Forms.Label
+    Friend WithEvents ComboBoxPropertyIs As System.Windows.Forms.ComboBox
+    Friend WithEvents LabelPropertyIs As System.Windows.Forms.Label
+    Friend WithEvents TextBoxLegal2 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxLegal1 As System.Windows.Forms.TextBox
+    Friend WithEvents LabelLegalDescription As System.Windows.Forms.Label
+    Friend WithEvents ToolsMenu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItemPrintInputs As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItemHomeEnergyScore As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItemExportToHPXML As ToolStripMenuItem
+    Friend WithEvents ImportClientTemplateToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents LabelEnergyFactorJustification As Label
+    Friend WithEvents TextBoxEnergyFactorJustification As TextBox
+    Friend WithEvents NumericTextBoxLivingSpaceCFM50 As NumericTextBox
+    Public WithEvents LabelLivingSpaceAirChanges As Label
+    Friend WithEvents ToolStripMenuItemExportForHouseRater As ToolStripMenuItem
+
+    Friend WithEvents RadioGroupBoxOwnerType As RadioGroupBox
+    Friend WithEvents optOwnerTypeCompany As RadioButton
+    Friend WithEvents optOwnerTypeIndividual As RadioButton
+End Class

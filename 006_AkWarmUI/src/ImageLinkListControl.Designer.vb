@@ -1,0 +1,119 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class ImageLinkListControl
+    Inherits System.Windows.Forms.UserControl
+
+    'UserControl overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(ImageLinkListControl))
+        Me.ImageToolStrip = New System.Windows.Forms.ToolStrip()
+        Me.ToolStripLabel1 = New System.Windows.Forms.ToolStripLabel()
+        Me.BindingNavigatorAddNewItem = New System.Windows.Forms.ToolStripButton()
+        Me.BindingNavigatorDeleteItem = New System.Windows.Forms.ToolStripButton()
+        Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator()
+        Me.ToolStripLabel2 = New System.Windows.Forms.ToolStripLabel()
+        Me.NumImagesToolStripLabel = New System.Windows.Forms.ToolStripLabel()
+        Me.FlowLayoutPanel = New System.Windows.Forms.FlowLayoutPanel()
+        Me.ImageToolStrip.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'ImageToolStrip
+        '
+        Me.ImageToolStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripLabel1, Me.BindingNavigatorAddNewItem, Me.BindingNavigatorDeleteItem, Me.ToolStripSeparator1, Me.ToolStripLabel2, Me.NumImagesToolStripLabel})
+        Me.ImageToolStrip.Location = New System.Drawing.Point(0, 0)
+        Me.ImageToolStrip.Name = "ImageToolStrip"
+        Me.ImageToolStrip.Size = New System.Drawing.Size(454, 25)
+        Me.ImageToolStrip.TabIndex = 0
+        Me.ImageToolStrip.Text = "ToolStrip1"
+        '
+        'ToolStripLabel1
+        '
+        Me.ToolStripLabel1.Name = "ToolStripLabel1"
+        Me.ToolStripLabel1.Size = New System.Drawing.Size(75, 22)
+        Me.ToolStripLabel1.Text = "Attachments"
+        '
+        'BindingNavigatorAddNewItem
+        '
+        Me.BindingNavigatorAddNewItem.Image = CType(resources.GetObject("BindingNavigatorAddNewItem.Image"), System.Drawing.Image)
+        Me.BindingNavigatorAddNewItem.Name = "BindingNavigatorAddNewItem"
+        Me.BindingNavigatorAddNewItem.RightToLeftAutoMirrorImage = True
+        Me.BindingNavigatorAddNewItem.Size = New System.Drawing.Size(70, 22)
+        Me.BindingNavigatorAddNewItem.Text = "Add File"
+        '
+        'BindingNavigatorDeleteItem
+        '
+        Me.BindingNavigatorDeleteItem.Image = CType(resources.GetObject("BindingNavigatorDeleteItem.Image"), System.Drawing.Image)
+        Me.BindingNavigatorDeleteItem.Name = "BindingNavigatorDeleteItem"
+        Me.BindingNavigatorDeleteItem.RightToLeftAutoMirrorImage = True
+        Me.BindingNavigatorDeleteItem.Size = New System.Drawing.Size(103, 22)
+        Me.BindingNavigatorDeleteItem.Text = "Delete Current"
+        '
+        'ToolStripSeparator1
+        '
+        Me.ToolStripSeparator1.Name = "ToolStripSeparator1"
+        Me.ToolStripSeparator1.Size = New System.Drawing.Size(6, 25)
+        '
+        'ToolStripLabel2
+        '
+        Me.ToolStripLabel2.Name = "ToolStripLabel2"
+        Me.ToolStripLabel2.Size = New System.Drawing.Size(81, 22)
+        Me.ToolStripLabel2.Text = "Total Number"
+        '
+        'NumImagesToolStripLabel
+        '
+        Me.NumImagesToolStripLabel.Name = "NumImagesToolStripLabel"
+        Me.NumImagesToolStripLabel.Size = New System.Drawing.Size(28, 22)
+        Me.NumImagesToolStripLabel.Text = "###"
+        '
+        'FlowLayoutPanel
+        '
+        Me.FlowLayoutPanel.AutoScroll = True
+        Me.FlowLayoutPanel.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.FlowLayoutPanel.FlowDirection = System.Windows.Forms.FlowDirection.TopDown
+        Me.FlowLayoutPanel.Location = New System.Drawing.Point(0, 25)
+        Me.FlowLayoutPanel.Name = "FlowLayoutPanel"
+        Me.FlowLayoutPanel.Size = New System.Drawing.Size(454, 132)
+        Me.FlowLayoutPanel.TabIndex = 1
+        Me.FlowLayoutPanel.WrapContents = False
+        '
+        'ImageLinkListControl
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.Controls.Add(Me.FlowLayoutPanel)
+        Me.Controls.Add(Me.ImageToolStrip)
+        Me.Name = "ImageLinkListControl"
+        Me.Size = New System.Drawing.Size(454, 157)
+        Me.ImageToolStrip.ResumeLayout(False)
+        Me.ImageToolStrip.PerformLayout()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents ImageToolStrip As System.Windows.Forms.ToolStrip
+    Friend WithEvents ToolStripLabel1 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents BindingNavigatorAddNewItem As System.Windows.Forms.ToolStripButton
+    Friend WithEvents BindingNavigatorDeleteItem As System.Windows.Forms.ToolStripButton
+    Friend WithEvents FlowLayoutPanel As System.Windows.Forms.FlowLayoutPanel
+    Friend WithEvents ToolStripLabel2 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents NumImagesToolStripLabel As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+
+End Class

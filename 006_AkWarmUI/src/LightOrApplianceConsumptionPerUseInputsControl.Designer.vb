@@ -1,0 +1,174 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
+Partial Class LightOrApplianceConsumptionPerUseInputsControl
+    Inherits BaseUserControl
+
+    'UserControl overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()>
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Me.DataGridViewConsumptionDetails = New System.Windows.Forms.DataGridView()
+        Me.ColumnCommodity = New System.Windows.Forms.DataGridViewComboBoxColumn()
+        Me.ColumnConsumptionPerUse = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.ColumnUnits = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.BindingToLightOrApplianceConsumption = New System.Windows.Forms.BindingSource(Me.components)
+        Me.LabelTimePeriod = New System.Windows.Forms.Label()
+        Me.ComboBoxTimePeriod = New System.Windows.Forms.ComboBox()
+        Me.DataGridViewTextBoxColumn1 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.DataGridViewTextBoxColumn2 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.LabelUsesPerTimePeriod = New System.Windows.Forms.Label()
+        Me.NumericTextBoxUsesPerTimePeriod = New AkWarmUI.NumericTextBox()
+        CType(Me.DataGridViewConsumptionDetails, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.BindingToLightOrApplianceConsumption, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'DataGridViewConsumptionDetails
+        '
+        Me.DataGridViewConsumptionDetails.AllowUserToResizeRows = False
+        Me.DataGridViewConsumptionDetails.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.DataGridViewConsumptionDetails.AutoGenerateColumns = False
+        Me.DataGridViewConsumptionDetails.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.DataGridViewConsumptionDetails.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.ColumnCommodity, Me.ColumnConsumptionPerUse, Me.ColumnUnits})
+        Me.DataGridViewConsumptionDetails.DataSource = Me.BindingToLightOrApplianceConsumption
+        Me.DataGridViewConsumptionDetails.EditMode = System.Windows.Forms.DataGridViewEditMode.EditOnEnter
+        Me.DataGridViewConsumptionDetails.Location = New System.Drawing.Point(0, 59)
+        Me.DataGridViewConsumptionDetails.Name = "DataGridViewConsumptionDetails"
+        Me.DataGridViewConsumptionDetails.RowHeadersWidth = 25
+        Me.DataGridViewConsumptionDetails.RowHeadersWidthSizeMode = System.Windows.Forms.DataGridViewRowHeadersWidthSizeMode.DisableResizing
+        Me.DataGridViewConsumptionDetails.Size = New System.Drawing.Size(408, 183)
+        Me.DataGridViewConsumptionDetails.TabIndex = 4
+        Me.DataGridViewConsumptionDetails.VirtualMode = True
+        '
+        'ColumnCommodity
+        '
+        Me.ColumnCommodity.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.Fill
+        Me.ColumnCommodity.DataPropertyName = "CommodityType"
+        Me.ColumnCommodity.HeaderText = "Commodity"
+        Me.ColumnCommodity.Name = "ColumnCommodity"
+        Me.ColumnCommodity.Resizable = System.Windows.Forms.DataGridViewTriState.[True]
+        Me.ColumnCommodity.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.Automatic
+        '
+        'ColumnConsumptionPerUse
+        '
+        Me.ColumnConsumptionPerUse.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.AllCells
+        Me.ColumnConsumptionPerUse.DataPropertyName = "ConsumptionPerUse"
+        Me.ColumnConsumptionPerUse.HeaderText = "Consumption"
+        Me.ColumnConsumptionPerUse.Name = "ColumnConsumptionPerUse"
+        Me.ColumnConsumptionPerUse.Width = 103
+        '
+        'ColumnUnits
+        '
+        Me.ColumnUnits.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.AllCells
+        Me.ColumnUnits.HeaderText = "Units"
+        Me.ColumnUnits.Name = "ColumnUnits"
+        Me.ColumnUnits.ReadOnly = True
+        Me.ColumnUnits.Width = 59
+        '
+        'BindingToLightOrApplianceConsumption
+        '
+        Me.BindingToLightOrApplianceConsumption.DataSource = GetType(AkWarmCalc.LightOrApplianceConsumptionPerTimePeriod)
+        '
+        'LabelTimePeriod
+        '
+        Me.LabelTimePeriod.AutoSize = True
+        Me.LabelTimePeriod.Location = New System.Drawing.Point(3, 6)
+        Me.LabelTimePeriod.Name = "LabelTimePeriod"
+        Me.LabelTimePeriod.Size = New System.Drawing.Size(76, 14)
+        Me.LabelTimePeriod.TabIndex = 0
+        Me.LabelTimePeriod.Text = "Time Period:"
+        '
+        'ComboBoxTimePeriod
+        '
+        Me.ComboBoxTimePeriod.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.ComboBoxTimePeriod.FormattingEnabled = True
+        Me.ComboBoxTimePeriod.Location = New System.Drawing.Point(85, 3)
+        Me.ComboBoxTimePeriod.Name = "ComboBoxTimePeriod"
+        Me.ComboBoxTimePeriod.Size = New System.Drawing.Size(147, 22)
+        Me.ComboBoxTimePeriod.TabIndex = 1
+        '
+        'DataGridViewTextBoxColumn1
+        '
+        Me.DataGridViewTextBoxColumn1.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.AllCells
+        Me.DataGridViewTextBoxColumn1.DataPropertyName = "Annual Consumption"
+        Me.DataGridViewTextBoxColumn1.HeaderText = "Units"
+        Me.DataGridViewTextBoxColumn1.Name = "DataGridViewTextBoxColumn1"
+        Me.DataGridViewTextBoxColumn1.ReadOnly = True
+        '
+        'DataGridViewTextBoxColumn2
+        '
+        Me.DataGridViewTextBoxColumn2.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.AllCells
+        Me.DataGridViewTextBoxColumn2.HeaderText = "Units"
+        Me.DataGridViewTextBoxColumn2.Name = "DataGridViewTextBoxColumn2"
+        Me.DataGridViewTextBoxColumn2.ReadOnly = True
+        '
+        'LabelUsesPerTimePeriod
+        '
+        Me.LabelUsesPerTimePeriod.AutoSize = True
+        Me.LabelUsesPerTimePeriod.Location = New System.Drawing.Point(3, 34)
+        Me.LabelUsesPerTimePeriod.Name = "LabelUsesPerTimePeriod"
+        Me.LabelUsesPerTimePeriod.Size = New System.Drawing.Size(127, 14)
+        Me.LabelUsesPerTimePeriod.TabIndex = 2
+        Me.LabelUsesPerTimePeriod.Text = "Uses Per Time Period:"
+        '
+        'NumericTextBoxUsesPerTimePeriod
+        '
+        Me.NumericTextBoxUsesPerTimePeriod.AllowDecimal = False
+        Me.NumericTextBoxUsesPerTimePeriod.AllowNegative = False
+        Me.NumericTextBoxUsesPerTimePeriod.FormatString = ""
+        Me.NumericTextBoxUsesPerTimePeriod.Location = New System.Drawing.Point(136, 31)
+        Me.NumericTextBoxUsesPerTimePeriod.Name = "NumericTextBoxUsesPerTimePeriod"
+        Me.NumericTextBoxUsesPerTimePeriod.Size = New System.Drawing.Size(67, 22)
+        Me.NumericTextBoxUsesPerTimePeriod.TabIndex = 3
+        Me.NumericTextBoxUsesPerTimePeriod.Text = "0"
+        Me.NumericTextBoxUsesPerTimePeriod.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.NumericTextBoxUsesPerTimePeriod.Value = 0
+        '
+        'LightOrApplianceConsumptionPerUseInputsControl
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 14.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.Controls.Add(Me.NumericTextBoxUsesPerTimePeriod)
+        Me.Controls.Add(Me.LabelUsesPerTimePeriod)
+        Me.Controls.Add(Me.ComboBoxTimePeriod)
+        Me.Controls.Add(Me.LabelTimePeriod)
+        Me.Controls.Add(Me.DataGridViewConsumptionDetails)
+        Me.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Name = "LightOrApplianceConsumptionPerUseInputsControl"
+        Me.Size = New System.Drawing.Size(408, 242)
+        CType(Me.DataGridViewConsumptionDetails, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.BindingToLightOrApplianceConsumption, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents DataGridViewConsumptionDetails As DataGridView
+    Friend WithEvents BindingToLightOrApplianceConsumption As BindingSource
+    Friend WithEvents DataGridViewTextBoxColumn1 As DataGridViewTextBoxColumn
+    Friend WithEvents ColumnConsumption As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn2 As DataGridViewTextBoxColumn
+    Friend WithEvents LabelTimePeriod As Label
+    Friend WithEvents ComboBoxTimePeriod As ComboBox
+    Friend WithEvents LabelUsesPerTimePeriod As Label
+    Friend WithEvents NumericTextBoxUsesPerTimePeriod As NumericTextBox
+    Friend WithEvents ColumnCommodity As DataGridViewComboBoxColumn
+    Friend WithEvents ColumnConsumptionPerUse As DataGridViewTextBoxColumn
+    Friend WithEvents ColumnUnits As DataGridViewTextBoxColumn
+End Class

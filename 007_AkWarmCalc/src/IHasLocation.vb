@@ -1,0 +1,5 @@
+Public Interface IHasLocation
+
+    Function CityID() As Short
+
+End Interface

@@ -13,7 +13,7 @@ Option Explicit On
  System.ComponentModel.DesignerCategoryAttribute("code"),  _
  System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://hpxmlonline.com/2023/09")>  _
 Public Class DishwasherInfoType
-    Inherits HPXML.ApplianceTypeSummaryInfo
+    Inherits ApplianceTypeSummaryInfo
 
     ''' <summary>
     ''' This one field holds whichever of the two choice elements is present. The element it
@@ -402,7 +402,7 @@ End Class
  System.ComponentModel.DesignerCategoryAttribute("code"),  _
  System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://hpxmlonline.com/2023/09")>  _
 Public Class ClothesDryerInfoType
-    Inherits HPXML.ApplianceTypeSummaryInfo
+    Inherits ApplianceTypeSummaryInfo
 
     Private typeField As ClothesDryerType
 

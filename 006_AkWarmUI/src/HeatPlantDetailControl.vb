@@ -17,7 +17,7 @@ Public Class HeatPlantDetailControl
         If Me.HeatPlantBindingSource.Current IsNot Nothing Then
             ' Boiler controls apply only to non-air plants; this is rechecked on every layout, so
             ' it follows whichever plant is bound.
-            Me.BoilerDetailsPanel.Visible = (CType(Me.HeatPlantBindingSource.Current, AkWarmCalc.HeatPlant).TransferMedium <> TransferMedia.Air)
+            Me.BoilerDetailsPanel.Visible = (CType(Me.HeatPlantBindingSource.Current, AkWarmCalc.HeatPlant).TransferMedium <> HeatPlant.HeatTransferMedium.Air)
         End If
 
         AutoSizeControl(Me.CombustEfficNumeric, Me.CombustEfficLabel, False, Me.ErrorProviderBase)

@@ -1,0 +1,87 @@
+Imports AkWarmCalc
+
+''' <summary>
+''' Edits one building space: its use, floor area, occupancy and its schedule, the heating and
+''' cooling set points and a heating setback to evaluate.
+''' </summary>
+Public Class BldgSpaceControl
+    Inherits BaseUserControl
+
+    ''' <summary>Raised when the floor area changes, so the list can total the building's area.</summary>
+    Public Event FloorAreaChanged()
+
+    Friend WithEvents BldgSpaceBindingSource As New BindingSource
+    Friend WithEvents DescriptionTextBox As New TextBox
+    Private WithEvents FloorAreaArithExpression As New ArithExpressionControl With {.Title = "Floor Area, square feet:", .Height = 80}
+    Private WithEvents ScheduleChooserOccupied As New ScheduleChooserControl
+    Private WithEvents ComboBoxSpaceUse As New ComboBox With {.DropDownStyle = ComboBoxStyle.DropDownList}
+    Private _Col As Integer
+    Private ReadOnly Table As New TableLayoutPanel With {.Dock = DockStyle.Top, .AutoSize = True, .ColumnCount = 4}
+
+    Public Sub New()
+        For Each w In {30, 20, 30, 20}
+            Table.ColumnStyles.Add(New ColumnStyle(SizeType.Percent, w))
+        Next
+        Controls.Add(Table)
+        BorderStyle = BorderStyle.FixedSingle
+        Font = New Font("Tahoma", 9.0!)
+        Dim massCombo As New ComboBox With {.DropDownStyle = ComboBoxStyle.DropDownList}
+        UI_Helpers.ListControl_SetEnumDatasource(ComboBoxSpaceUse, GetType(BldgSpace.SpaceUse))
+        UI_Helpers.ListControl_SetEnumDatasource(massCombo, GetType(BldgSpace.ThermalMassLevel))
+
+        AddRow("Space Description:", DescriptionTextBox, "Text", "Description", "Name or description of this space.", 3)
+        AddRow("Space Use:", ComboBoxSpaceUse, "SelectedValue", "SpaceUsage", "Main use of the space.")
+        AddRow("Other Use:", New TextBox, "Text", "OtherUseDescription", "Describe the use when it is Other.")
+        AddRow("", FloorAreaArithExpression, "ArithExpression", "FloorArea", "Floor area of the space. Expressions like 24 * 40 are valid.", 3)
+        AddRow("Occupied Schedule:", ScheduleChooserOccupied, "Schedule", "OccupiedSchedule", "Schedule of the hours the space is occupied.", 3)
+        AddRow("People, Occupied:", New NumericTextBox, "Value", "PeopleOccupied", "Average number of people while occupied.")
+        AddRow("People, Unoccupied:", New NumericTextBox, "Value", "PeopleUnoccupied", "Average number of people while unoccupied.")
+        AddRow("Heating Set Point, Occupied °F:", New NumericTextBox With {.AllowDecimal = True}, "Value", "HeatingSetpointOccupied", "Heating thermostat setting while occupied.")
+        AddRow("Unoccupied °F:", New NumericTextBox With {.AllowDecimal = True}, "Value", "HeatingSetpointUnoccupied", "Heating thermostat setting while unoccupied.")
+        AddRow("Cooling Set Point, Occupied °F:", New NumericTextBox With {.AllowDecimal = True}, "Value", "CoolingSetpointOccupied", "Cooling thermostat setting while occupied.")
+        AddRow("Unoccupied °F:", New NumericTextBox With {.AllowDecimal = True}, "Value", "CoolingSetpointUnoccupied", "Cooling thermostat setting while unoccupied.")
+        AddRow("", New CheckBox With {.Text = "Evaluate a heating setback", .AutoSize = True}, "Checked", "EvalHtgSetback", "Evaluate lowering the unoccupied heating set point.")
+        AddRow("Setback Temperature °F:", New NumericTextBox With {.AllowDecimal = True}, "Value", "HtgSetbackTemp", "Unoccupied heating set point with the setback.")
+        AddRow("Setback Cost, $:", New NumericTextBox With {.AllowDecimal = True}, "Value", "HtgSetbackCost", "Cost of the setback controls.")
+        AddRow("Perimeter Floor Area, %:", New NumericTextBox With {.AllowDecimal = True}, "Value", "PercentPerimeter", "Percent of the floor area near outside walls.")
+        AddRow("Thermal Mass:", massCombo, "SelectedValue", "MassLevel", "Level of thermal mass of the space.")
+        AddRow("Notes:", New TextBox With {.Multiline = True, .Height = 40}, "Text", "Notes", "Notes about this space.", 3)
+        Height = Table.PreferredSize.Height + 4
+        SetupHandlers()
+        DefaultHelpTopic = "com-building-spaces"
+    End Sub
+
+    Private Sub AddRow(caption As String, input As Control, boundProperty As String, member As String, hint As String, Optional span As Integer = 1)
+        Dim lbl As New Label With {.Text = caption, .AutoSize = True, .Anchor = AnchorStyles.Left}
+        input.Anchor = AnchorStyles.Left Or AnchorStyles.Right
+        If span > 1 Then
+            While _Col <> 0
+                Table.Controls.Add(New Label With {.Width = 0})
+                _Col = (_Col + 1) Mod 4
+            End While
+        End If
+        _Col = (_Col + 1 + span) Mod 4
+        Table.Controls.Add(lbl)
+        Table.Controls.Add(input)
+        If span > 1 Then Table.SetColumnSpan(input, span)
+        input.DataBindings.Add(boundProperty, BldgSpaceBindingSource, member, True, DataSourceUpdateMode.OnValidation)
+        ToolTipHints.SetToolTip(input, hint)
+    End Sub
+
+    Public Property ScheduleList As UsageSchedulesList
+        Get
+            Return ScheduleChooserOccupied.ScheduleList
+        End Get
+        Set(value As UsageSchedulesList)
+            ScheduleChooserOccupied.ScheduleList = value
+        End Set
+    End Property
+
+    Private Sub FloorAreaArithExpression_Validated(sender As Object, e As EventArgs) Handles FloorAreaArithExpression.Validated
+        RaiseEvent FloorAreaChanged()
+    End Sub
+
+    Private Sub BldgSpaceBindingSource_DataSourceChanged(sender As Object, e As EventArgs) Handles BldgSpaceBindingSource.DataSourceChanged
+        ValidateControlInputs(BldgSpaceBindingSource, False)
+    End Sub
+End Class

@@ -1,4 +1,4 @@
-Imports AkWarmCalc.AkWarmEnergyLib
+Imports AkWarmCalc
 ''' <summary>
 ''' Runs paired energy and rating calculators, without and with renewables, and copies their results
 ''' into the project. It also runs the improvement analysis and the bill calibration. Calculator
@@ -111,7 +111,7 @@ Public Class CalcController
 
         'handle summary values for lights and appliances, with lookup, for the case where itemized lights and appliances are not used, put null here and look up later, in the GUI
         If _Proj.Hm.HmInputs.UseItemizedLightsAndAppliances Then
-            EnergyResults.LightsAndAppliancesCategoryFuelSummary = _Proj.Hm.HmInputs.LightsAndAppliances.CategoryFuelSummaryList(AkWarmCalc.AkWarmEnergyLib.LightsAndAppliancesList.LoadToUse.Existing)
+            EnergyResults.LightsAndAppliancesCategoryFuelSummary = _Proj.Hm.HmInputs.LightsAndAppliances.CategoryFuelSummaryList(AkWarmCalc.LightsAndAppliancesList.LoadToUse.Existing)
         Else
             EnergyResults.LightsAndAppliancesCategoryFuelSummary = Nothing
         End If
@@ -164,7 +164,7 @@ Public Class CalcController
         Next
 
         For Each fueltype As EnergyUtil.FuelType In fuels
-            Dim FuelData As AkWarmEnergyLibrary.EnergyUtil.FuelDataStruct = EnergyUtil.FuelData(fueltype)
+            Dim FuelData As AkWarmCalc.EnergyUtil.FuelDataStruct = EnergyUtil.FuelData(fueltype)
             For i As Integer = 1 To 12
                 Dim item As New AkWarmCalc.CalcMonthlyFuelUse
                 item.FuelType = fueltype

@@ -1,7 +1,7 @@
-Imports AkWarmEnergyLib.EnergyUtil
+Imports AkWarmCalc.EnergyUtil
 Imports DataAttributes
-Imports AkWarmEnergyLib
-Imports AkWarmEnergyLib.EnergyCalcComm
+Imports AkWarmCalc
+Imports AkWarmCalc.EnergyCalcComm
 
 ''' <summary>
 ''' Water heating system. It turns daily hot water use plus pipe and tank losses into hourly loads,

@@ -1,7 +1,7 @@
 Imports DataAttributes
-Imports AkWarmEnergyLib
-Imports AkWarmEnergyLib.EnergyUtil
-Imports AkWarmEnergyLib.EnergyCalcComm
+Imports AkWarmCalc
+Imports AkWarmCalc.EnergyUtil
+Imports AkWarmCalc.EnergyCalcComm
 
 ''' <summary>
 ''' One heating and cooling distribution system. It takes its share of the building load, adds

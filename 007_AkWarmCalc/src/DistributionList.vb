@@ -1,6 +1,6 @@
-Imports AkWarmEnergyLib.EnergyUtil
-Imports AkWarmEnergyLib
-Imports AkWarmEnergyLib.EnergyCalcComm
+Imports AkWarmCalc.EnergyUtil
+Imports AkWarmCalc
+Imports AkWarmCalc.EnergyCalcComm
 
 ''' <summary>
 ''' Collects results from every distribution system by summing them.

@@ -1,7 +1,7 @@
 Imports System.Math
 Imports AkWarmCalc.EnergyCalcComm
 Imports AkWarmEnergyLibrary
-Imports AkWarmEnergyLibrary.EnergyUtil
+Imports AkWarmCalc.EnergyUtil
 Imports AkWarmEnergyLibraryEntities.EnergyLibraryEntities
 Imports DataAttributes
 

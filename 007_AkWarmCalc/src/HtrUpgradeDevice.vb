@@ -1,6 +1,6 @@
 Imports AkWarmCalc.EnergyCalcComm
 Imports AkWarmEnergyLibrary
-Imports AkWarmEnergyLibrary.EnergyUtil
+Imports AkWarmCalc.EnergyUtil
 Imports AkWarmEnergyLibraryEntities
 Imports AkWarmEnergyLibraryEntities.EnergyLibraryEntities
 Imports DataAttributes

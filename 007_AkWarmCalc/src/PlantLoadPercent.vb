@@ -1,4 +1,4 @@
-Imports AkWarmEnergyLib
+Imports AkWarmCalc
 Imports DataAttributes
 
 ''' <summary>

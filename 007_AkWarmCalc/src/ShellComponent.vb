@@ -318,11 +318,9 @@ Public MustInherit Class ShellComponent
 		End Get
 	End Property
 
-	Public Overridable ReadOnly Property UAair(ByVal SurfaceWind As Single) As Single
-		Get
-			Return Me.UA(SurfaceWind)
-		End Get
-	End Property
+	Public Overridable Function UAair(ByVal SurfaceWind As Single) As Single
+		Return Me.UA(SurfaceWind)
+	End Function
 
 	''' <summary>
 	''' This is zero unless a subclass overrides UAair to split off the air-side part.

@@ -392,6 +392,12 @@ Public MustInherit Class RenewableProduction
     End Get
   End Property
 
+  ''' <summary>
+  ''' Costs come from EstimatedCost alone (see Costs), so there is nothing to work out here.
+  ''' </summary>
+  Public Sub DetermineCosts(CityCostLevel As Short, UseDIY As Boolean, CostAdj As Single, CostAdjAbsolute As Single, SizeMult As Single, CalcPV As BusUtil.CostPV) Implements IImprovementInfo.DetermineCosts
+  End Sub
+
 End Class
 
 <Serializable> Public Class RenewableElectrictyProducer : Inherits RenewableProduction

@@ -1,5 +1,5 @@
 Imports AkWarmEnergyLibrary
-Imports AkWarmEnergyLibrary.EnergyUtil
+Imports AkWarmCalc.EnergyUtil
 
 <Serializable()> Public Class SummaryByFuel
 
@@ -22,7 +22,7 @@ Imports AkWarmEnergyLibrary.EnergyUtil
 #End Region
 
 #Region "Data - Copy Methods"
-    Public Sub LoadFromDictionary(ByVal d As SingleDictionary(Of AkWarmEnergyLibrary.EnergyUtil.FuelType))
+    Public Sub LoadFromDictionary(ByVal d As SingleDictionary(Of AkWarmCalc.EnergyUtil.FuelType))
         Electric = d(FuelType.Electric)
         Gas = d(FuelType.Natural_Gas)
         Propane = d(FuelType.Propane)
@@ -36,8 +36,8 @@ Imports AkWarmEnergyLibrary.EnergyUtil
         HWdistrict = d(FuelType.HW_District)
     End Sub
 
-    Public Function GetSingleDictionary() As SingleDictionary(Of AkWarmEnergyLibrary.EnergyUtil.FuelType)
-        Dim d As New SingleDictionary(Of AkWarmEnergyLibrary.EnergyUtil.FuelType)
+    Public Function GetSingleDictionary() As SingleDictionary(Of AkWarmCalc.EnergyUtil.FuelType)
+        Dim d As New SingleDictionary(Of AkWarmCalc.EnergyUtil.FuelType)
         d(FuelType.Electric) = Electric
         d(FuelType.Natural_Gas) = Gas
         d(FuelType.Propane) = Propane
@@ -70,8 +70,8 @@ Imports AkWarmEnergyLibrary.EnergyUtil
 
     Public Function FuelUseDescription() As String
         Dim sb As New Text.StringBuilder()
-        Dim d As SingleDictionary(Of AkWarmEnergyLibrary.EnergyUtil.FuelType) = Me.GetSingleDictionary
-        For Each ft As Global.AkWarmEnergyLibrary.EnergyUtil.FuelType In d.KeyArray
+        Dim d As SingleDictionary(Of AkWarmCalc.EnergyUtil.FuelType) = Me.GetSingleDictionary
+        For Each ft As AkWarmCalc.EnergyUtil.FuelType In d.KeyArray
             If d(ft) <> 0 Then
                 Dim fd As EnergyUtil.FuelDataStruct = EnergyUtil.FuelData(ft)
 

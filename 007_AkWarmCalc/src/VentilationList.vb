@@ -1,7 +1,7 @@
 Imports System.Math
 Imports AkWarmCalc.EnergyCalcComm
 Imports AkWarmEnergyLibrary
-Imports AkWarmEnergyLibrary.EnergyUtil
+Imports AkWarmCalc.EnergyUtil
 
 <Serializable>
 Public Class VentilationList

@@ -1,0 +1,390 @@
+Imports AkWarmEnergyLibrary
+
+''' <summary>
+''' The residential project: one home with the information on who made and changed the file. It is
+''' saved as ProjectComm saves a building (XML, gzip, XOR) under the .hm2 extension; OpenFromFile
+''' also reads the legacy binary home files through OldFileDefs.
+''' </summary>
+<Serializable()> Public Class Project
+    Inherits SmartObject
+
+    Public Enum hpxmlUseCase
+        Standard
+        HouseRater
+    End Enum
+
+    Private _Debug As String = ""
+    Private _ModifiedVersionInfo As VersionInfo = New VersionInfo
+    Private _OriginalVersionInfo As VersionInfo = New VersionInfo
+    Private _FileName As String = ""
+    Private _IsOfficial As Boolean = False
+    Private _OfficialRaterID As Integer = -99
+    Private _FileCreationDate As Date = Now()
+    Private _LastSaveDate As Date = Now()
+    Private _LastSaveOfficialDate As Date = #1/1/1970#
+    Private _LastSavePressedCalc As Boolean = False
+    Private _Hm As New Home
+    Private _HomeEnergyScoreResult As New HomeEnergyScoreResult
+
+    Public Sub New()
+    End Sub
+
+    ''' <summary>
+    ''' A project read from a legacy file: the file carries the results of its inputs, so they
+    ''' count as the last calculation.
+    ''' </summary>
+    Public Sub New(ByVal FromLegacyFile As Boolean)
+        _LastSavePressedCalc = FromLegacyFile
+    End Sub
+
+#Region " --- public properties and methods ---"
+
+    Public Property Debug() As String
+        Get
+            Return _Debug
+        End Get
+        Set(ByVal value As String)
+            _Debug = value
+        End Set
+    End Property
+
+    Public Property ModifiedVersionInfo() As VersionInfo
+        Get
+            Return _ModifiedVersionInfo
+        End Get
+        Set(ByVal value As VersionInfo)
+            _ModifiedVersionInfo = value
+        End Set
+    End Property
+
+    Public Property OriginalVersionInfo() As VersionInfo
+        Get
+            Return _OriginalVersionInfo
+        End Get
+        Set(ByVal value As VersionInfo)
+            _OriginalVersionInfo = value
+        End Set
+    End Property
+
+    Public Property Hm() As Home
+        Get
+            Return _Hm
+        End Get
+        Set(ByVal value As Home)
+            _Hm = value
+        End Set
+    End Property
+
+    Public Property HomeEnergyScoreResult() As HomeEnergyScoreResult
+        Get
+            Return _HomeEnergyScoreResult
+        End Get
+        Set(ByVal value As HomeEnergyScoreResult)
+            _HomeEnergyScoreResult = value
+        End Set
+    End Property
+
+    Public Property FileName() As String
+        Get
+            Return _FileName
+        End Get
+        Set(ByVal value As String)
+            _FileName = value
+        End Set
+    End Property
+
+    Public Property IsOfficial() As Boolean
+        Get
+            Return _IsOfficial
+        End Get
+        Set(ByVal value As Boolean)
+            _IsOfficial = value
+        End Set
+    End Property
+
+    Public Property OfficialRaterID() As Integer
+        Get
+            Return _OfficialRaterID
+        End Get
+        Set(ByVal value As Integer)
+            _OfficialRaterID = value
+        End Set
+    End Property
+
+    Public Property FileCreationDate() As Date
+        Get
+            Return _FileCreationDate
+        End Get
+        Set(ByVal value As Date)
+            _FileCreationDate = value
+        End Set
+    End Property
+
+    Public Property LastSaveDate() As Date
+        Get
+            Return _LastSaveDate
+        End Get
+        Set(ByVal value As Date)
+            _LastSaveDate = value
+        End Set
+    End Property
+
+    Public Property LastSaveOfficialDate() As Date
+        Get
+            Return _LastSaveOfficialDate
+        End Get
+        Set(ByVal value As Date)
+            _LastSaveOfficialDate = value
+        End Set
+    End Property
+
+    Public Property LastSavePressedCalc() As Boolean
+        Get
+            Return _LastSavePressedCalc
+        End Get
+        Set(ByVal value As Boolean)
+            _LastSavePressedCalc = value
+        End Set
+    End Property
+
+    ''' <summary>
+    ''' Opens a home file (.hom or .hm2): the current format first, then the legacy binary one.
+    ''' </summary>
+    Public Shared Function OpenFromFile(ByVal fname As String) As Project
+        Dim ext As String = Split(fname, ".").Last.ToLower
+        Dim p As Project
+        Select Case ext
+            Case "hom", "hm2"
+                Try
+                    p = DeserializeFromFile(fname)
+                Catch ex As Exception
+                    p = OldFileDefs.ReadOldAkWarmFile(fname)
+                End Try
+            Case Else
+                Throw New ArgumentException(fname & " is not an AkWarm file.")
+        End Select
+
+        p.FileName = fname
+        p.Hm.HmInputs.UpgradeVersion(p.ModifiedVersionInfo)
+        'indicate that the associated results were saved
+        If p.LastSavePressedCalc Then p.UpdateLastCalcXML(False)
+        p.UpdateLastSavedXML()
+        Return p
+    End Function
+
+    Private Shared Function DeserializeFromFile(ByVal fname As String) As Project
+        Dim fs As IO.FileStream = Nothing
+        Dim ms As IO.MemoryStream = Nothing
+        Try
+            Dim xs As New Xml.Serialization.XmlSerializer(GetType(Project))
+            fs = New IO.FileStream(fname, IO.FileMode.Open, IO.FileAccess.Read)
+            Dim s As IO.Stream = fs
+            ms = CompressionHelper.XorEncryptStream(s)
+            s = ms
+            ms = CompressionHelper.GZipDecompressLibrary(s)
+            s = ms
+            Return CType(xs.Deserialize(s), Project)
+        Finally
+            If fs IsNot Nothing Then fs.Close()
+            If ms IsNot Nothing Then ms.Close()
+        End Try
+    End Function
+
+    Public Sub UpdateLastSavedXML()
+        mLastSavedProjectXML = Me.ToString
+    End Sub
+
+    ''' <summary>
+    ''' Takes the current inputs as the ones last calculated; with ClearCalc the project instead
+    ''' reads as not calculated.
+    ''' </summary>
+    Public Sub UpdateLastCalcXML(ByVal ClearCalc As Boolean)
+        mLastCalcXML = If(ClearCalc, "", CalcXML())
+    End Sub
+
+    Private Function CalcXML() As String 'without Images and with the current Version
+        Dim img As ImageLinkList = Me.Hm.HmInputs.ImageLinks
+        Me.Hm.HmInputs.ImageLinks = Nothing
+        Dim vi As New VersionInfo
+        Dim s As String = Me.Hm.HmInputs.ToString & vi.ToString
+        Me.Hm.HmInputs.ImageLinks = img
+        Return s
+    End Function
+    Private mLastSavedProjectXML As String = ""
+    Private mLastCalcXML As String = ""
+    Public Function IsDirty() As Boolean
+        Return Me.ToString <> Me.mLastSavedProjectXML
+    End Function
+    Public Function IsCalcDirty() As Boolean
+        Return CalcXML() <> Me.mLastCalcXML
+    End Function
+
+    Public Function SaveToFile(ByVal fname As String) As Boolean
+        Me.FileName = fname
+        Return SaveToFile(False)
+    End Function
+    Public Function SaveToFile() As Boolean
+        Return SaveToFile(False)
+    End Function
+    Public Function SaveToFile(ByVal AttemptOfficial As Boolean, Optional ByVal pwd As String = "") As Boolean
+        If IO.Path.GetExtension(Me.FileName).ToLower <> ".hm2" Then
+            Me.FileName = IO.Path.ChangeExtension(Me.FileName, ".hm2")
+        End If
+
+        Me.LastSavePressedCalc = Not Me.IsCalcDirty
+
+        If AttemptOfficial Then
+            Dim pw As AkWarmEnergyLibraryEntities.Password = EnergyUtil.EnergyLibrary.GetEnergyLibraryObjectAll(Of AkWarmEnergyLibraryEntities.Password) _
+                .Find(Function(r) r.PasswordText.Trim.ToUpper = pwd.Trim.ToUpper)
+            If pw Is Nothing OrElse Not pw.OfficialRating Then Return False
+            OfficialRaterID = pw.PasswordId
+            IsOfficial = True
+            _ChangedToUnofficial = False
+        Else
+            _ChangedToUnofficial = IsOfficial
+            IsOfficial = False
+        End If
+        ModifiedVersionInfo.SetToCurrent()
+
+        LastSaveDate = Now()
+        If IsOfficial Then LastSaveOfficialDate = Now()
+
+        IO.File.WriteAllBytes(Me.FileName, Me.ToByteArray)
+        UpdateLastSavedXML()
+        Return True
+    End Function
+
+    Private _ChangedToUnofficial As Boolean = False
+    Public ReadOnly Property ChangedToUnofficial() As Boolean
+        Get
+            Return _ChangedToUnofficial
+        End Get
+    End Property
+
+    Public Function ToByteArray() As Byte()
+        Dim ms As New IO.MemoryStream
+        Dim sw As New IO.StreamWriter(ms)
+        Try
+            Dim xs As New Xml.Serialization.XmlSerializer(Me.GetType)
+            xs.Serialize(sw, Me)
+            sw.Flush()
+            ms.Position = 0
+            ms = CompressionHelper.GZipCompressLibrary(ms)
+            ms = CompressionHelper.XorEncryptStream(ms)
+            Return ms.ToArray
+        Finally
+            sw.Close()
+            ms.Close()
+        End Try
+    End Function
+
+#End Region
+
+#Region " --- HPXML ---"
+
+    ''' <summary>
+    ''' The whole home as an HPXML v4 document: transaction header, site, the building summary, the
+    ''' measured air leakage and every shell component through its own AddToHPXML. The house rater
+    ''' use case adds the measured consumption with its BPI-2400 calibration.
+    ''' </summary>
+    Public Function AsHPXML(Optional ByVal Transaction As HPXML.TransactionType_simple? = Nothing,
+                            Optional ByVal EventType As HPXML.EventType_simple? = Nothing,
+                            Optional ByVal IsMentorAssessment As Boolean = False,
+                            Optional ByVal UseCase As hpxmlUseCase? = Nothing) As String
+        Dim inp As HomeInputs = Hm.HmInputs
+        inp.Calculate()
+
+        Dim doc As New HPXML.HPXML With {.schemaVersion = HPXML.schemaVersionType.Item40}
+        doc.XMLTransactionHeaderInformation = New HPXML.XMLTransactionHeaderInformation With {
+            .XMLType = New HPXML.XMLType With {.Value = "HPXML"},
+            .XMLGeneratedBy = New HPXML.XMLGeneratedBy With {.Value = "AkWarm"},
+            .CreatedDateAndTime = New HPXML.CreatedDateAndTime With {.Value = Now},
+            .Transaction = New HPXML.TransactionType With {.Value = If(Transaction, HPXML.TransactionType_simple.create)}}
+        doc.SoftwareInfo = New HPXML.SoftwareInfo With {
+            .SoftwareProgramUsed = New HPXML.SoftwareProgramUsed With {.Value = "AkWarm"},
+            .SoftwareProgramVersion = New HPXML.SoftwareProgramVersion With {.Value = ModifiedVersionInfo.AkWarmCalcVersion}}
+
+        Dim bldg As New HPXML.Building With {.BuildingID = New HPXML.SystemIdentifiersInfoType With {.id = "Building"}}
+        bldg.Site = New HPXML.BuildingSite With {
+            .SiteID = New HPXML.SystemIdentifiersInfoType With {.id = "Site"},
+            .Address = New HPXML.AddressInformation With {
+                .Address1 = New HPXML.HPXMLString With {.Value = inp.HomeAddr},
+                .CityMunicipality = New HPXML.HPXMLString With {.Value = inp.HomeCity},
+                .StateCode = New HPXML.StateCode With {.Value = inp.HomeState},
+                .ZipCode = New HPXML.ZipCode With {.Value = inp.HomeZip}}}
+        bldg.ProjectStatus = New HPXML.ProjectStatus With {
+            .EventType = New HPXML.EventType With {.Value = If(EventType, HPXML.EventType_simple.audit)},
+            .Date = New HPXML.HPXMLDate With {.Value = inp.RatingDateTime.Date}}
+        If IsMentorAssessment Then bldg.ProjectStatus.extension = ExtensionElement("AssessmentType", "mentor")
+
+        Dim construction As New HPXML.BuildingDetailsTypeBuildingSummaryBuildingConstruction With {
+            .ResidentialFacilityType = New HPXML.ResidentialFacilityType With {.Value = FacilityType(inp.HouseType)},
+            .NumberofBedrooms = New HPXML.IntegerGreaterThanOrEqualToZero With {.Value = CStr(Math.Max(0, CInt(inp.Bedrooms)))},
+            .ConditionedFloorArea = New HPXML.SurfaceArea With {.Value = inp.FloorArea.Value},
+            .AverageCeilingHeight = New HPXML.LengthMeasurement With {.Value = inp.CeilingHeight}}
+        If IsNumeric(inp.YearBuilt) Then construction.YearBuilt = New HPXML.Year With {.Value = inp.YearBuilt.Trim}
+
+        Dim encl As New HPXML.Enclosure
+        If inp.CFM50 > 0 Then
+            encl.AirInfiltration = New HPXML.EnclosureAirInfiltration With {
+                .AirInfiltrationMeasurement = {New HPXML.AirInfiltrationMeasurementType With {
+                    .SystemIdentifier = New HPXML.SystemIdentifiersInfoType With {.id = "AirInfiltrationMeasurement"},
+                    .HousePressure = New HPXML.HousePressure With {.Value = 50},
+                    .BuildingAirLeakage = New HPXML.AirInfiltrationMeasurementTypeBuildingAirLeakage With {
+                        .UnitofMeasure = New HPXML.BuildingAirLeakageUnit With {.Value = HPXML.BuildingAirLeakageUnit_simple.CFM},
+                        .AirLeakage = New HPXML.BuildingAirLeakage With {.Value = inp.CFM50}}}}}
+        End If
+        For Each sc As ShellComponent In inp.ShellComponents
+            sc.AddToHPXML(encl)
+        Next
+
+        bldg.BuildingDetails = New HPXML.BuildingDetailsType With {
+            .BuildingSummary = New HPXML.BuildingDetailsTypeBuildingSummary With {.BuildingConstruction = construction},
+            .Enclosure = encl}
+        doc.Building = {bldg}
+
+        If UseCase.GetValueOrDefault(hpxmlUseCase.Standard) = hpxmlUseCase.HouseRater Then
+            Dim infos As New List(Of HPXML.ConsumptionInfoType)
+            For Each fc As FuelCalibrationResults In Hm.CalibrationResults.FuelCalibrationDetails
+                Dim fd As EnergyUtil.FuelDataStruct = EnergyUtil.FuelData(CType(fc.Commodity, EnergyUtil.FuelType))
+                infos.Add(New HPXML.ConsumptionInfoType With {
+                    .ConsumptionType = New HPXML.EnergyAndWaterUseTypeDescription With {
+                        .Item = New HPXML.EnergyAndWaterUseTypeDescriptionEnergy With {.FuelType = fd.FuelTypeHPXML, .UnitofMeasure = fd.UnitTypeHPXML}},
+                    .BPI2400Inputs = fc.ToHPXML})
+            Next
+            If infos.Count > 0 Then
+                doc.Consumption = {New HPXML.Consumption With {
+                    .BuildingID = New HPXML.RemoteReference With {.idref = bldg.BuildingID.id},
+                    .ConsumptionDetails = New HPXML.ConsumptionConsumptionDetails With {.ConsumptionInfo = infos.ToArray}}}
+            End If
+        End If
+
+        Dim ms As New IO.MemoryStream
+        Using xw As Xml.XmlWriter = Xml.XmlWriter.Create(ms, New Xml.XmlWriterSettings With {.Encoding = New Text.UTF8Encoding(False), .Indent = True})
+            Dim xs As New Xml.Serialization.XmlSerializer(GetType(HPXML.HPXML))
+            xs.Serialize(xw, doc)
+        End Using
+        Return Text.Encoding.UTF8.GetString(ms.ToArray)
+    End Function
+
+    Private Shared Function FacilityType(ByVal t As HomeInputs.HomeType) As HPXML.ResidentialFacilityType_simple
+        Select Case t
+            Case HomeInputs.HomeType.Single_Family : Return HPXML.ResidentialFacilityType_simple.singlefamilydetached
+            Case HomeInputs.HomeType.Mobile_Home : Return HPXML.ResidentialFacilityType_simple.manufacturedhome
+            Case HomeInputs.HomeType.Multi_Family_One_Unit : Return HPXML.ResidentialFacilityType_simple.apartmentunit
+            Case HomeInputs.HomeType.Multi_Family_Whole_Building : Return HPXML.ResidentialFacilityType_simple.multifamilyuncategorized
+            Case Else : Return HPXML.ResidentialFacilityType_simple.other
+        End Select
+    End Function
+
+    Private Shared Function ExtensionElement(ByVal Name As String, ByVal Value As String) As HPXML.extensionType
+        Dim el As Xml.XmlElement = New Xml.XmlDocument().CreateElement(Name, "http://hpxmlonline.com/2023/09")
+        el.InnerText = Value
+        Dim ext As New HPXML.extensionType
+        HPXML.HPXML.AddToArray(ext.Any, el)
+        Return ext
+    End Function
+
+#End Region
+
+End Class

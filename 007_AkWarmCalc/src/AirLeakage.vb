@@ -315,7 +315,7 @@ Imports System.Xml.Serialization
         Return Me.AirImprovement.ImproveID <> 0
     End Function
 
-    Public Function Description() As String
+    Public Function Description() As String Implements IImprovement.Description
         If Me.AirReductionMethod = ReductionInputMethod.TotalCFM Then
             ' The pressure is shown because the CFM reduction is measured at the test
             ' pressure.
@@ -325,7 +325,7 @@ Imports System.Xml.Serialization
         End If
     End Function
 
-    Public Function Category() As ImprovementItemResults.ImproveCategory
+    Public Function Category() As ImprovementItemResults.ImproveCategory Implements IImprovement.Category
         Return ImprovementItemResults.ImproveCategory.Air_Tightening
     End Function
 
@@ -350,7 +350,7 @@ Imports System.Xml.Serialization
     ''' Not serialized, so a reloaded object always starts with the improvement unapplied.
     ''' </summary>
     <XmlIgnore()>
-    Public Property Applied() As Boolean
+    Public Property Applied() As Boolean Implements IImprovement.Applied
         Get
             Return Me._ImprovementApplied
         End Get
@@ -367,7 +367,7 @@ Imports System.Xml.Serialization
         Return 0.0
     End Function
 
-    Public Function Life() As Integer
+    Public Function Life() As Integer Implements IImprovement.Life
         Return 10
     End Function
 
@@ -386,7 +386,7 @@ Imports System.Xml.Serialization
         Return -99
     End Function
 
-    Public Function Location() As String
+    Public Function Location() As String Implements IImprovement.Location
         Return Me.AirImprovement.Location
     End Function
 

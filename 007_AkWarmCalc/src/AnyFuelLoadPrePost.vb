@@ -117,7 +117,7 @@ Public Class AnyFuelLoadPrePost
   ''' <summary>
   ''' Not serialized, so a reloaded object always starts with the improvement not applied.
   ''' </summary>
-  <XmlIgnore()> Public Property Applied As Boolean
+  <XmlIgnore()> Public Property Applied As Boolean Implements IImprovement.Applied
     Get
       Return _ImprovementApplied
     End Get
@@ -127,11 +127,11 @@ Public Class AnyFuelLoadPrePost
   End Property
   Private _ImprovementApplied As Boolean = False
 
-  Function Description() As String
+  Function Description() As String Implements IImprovement.Description
     Return RetrofitDescription
   End Function
 
-  Function Category() As ImprovementItemResults.ImproveCategory
+  Function Category() As ImprovementItemResults.ImproveCategory Implements IImprovement.Category
     Return ImprovementItemResults.ImproveCategory.Cooking_Drying
   End Function
 
@@ -152,7 +152,7 @@ Public Class AnyFuelLoadPrePost
     Return ProposedCost
   End Function
 
-  Function Life() As Integer
+  Function Life() As Integer Implements IImprovement.Life
     ' CInt rounds to the nearest integer with halves to even: 14.5 gives 14, 15.5 gives 16.
     Return CInt(RetrofitLife)
   End Function
@@ -174,7 +174,7 @@ Public Class AnyFuelLoadPrePost
     Return -99
   End Function
 
-  Function Location() As String
+  Function Location() As String Implements IImprovement.Location
     Return ""
   End Function
 

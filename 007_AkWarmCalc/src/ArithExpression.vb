@@ -292,6 +292,23 @@ Imports System.Xml.Serialization
         Return New ArithExpression(CStr(newVal))
     End Operator
 
+    ''' <summary>
+    ''' Arithmetic works on the expressions' values; a number on either side widens to an
+    ''' expression.
+    ''' </summary>
+    Overloads Shared Operator +(ByVal a As ArithExpression, ByVal b As ArithExpression) As Double
+        Return a.Value + b.Value
+    End Operator
+    Overloads Shared Operator -(ByVal a As ArithExpression, ByVal b As ArithExpression) As Double
+        Return a.Value - b.Value
+    End Operator
+    Overloads Shared Operator *(ByVal a As ArithExpression, ByVal b As ArithExpression) As Double
+        Return a.Value * b.Value
+    End Operator
+    Overloads Shared Operator /(ByVal a As ArithExpression, ByVal b As ArithExpression) As Double
+        Return a.Value / b.Value
+    End Operator
+
     Overloads Shared Operator =(ByVal ae As ArithExpression, ByVal num As Double) As Boolean
         ' Object.Equals on the boxed Double treats NaN as equal to NaN, unlike the = operator
         ' on Double.

@@ -610,10 +610,13 @@ Imports DataAttributes
 
         End Get
     End Property
+    Private Function IImprovement_Description() As String Implements IImprovement.Description
+        Return Description("")
+    End Function
 
 
     ''' <summary> Cost category of the improvement </summary>
-    Public Function Category() As ImprovementItemResults.ImproveCategory
+    Public Function Category() As ImprovementItemResults.ImproveCategory Implements IImprovement.Category
 
         Return ImprovementItemResults.ImproveCategory.Setback_Thermostat
 
@@ -634,7 +637,7 @@ Imports DataAttributes
     End Function
 
     ''' <summary> Is the improvement modeled? </summary>
-    <System.Xml.Serialization.XmlIgnore()> Public Property Applied() As Boolean
+    <System.Xml.Serialization.XmlIgnore()> Public Property Applied() As Boolean Implements IImprovement.Applied
         Get
             ' Applied switches Calculate and HeatingTempAvg from the unoccupied setpoint to
             ' the setback temperature. XmlSerializer skips this property, so a space read from
@@ -664,7 +667,7 @@ Imports DataAttributes
     End Function
 
     ''' <summary> The expected design life of the improvement in years, </summary>
-    Public Function Life() As Integer
+    Public Function Life() As Integer Implements IImprovement.Life
 
         Return 15
 
@@ -693,7 +696,7 @@ Imports DataAttributes
     End Function
 
     ''' <summary> Only relevant to bldgSpaces:  the location that is being setback </summary>
-    Public Function Location() As String
+    Public Function Location() As String Implements IImprovement.Location
         ' The space name serves as the location of the setback.
         Return Description
     End Function

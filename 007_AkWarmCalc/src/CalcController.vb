@@ -712,9 +712,9 @@ Public Class CalcController
 
         For Each shellWall As Sh_AboveWall In Inputs.ShellComponents.Where(Function(x) x.CompTypeID = ShellComponent.ShellCompType.Above_grade_Wall)
             Select Case shellWall.WallType
-                Case Sh_AboveWall.AboveWallType.WFrame_Uninsul, Sh_AboveWall.AboveWallType.WFrame_Uninsul_stuccoOpt, Sh_AboveWall.AboveWallType.WFrame_Uninsul_sidingOpt
-                    ' 4.5045 is 1 / 0.222, so this R test equals the U-factor limit in the
-                    ' message.
+                Case Sh_AboveWall.AboveWallType.Single_Stud, Sh_AboveWall.AboveWallType.Strapped_Stud, Sh_AboveWall.AboveWallType.Double_Wall, Sh_AboveWall.AboveWallType.Standoff
+                    ' Wood-frame walls: 4.5045 is 1 / 0.222, so only an uninsulated one fails this
+                    ' R test, as the message says.
                     If shellWall.TotalR < 4.504504504504505 Then
                         passes = False
                         failureMsg += "• U-factor of uninsulated wood - frame wall must be <= 0.222" + vbNewLine

@@ -105,7 +105,7 @@ End Class
         With studProperties
 
             ' Material is always written as wood stud, whatever the frame type.
-            .Material = New HPXML.StudMaterial With {.Value = HPXML.StudMaterial_simple.wood_stud}
+            .Material = New HPXML.StudMaterial With {.Value = HPXML.StudMaterial_simple.wood}
 
             .Spacing = New HPXML.LengthMeasurement With {.Value = Me.Spacing}
 
@@ -113,27 +113,27 @@ End Class
             ' as custom. Widths are matched exactly, so a width not in the list is also
             ' custom.
             If Me.FrameThickness <> 1.5 Then
-                .Size = New HPXML.StudSize With {.Value = HPXML.StudSize_simple.custom}
+                .Size = New HPXML.StudSize With {.Value = HPXML.StudSize_simple.other}
             Else
                 Select Case Me.FrameWidth
                     Case 1.5
-                        .Size = New HPXML.StudSize With {.Value = HPXML.StudSize_simple._2x}
+                        .Size = New HPXML.StudSize With {.Value = HPXML.StudSize_simple.Item2x2}
                     Case 3.5
-                        .Size = New HPXML.StudSize With {.Value = HPXML.StudSize_simple._4x}
+                        .Size = New HPXML.StudSize With {.Value = HPXML.StudSize_simple.Item2x4}
                     Case 5.5
-                        .Size = New HPXML.StudSize With {.Value = HPXML.StudSize_simple._6x}
+                        .Size = New HPXML.StudSize With {.Value = HPXML.StudSize_simple.Item2x6}
                     Case 7.25
-                        .Size = New HPXML.StudSize With {.Value = HPXML.StudSize_simple._8x}
+                        .Size = New HPXML.StudSize With {.Value = HPXML.StudSize_simple.Item2x8}
                     Case 9.25
-                        .Size = New HPXML.StudSize With {.Value = HPXML.StudSize_simple._10x}
+                        .Size = New HPXML.StudSize With {.Value = HPXML.StudSize_simple.Item2x10}
                     Case 11.25
-                        .Size = New HPXML.StudSize With {.Value = HPXML.StudSize_simple._12x}
+                        .Size = New HPXML.StudSize With {.Value = HPXML.StudSize_simple.Item2x12}
                     Case 13.25
-                        .Size = New HPXML.StudSize With {.Value = HPXML.StudSize_simple._14x}
+                        .Size = New HPXML.StudSize With {.Value = HPXML.StudSize_simple.Item2x14}
                     Case 15.25
-                        .Size = New HPXML.StudSize With {.Value = HPXML.StudSize_simple._16x}
+                        .Size = New HPXML.StudSize With {.Value = HPXML.StudSize_simple.Item2x16}
                     Case Else
-                        .Size = New HPXML.StudSize With {.Value = HPXML.StudSize_simple.custom}
+                        .Size = New HPXML.StudSize With {.Value = HPXML.StudSize_simple.other}
                 End Select
 
             End If
@@ -233,7 +233,7 @@ End Class
                 ' R-value is rounded to two decimals, so 13.456 becomes 13.46.
                 .NominalRValue = New HPXML.RValue With {.Value = Math.Round(Me.Rvalue, 2)}
                 ' The material name comes from the library entry for InsulID.
-                .InsulationMaterial = New HPXML.InsulationMaterial With {.Item = New HPXML.HPXMLString With {.Value = Me.LibraryObject.Name}, .ItemElementName = HPXML.ItemChoiceType5.WarmMaterial}
+                .InsulationMaterial = New HPXML.InsulationMaterial With {.Item = New HPXML.HPXMLString With {.Value = Me.LibraryObject.Name}, .ItemElementName = HPXML.ItemChoiceType5.Other}
 
             End If
 

@@ -230,7 +230,7 @@ Public Class DesignHeatLoss
         End If
 
         If MechanicalVentilationFlowValueOption = ValueOptions.User_Override Then
-            If mHmInputs.VentilationSys.VentType = EnergyUtil.VentilationType.None Then
+            If mHmInputs.VentilationSys.VentType = VentilationSystem.VentilationType.None Then
                 ' Rounding means a flow below 0.5, including MissingValue, counts as zero.
                 ' Math.Round rounds halves to even, so 0.5 also passes.
                 If Math.Round(MechanicalVentilationFlow) > 0 Then
@@ -341,7 +341,7 @@ Public Class DesignHeatLoss
             End If
 
             If MechanicalVentilationFlowValueOption = ValueOptions.Use_Library_Value OrElse MechanicalVentilationFlow = MissingValue Then
-                If mHmInputs.VentilationSys.VentType = EnergyUtil.VentilationType.None Then
+                If mHmInputs.VentilationSys.VentType = VentilationSystem.VentilationType.None Then
                     ' When no system is present the result is 0, not the sentinel.
                     Return 0
                 Else

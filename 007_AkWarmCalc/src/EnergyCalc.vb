@@ -1674,9 +1674,9 @@ Public Class EnergyCalc
                 For Each shcomp As ShellComponent In input.ShellComponents
                     If shcomp.Temp = ShellComponent.IndoorTemp.Cool Then
                         Select Case shcomp.CompTypeID
-                            Case ShellComponent.ShellCompType.FloorCooledLowerABadjacent, _
-                             ShellComponent.ShellCompType.FloorCooledUpperABadjacent, _
-                             ShellComponent.ShellCompType.CeilingCooledUpperAB
+                            Case ShellComponent.ShellCompType.Above_grade_Floor, _
+                             ShellComponent.ShellCompType.Below_grade_Floor_Perimeter, _
+                             ShellComponent.ShellCompType.Below_grade_Floor_Center
                                 GarageAreaOS = GarageAreaOS + shcomp.GrossArea
                         End Select
                     End If

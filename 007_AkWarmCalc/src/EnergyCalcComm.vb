@@ -1051,8 +1051,8 @@ Implements IEnergyCalculator
             Dim DistGains As New TypicalWeek
             ' The distribution list's hourly gains exist only after
             ' ThermalDistributionList.Calculate has run.
-            DistGains.Add(DistList.HourlySensibleHeatGain.SafeGet(EnergyUtil.EquipmentLocationEnum.Indoors_Perimeter_Zone).Item(mo))
-            DistGains.Add(DistList.HourlySensibleHeatGain.SafeGet(EnergyUtil.EquipmentLocationEnum.Indoors_Core_Zone).Item(mo))
+            DistGains.Add(DistList.HourlySensibleHeatGain.SafeGet(EnergyUtil.EquipmentLocationEnum.Indoors_Perimeter_Zone).Month(mo))
+            DistGains.Add(DistList.HourlySensibleHeatGain.SafeGet(EnergyUtil.EquipmentLocationEnum.Indoors_Core_Zone).Month(mo))
 
             Dim gainData() As Single = DistGains.SortedValues()
 

@@ -170,7 +170,7 @@ Public Class EnergyUtil
         Return val
     End Function
 
-    Public Shared Function MovingAirFilmR(AirSpeed As Single) As Single
+    Public Shared Function MovingAirFilmR(Optional AirSpeed As Single = ASSUMED_WIND) As Single
         ' At 15 mph: 1 / (1.5 + 5.28 - 0.835) = 0.168; at 0 mph: 0.667. The quadratic peaks
         ' near 47 mph, and its denominator reaches zero near 99 mph, so inputs must stay well
         ' below that.
@@ -394,8 +394,8 @@ Public Class EnergyUtil
         ' layers and so returns 0.
         If GlazingLayers(GlassID) = 1 Then
             'Not double glazing, put in default
-            GasTemp = Global.AkWarmEnergyLibraryEntities.Sh_Window.GasType.Air
-            GapTemp = Global.AkWarmEnergyLibraryEntities.Sh_Window.GasGap.Quarter_Inch
+            GasTemp = Sh_Window.GasType.Air
+            GapTemp = Sh_Window.GasGap.Quarter_Inch
         ElseIf GlazingLayers(GlassID) = 0 Then
             Return 0  'no window
         Else
@@ -520,7 +520,7 @@ Public Class EnergyUtil
                 data.PriceDecDigits = 2
                 data.UnitsDecDigits = 0
                 data.EUIsourceMult = 1.047
-                data.FuelTypeHPXML = New HPXML.FuelType With {.Value = HPXML.FuelType_simple.natural_gas}
+                data.FuelTypeHPXML = New HPXML.FuelType With {.Value = HPXML.FuelType_simple.naturalgas}
                 ' BtuPerUnit is 100000 per ccf, which is one therm, so therms remain the
                 ' matching HPXML unit.
                 data.UnitTypeHPXML = New HPXML.energyUnitType With {.Value = HPXML.energyUnitType_simple.therms}
@@ -534,7 +534,7 @@ Public Class EnergyUtil
                 data.UnitsDecDigits = 0
                 data.EUIsourceMult = 1.01
                 data.FuelTypeHPXML = New HPXML.FuelType With {.Value = HPXML.FuelType_simple.propane}
-                data.UnitTypeHPXML = New HPXML.energyUnitType With {.Value = HPXML.energyUnitType_simple.gals}
+                data.UnitTypeHPXML = New HPXML.energyUnitType With {.Value = HPXML.energyUnitType_simple.gal}
             Case FuelType.Oil_No_1
                 data.Name = "#1 Oil"
                 data.Category = 3
@@ -544,8 +544,8 @@ Public Class EnergyUtil
                 data.PriceDecDigits = 2
                 data.UnitsDecDigits = 0
                 data.EUIsourceMult = 1.01
-                data.FuelTypeHPXML = New HPXML.FuelType With {.Value = HPXML.FuelType_simple.fuel_oil_1}
-                data.UnitTypeHPXML = New HPXML.energyUnitType With {.Value = HPXML.energyUnitType_simple.gals}
+                data.FuelTypeHPXML = New HPXML.FuelType With {.Value = HPXML.FuelType_simple.fueloil1}
+                data.UnitTypeHPXML = New HPXML.energyUnitType With {.Value = HPXML.energyUnitType_simple.gal}
 
             Case FuelType.Oil_No_2
                 data.Name = "#2 Oil"
@@ -556,8 +556,8 @@ Public Class EnergyUtil
                 data.PriceDecDigits = 2
                 data.UnitsDecDigits = 0
                 data.EUIsourceMult = 1.01
-                data.FuelTypeHPXML = New HPXML.FuelType With {.Value = HPXML.FuelType_simple.fuel_oil_2}
-                data.UnitTypeHPXML = New HPXML.energyUnitType With {.Value = HPXML.energyUnitType_simple.gals}
+                data.FuelTypeHPXML = New HPXML.FuelType With {.Value = HPXML.FuelType_simple.fueloil2}
+                data.UnitTypeHPXML = New HPXML.energyUnitType With {.Value = HPXML.energyUnitType_simple.gal}
 
             Case FuelType.Birch
                 data.Name = "Birch Wood"
@@ -592,8 +592,8 @@ Public Class EnergyUtil
                 data.PriceDecDigits = 0
                 data.UnitsDecDigits = 2
                 data.EUIsourceMult = 1.0
-                data.FuelTypeHPXML = New HPXML.FuelType With {.Value = HPXML.FuelType_simple.wood_pellets}
-                data.UnitTypeHPXML = New HPXML.energyUnitType With {.Value = HPXML.energyUnitType_simple.tons}
+                data.FuelTypeHPXML = New HPXML.FuelType With {.Value = HPXML.FuelType_simple.woodpellets}
+                data.UnitTypeHPXML = New HPXML.energyUnitType With {.Value = HPXML.energyUnitType_simple.tonnes}
 
             Case FuelType.Coal
                 data.Name = "Coal"
@@ -605,7 +605,7 @@ Public Class EnergyUtil
                 data.UnitsDecDigits = 2
                 data.EUIsourceMult = 1.0
                 data.FuelTypeHPXML = New HPXML.FuelType With {.Value = HPXML.FuelType_simple.coal}
-                data.UnitTypeHPXML = New HPXML.energyUnitType With {.Value = HPXML.energyUnitType_simple.tons}
+                data.UnitTypeHPXML = New HPXML.energyUnitType With {.Value = HPXML.energyUnitType_simple.tonnes}
             Case FuelType.Steam_District
                 data.Name = "Steam District Ht"
                 data.Category = 5
@@ -615,8 +615,8 @@ Public Class EnergyUtil
                 data.PriceDecDigits = 2
                 data.UnitsDecDigits = 2
                 data.EUIsourceMult = 1.21
-                data.FuelTypeHPXML = New HPXML.FuelType With {.Value = HPXML.FuelType_simple.district_steam}
-                data.UnitTypeHPXML = New HPXML.energyUnitType With {.Value = HPXML.energyUnitType_simple.thousand_lb}
+                data.FuelTypeHPXML = New HPXML.FuelType With {.Value = HPXML.FuelType_simple.districtsteam}
+                data.UnitTypeHPXML = New HPXML.energyUnitType With {.Value = HPXML.energyUnitType_simple.kLbs}
 
             Case FuelType.HW_District
                 data.Name = "Hot Wtr District Ht"
@@ -627,8 +627,8 @@ Public Class EnergyUtil
                 data.PriceDecDigits = 2
                 data.UnitsDecDigits = 2
                 data.EUIsourceMult = 1.28
-                data.FuelTypeHPXML = New HPXML.FuelType With {.Value = HPXML.FuelType_simple.district_hot_water}
-                data.UnitTypeHPXML = New HPXML.energyUnitType With {.Value = HPXML.energyUnitType_simple.million_Btu}
+                data.FuelTypeHPXML = New HPXML.FuelType With {.Value = HPXML.FuelType_simple.districthotwater}
+                data.UnitTypeHPXML = New HPXML.energyUnitType With {.Value = HPXML.energyUnitType_simple.MBtu}
 
             Case FuelType.None
                 data.Name = "None"
@@ -639,8 +639,8 @@ Public Class EnergyUtil
                 data.PriceDecDigits = 0
                 data.UnitsDecDigits = 0
                 data.EUIsourceMult = 0
-                data.FuelTypeHPXML = New HPXML.FuelType With {.Value = HPXML.FuelType_simple.other_fuel_type}
-                data.UnitTypeHPXML = New HPXML.energyUnitType With {.Value = HPXML.energyUnitType_simple.million_Btu}
+                data.FuelTypeHPXML = New HPXML.FuelType With {.Value = HPXML.FuelType_simple.other}
+                data.UnitTypeHPXML = New HPXML.energyUnitType With {.Value = HPXML.energyUnitType_simple.MBtu}
 
         End Select
         Return data
@@ -689,8 +689,8 @@ Public Class EnergyUtil
                 data.UnitsDecDigits = 2
                 ' EUIsourceMult is not set for Water and stays 0. Missing also returns the
                 ' default struct.
-                data.FuelTypeHPXML = New HPXML.FuelType With {.Value = HPXML.FuelType_simple.other_fuel_type}
-                data.UnitTypeHPXML = New HPXML.energyUnitType With {.Value = HPXML.energyUnitType_simple.thousand_gals}
+                data.FuelTypeHPXML = New HPXML.FuelType With {.Value = HPXML.FuelType_simple.other}
+                data.UnitTypeHPXML = New HPXML.energyUnitType With {.Value = HPXML.energyUnitType_simple.kgal}
         End Select
         Return data
 

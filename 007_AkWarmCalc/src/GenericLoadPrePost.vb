@@ -164,7 +164,7 @@ Public Class GenericLoadPrePost
     ''' Not serialized, so a loaded object always starts with the improvement not applied.
     ''' </summary>
     <Xml.Serialization.XmlIgnore()> _
-    Public Property Applied() As Boolean
+    Public Property Applied() As Boolean Implements IImprovement.Applied
         Get
             Return Me._ImprovementApplied
         End Get
@@ -175,11 +175,11 @@ Public Class GenericLoadPrePost
 
     Private _ImprovementApplied As Boolean = False
 
-    Public Function Description1() As String
+    Public Function Description1() As String Implements IImprovement.Description
         Return Me.RetrofitDescription
 		End Function
 
-    Public Function Category() As ImprovementItemResults.ImproveCategory
+    Public Function Category() As ImprovementItemResults.ImproveCategory Implements IImprovement.Category
         Return ImprovementItemResults.ImproveCategory.Other
     End Function
 
@@ -194,7 +194,7 @@ Public Class GenericLoadPrePost
         Return Me.ProposedCost
     End Function
 
-    Public Function Life() As Integer
+    Public Function Life() As Integer Implements IImprovement.Life
         ' CInt rounds halves to even, so a life of 12.5 becomes 12.
         Return CInt(Me.RetrofitLife)
     End Function
@@ -217,7 +217,7 @@ Public Class GenericLoadPrePost
         Return -99
     End Function
 
-    Public Function Location() As String
+    Public Function Location() As String Implements IImprovement.Location
         Return ""
     End Function
 

@@ -129,7 +129,7 @@ Public Class HVACsystemPrePost
     ''' Not kept through XML serialization, so after loading it is False until set again.
     ''' </summary>
     <System.Xml.Serialization.XmlIgnore()> _
-    Property Applied() As Boolean
+    Property Applied() As Boolean Implements IImprovement.Applied
         Get
             Return Me._ImprovementApplied
         End Get
@@ -138,11 +138,11 @@ Public Class HVACsystemPrePost
         End Set
     End Property
 
-    Function Description() As String
+    Function Description() As String Implements IImprovement.Description
         Return RetrofitDescription
     End Function
 
-    Function Category() As ImprovementItemResults.ImproveCategory
+    Function Category() As ImprovementItemResults.ImproveCategory Implements IImprovement.Category
         Return ImprovementItemResults.ImproveCategory.Mechanical
     End Function
 
@@ -158,7 +158,7 @@ Public Class HVACsystemPrePost
         Return Me.ProposedCost
     End Function 'IImprovement.InitialCost
 
-    Function Life() As Integer
+    Function Life() As Integer Implements IImprovement.Life
         ' CInt rounds half to even, so 20.5 gives 20 and 21.5 gives 22.
         Return CInt(Me.RetrofitLife)
     End Function
@@ -181,7 +181,7 @@ Public Class HVACsystemPrePost
         Return -99
     End Function 'IImprovement.OptimalID
 
-    Function Location() As String
+    Function Location() As String Implements IImprovement.Location
         Return ""
     End Function
 

@@ -370,7 +370,7 @@ Public Class HeatPlant
                     msgs.AddMessage("SteadyStateEffic", "Please enter a steady-state efficiency between 90 and 700%.")
                 End If
 
-            Case EnergyUtil.FuelType.Fuel_Oil_1, EnergyUtil.FuelType.Kerosene, EnergyUtil.FuelType.Wood, EnergyUtil.FuelType.Wood_Pellets
+            Case EnergyUtil.FuelType.Oil_No_1, EnergyUtil.FuelType.Birch, EnergyUtil.FuelType.Spruce, EnergyUtil.FuelType.Wood_Pellets
                 If SteadyStateEffic < 5 Or SteadyStateEffic > 90 Then
                     msgs.AddMessage("SteadyStateEffic", "Please enter a steady-state efficiency between 5 and 90%.")
                 End If

@@ -455,8 +455,8 @@ Public Class Heater : Inherits SmartObject : Implements IHasLibraryImprovementCo
                         Me.HeatPumpRatedCOP = Nothing
                     End If
                     Select Case Me.Fuel
-                        Case EnergyUtil.FuelType.Wood, EnergyUtil.FuelType.Coal_anthracite,
-                             EnergyUtil.FuelType.Coal_bituminous, EnergyUtil.FuelType.Wood_Pellets
+                        Case EnergyUtil.FuelType.Birch, EnergyUtil.FuelType.Spruce, EnergyUtil.FuelType.Coal,
+                             EnergyUtil.FuelType.Wood_Pellets
                             ' Zero means no value was entered, so only nonzero values below the
                             ' minimum are flagged.
                             If (Me.AFUE <> 0) And (Me.AFUE < 5) Then
@@ -509,7 +509,7 @@ Public Class Heater : Inherits SmartObject : Implements IHasLibraryImprovementCo
                         Else
                             Return mEfficiencyPlant
                         End If
-                    Case EnergyUtil.FuelType.Gas, EnergyUtil.FuelType.LP
+                    Case EnergyUtil.FuelType.Natural_Gas, EnergyUtil.FuelType.Propane
                         Return CSng(Math.Min(mEfficiencyPlant, 0.87))
                     Case Else
                         Return CSng(Math.Min(mEfficiencyPlant, 0.91))
@@ -667,7 +667,7 @@ Public Class Heater : Inherits SmartObject : Implements IHasLibraryImprovementCo
         If Me.Fuel = EnergyUtil.FuelType.None Then Return result
         Dim [lib] = EnergyUtil.EnergyLibrary.GetEnergyLibraryObjectAll(Of AkWarmEnergyLibraryEntities.HeaterUpgradeDevice)()
         ' Only devices listed for the selected equipment ID are included.
-        For Each replace In [lib].FindAll(Function(d) d.HeaterID = Equip)
+        For Each replace As AkWarmEnergyLibraryEntities.HeaterUpgradeDevice In [lib].FindAll(Function(d) d.HeaterID = Equip)
             Dim newItem As New UpgradeInfo
             newItem.UpgradeType = CType(replace.DeviceID, HtrUpgradeDevice.Upgrade)
             ' Null library values become 0, which leaves the efficiency calculation unchanged.

@@ -613,7 +613,7 @@ End Class
             End Select
         End Function
 
-        Public Property Applied() As Boolean
+        Public Property Applied() As Boolean Implements IImprovement.Applied
             Get
                 Return _Applied
             End Get
@@ -622,7 +622,7 @@ End Class
             End Set
         End Property
 
-        Public Function Description() As String
+        Public Function Description() As String Implements IImprovement.Description
             Description = ""
 
             If _ImprovementCategory = ElectricalRetrofitCategory.PowerRetrofit Or _ImprovementCategory = ElectricalRetrofitCategory.CombinedRetrofit Then
@@ -688,7 +688,7 @@ End Class
             End If
         End Function
 
-        Public Function Category() As ImprovementItemResults.ImproveCategory
+        Public Function Category() As ImprovementItemResults.ImproveCategory Implements IImprovement.Category
             ' The category follows the type of the existing load; anything other than lighting or
             ' refrigeration counts as other electrical.
             If TypeOf _ParentLoad.ExistingLoad Is LightingLoad Then
@@ -747,7 +747,7 @@ End Class
             End Select
         End Function
 
-        Public Function Life() As Integer
+        Public Function Life() As Integer Implements IImprovement.Life
             Select Case _ImprovementCategory
                 Case ElectricalRetrofitCategory.PowerRetrofit
                     Return CInt(_ParentLoad.PowerRetrofitLife)
@@ -788,7 +788,7 @@ End Class
             OptimalID = -99
         End Function
 
-        Public Function Location() As String
+        Public Function Location() As String Implements IImprovement.Location
             Location = _ParentLoad.ExistingLoad.UserDescription
         End Function
 

@@ -32,6 +32,10 @@ Public Class HomeInputs
         <EnumDescription("Weatherization Post")> [Wx_Post] = 8
         <EnumDescription("AHFC Public Housing As-Is")> [Pub_Housing_As_Is] = 9
         <EnumDescription("AHFC Public Housing Post")> [Pub_Housing_Post] = 10
+        <EnumDescription("BEopt")> [BEopt] = 14
+        <EnumDescription("ANSI/RESNET/ICC 301-2014")> [ANSI_RESNET_ICC_301_2014] = 15
+        <EnumDescription("US DOE Zero Energy Ready Home")> [US_DOE_Zero_Energy_Ready_Home] = 16
+        <EnumDescription("Built Alaska Earned")> [Built_Alaska_Earned] = 17
     End Enum
 
     Public Enum Occupancy

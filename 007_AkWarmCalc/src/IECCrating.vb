@@ -403,7 +403,7 @@ Public Class IECCrating
                     .Output.EFDefault = STD_DHW_ELEC
                     .Output.TankR = 12
                     .Output.RecoveryEffic = 98
-                Case EnergyUtil.FuelType.Natural, EnergyUtil.FuelType.Propane
+                Case EnergyUtil.FuelType.Natural_Gas, EnergyUtil.FuelType.Propane
 
                     .Fuel = EnergyUtil.FuelType.Propane
                     .Output.EFDefault = STD_DHW_GAS

@@ -11,6 +11,11 @@ Public Interface IImprovement
     Function Available() As Boolean
     Function SubCategory() As String
     Function DescriptionFile() As String
+    Property Applied() As Boolean
+    Function Description() As String
+    Function Category() As ImprovementItemResults.ImproveCategory
+    Function Life() As Integer
+    Function Location() As String
 
     'String representation of existing system
     Function ExistingSysDescription() As String

@@ -82,10 +82,11 @@ Public Class Improvement
         mElibObject = tempImp
         tempImp.FillLevels(mEnergyLibrary.GetEnergyLibraryObjectAll(Of ShellImprovementLevel)())
         Dim Area As Single
-        ' Slab perimeter insulation is costed on half the component's net area. For example, a net
-        ' area of 200 gives 100, and every other location uses the full net area.
-        If tempImp.PerimInsulLocation = ShellImprovement.PerimInsulLoc.OnGradeSlabPerim Or _
-           tempImp.PerimInsulLocation = ShellImprovement.PerimInsulLoc.BasementSlabPerim Then
+        ' Perimeter insulation of one 2 ft band (0-2 ft or 2-4 ft of the 4 ft perimeter) is costed on
+        ' half the component's net area. For example, a net area of 200 gives 100, and every other
+        ' location uses the full net area.
+        If tempImp.PerimInsulLocation = ShellImprovement.PerimInsulLoc.From_0to2ft Or _
+           tempImp.PerimInsulLocation = ShellImprovement.PerimInsulLoc.From_2to4ft Then
             Area = shComp.NetArea * 0.5F
         Else
             Area = shComp.NetArea
@@ -310,7 +311,7 @@ Public Class Improvement
     ''' sit between them. baseEcalc is not recalculated here, so its totals must already hold the
     ''' results from before this improvement; a positive saving means the improvement lowers cost.
     ''' </summary>
-    Public Sub CalcSavings(baseEcalc As EnergyCalc, IncludeSCC As Boolean)
+    Public Sub CalcSavings(baseEcalc As EnergyCalc, Optional IncludeSCC As Boolean = False)
         baseEcalc.Home.ApplyImprovement(Me, False)
         mEcalc.Calculate(baseEcalc.Home, False, False, True, False, False)
         baseEcalc.Home.ApplyImprovement(Me, True)

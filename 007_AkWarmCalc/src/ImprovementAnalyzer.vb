@@ -192,8 +192,8 @@ Public Class ImprovementAnalyzer
         Next
 
         'Add dhw improvement, if any
-        If Not NoneOrMissing(mHome.DHWheaters(DHWheater.DHWType.Main_DHW_System).ImprovementNew.ImproveID) Then
-            mImprovements.Add(New Improvement(mHome.DHWheaters(DHWheater.DHWType.Main_DHW_System), costLevel, mHome.RatingDateTime.Year))
+        If Not NoneOrMissing(mHome.DHWheaters(0).ImprovementNew.ImproveID) Then
+            mImprovements.Add(New Improvement(mHome.DHWheaters(0), costLevel, mHome.RatingDateTime.Year))
         End If
 
         'add impovement for installing or improving air sealing, if any
@@ -208,7 +208,7 @@ Public Class ImprovementAnalyzer
 
         'Add improvement for mechanical ventilation, if any
         If Not NoneOrMissing(mHome.VentilationSys.VentImprovement.ImproveID) Then
-            mImprovements.Add(New Improvement(Improvement.ImproveCategory.Mech_Ventilation, mHome.VentilationSys.VentImprovement,
+            mImprovements.Add(New Improvement(Improvement.ImproveCategory.Ventilation, mHome.VentilationSys.VentImprovement,
                                                  0, 0, costLevel, mHome.RatingDateTime.Year))
         End If
 

@@ -213,7 +213,7 @@ Public Class LightOrAppliancePrePost
     ''' Applied is not serialized, so a reloaded item starts unapplied and uses its existing load.
     ''' </summary>
     <XmlIgnoreAttribute()> _
-    Public Property Applied() As Boolean
+    Public Property Applied() As Boolean Implements IImprovement.Applied
         Set(ByVal value As Boolean)
             _ImprovementApplied = value
         End Set
@@ -226,7 +226,7 @@ Public Class LightOrAppliancePrePost
         Return Not ExistingAndProposedSame
     End Function
 
-    Public Function ImprovementCategory() As ImprovementItemResults.ImproveCategory
+    Public Function ImprovementCategory() As ImprovementItemResults.ImproveCategory Implements IImprovement.Category
         ' Unrecognized category names fall through to Other_Electrical, the same as "Other".
         Select Case Category.CategoryName
             Case "Lighting"
@@ -246,7 +246,7 @@ Public Class LightOrAppliancePrePost
         Return Category.CategoryName
     End Function
 
-    Public Function Description() As String
+    Public Function Description() As String Implements IImprovement.Description
         ' When existing and proposed are the same object the descriptions always match, so the
         ' text describes a usage change.
         If ProposedLoad.Description = ExistingLoad.Description Then
@@ -278,11 +278,11 @@ Public Class LightOrAppliancePrePost
     Public Function MaintenanceCost(ByVal CityCostLevel As Integer) As Single Implements IImprovement.MaintenanceCost
         Return 0
     End Function
-    Public Function ImprovementLife() As Integer
+    Public Function ImprovementLife() As Integer Implements IImprovement.Life
         Return CInt(Life)
     End Function
     'Name stored for summary purposes
-    Public Function ImprovementLocation() As String
+    Public Function ImprovementLocation() As String Implements IImprovement.Location
         Return Name
     End Function
     Public Function Note() As String Implements IImprovement.Note

@@ -116,7 +116,7 @@ Public Class OldFileDefs
                 .Mass = FGetShort(fh)
                 .ElectricCost = FGetInteger(fh)
                 .FuelCost = FGetInteger(fh)
-                .SOLNORIANotes = FGetString(fh).Trim
+                .AHFCNotes = FGetString(fh).Trim
                 .HomeownerNotes = FGetString(fh).Trim
                 .CeilingHeight = FGetSingle(fh)
                 .EnBlowerTestOrEst = FGetShort(fh)

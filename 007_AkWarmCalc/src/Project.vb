@@ -324,7 +324,27 @@ Imports AkWarmEnergyLibrary
             .AverageCeilingHeight = New HPXML.LengthMeasurement With {.Value = inp.CeilingHeight}}
         If IsNumeric(inp.YearBuilt) Then construction.YearBuilt = New HPXML.Year With {.Value = inp.YearBuilt.Trim}
 
-        Dim encl As New HPXML.Enclosure
+        ' The components append to these containers; below-grade ones attach to a foundation,
+        ' the first for the living space and a second (crawlspace) for cool-zone components.
+        Dim encl As New HPXML.Enclosure With {
+            .Roofs = New HPXML.EnclosureRoofs With {.Roof = {}},
+            .Attics = New HPXML.EnclosureAttics With {.Attic = {}}}
+        Dim belowGrade As List(Of ShellComponent) = inp.ShellComponents.FindAll(Function(c) c.CompTypeID = ShellComponent.ShellCompType.Below_grade_Wall OrElse
+            c.CompTypeID = ShellComponent.ShellCompType.Below_grade_Floor_Perimeter OrElse c.CompTypeID = ShellComponent.ShellCompType.Below_grade_Floor_Center)
+        If belowGrade.Count > 0 Then
+            Dim mainType As Object = New HPXML.FoundationTypeSlabOnGrade
+            If belowGrade.Exists(Function(c) c.CompTypeID = ShellComponent.ShellCompType.Below_grade_Wall AndAlso c.Temp = ShellComponent.IndoorTemp.Living_Space) Then
+                mainType = New HPXML.FoundationTypeBasement With {.Conditioned = New HPXML.HPXMLBoolean With {.Value = True}}
+            End If
+            encl.Foundations = New HPXML.EnclosureFoundations With {.Foundation = {New HPXML.EnclosureFoundationsFoundation With {
+                .SystemIdentifier = New HPXML.SystemIdentifiersInfoType With {.id = "Foundation-Main"},
+                .FoundationType = New HPXML.FoundationType With {.Item = mainType}}}}
+            If belowGrade.Exists(Function(c) c.Temp = ShellComponent.IndoorTemp.Cool) Then
+                HPXML.HPXML.AddToArray(encl.Foundations.Foundation, New HPXML.EnclosureFoundationsFoundation With {
+                    .SystemIdentifier = New HPXML.SystemIdentifiersInfoType With {.id = "Foundation-Cool"},
+                    .FoundationType = New HPXML.FoundationType With {.Item = New HPXML.FoundationTypeCrawlspace}})
+            End If
+        End If
         If inp.CFM50 > 0 Then
             encl.AirInfiltration = New HPXML.EnclosureAirInfiltration With {
                 .AirInfiltrationMeasurement = {New HPXML.AirInfiltrationMeasurementType With {

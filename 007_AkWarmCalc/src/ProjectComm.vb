@@ -346,7 +346,7 @@ Imports AkWarmEnergyLibrary.Utilities
 
         If AttemptOfficial Then
             Dim pw As AkWarmEnergyLibraryEntities.Password = EnergyUtil.EnergyLibrary.GetEnergyLibraryObjectAll(Of AkWarmEnergyLibraryEntities.Password) _
-                .Find(Function(r) r.Password.Trim.ToUpper = pwd.Trim.ToUpper)
+                .Find(Function(r) r.PasswordText.Trim.ToUpper = pwd.Trim.ToUpper)
             If pw Is Nothing OrElse Not pw.OfficialRating Then Return False
             OfficialRaterID = pw.PasswordId
             IsOfficial = True

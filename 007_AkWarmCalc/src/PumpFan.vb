@@ -294,7 +294,7 @@ Public Class PumpFan
     <CheckData()>
     Public Sub ValidateData(ByVal msgs As MessageList)
         ' Flow rate is only checked once its source is known.
-        If MaxFlowRate.Source <> NumberWithSource.SourceEnum.Unknown Then
+        If MaxFlowRate.Source <> ValueWithSource.ValueSource.Not_Available Then
             If MaxFlowRate.Value Is Nothing OrElse CDbl(MaxFlowRate.Value) < 0.0 Then
                 msgs.AddMessage("MaxFlowRate", "Please enter a non-negative value for the Pump/Fan Flow Rate.", True, ValidationMessage.SeverityLevel.Error)
             End If
@@ -336,14 +336,14 @@ Public Class PumpFanList
 #Region "Interface IHeatProducer"
 
     Public Sub Calculate(Optional heatLoad As MonthArray = Nothing, Optional coolLoad As MonthArray = Nothing)
-        For Each item In Me
+        For Each item As PumpFan In Me
             item.Calculate(heatLoad, coolLoad)
         Next
     End Sub
 
     Public Function ElectricPeakLoad() As MonthArrayOfTypicalWeek
         Dim sumLoad As New MonthArrayOfTypicalWeek
-        For Each system In Me
+        For Each system As PumpFan In Me
             sumLoad.Add(system.ElectricPeakLoad)
         Next
         Return sumLoad
@@ -351,7 +351,7 @@ Public Class PumpFanList
 
     Public Function HourlyElectricUse() As MonthArrayOfTypicalWeek
         Dim sumEnergy As New MonthArrayOfTypicalWeek
-        For Each system In Me
+        For Each system As PumpFan In Me
             sumEnergy.Add(system.HourlyElectricUse)
         Next
         Return sumEnergy
@@ -359,7 +359,7 @@ Public Class PumpFanList
 
     Public Function HourlyLatentHeatGain() As DictionaryOfMonthArrayOfTypicalWeek(Of EnergyUtil.EquipmentLocationEnum) Implements IHeatProducer.HourlyLatentHeatGain
         Dim sumEnergy As New DictionaryOfMonthArrayOfTypicalWeek(Of EnergyUtil.EquipmentLocationEnum)
-        For Each system In Me
+        For Each system As PumpFan In Me
             sumEnergy.AddDictionary(system.HourlyLatentHeatGain)
         Next
         Return sumEnergy
@@ -367,7 +367,7 @@ Public Class PumpFanList
 
     Public Function HourlySensibleHeatGain() As DictionaryOfMonthArrayOfTypicalWeek(Of EnergyUtil.EquipmentLocationEnum) Implements IHeatProducer.HourlySensibleHeatGain
         Dim sumEnergy As New DictionaryOfMonthArrayOfTypicalWeek(Of EnergyUtil.EquipmentLocationEnum)
-        For Each system In Me
+        For Each system As PumpFan In Me
             sumEnergy.AddDictionary(system.HourlySensibleHeatGain)
         Next
         Return sumEnergy
@@ -375,7 +375,7 @@ Public Class PumpFanList
 
     Public Function HourlyHeatToFluid() As MonthArrayOfTypicalWeek
         Dim sumEnergy As New MonthArrayOfTypicalWeek
-        For Each system In Me
+        For Each system As PumpFan In Me
             sumEnergy.Add(system.HourlyHeatToFluid)
         Next
         Return sumEnergy
@@ -383,7 +383,7 @@ Public Class PumpFanList
 
     Public Function HourlyElectricUseHeating() As MonthArrayOfTypicalWeek
         Dim sumhtg As New MonthArrayOfTypicalWeek
-        For Each system In Me
+        For Each system As PumpFan In Me
             sumhtg.Add(system.HourlyElectricUseHeating())
         Next
         Return sumhtg
@@ -391,7 +391,7 @@ Public Class PumpFanList
 
     Public Function HourlyElectricUseCooling() As MonthArrayOfTypicalWeek
         Dim sumclg As New MonthArrayOfTypicalWeek
-        For Each system In Me
+        For Each system As PumpFan In Me
             sumclg.Add(system.HourlyElectricUseCooling())
         Next
         Return sumclg

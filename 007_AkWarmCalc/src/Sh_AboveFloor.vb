@@ -281,8 +281,8 @@ Imports DataAttributes
             'Exposed Locations
             Select Case Exposure
                 Case FloorExposure.Insulated_Crawlspace : .ExteriorAdjacentTo = New HPXML.AdjacentTo With {.Value = HPXML.AdjacentTo_simple.crawlspace}
-                Case FloorExposure.Leaky_Crawlspace : .ExteriorAdjacentTo = New HPXML.AdjacentTo With {.Value = HPXML.AdjacentTo_simple.belly_and_wing}
-                Case FloorExposure.Tight_Crawlspace : .ExteriorAdjacentTo = New HPXML.AdjacentTo With {.Value = HPXML.AdjacentTo_simple.crawlspace__unvented}
+                Case FloorExposure.Leaky_Crawlspace : .ExteriorAdjacentTo = New HPXML.AdjacentTo With {.Value = HPXML.AdjacentTo_simple.manufacturedhomeunderbelly}
+                Case FloorExposure.Tight_Crawlspace : .ExteriorAdjacentTo = New HPXML.AdjacentTo With {.Value = HPXML.AdjacentTo_simple.crawlspaceunvented}
                 Case FloorExposure.On_Pilings, FloorExposure.Cantilever
                     'Cantilever is not explicit in HPXML instructions, but this seems right - this is for the UA calc; we want to keep HPXML matching as close as possible.
                     .ExteriorAdjacentTo = New HPXML.AdjacentTo With {.Value = HPXML.AdjacentTo_simple.outside}
@@ -294,9 +294,9 @@ Imports DataAttributes
 
             'Interior Location
             If Temp = IndoorTemp.Cool Then
-                .InteriorAdjacentTo = New HPXML.AdjacentTo With {.Value = HPXML.AdjacentTo_simple.vented_attic}
+                .InteriorAdjacentTo = New HPXML.AdjacentTo With {.Value = HPXML.AdjacentTo_simple.atticvented}
             Else
-                .InteriorAdjacentTo = New HPXML.AdjacentTo With {.Value = HPXML.AdjacentTo_simple.living_space}
+                .InteriorAdjacentTo = New HPXML.AdjacentTo With {.Value = HPXML.AdjacentTo_simple.livingspace}
             End If
 
             .Insulation = New HPXML.InsulationInfo
@@ -310,9 +310,9 @@ Imports DataAttributes
                 ' Any other InsulQuality leaves InsulationCondition unset.
                 Select Case InsulQuality
 
-                    Case EnergyUtil.InsulationQuality.OK : .InsulationCondition = New HPXML.InsulationCondition With {.Value = HPXML.InsulationCondition_simple.normal}
-                    Case EnergyUtil.InsulationQuality.Damaged : .InsulationCondition = New HPXML.InsulationCondition With {.Value = HPXML.InsulationCondition_simple.damaged}
-                    Case EnergyUtil.InsulationQuality.Very_Damaged : .InsulationCondition = New HPXML.InsulationCondition With {.Value = HPXML.InsulationCondition_simple.severely_damaged}
+                    Case EnergyUtil.InsulationQuality.OK : .InsulationCondition = New HPXML.InsulationCondition With {.Value = HPXML.InsulationCondition_simple.good}
+                    Case EnergyUtil.InsulationQuality.Damaged : .InsulationCondition = New HPXML.InsulationCondition With {.Value = HPXML.InsulationCondition_simple.fair}
+                    Case EnergyUtil.InsulationQuality.Very_Damaged : .InsulationCondition = New HPXML.InsulationCondition With {.Value = HPXML.InsulationCondition_simple.poor}
 
                 End Select
 
@@ -352,13 +352,13 @@ Imports DataAttributes
                 ' depth up to 10, including 0, exports as 2x10. A depth of 11 gives 2x12, and
                 ' anything over 16 gives other.
                 If depth <= 10 Then
-                    .Size = New HPXML.StudSize With {.Value = HPXML.StudSize_simple._2x10}
+                    .Size = New HPXML.StudSize With {.Value = HPXML.StudSize_simple.Item2x10}
                 ElseIf depth <= 12 Then
-                    .Size = New HPXML.StudSize With {.Value = HPXML.StudSize_simple._2x12}
+                    .Size = New HPXML.StudSize With {.Value = HPXML.StudSize_simple.Item2x12}
                 ElseIf depth <= 14 Then
-                    .Size = New HPXML.StudSize With {.Value = HPXML.StudSize_simple._2x14}
+                    .Size = New HPXML.StudSize With {.Value = HPXML.StudSize_simple.Item2x14}
                 ElseIf depth <= 16 Then
-                    .Size = New HPXML.StudSize With {.Value = HPXML.StudSize_simple._2x16}
+                    .Size = New HPXML.StudSize With {.Value = HPXML.StudSize_simple.Item2x16}
                 Else
                     .Size = New HPXML.StudSize With {.Value = HPXML.StudSize_simple.other}
                 End If

@@ -373,9 +373,9 @@ Public Class Sh_BelowWall
             If IsCrawlWall Then
                 .InteriorAdjacentTo = New HPXML.AdjacentTo() With {.Value = HPXML.AdjacentTo_simple.crawlspace}
             ElseIf Temp = IndoorTemp.Cool Then
-                .InteriorAdjacentTo = New HPXML.AdjacentTo() With {.Value = HPXML.AdjacentTo_simple.unconditionedbasement}
+                .InteriorAdjacentTo = New HPXML.AdjacentTo() With {.Value = HPXML.AdjacentTo_simple.basementunconditioned}
             Else
-                .InteriorAdjacentTo = New HPXML.AdjacentTo() With {.Value = HPXML.AdjacentTo_simple.conditionedbasement}
+                .InteriorAdjacentTo = New HPXML.AdjacentTo() With {.Value = HPXML.AdjacentTo_simple.basementconditioned}
             End If
             ' This exceeds the height when GradeDistance is negative, because the wall top is then
             ' below grade.
@@ -383,14 +383,14 @@ Public Class Sh_BelowWall
             .Height = New HPXML.LengthMeasurement With {.Value = WallHeight}
             Select Case WallType
                 Case BelowWallType.Masonry, BelowWallType.Strapped_Masonry
-                    .Type = New HPXML.FoundationWallType() With {.Value = HPXML.FoundationWallType_simple.WoodStudortheCityknowsWhat}
+                    .Type = New HPXML.FoundationWallType() With {.Value = HPXML.FoundationWallType_simple.concreteblock}
                     .Thickness = New HPXML.LengthMeasurement With {.Value = PrimaryWallThickness}
                 Case BelowWallType.All_Weather_Wood
-                    .Type = New HPXML.FoundationWallType() With {.Value = HPXML.FoundationWallType_simple.AllWeatherWood}
+                    .Type = New HPXML.FoundationWallType() With {.Value = HPXML.FoundationWallType_simple.wood}
             End Select
             ' Inside this With, .SystemIdentifier is the wall's own id, so the insulation id is
             ' the wall id plus "-Insulation".
-            Dim insul As New HPXML.FoundationWallInsulationInfo() With {.SystemIdentifier = New HPXML.SystemIdentifiersInfoType() With {.id = .SystemIdentifier.id & "-Insulation"}}
+            Dim insul As New HPXML.FoundationWallInsulationInfo() With {.SystemIdentifier = New HPXML.SystemIdentifiersInfoType() With {.id = KbwID & "-Insulation"}}
             ' This is the TotalR from UpdateTotalR, so it includes the ground path, rounded to 2
             ' places.
             insul.AssemblyEffectiveRValue = New HPXML.RValueGreaterThanZero With {.Value = Math.Round(TotalR, 2)}
@@ -405,8 +405,8 @@ Public Class Sh_BelowWall
                     Dim Mas As AkWarmEnergyLibraryEntities.Masonry = EnergyUtil.EnergyLibrary.GetEnergyLibraryObject(Of AkWarmEnergyLibraryEntities.Masonry)(Masonry)
                     Dim layer As New HPXML.FoundationWallInsulationLayerInfo()
                     With layer
-                        .NominalRValue = New HPXML.RValue() With {.Value = Math.Round(Mas.RValue, 2)}
-                        .InsulationMaterial = New HPXML.InsulationMaterial() With {.Item = New HPXML.HPXMLString With {.Value = Mas.Name}, .ItemElementName = HPXML.ItemChoiceType5.DetailedInsulationMaterial}
+                        .NominalRValue = New HPXML.RValue() With {.Value = Math.Round(CDbl(Mas.RValue), 2)}
+                        .InsulationMaterial = New HPXML.InsulationMaterial() With {.Item = New HPXML.HPXMLString With {.Value = Mas.Name}, .ItemElementName = HPXML.ItemChoiceType5.Other}
                         .Thickness = New HPXML.LengthMeasurement() With {.Value = Constants.PrimaryWallThickness}
                         .InstallationType = New HPXML.InstallationType() With {.Value = HPXML.InstallationType_simple.continuous}
                     End With
@@ -416,7 +416,7 @@ Public Class Sh_BelowWall
                 ' Any other quality value leaves InsulationCondition unset.
                 Select Case InsulQuality
                     Case EnergyUtil.InsulationQuality.OK : .InsulationCondition = New HPXML.InsulationCondition() With {.Value = HPXML.InsulationCondition_simple.Good}
-                    Case EnergyUtil.InsulationQuality.Damaged : .InsulationCondition = New HPXML.InsulationCondition() With {.Value = HPXML.InsulationCondition_simple.AssumedDegraded}
+                    Case EnergyUtil.InsulationQuality.Damaged : .InsulationCondition = New HPXML.InsulationCondition() With {.Value = HPXML.InsulationCondition_simple.fair}
                     Case EnergyUtil.InsulationQuality.Very_Damaged : .InsulationCondition = New HPXML.InsulationCondition() With {.Value = HPXML.InsulationCondition_simple.Poor}
                 End Select
             End With

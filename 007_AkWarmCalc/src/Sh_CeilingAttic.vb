@@ -335,12 +335,12 @@ Public Class Sh_CeilingAttic
         With Roof
             .SystemIdentifier = New HPXML.SystemIdentifiersInfoType
             .SystemIdentifier.id = $"ShellComp-{ID}-{IDname_for_XML}"
-            .extension = HPXML.GenerateExtensionNameElement(IDname)
+            .extension = HPXML.HPXML.GenerateExtensionNameElement(IDname)
             .Area = New HPXML.SurfaceArea
             .Area.Value = GrossArea
             ' Roof covering and color are always written as asphalt shingles and medium, whatever
             ' the input.
-            .RoofType = New HPXML.RoofType With {.Value = HPXML.RoofType_simple.asphaltshingles}
+            .RoofType = New HPXML.RoofType With {.Value = HPXML.RoofType_simple.asphaltorfiberglassshingles}
             .RoofColor = New HPXML.WallAndRoofColor With {.Value = HPXML.WallAndRoofColor_simple.medium}
 
             Dim Insulation As New HPXML.InsulationInfo
@@ -354,21 +354,21 @@ Public Class Sh_CeilingAttic
                     .AssemblyEffectiveRValue = New HPXML.RValueGreaterThanZero
                     .AssemblyEffectiveRValue.Value = Math.Round(TotalR, 2)
                     Select Case InsulQuality
-                        Case EnergyUtil.InsulationQuality.OK : .InsulationCondition = New HPXML.InsulationCondition With {.Value = HPXML.InsulationCondition_simple.normal}
-                        Case EnergyUtil.InsulationQuality.Damaged : .InsulationCondition = New HPXML.InsulationCondition With {.Value = HPXML.InsulationCondition_simple.damaged}
-                        Case EnergyUtil.InsulationQuality.Very_Damaged : .InsulationCondition = New HPXML.InsulationCondition With {.Value = HPXML.InsulationCondition_simple.compromised}
+                        Case EnergyUtil.InsulationQuality.OK : .InsulationCondition = New HPXML.InsulationCondition With {.Value = HPXML.InsulationCondition_simple.good}
+                        Case EnergyUtil.InsulationQuality.Damaged : .InsulationCondition = New HPXML.InsulationCondition With {.Value = HPXML.InsulationCondition_simple.fair}
+                        Case EnergyUtil.InsulationQuality.Very_Damaged : .InsulationCondition = New HPXML.InsulationCondition With {.Value = HPXML.InsulationCondition_simple.fair}
                     End Select
                     'First
                     If Not Constants.NoneOrMissing(InsideInsul.InsulID) Then
-                        HPXML.AddToArray(.Layer, InsideInsul.AsHPXML_InsulationLayer(HPXML.InstallationType_simple.cavity))
+                        HPXML.HPXML.AddToArray(.Layer, InsideInsul.AsHPXML_InsulationLayer(HPXML.InstallationType_simple.cavity))
                     End If
                     'Second
                     If Not Constants.NoneOrMissing(OutsideInsul.InsulID) Then
-                        HPXML.AddToArray(.Layer, OutsideInsul.AsHPXML_InsulationLayer(HPXML.InstallationType_simple.cavity))
+                        HPXML.HPXML.AddToArray(.Layer, OutsideInsul.AsHPXML_InsulationLayer(HPXML.InstallationType_simple.cavity))
                     End If
                     'Third
                     If Not Constants.NoneOrMissing(InsulSheathing.InsulID) Then
-                        HPXML.AddToArray(.Layer, InsulSheathing.AsHPXML_InsulationLayer(HPXML.InstallationType_simple.continuous))
+                        HPXML.HPXML.AddToArray(.Layer, InsulSheathing.AsHPXML_InsulationLayer(HPXML.InstallationType_simple.continuous))
                     End If
                 End With
                 .Rafters = New HPXML.StudProperties
@@ -376,10 +376,10 @@ Public Class Sh_CeilingAttic
                     .Spacing = New HPXML.LengthMeasurement With {.Value = FrameSpacing}
                 End With
             Else
-                HPXML.AddToArray(Insulation.Layer,
+                HPXML.HPXML.AddToArray(Insulation.Layer,
                                  New HPXML.InsulationLayerInfo With {
                                      .InsulationMaterial = New HPXML.InsulationMaterial With {
-                                        .Item = HPXML.OtherInsulationMaterials.None
+                                        .Item = New Object, .ItemElementName = HPXML.ItemChoiceType5.None
                                      },
                                      .NominalRValue = New HPXML.RValue With {.Value = 0.0}
                                  }
@@ -387,7 +387,7 @@ Public Class Sh_CeilingAttic
             End If
             .Insulation = Insulation
         End With
-        HPXML.AddToArray(Enclosure.Roofs.Roof, Roof)
+        HPXML.HPXML.AddToArray(Enclosure.Roofs.Roof, Roof)
 
         Dim Floor As New HPXML.EnclosureFloorsFloor
         Dim Attic As New HPXML.EnclosureAtticsAttic
@@ -395,7 +395,7 @@ Public Class Sh_CeilingAttic
             ' The attic, roof and floor ids all share ID and IDname_for_XML. The AttachedToRoof
             ' and AttachedToFloor references below rely on these ids matching.
             .SystemIdentifier = New HPXML.SystemIdentifiersInfoType With {.id = $"Attic-{ID}-{IDname_for_XML}"}
-            .extension = HPXML.GenerateExtensionNameElement(IDname)
+            .extension = HPXML.HPXML.GenerateExtensionNameElement(IDname)
             If CompTypeID = ShellComponent.ShellCompType.Cathedral_Ceiling Then
                 .AtticType = New HPXML.AtticType With {
                     .Item = New HPXML.AtticTypeCathedralCeiling
@@ -418,10 +418,10 @@ Public Class Sh_CeilingAttic
                     ' The floor id extends the roof id pattern with -AtticFloor, keeping it
                     ' distinct from the roof id.
                     .SystemIdentifier = New HPXML.SystemIdentifiersInfoType With {.id = $"ShellComp-{ID}-{IDname_for_XML}-AtticFloor"}
-                    .extension = HPXML.GenerateExtensionNameElement(IDname)
+                    .extension = HPXML.HPXML.GenerateExtensionNameElement(IDname)
                     .Area = New HPXML.SurfaceArea With {.Value = GrossArea}
-                    .ExteriorAdjacentTo = New HPXML.AdjacentTo With {.Value = HPXML.AdjacentTo_simple.attic_vented}
-                    .InteriorAdjacentTo = New HPXML.AdjacentTo With {.Value = HPXML.AdjacentTo_simple.living_space}
+                    .ExteriorAdjacentTo = New HPXML.AdjacentTo With {.Value = HPXML.AdjacentTo_simple.atticvented}
+                    .InteriorAdjacentTo = New HPXML.AdjacentTo With {.Value = HPXML.AdjacentTo_simple.livingspace}
                     .FloorOrCeiling = New HPXML.FloorOrCeiling With {.Value = HPXML.FloorOrCeiling_simple.ceiling}
 
                     Dim Insulation As New HPXML.InsulationInfo
@@ -435,21 +435,21 @@ Public Class Sh_CeilingAttic
                         .AssemblyEffectiveRValue.Value = Math.Round(TotalR, 2)
                         ' Quality values other than these three leave InsulationCondition unset.
                         Select Case InsulQuality
-                            Case EnergyUtil.InsulationQuality.OK : .InsulationCondition = New HPXML.InsulationCondition With {.Value = HPXML.InsulationCondition_simple.normal}
-                            Case EnergyUtil.InsulationQuality.Damaged : .InsulationCondition = New HPXML.InsulationCondition With {.Value = HPXML.InsulationCondition_simple.damaged}
-                            Case EnergyUtil.InsulationQuality.Very_Damaged : .InsulationCondition = New HPXML.InsulationCondition With {.Value = HPXML.InsulationCondition_simple.compromised}
+                            Case EnergyUtil.InsulationQuality.OK : .InsulationCondition = New HPXML.InsulationCondition With {.Value = HPXML.InsulationCondition_simple.good}
+                            Case EnergyUtil.InsulationQuality.Damaged : .InsulationCondition = New HPXML.InsulationCondition With {.Value = HPXML.InsulationCondition_simple.fair}
+                            Case EnergyUtil.InsulationQuality.Very_Damaged : .InsulationCondition = New HPXML.InsulationCondition With {.Value = HPXML.InsulationCondition_simple.fair}
                         End Select
                         'First
                         If Not Constants.NoneOrMissing(InsideInsul.InsulID) Then
-                            HPXML.AddToArray(.Layer, InsideInsul.AsHPXML_InsulationLayer(HPXML.InstallationType_simple.cavity))
+                            HPXML.HPXML.AddToArray(.Layer, InsideInsul.AsHPXML_InsulationLayer(HPXML.InstallationType_simple.cavity))
                         End If
                         'Second
                         If Not Constants.NoneOrMissing(OutsideInsul.InsulID) Then
-                            HPXML.AddToArray(.Layer, OutsideInsul.AsHPXML_InsulationLayer(HPXML.InstallationType_simple.cavity))
+                            HPXML.HPXML.AddToArray(.Layer, OutsideInsul.AsHPXML_InsulationLayer(HPXML.InstallationType_simple.cavity))
                         End If
                         'Third
                         If Not Constants.NoneOrMissing(InsulSheathing.InsulID) Then
-                            HPXML.AddToArray(.Layer, InsulSheathing.AsHPXML_InsulationLayer(HPXML.InstallationType_simple.continuous))
+                            HPXML.HPXML.AddToArray(.Layer, InsulSheathing.AsHPXML_InsulationLayer(HPXML.InstallationType_simple.continuous))
                         End If
                     End With
                     .Insulation = Insulation
@@ -471,24 +471,24 @@ Public Class Sh_CeilingAttic
                         ' For example, 11 in gives 2x12, and anything over 16 in gives 2x18.
                         Dim TotalDepth = InsideInsul.Thickness + OutsideInsul.Thickness
                         If TotalDepth <= 10 Then
-                            .Size = New HPXML.StudSize With {.Value = HPXML.StudSize_simple._2x10}
+                            .Size = New HPXML.StudSize With {.Value = HPXML.StudSize_simple.Item2x10}
                         ElseIf TotalDepth <= 12 Then
-                            .Size = New HPXML.StudSize With {.Value = HPXML.StudSize_simple._2x12}
+                            .Size = New HPXML.StudSize With {.Value = HPXML.StudSize_simple.Item2x12}
                         ElseIf TotalDepth <= 14 Then
-                            .Size = New HPXML.StudSize With {.Value = HPXML.StudSize_simple._2x14}
+                            .Size = New HPXML.StudSize With {.Value = HPXML.StudSize_simple.Item2x14}
                         ElseIf TotalDepth <= 16 Then
-                            .Size = New HPXML.StudSize With {.Value = HPXML.StudSize_simple._2x16}
+                            .Size = New HPXML.StudSize With {.Value = HPXML.StudSize_simple.Item2x16}
                         Else
-                            .Size = New HPXML.StudSize With {.Value = HPXML.StudSize_simple._2x18}
+                            .Size = New HPXML.StudSize With {.Value = HPXML.StudSize_simple.other}
                         End If
                     End With
 
-                    HPXML.AddToArray(Enclosure.Floors.Floor, Floor)
+                    HPXML.HPXML.AddToArray(Enclosure.Floors.Floor, Floor)
                 End With
             End If
 
             ' Points the attic back at the roof that was just added, by its id.
-            HPXML.AddToArray(.AttachedToRoof, New HPXML.LocalReference With
+            HPXML.HPXML.AddToArray(.AttachedToRoof, New HPXML.LocalReference With
             {
             .idref = Roof.SystemIdentifier.id
             })
@@ -496,7 +496,7 @@ Public Class Sh_CeilingAttic
             ' A floor reference is written only when a floor was created. In the cathedral case,
             ' Floor is the unfilled instance and is never added.
             If CompTypeID <> ShellComponent.ShellCompType.Cathedral_Ceiling Then
-                HPXML.AddToArray(.AttachedToFloor, New HPXML.LocalReference With
+                HPXML.HPXML.AddToArray(.AttachedToFloor, New HPXML.LocalReference With
                 {
                 .idref = Floor.SystemIdentifier.id
                 })
@@ -505,7 +505,7 @@ Public Class Sh_CeilingAttic
         End With
 
         With Enclosure.Attics
-            HPXML.AddToArray(.Attic, Attic)
+            HPXML.HPXML.AddToArray(.Attic, Attic)
         End With
     End Sub
 

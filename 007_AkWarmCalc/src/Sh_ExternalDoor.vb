@@ -40,7 +40,7 @@ Imports DataAttributes
             mLeakage = value
         End Set
     End Property
-    Public Property CertifiedUValue() As Single
+    Public Property CertifiedUValue() As Single Implements ICertifiedUValueInfo.CertifiedUValue
         Get
             Return mCertifiedUValue
         End Get
@@ -158,7 +158,7 @@ Imports DataAttributes
             .Area = New HPXML.SurfaceArea With {.Value = GrossArea}
             .RValue = New HPXML.RValueGreaterThanZero With {.Value = TotalR}
             ' Every door is written as solid wood or other dense; DoorID is not mapped.
-            .DoorType = New HPXML.DoorType() With {.Value = HPXML.DoorType_simple.optionSolidwoodorotherdense}
+            .DoorType = New HPXML.DoorType() With {.Value = HPXML.DoorType_simple.exterior}
             .StormDoor = New HPXML.HPXMLBoolean With {.Value = HasStormDoor}
         End With
         HPXML.HPXML.AddToArray(Enclosure.Doors.Door, door)

@@ -412,7 +412,7 @@ Public MustInherit Class ShellComponent
 	''' This is not serialized, so a reloaded component starts with Applied False.
 	''' </summary>
 	<XmlIgnore()> _
-	Public Property Applied() As Boolean
+	Public Property Applied() As Boolean Implements IImprovement.Applied
 		Get
 			Return _ImprovementApplied
 		End Get
@@ -421,9 +421,9 @@ Public MustInherit Class ShellComponent
 		End Set
 	End Property
 
-	Public Function Description() As String
+	Public Function Description() As String Implements IImprovement.Description
 		If _shellImprovementLibRec IsNot Nothing Then
-			Return _shellImprovementLibRec.Description1
+			Return _shellImprovementLibRec.Description
 		End If
 		Return ""
 	End Function
@@ -436,7 +436,7 @@ Public MustInherit Class ShellComponent
 
 	' Category and SubCategory used for organizing. 
 	' This combination of cat/subCat should uniquely identify the object.
-	Public Function Category() As ImprovementItemResults.ImproveCategory
+	Public Function Category() As ImprovementItemResults.ImproveCategory Implements IImprovement.Category
 		Return ImprovementItemResults.ImproveCategory.Shell
 	End Function
 
@@ -464,7 +464,7 @@ Public MustInherit Class ShellComponent
 			Case ShellComponent.ShellCompType.Above_grade_Floor
 				Dim flr As Sh_AboveFloor = DirectCast(Me, Sh_AboveFloor)
 
-				If flr.FrameType = Sh_AboveFloor.AboveFloorFrameType.WoodFraming Then
+				If flr.FrameType = ShellComponent.FramingType.Standard Then
 					AppendPropertyText(desc, "Framing Type", "2 x Lumber")
 				Else
 					AppendPropertyText(desc, "Framing Type", "I-Joist (TJI)")
@@ -570,7 +570,7 @@ Public MustInherit Class ShellComponent
 				End If
 			Case ShellComponent.ShellCompType.Cathedral_Ceiling
 				Dim ccei As Sh_CeilingCathedral = DirectCast(Me, Sh_CeilingCathedral)
-				If ccei.FrameType = Sh_CeilingCathedral.CeilingFrameType.Standard Then
+				If ccei.FrameType = ShellComponent.FramingType.Standard Then
 					AppendPropertyText(desc, "Framing Type", "Standard")
 				Else
 					AppendPropertyText(desc, "Framing Type", "I-Beam (TJI)")
@@ -588,7 +588,7 @@ Public MustInherit Class ShellComponent
 
 			Case ShellComponent.ShellCompType.Ceiling_with_Attic
 				Dim acei As Sh_CeilingAttic = DirectCast(Me, Sh_CeilingAttic)
-				If acei.FrameType = Sh_CeilingAttic.CeilingFrameType.Standard Then
+				If acei.FrameType = ShellComponent.FramingType.Standard Then
 					AppendPropertyText(desc, "Framing Type", "Standard")
 				Else
 					AppendPropertyText(desc, "Framing Type", "Energy Truss")
@@ -739,7 +739,7 @@ Public MustInherit Class ShellComponent
 		Return CSng(InterpolatedCost(_shellImprovementLibRec.SelectedLevel.LowCost.Value, _shellImprovementLibRec.SelectedLevel.HighCost.Value, CityCostLevel) * (diyAdj * Me.NetArea) * ChgNull(_shellImprovementLibRec.SelectedLevel.MaintenanceFraction, 0.0F))
 	End Function
 
-	Public Function Life() As Integer
+	Public Function Life() As Integer Implements IImprovement.Life
 		' Defaults to 30 when no record is loaded or its Life is missing.
 		Return CInt(If(_shellImprovementLibRec IsNot Nothing, ChgNull(_shellImprovementLibRec.Life, 30), 30))
 	End Function
@@ -759,7 +759,7 @@ Public MustInherit Class ShellComponent
 	End Function
 
 
-	Public Function Location() As String
+	Public Function Location() As String Implements IImprovement.Location
 		If Me.ShellImprovement.Location.Length > 0 Then Return Me.ShellImprovement.Location
 		' With no location entered, this falls back to the ShellType library name looked up by
 		' CompTypeID, followed by IDname.

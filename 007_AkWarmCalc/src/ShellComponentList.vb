@@ -96,7 +96,7 @@ Imports Solnoria.Lib.DataAttributes
         Next
 
         'now classify each shell component as to net-to-gross, and do the calculations
-        For Each shell In Me
+        For Each shell As ShellComponent In Me
             ' Every component's Temp and NetToGrossCateg must have an entry in ntgFactor. The None
             ' category is set to 1 so that components without openings keep their full area.
             Dim ntgfact As Single = ntgFactor(shell.Temp)(shell.NetToGrossCateg)
@@ -113,7 +113,7 @@ Imports Solnoria.Lib.DataAttributes
         Dim mult As Single
         Dim grossWall As Single = 0
         Dim openArea As Single = 0
-        For Each shell In Me
+        For Each shell As ShellComponent In Me
             If shell.Temp = temp Then
                 Select Case shell.CompTypeID
                     Case ShellComponent.ShellCompType.Above_grade_Wall
@@ -154,7 +154,7 @@ Imports Solnoria.Lib.DataAttributes
 
     Public Function AreaSummary() As SingleDictionary(Of ShellCategory)
         Dim summary As New SingleDictionary(Of ShellCategory)
-        For Each shell In Me
+        For Each shell As ShellComponent In Me
             summary.AddTo(shell.ShellCateg, shell.GrossArea)
         Next
         Return summary
@@ -162,7 +162,7 @@ Imports Solnoria.Lib.DataAttributes
 
     Public Function DetailedAreaSummary() As SingleDictionary2Key(Of ShellComponent.IndoorTemp, ShellComponentList.AreaCategory)
         Dim summary As New SingleDictionary2Key(Of ShellComponent.IndoorTemp, ShellComponentList.AreaCategory)
-        For Each shell In Me
+        For Each shell As ShellComponent In Me
             shell.AddToAreaSummary(summary)
         Next
         Return summary
@@ -192,7 +192,7 @@ Imports Solnoria.Lib.DataAttributes
         Dim frac As Single
         Dim wallArea As Single = 0
         Dim commonArea As Single = 0
-        For Each shell In Me
+        For Each shell As ShellComponent In Me
             If shell.Temp = ShellComponent.IndoorTemp.Living_Space AndAlso shell.CompTypeID = ShellComponent.ShellCompType.Above_grade_Wall Then
                 wallArea += shell.GrossArea
                 ' Only living-space above-grade walls of type Other with OtherID 32 count as
@@ -225,7 +225,7 @@ Imports Solnoria.Lib.DataAttributes
 
     Public Function UAsummary(SurfaceWind As Single) As SingleDictionary2Key(Of ShellComponent.IndoorTemp, ShellComponentList.UAcategory)
         Dim summary As New SingleDictionary2Key(Of ShellComponent.IndoorTemp, ShellComponentList.UAcategory)
-        For Each shell In Me
+        For Each shell As ShellComponent In Me
             summary(shell.Temp).AddTo(shell.UAcateg, shell.UA(SurfaceWind))
         Next
         Return summary
@@ -389,7 +389,7 @@ Imports Solnoria.Lib.DataAttributes
     End Function
 
     Public Sub CheckCertifiedUValues(ByVal msgs As List(Of String))
-        For Each shell In Me
+        For Each shell As ShellComponent In Me
             If TypeOf shell Is ICertifiedUValueInfo Then
                 Dim icert As ICertifiedUValueInfo = CType(shell, ICertifiedUValueInfo)
                 ' A Certified U-value of 0 is skipped. Any other value is reported when it falls
@@ -407,7 +407,7 @@ Imports Solnoria.Lib.DataAttributes
         ' factors. This updates the components themselves.
         Calculate()
         Dim str As String = ""
-        For Each shell In Me
+        For Each shell As ShellComponent In Me
             str &= String.Format("Type: {0:G}, Name: {1}, GrArea: {2:0}, R-value: {3:0.00}, U-value: {4:0.000}" & vbCrLf, shell.CompTypeID, shell.IDname, shell.GrossArea, shell.TotalR, 1 / shell.TotalR)
             If shell.CompTypeID = ShellComponent.ShellCompType.Window Then
                 Dim window As Sh_Window = CType(shell, Sh_Window)

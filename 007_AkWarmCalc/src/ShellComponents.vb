@@ -61,7 +61,7 @@ Imports DataAttributes
 	''' </summary>
 	Private mCertUValue As Single = 0
 	<ValidNumberRange(0, 1.4, Message:="Please enter a Certified U-value between 0 and 1.4")>
-	Public Property CertifiedUValue() As Single
+	Public Property CertifiedUValue() As Single Implements ICertifiedUValueInfo.CertifiedUValue
 		Get
 			Return mCertUValue
 		End Get
@@ -286,20 +286,20 @@ Imports DataAttributes
 			.extension = HPXML.HPXML.GenerateExtensionNameElement(IDname)
 			.Area = New HPXML.SurfaceArea With {.Value = Math.Round(GrossArea * AreaMultiplier, 1)}
 
-			Dim win_glass = EnergyLibrary().GetEnergyLibraryObject(Of WindowGlass)(GlassID)
+			Dim win_glass = EnergyUtil.EnergyLibrary().GetEnergyLibraryObject(Of WindowGlass)(GlassID)
 			If win_glass IsNot Nothing Then
 				Select Case win_glass.Layers
-					Case 1 : .GlassLayers = New HPXML.GlassLayers With {.Value = HPXML.GlassLayers_simple.single_pane}
-					Case 2 : .GlassLayers = New HPXML.GlassLayers With {.Value = HPXML.GlassLayers_simple.double_pane}
-					Case 3 : .GlassLayers = New HPXML.GlassLayers With {.Value = HPXML.GlassLayers_simple.triple_pane}
+					Case 1 : .GlassLayers = New HPXML.GlassLayers With {.Value = HPXML.GlassLayers_simple.singlepane}
+					Case 2 : .GlassLayers = New HPXML.GlassLayers With {.Value = HPXML.GlassLayers_simple.doublepane}
+					Case 3 : .GlassLayers = New HPXML.GlassLayers With {.Value = HPXML.GlassLayers_simple.triplepane}
 					' More than three layers is reported as quadruple pane. A layer count of
 					' zero or less leaves GlassLayers unset.
-					Case Is > 3 : .GlassLayers = New HPXML.GlassLayers With {.Value = HPXML.GlassLayers_simple.quadruple_pane}
+					Case Is > 3 : .GlassLayers = New HPXML.GlassLayers With {.Value = HPXML.GlassLayers_simple.multilayered}
 				End Select
 				' Low-E is detected by a case-sensitive match in the glass name. Glass whose
 				' name lacks that text gets no GlassType element.
 				If win_glass.Name.Contains("Low-E") Then
-					.GlassType = New HPXML.GlassType With {.Value = HPXML.GlassType_simple.low_e}
+					.GlassType = New HPXML.GlassType With {.Value = HPXML.GlassType_simple.lowe}
 				End If
 			End If
 
@@ -309,7 +309,7 @@ Imports DataAttributes
 			Else
 				If TotalR Then .UFactor = New HPXML.UFactor With {.Value = Math.Round(1 / TotalR, 3)}
 				.NFRCCertified = New HPXML.HPXMLBoolean With {.Value = False}
-				Dim winFrame As WindowFrame = EnergyLibrary().GetEnergyLibraryObject(Of WindowFrame)(FrameID)
+				Dim winFrame As WindowFrame = EnergyUtil.EnergyLibrary().GetEnergyLibraryObject(Of WindowFrame)(FrameID)
 				If winFrame IsNot Nothing Then
 					Dim frameType = New HPXML.WindowFrameType
 					' Frame names are matched exactly, so renaming one of these library
@@ -385,16 +385,16 @@ Imports DataAttributes
 				' Window area is rounded to one decimal place.
 				.Area = New HPXML.SurfaceArea With {.Value = GrossArea}
 
-				Dim glass_record As WindowGlass = EnergyLibrary().GetEnergyLibraryObject(Of WindowGlass)(GlassID)
+				Dim glass_record As WindowGlass = EnergyUtil.EnergyLibrary().GetEnergyLibraryObject(Of WindowGlass)(GlassID)
 				If glass_record IsNot Nothing Then
 					Select Case glass_record.Layers
-						Case 1 : .GlassLayers = New HPXML.GlassLayers With {.Value = HPXML.GlassLayers_simple.single_pane}
-						Case 2 : .GlassLayers = New HPXML.GlassLayers With {.Value = HPXML.GlassLayers_simple.double_pane}
-						Case 3 : .GlassLayers = New HPXML.GlassLayers With {.Value = HPXML.GlassLayers_simple.triple_pane}
-						Case Is > 3 : .GlassLayers = New HPXML.GlassLayers With {.Value = HPXML.GlassLayers_simple.quadruple_pane}
+						Case 1 : .GlassLayers = New HPXML.GlassLayers With {.Value = HPXML.GlassLayers_simple.singlepane}
+						Case 2 : .GlassLayers = New HPXML.GlassLayers With {.Value = HPXML.GlassLayers_simple.doublepane}
+						Case 3 : .GlassLayers = New HPXML.GlassLayers With {.Value = HPXML.GlassLayers_simple.triplepane}
+						Case Is > 3 : .GlassLayers = New HPXML.GlassLayers With {.Value = HPXML.GlassLayers_simple.multilayered}
 					End Select
 					If glass_record.Name.Contains("Low-E") Then
-						.GlassType = New HPXML.GlassType With {.Value = HPXML.GlassType_simple.low_e}
+						.GlassType = New HPXML.GlassType With {.Value = HPXML.GlassType_simple.lowe}
 					End If
 				End If
 
@@ -404,7 +404,7 @@ Imports DataAttributes
 				Else
 					If TotalR Then .UFactor = New HPXML.UFactor With {.Value = Math.Round(1 / TotalR, 3)}
 					.NFRCCertified = New HPXML.HPXMLBoolean With {.Value = False}
-					Dim winFrame As WindowFrame = EnergyLibrary().GetEnergyLibraryObject(Of WindowFrame)(FrameID)
+					Dim winFrame As WindowFrame = EnergyUtil.EnergyLibrary().GetEnergyLibraryObject(Of WindowFrame)(FrameID)
 					If winFrame IsNot Nothing Then
 						Dim frameType = New HPXML.WindowFrameType
 						Select Case winFrame.Name
@@ -475,7 +475,7 @@ End Class
 	''' 0 means no certified value, and there is no range check here like the one on windows.
 	''' </summary>
 	Private mCertifiedUValue As Single = 0
-	Public Property CertifiedUValue() As Single
+	Public Property CertifiedUValue() As Single Implements ICertifiedUValueInfo.CertifiedUValue
 		Get
 			Return mCertifiedUValue
 		End Get
@@ -592,7 +592,7 @@ End Class
 			' TotalR is written as is, so it must be current from UpdateRvalues before export.
 			.RValue = New HPXML.RValueGreaterThanZero With {.Value = TotalR}
 			' The door type is exported as wood whatever DoorID is.
-			.DoorType = New HPXML.DoorType With {.Value = HPXML.DoorType_simple.wood}
+			.DoorType = New HPXML.DoorType With {.Value = HPXML.DoorType_simple.exterior}
 		End With
 		HPXML.HPXML.AddToArray(Enclosure.Doors.Door, oDoor)
 	End Sub

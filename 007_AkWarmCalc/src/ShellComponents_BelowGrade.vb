@@ -139,7 +139,7 @@ Public Class Sh_BelowFloorCenter
             ElseIf TypeOf Enclosure.Foundations.Foundation(0).FoundationType.Item Is HPXML.FoundationTypeBasement Then
                 .InteriorAdjacentTo = New HPXML.AdjacentTo With {.Value = HPXML.AdjacentTo_simple.basement}
             Else
-                .InteriorAdjacentTo = New HPXML.AdjacentTo With {.Value = HPXML.AdjacentTo_simple.inside}
+                .InteriorAdjacentTo = New HPXML.AdjacentTo With {.Value = HPXML.AdjacentTo_simple.conditionedspace}
             End If
             .DepthBelowGrade = New HPXML.LengthMeasurement With {.Value = DistanceBelow}
             ' The center floor reports no edge, so all three perimeter lengths are zero.
@@ -156,11 +156,11 @@ Public Class Sh_BelowFloorCenter
                 ' InsulQuality values not listed here leave InsulationCondition unset.
                 Select Case InsulQuality
                     Case EnergyUtil.InsulationQuality.OK
-                        .InsulationCondition = New HPXML.InsulationCondition With {.Value = HPXML.InsulationCondition_simple.nominal}
+                        .InsulationCondition = New HPXML.InsulationCondition With {.Value = HPXML.InsulationCondition_simple.good}
                     Case EnergyUtil.InsulationQuality.Damaged
-                        .InsulationCondition = New HPXML.InsulationCondition With {.Value = HPXML.InsulationCondition_simple.damaged}
+                        .InsulationCondition = New HPXML.InsulationCondition With {.Value = HPXML.InsulationCondition_simple.fair}
                     Case EnergyUtil.InsulationQuality.Very_Damaged
-                        .InsulationCondition = New HPXML.InsulationCondition With {.Value = HPXML.InsulationCondition_simple.deteriorated}
+                        .InsulationCondition = New HPXML.InsulationCondition With {.Value = HPXML.InsulationCondition_simple.fair}
                 End Select
                 If Not Constants.NoneOrMissing(Insul.InsulID) Then
                     HPXML.HPXML.AddToArray(.Layer, Insul.AsHPXML_UnderSlabInsulationLayer(HPXML.InstallationType_simple.continuous))
@@ -175,7 +175,7 @@ Public Class Sh_BelowFloorCenter
                 ' This is technically not compliant with the HPXML schema, since there is no MakeUpLayer entry in the SIA enumeration.
                 HPXML.HPXML.AddToArray(.Layer, New HPXML.SlabPerimeterInsulationLayerInfo With {
                      .NominalRValue = New HPXML.RValue With {.Value = 0},
-                     .InsulationMaterial = New HPXML.InsulationMaterial With {.ItemElementName = HPXML.ItemChoiceType5.SIA, .Item = "N.A."}})
+                     .InsulationMaterial = New HPXML.InsulationMaterial With {.ItemElementName = HPXML.ItemChoiceType5.None, .Item = New Object}})
             End With
             .PerimeterInsulation = perimInsul
         End With
@@ -408,7 +408,7 @@ Public Class Sh_BelowFloorPerim
             ElseIf TypeOf Enclosure.Foundations.Foundation(0).FoundationType.Item Is HPXML.FoundationTypeBasement Then
                 .InteriorAdjacentTo = New HPXML.AdjacentTo With {.Value = HPXML.AdjacentTo_simple.basement}
             Else
-                .InteriorAdjacentTo = New HPXML.AdjacentTo With {.Value = HPXML.AdjacentTo_simple.inside}
+                .InteriorAdjacentTo = New HPXML.AdjacentTo With {.Value = HPXML.AdjacentTo_simple.conditionedspace}
             End If
             .DepthBelowGrade = New HPXML.LengthMeasurement With {.Value = DistanceBelow}
             ' For example, a GrossArea of 400 gives 100 ft. The same value is used for the exposed
@@ -437,7 +437,7 @@ Public Class Sh_BelowFloorPerim
                     ' This is technically not compliant with the HPXML schema, since there is no MakeUpLayer entry in the SIA enumeration.
                     HPXML.HPXML.AddToArray(.Layer, New HPXML.SlabPerimeterInsulationLayerInfo With {
                          .NominalRValue = New HPXML.RValue With {.Value = 0},
-                         .InsulationMaterial = New HPXML.InsulationMaterial With {.ItemElementName = HPXML.ItemChoiceType5.SIA, .Item = "N.A."}})
+                         .InsulationMaterial = New HPXML.InsulationMaterial With {.ItemElementName = HPXML.ItemChoiceType5.None, .Item = New Object}})
                 End If
             End With
             .PerimeterInsulation = perimInsul
@@ -450,11 +450,11 @@ Public Class Sh_BelowFloorPerim
                 .AssemblyEffectiveRValue = New HPXML.RValueGreaterThanZero With {.Value = Math.Round(TotalR, 2)}
                 Select Case InsulQuality
                     Case EnergyUtil.InsulationQuality.OK
-                        .InsulationCondition = New HPXML.InsulationCondition With {.Value = HPXML.InsulationCondition_simple.nominal}
+                        .InsulationCondition = New HPXML.InsulationCondition With {.Value = HPXML.InsulationCondition_simple.good}
                     Case EnergyUtil.InsulationQuality.Damaged
-                        .InsulationCondition = New HPXML.InsulationCondition With {.Value = HPXML.InsulationCondition_simple.damaged}
+                        .InsulationCondition = New HPXML.InsulationCondition With {.Value = HPXML.InsulationCondition_simple.fair}
                     Case EnergyUtil.InsulationQuality.Very_Damaged
-                        .InsulationCondition = New HPXML.InsulationCondition With {.Value = HPXML.InsulationCondition_simple.deteriorated}
+                        .InsulationCondition = New HPXML.InsulationCondition With {.Value = HPXML.InsulationCondition_simple.fair}
                 End Select
                 ' Only the 0-2 layer is written under the slab. Insul_2to4 appears in the export
                 ' only through TotalR.
@@ -477,11 +477,11 @@ Public Class Sh_BelowFloorPerim
         Dim rvalue As Single = _shellImprovementLibRec.SelectedLevel.RValue
         ' Perim_0_to_4 matches both this test and the next one, so both zones get the improvement.
         ' For example, with Comp1R 5 and an R-10 level, adding gives 15 and replacing gives 10.
-        If (_shellImprovementLibRec.PerimInsulLocation = ShellImprovement.PerimInsulLoc.Perim_0_to_2) Or (_shellImprovementLibRec.PerimInsulLocation = ShellImprovement.PerimInsulLoc.Perim_0_to_4) Then
+        If (_shellImprovementLibRec.PerimInsulLocation = AkWarmEnergyLibraryEntities.ShellImprovement.PerimInsulLoc.From_0to2ft) Or (_shellImprovementLibRec.PerimInsulLocation = AkWarmEnergyLibraryEntities.ShellImprovement.PerimInsulLoc.From_0to4ft) Then
             ' Overwrite or add R-value to existing value.
             Me.SetComp1R(IIf(add, Comp1R + rvalue, rvalue))
         End If
-        If (_shellImprovementLibRec.PerimInsulLocation = ShellImprovement.PerimInsulLoc.Perim_2_to_4) Or (_shellImprovementLibRec.PerimInsulLocation = ShellImprovement.PerimInsulLoc.Perim_0_to_4) Then
+        If (_shellImprovementLibRec.PerimInsulLocation = AkWarmEnergyLibraryEntities.ShellImprovement.PerimInsulLoc.From_2to4ft) Or (_shellImprovementLibRec.PerimInsulLocation = AkWarmEnergyLibraryEntities.ShellImprovement.PerimInsulLoc.From_0to4ft) Then
             ' Overwrite or add R-value to existing value.
             Me.SetComp2R(IIf(add, Comp2R + rvalue, rvalue))
         End If

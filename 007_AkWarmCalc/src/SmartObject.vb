@@ -264,7 +264,7 @@ Public MustInherit Class RenewableProduction
   ''' applied.
   ''' </summary>
   <System.Xml.Serialization.XmlIgnore()>
-  Public Property Applied As Boolean
+  Public Property Applied As Boolean Implements IImprovement.Applied
     Get
       ' Existing systems count as installed in every calculation; only proposed ones can be
       ' switched on and off.
@@ -289,11 +289,11 @@ Public MustInherit Class RenewableProduction
     Return True
   End Function
 
-  Public Function Description() As String
+  Public Function Description() As String Implements IImprovement.Description
     Return SystemDescription
   End Function
 
-  Public Function Category() As ImprovementItemResults.ImproveCategory
+  Public Function Category() As ImprovementItemResults.ImproveCategory Implements IImprovement.Category
     Return ImprovementItemResults.ImproveCategory.Other
   End Function
 
@@ -313,7 +313,7 @@ Public MustInherit Class RenewableProduction
     Return 0
   End Function
 
-  Public Function Life() As Integer
+  Public Function Life() As Integer Implements IImprovement.Life
     Return 20
   End Function
 
@@ -329,7 +329,7 @@ Public MustInherit Class RenewableProduction
     Return -99
   End Function
 
-  Public Function Location() As String
+  Public Function Location() As String Implements IImprovement.Location
     Return "Renewables System"
   End Function
 

@@ -250,7 +250,7 @@ Public Class UsageSeason
 
         For DayNumber As Integer = 0 To 6
             For Each singleDays As UsageDays In Me.Days
-                If singleDays.DaysOfWeek.Item(DayNumber) Then
+                If singleDays.DaysOfWeek(DayNumber) Then
                     For HourNumber As Integer = 0 To 23
                         ' Reset for each UsageDays claiming the day, so if two claim the same day
                         ' the later one in the list decides its hours.

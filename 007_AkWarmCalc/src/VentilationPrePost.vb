@@ -161,7 +161,7 @@ Public Class VentilationPrePost
     '************************ Implemented Properties and Methods ************
 
     <XmlIgnore()> _
-    Public Property Applied() As Boolean
+    Public Property Applied() As Boolean Implements IImprovement.Applied
         Get
             Return _ImprovementApplied
         End Get
@@ -170,13 +170,13 @@ Public Class VentilationPrePost
         End Set
     End Property
 
-    Public Function Description() As String
+    Public Function Description() As String Implements IImprovement.Description
         Return RetrofitDescription
     End Function
 
 
 
-    Public Function Category() As ImprovementItemResults.ImproveCategory
+    Public Function Category() As ImprovementItemResults.ImproveCategory Implements IImprovement.Category
         Return ImprovementItemResults.ImproveCategory.Ventilation
     End Function
 
@@ -202,7 +202,7 @@ Public Class VentilationPrePost
     ''' <summary>
     ''' CInt rounds halves to the even integer: 12.5 gives 12 and 13.5 gives 14.
     ''' </summary>
-    Public Function Life() As Integer
+    Public Function Life() As Integer Implements IImprovement.Life
         Return CInt(RetrofitLife)
     End Function
 
@@ -218,7 +218,7 @@ Public Class VentilationPrePost
         Return -99
     End Function
 
-    Public Function Location() As String
+    Public Function Location() As String Implements IImprovement.Location
         Return ""
     End Function
 

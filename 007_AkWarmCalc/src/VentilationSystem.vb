@@ -104,7 +104,7 @@ Public Class VentilationSystem
     Public Function GetLevels(ByVal cityCostLevel As Integer) As List(Of EfficiencyLevelInfo) Implements IHasLibraryImprovementCosts.GetLevels
         Dim levels As New List(Of EfficiencyLevelInfo)
         ' The library ID is 700 plus ImproveID, so ImproveID 3 looks up record 703.
-        Dim miscImprov As MiscellaneousImprovement = DirectCast(EnergyLibrary().GetEnergyLibraryObject(Of MiscellaneousImprovement)(700 + VentImprovement.ImproveID), EnergyLibraryObject).Clone()
+        Dim miscImprov As MiscellaneousImprovement = DirectCast(EnergyUtil.EnergyLibrary().GetEnergyLibraryObject(Of MiscellaneousImprovement)(700 + VentImprovement.ImproveID), EnergyLibraryObject).Clone()
 
         Dim level As New EfficiencyLevelInfo()
         level.ID = CType(miscImprov, EnergyLibraryObject).ID

@@ -873,22 +873,21 @@ Public Class Sh_AboveWall
             If IsCommonWall = False Then
                 .ExteriorAdjacentTo = New HPXML.AdjacentTo With {.Value = HPXML.AdjacentTo_simple.outside}
             Else
-                .ExteriorAdjacentTo = New HPXML.AdjacentTo With {.Value = HPXML.AdjacentTo_simple.other_housing_unit}
+                .ExteriorAdjacentTo = New HPXML.AdjacentTo With {.Value = HPXML.AdjacentTo_simple.otherhousingunit}
             End If
 
             ' A Cool indoor temperature reports the interior side as another housing unit instead
             ' of living space.
             If Temp = ShellComponent.IndoorTemp.Cool Then
-                .InteriorAdjacentTo = New HPXML.AdjacentTo With {.Value = HPXML.AdjacentTo_simple.other_housing_unit}
+                .InteriorAdjacentTo = New HPXML.AdjacentTo With {.Value = HPXML.AdjacentTo_simple.otherhousingunit}
             Else
-                .InteriorAdjacentTo = New HPXML.AdjacentTo With {.Value = HPXML.AdjacentTo_simple.living_space}
+                .InteriorAdjacentTo = New HPXML.AdjacentTo With {.Value = HPXML.AdjacentTo_simple.livingspace}
             End If
             .Area = New HPXML.SurfaceArea With {.Value = GrossArea}
-            .Orientation__ItemElementName = HPXML.ItemChoiceType1.Azimuth 'Orientation (direction wall is facing)
             ' Orientation is always written as azimuth 0 and siding always as wood_siding,
             ' regardless of this wall's data.
-            .Orientation__String_Item = "0"
-            .Siding = New HPXML.Siding With {.Value = HPXML.Siding_simple.wood_siding} 'Vinyl siding is the default.  Don't feel like putting anything else in AKWarm.
+            .Azimuth = New HPXML.AzimuthType With {.Value = "0"} 'Orientation (direction wall is facing)
+            .Siding = New HPXML.Siding With {.Value = HPXML.Siding_simple.woodsiding} 'Vinyl siding is the default.  Don't feel like putting anything else in AKWarm.
             .WallType = New HPXML.WallType
 
             ' Insulation
@@ -907,7 +906,7 @@ Public Class Sh_AboveWall
                         Dim NewWall As New HPXML.WallTypeDoubleWoodStud
                         Wall.WallType.Item = NewWall
                         If Constants.NoneOrMissing(MainWall.Insulation.InsulID) = False Then
-                            HPXML.HPXML.AddToArray(.Layer, MainWall.Insulation.AsHPXML_InsulationLayer(installationtype:=HPXML.InstallationType_simple.cavity_filled))
+                            HPXML.HPXML.AddToArray(.Layer, MainWall.Insulation.AsHPXML_InsulationLayer(installationtype:=HPXML.InstallationType_simple.cavity))
                         End If
                         Wall.Studs = MainWall.AsHPXML_StudProperties()
                         If Constants.NoneOrMissing(MidWall.InsulID) = False Then
@@ -916,7 +915,7 @@ Public Class Sh_AboveWall
                             HPXML.HPXML.AddToArray(.Layer, MidWall.AsHPXML_InsulationLayer(installationtype:=HPXML.InstallationType_simple.continuous))
                         End If
                         If Constants.NoneOrMissing(OtherWall.Insulation.InsulID) = False Then
-                            HPXML.HPXML.AddToArray(.Layer, OtherWall.Insulation.AsHPXML_InsulationLayer(installationtype:=HPXML.InstallationType_simple.cavity_filled))
+                            HPXML.HPXML.AddToArray(.Layer, OtherWall.Insulation.AsHPXML_InsulationLayer(installationtype:=HPXML.InstallationType_simple.cavity))
                         End If
                         If Constants.NoneOrMissing(InsulSheathing.InsulID) = False Then
                             HPXML.HPXML.AddToArray(.Layer, InsulSheathing.AsHPXML_InsulationLayer(installationtype:=HPXML.InstallationType_simple.continuous))
@@ -931,17 +930,17 @@ Public Class Sh_AboveWall
                             Wall.WallType.Item = New HPXML.WallTypeWoodStud
                             ' This overrides the ExteriorAdjacentTo chosen from IsCommonWall
                             ' above.
-                            Wall.ExteriorAdjacentTo = New HPXML.AdjacentTo With {.Value = HPXML.AdjacentTo_simple.other_housing_unit}
+                            Wall.ExteriorAdjacentTo = New HPXML.AdjacentTo With {.Value = HPXML.AdjacentTo_simple.otherhousingunit}
                         End If
                         Dim NewLayer As New HPXML.InsulationLayerInfo With {
                             .NominalRValue = New HPXML.RValue With {.Value = ND_OtherWall.RValue},
-                            .InsulationMaterial = New HPXML.InsulationMaterial With {.Item = New HPXML.HPXMLString With {.Value = ND_OtherWall.Name}, .ItemElementName = HPXML.ItemChoiceType5.Material}
+                            .InsulationMaterial = New HPXML.InsulationMaterial With {.Item = New HPXML.HPXMLString With {.Value = ND_OtherWall.Name}, .ItemElementName = HPXML.ItemChoiceType5.Other}
                         }
                         HPXML.HPXML.AddToArray(.Layer, NewLayer)
                     Case Sh_AboveWall.AboveWallType.Single_Stud
                         Dim NewWall As New HPXML.WallTypeWoodStud
                         If Constants.NoneOrMissing(MainWall.Insulation.InsulID) = False Then
-                            HPXML.HPXML.AddToArray(.Layer, MainWall.Insulation.AsHPXML_InsulationLayer(installationtype:=HPXML.InstallationType_simple.cavity_filled))
+                            HPXML.HPXML.AddToArray(.Layer, MainWall.Insulation.AsHPXML_InsulationLayer(installationtype:=HPXML.InstallationType_simple.cavity))
                         End If
                         ' Same 16-inch threshold as the framing fraction in the R calculation.
                         If MainWall.Spacing > 16 Then NewWall.OptimumValueEngineering = New HPXML.HPXMLBoolean With {.Value = True}
@@ -957,11 +956,11 @@ Public Class Sh_AboveWall
                         ' Standoff walls are exported as double wood stud.
                         Wall.WallType.Item = New HPXML.WallTypeDoubleWoodStud
                         If Constants.NoneOrMissing(MainWall.Insulation.InsulID) = False Then
-                            HPXML.HPXML.AddToArray(.Layer, MainWall.Insulation.AsHPXML_InsulationLayer(installationtype:=HPXML.InstallationType_simple.cavity_filled))
+                            HPXML.HPXML.AddToArray(.Layer, MainWall.Insulation.AsHPXML_InsulationLayer(installationtype:=HPXML.InstallationType_simple.cavity))
                         End If
                         Wall.Studs = MainWall.AsHPXML_StudProperties()
                         If Constants.NoneOrMissing(OtherWall.Insulation.InsulID) = False Then
-                            HPXML.HPXML.AddToArray(.Layer, OtherWall.Insulation.AsHPXML_InsulationLayer(installationtype:=HPXML.InstallationType_simple.cavity_filled))
+                            HPXML.HPXML.AddToArray(.Layer, OtherWall.Insulation.AsHPXML_InsulationLayer(installationtype:=HPXML.InstallationType_simple.cavity))
                         End If
                         If Constants.NoneOrMissing(InsulSheathing.InsulID) = False Then
                             HPXML.HPXML.AddToArray(.Layer, InsulSheathing.AsHPXML_InsulationLayer(installationtype:=HPXML.InstallationType_simple.continuous))
@@ -969,17 +968,17 @@ Public Class Sh_AboveWall
                     Case Sh_AboveWall.AboveWallType.Strapped_Log
                         Wall.WallType.Item = New HPXML.WallTypeLogWall
                         If Constants.NoneOrMissing(OtherWall.Insulation.InsulID) = False Then
-                            HPXML.HPXML.AddToArray(.Layer, OtherWall.Insulation.AsHPXML_InsulationLayer(installationtype:=HPXML.InstallationType_simple.cavity_filled))
+                            HPXML.HPXML.AddToArray(.Layer, OtherWall.Insulation.AsHPXML_InsulationLayer(installationtype:=HPXML.InstallationType_simple.cavity))
                         End If
                     Case Sh_AboveWall.AboveWallType.Strapped_Stud
                         Dim NewWall As New HPXML.WallTypeWoodStud
                         If Constants.NoneOrMissing(MainWall.Insulation.InsulID) = False Then
-                            HPXML.HPXML.AddToArray(.Layer, MainWall.Insulation.AsHPXML_InsulationLayer(installationtype:=HPXML.InstallationType_simple.cavity_filled))
+                            HPXML.HPXML.AddToArray(.Layer, MainWall.Insulation.AsHPXML_InsulationLayer(installationtype:=HPXML.InstallationType_simple.cavity))
                         End If
                         If MainWall.Spacing > 16 Then NewWall.OptimumValueEngineering = New HPXML.HPXMLBoolean With {.Value = True}
                         Wall.Studs = MainWall.AsHPXML_StudProperties()
                         If Constants.NoneOrMissing(OtherWall.Insulation.InsulID) = False Then
-                            HPXML.HPXML.AddToArray(.Layer, OtherWall.Insulation.AsHPXML_InsulationLayer(installationtype:=HPXML.InstallationType_simple.cavity_filled))
+                            HPXML.HPXML.AddToArray(.Layer, OtherWall.Insulation.AsHPXML_InsulationLayer(installationtype:=HPXML.InstallationType_simple.cavity))
                         End If
                         If Constants.NoneOrMissing(InsulSheathing.InsulID) = False Then
                             HPXML.HPXML.AddToArray(.Layer, InsulSheathing.AsHPXML_InsulationLayer(installationtype:=HPXML.InstallationType_simple.continuous))
@@ -994,7 +993,7 @@ Public Class Sh_AboveWall
                     Case Sh_AboveWall.AboveWallType.Masonry
                         Dim NewWall As New HPXML.WallTypeSolidConcrete
                         If Constants.NoneOrMissing(OtherWall.Insulation.InsulID) = False Then
-                            HPXML.HPXML.AddToArray(.Layer, OtherWall.Insulation.AsHPXML_InsulationLayer(installationtype:=HPXML.InstallationType_simple.cavity_filled))
+                            HPXML.HPXML.AddToArray(.Layer, OtherWall.Insulation.AsHPXML_InsulationLayer(installationtype:=HPXML.InstallationType_simple.cavity))
                         End If
                         If Constants.NoneOrMissing(InsulSheathing.InsulID) = False Then
                             HPXML.HPXML.AddToArray(.Layer, InsulSheathing.AsHPXML_InsulationLayer(installationtype:=HPXML.InstallationType_simple.continuous))
@@ -1009,14 +1008,14 @@ Public Class Sh_AboveWall
                         Dim NewWall As New HPXML.WallTypeOther
                         Wall.WallType.Item = NewWall
                         If Constants.NoneOrMissing(MainWall.Insulation.InsulID) = False Then
-                            HPXML.HPXML.AddToArray(.Layer, MainWall.Insulation.AsHPXML_InsulationLayer(installationtype:=HPXML.InstallationType_simple.cavity_filled))
+                            HPXML.HPXML.AddToArray(.Layer, MainWall.Insulation.AsHPXML_InsulationLayer(installationtype:=HPXML.InstallationType_simple.cavity))
                             Wall.Studs = MainWall.AsHPXML_StudProperties()
                         End If
                         If Constants.NoneOrMissing(MidWall.InsulID) = False Then
                             HPXML.HPXML.AddToArray(.Layer, MidWall.AsHPXML_InsulationLayer(installationtype:=HPXML.InstallationType_simple.continuous))
                         End If
                         If Constants.NoneOrMissing(OtherWall.Insulation.InsulID) = False Then
-                            HPXML.HPXML.AddToArray(.Layer, OtherWall.Insulation.AsHPXML_InsulationLayer(installationtype:=HPXML.InstallationType_simple.cavity_filled))
+                            HPXML.HPXML.AddToArray(.Layer, OtherWall.Insulation.AsHPXML_InsulationLayer(installationtype:=HPXML.InstallationType_simple.cavity))
                         End If
                         If Constants.NoneOrMissing(InsulSheathing.InsulID) = False Then
                             HPXML.HPXML.AddToArray(.Layer, InsulSheathing.AsHPXML_InsulationLayer(installationtype:=HPXML.InstallationType_simple.continuous))
@@ -1026,11 +1025,11 @@ Public Class Sh_AboveWall
                 ' Any other quality value leaves InsulationCondition unset.
                 Select Case Me.InsulQuality
                     Case EnergyUtil.InsulationQuality.OK
-                        .InsulationCondition = New HPXML.InsulationCondition With {.Value = HPXML.InsulationCondition_simple.normal}
+                        .InsulationCondition = New HPXML.InsulationCondition With {.Value = HPXML.InsulationCondition_simple.good}
                     Case EnergyUtil.InsulationQuality.Damaged
-                        .InsulationCondition = New HPXML.InsulationCondition With {.Value = HPXML.InsulationCondition_simple.damaged}
+                        .InsulationCondition = New HPXML.InsulationCondition With {.Value = HPXML.InsulationCondition_simple.fair}
                     Case EnergyUtil.InsulationQuality.Very_Damaged
-                        .InsulationCondition = New HPXML.InsulationCondition With {.Value = HPXML.InsulationCondition_simple.deteriorated}
+                        .InsulationCondition = New HPXML.InsulationCondition With {.Value = HPXML.InsulationCondition_simple.fair}
                 End Select
             End With
             .Insulation = InsulInfo

@@ -88,7 +88,7 @@ Public Class ShellImprovement
         End Get
     End Property
 
-    Public Overloads ReadOnly Property Description() As String
+    Public Overloads ReadOnly Property Description() As String Implements IImprovementInfo.Description
         Get
             Dim rv As String
             Dim s As String = LibUtil.ChgNull(MyBase.Description, "")
@@ -493,7 +493,7 @@ End Class
         End Get
     End Property
 
-    Public Overloads ReadOnly Property Description() As String
+    Public Overloads ReadOnly Property Description() As String Implements IImprovementInfo.Description
         Get
             Return LibUtil.ChgNull(MyBase.Description, "")
         End Get
@@ -773,7 +773,7 @@ End Class
         End Get
     End Property
 
-    Public ReadOnly Property Description() As String
+    Public ReadOnly Property Description() As String Implements IImprovementInfo.Description
         Get
             Dim rv As String
             Dim s As String = LibUtil.ChgNull(MyBase.Description, "")

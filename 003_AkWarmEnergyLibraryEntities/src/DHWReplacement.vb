@@ -48,7 +48,7 @@ Public Class DHWReplacement
     ''' Shadows, not Overrides, so code holding an EnergyLibraryObject reference still reads the
     ''' base Description.
     ''' </summary>
-    Public Shadows ReadOnly Property Description() As String
+    Public Shadows ReadOnly Property Description() As String Implements IImprovementInfo.Description
         Get
             Return CStr(LibUtil.ChgNull(MyBase.Description, ""))
         End Get

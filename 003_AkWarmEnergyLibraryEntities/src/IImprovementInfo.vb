@@ -16,6 +16,11 @@ Public Interface IImprovementInfo
                        ByVal SizeMult As Single, ByVal CalcPV As BusUtil.CostPV)
 
     ''' <summary>
+    ''' The improvement's description as listed in results and reports.
+    ''' </summary>
+    ReadOnly Property Description As String
+
+    ''' <summary>
     ''' Read-only, so only the implementing class supplies this value.
     ''' </summary>
     ReadOnly Property DescriptionFile As String

@@ -1,5 +1,5 @@
 Imports System.Data.OleDb
-Imports System.Linq.Dynamic
+Imports System.Linq.Dynamic.Core
 Imports AkWarmEnergyLibraryEntities.EntityEnumerations
 Imports AkWarmEnergyLibraryEntities
 

@@ -211,7 +211,7 @@ Public Class SerializableObjectDictionary(Of TKey)
 			Dim ItemSerializer As XmlSerializer = New XmlSerializer(ListType)
 
 			'Write the item
-			For Each Item In CType(Me(Key), ICollection)
+			For Each Item As Object In CType(Me(Key), ICollection)
 				' Items are written with a serializer for the key's class, so the list should hold
 				' only that class.
 				ItemSerializer.Serialize(writer, Item)

@@ -85,17 +85,22 @@ Public Class Validator
             If prop.GetIndexParameters().Length > 0 OrElse Not prop.CanRead Then Continue For
             Dim val = ReadValue(prop, obj)
             CheckAttributes(prop, val, obj, path & prop.Name, msgs)
-            If val IsNot Nothing AndAlso IsProgramType(val.GetType()) Then
+            ' Only the data an object holds is walked (what XmlSerializer saves: settable
+            ' properties and lists), not what read-only properties look up, such as library records.
+            If prop.IsDefined(GetType(Xml.Serialization.XmlIgnoreAttribute), True) Then Continue For
+            If Not prop.CanWrite AndAlso Not TypeOf val Is IList Then Continue For
+            If val Is Nothing Then Continue For
+            If IsProgramType(val.GetType()) Then
                 ValidateObject(val, path & prop.Name & ".", msgs, seen)
-            ElseIf TypeOf val Is IEnumerable AndAlso Not TypeOf val Is String Then
-                ValidateItems(DirectCast(val, IEnumerable), path & prop.Name, msgs, seen)
+            ElseIf TypeOf val Is IList Then
+                ValidateItems(DirectCast(val, IList), path & prop.Name, msgs, seen)
             End If
         Next
-        If TypeOf obj Is IEnumerable Then ValidateItems(DirectCast(obj, IEnumerable), path.TrimEnd("."c), msgs, seen)
+        If TypeOf obj Is IList Then ValidateItems(DirectCast(obj, IList), path.TrimEnd("."c), msgs, seen)
         RunCheckData(obj, path, msgs)
     End Sub
 
-    Private Sub ValidateItems(items As IEnumerable, path As String, msgs As MessageList, seen As HashSet(Of Object))
+    Private Sub ValidateItems(items As IList, path As String, msgs As MessageList, seen As HashSet(Of Object))
         Dim i = 0
         For Each item In items
             If item IsNot Nothing AndAlso IsProgramType(item.GetType()) Then

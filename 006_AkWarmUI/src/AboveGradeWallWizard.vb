@@ -32,39 +32,39 @@ Friend Class AboveGradeWallWizard
         With Me.SelectedWall
             'main wall
             .HasHeaderInsul = False
-            .WallType = Sh_AboveWall.AboveWallType.Simple
+            .WallType = Sh_AboveWall.AboveWallType.Single_Stud
             With .InsulSheathing
-                .InsulID = InsulLayer.SpecialIDValues.None
+                .InsulID = -9
                 .Thickness = 0
             End With
-            .InsulQuality = EnergyUtil.InsulationQuality.Standard
+            .InsulQuality = EnergyUtil.InsulationQuality.OK
         If Me.optSidingSheathing.Checked Then
-            .SidingConfig = Sh_AboveWall.SidingConfiguration.WithPly
+            .SidingConfig = Sh_AboveWall.SidingConfiguration.Siding_and_Sheathing
         Else
-            .SidingConfig = Sh_AboveWall.SidingConfiguration.NoPly
+            .SidingConfig = Sh_AboveWall.SidingConfiguration.Just_Siding
         End If
 
         With .MainWall
                 If Me.optWallType_2x4_16in_R11.Checked Then
-                    .FrameType = FrameCavity.FramingType.x2x4
+                    .FrameType = 3
                     .Spacing = 16
                     'set the insul ID to R-11 batt
-                    .Insulation.InsulID = InsulLayer.SpecialIDValues.R11Batt
+                    .Insulation.InsulID = 2
                     ' The batt thickness is looked up by the insulation ID, so the ID must be
                     ' assigned first.
                     .Insulation.Thickness = EnergyUtil.EnergyLibrary().GetEnergyLibraryObject(Of AkWarmEnergyLibraryEntities.Insulation)(.Insulation.InsulID).BattThickness.Value
 
                 ElseIf Me.optWallType_2x6_16in_R19.Checked Then
-                    .FrameType = FrameCavity.FramingType.x2x6
+                    .FrameType = 4
                     .Spacing = 16
-                    .Insulation.InsulID = InsulLayer.SpecialIDValues.R19Batt
+                    .Insulation.InsulID = 5
                     .Insulation.Thickness = EnergyUtil.EnergyLibrary().GetEnergyLibraryObject(Of AkWarmEnergyLibraryEntities.Insulation)(.Insulation.InsulID).BattThickness.Value
 
                 ElseIf Me.optWallType_2x6_24in_R19.Checked Then
 
-                    .FrameType = FrameCavity.FramingType.x2x6
+                    .FrameType = 4
                     .Spacing = 24
-                    .Insulation.InsulID = InsulLayer.SpecialIDValues.R19Batt
+                    .Insulation.InsulID = 5
                     .Insulation.Thickness = EnergyUtil.EnergyLibrary().GetEnergyLibraryObject(Of AkWarmEnergyLibraryEntities.Insulation)(.Insulation.InsulID).BattThickness.Value
 
                 Else

@@ -68,7 +68,6 @@ Partial Class ActualUsagesControl
         'DataGridViewUsages
         '
         Me.DataGridViewUsages.AutoGenerateColumns = False
-        Me.DataGridViewUsages.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
         Me.DataGridViewUsages.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.DataGridViewUsages.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.ReadDateDataGridViewTextBoxColumn, Me.UsageQuantityDataGridViewTextBoxColumn, Me.CostDataGridViewTextBoxColumn, Me.IsEstimatedDataGridViewCheckBoxColumn, Me.IsInvalidDataGridViewCheckBoxColumn, Me.NotesDataGridViewTextBoxColumn})
         Me.DataGridViewUsages.DataSource = Me.ActualUsagesBindingSource
@@ -187,6 +186,7 @@ Partial Class ActualUsagesControl
         Me.Controls.Add(Me.PanelHeader)
         Me.Name = "ActualUsagesControl"
         Me.Size = New System.Drawing.Size(605, 428)
+        Me.DataGridViewUsages.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
         CType(Me.DataGridViewUsages, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.ActualUsagesBindingSource, System.ComponentModel.ISupportInitialize).EndInit()
         Me.PanelHeader.ResumeLayout(False)

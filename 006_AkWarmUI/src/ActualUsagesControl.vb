@@ -26,7 +26,7 @@ Public Class ActualUsagesControl
             If Not _DataSource Is Nothing AndAlso _DataSource.Keys.Count > 0 Then
                 SetSelectedCommodity(_DataSource.Keys.ElementAtOrDefault(0))
             Else
-                SetSelectedCommodity(EnergyUtil.MeasuredUtility.ELECTRICITY)
+                SetSelectedCommodity(EnergyUtil.MeasuredUtility.Electric)
             End If
         End Set
     End Property
@@ -207,7 +207,7 @@ Public Class ActualUsagesControl
             End If
 
         Else
-            Dim regr As New AkWarmCalc.WeatherRegression(_CurrentCommodityUsage.RegressionData, _CurrentCommodityUsage.Commmodity = AkWarmCalc.EnergyUtil.MeasuredUtility.ELECTRICITY)
+            Dim regr As New AkWarmCalc.WeatherRegression(_CurrentCommodityUsage.RegressionData, _CurrentCommodityUsage.Commmodity = AkWarmCalc.EnergyUtil.MeasuredUtility.Electric)
             Dim parameters = regr.Robust_Optimization(False)
 
             ' Show the equation it if has any issues

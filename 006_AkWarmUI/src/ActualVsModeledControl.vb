@@ -57,7 +57,7 @@ Public Class ActualVsModeledControl
         ' SelectedIndex is -1 when nothing is selected; no chart is drawn then.
         If ComboBoxViewType.SelectedIndex >= 0 Then
             If ComboBoxViewType.SelectedIndex = 0 Then  'If 0 it means we have annual
-                GenerateActualVsModeledGraph(AkWarmCalc.EnergyUtil.FuelType.Annual, True)
+                GenerateActualVsModeledGraph(AkWarmCalc.EnergyUtil.FuelType.None, True)
             Else
                 ' Enum.Parse accepts either a member name or a numeric string.
                 Dim smonEnumValue As AkWarmCalc.EnergyUtil.FuelType = DirectCast([Enum].Parse(GetType(AkWarmCalc.EnergyUtil.FuelType), CStr(ComboBoxViewType.SelectedValue)), AkWarmCalc.EnergyUtil.FuelType)

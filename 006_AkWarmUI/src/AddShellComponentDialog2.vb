@@ -32,7 +32,7 @@ Public Class AddShellComponentDialog2
     ''' Stays AboveGradeWall until a button is clicked and keeps the last value even when the user
     ''' cancels, so read it only after ShowDialog returns OK.
     ''' </summary>
-    Private _ComponentType As ShellCompType = ShellCompType.AboveGradeWall
+    Private _ComponentType As ShellCompType = ShellCompType.Above_grade_Wall
 
     ReadOnly Property ComponentType() As ShellCompType
         Get
@@ -45,19 +45,19 @@ Public Class AddShellComponentDialog2
     ''' OK.
     ''' </summary>
     Private Sub btnCeilingAttic_Click(sender As Object, e As EventArgs) Handles btnCeilingAttic.Click
-        _ComponentType = ShellCompType.CeilingWithAttic
+        _ComponentType = ShellCompType.Ceiling_with_Attic
     End Sub
 
     Private Sub btnCathedralCeiling_Click(sender As Object, e As EventArgs) Handles btnCathedralCeiling.Click
-        _ComponentType = ShellCompType.CathedralCeiling
+        _ComponentType = ShellCompType.Cathedral_Ceiling
     End Sub
 
     Private Sub btnAboveWall_Click(sender As Object, e As EventArgs) Handles btnAboveWall.Click
-        _ComponentType = ShellCompType.AboveGradeWall
+        _ComponentType = ShellCompType.Above_grade_Wall
     End Sub
 
     Private Sub btnBelowWall_Click(sender As Object, e As EventArgs) Handles btnBelowWall.Click
-        _ComponentType = ShellCompType.BelowGradeWall
+        _ComponentType = ShellCompType.Below_grade_Wall
     End Sub
 
     Private Sub btnWindow_Click(sender As Object, e As EventArgs) Handles btnWindow.Click
@@ -65,22 +65,22 @@ Public Class AddShellComponentDialog2
     End Sub
 
     Private Sub btnDoor_Click(sender As Object, e As EventArgs) Handles btnDoor.Click
-        _ComponentType = ShellCompType.Door
+        _ComponentType = ShellCompType.External_Door
     End Sub
 
     Private Sub btnGarageDoor_Click(sender As Object, e As EventArgs) Handles btnGarageDoor.Click
-        _ComponentType = ShellCompType.Garage
+        _ComponentType = ShellCompType.Garage_Door
     End Sub
 
     Private Sub btnAboveFloor_Click(sender As Object, e As EventArgs) Handles btnAboveFloor.Click
-        _ComponentType = ShellCompType.AboveGradeFloor
+        _ComponentType = ShellCompType.Above_grade_Floor
     End Sub
 
     Private Sub btnBlwFloorPerim_Click(sender As Object, e As EventArgs) Handles btnBlwFloorPerim.Click
-        _ComponentType = ShellCompType.BelowGradeFloorPerimeter
+        _ComponentType = ShellCompType.Below_grade_Floor_Perimeter
     End Sub
 
     Private Sub btnBlwFloorCenter_Click(sender As Object, e As EventArgs) Handles btnBlwFloorCenter.Click
-        _ComponentType = ShellCompType.BelowGradeFloorCenter
+        _ComponentType = ShellCompType.Below_grade_Floor_Center
     End Sub
 End Class

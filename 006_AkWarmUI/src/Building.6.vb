@@ -35,7 +35,7 @@ Partial Public Class Building
         If TabControlHomeInputs.SelectedTab.Name <> "TabShell" Then Exit Sub
         UseWaitCursor = True
         Dim Categories() As ShellComponentList.ShellCategory =
-            New ShellCategory() {ShellCategory.Ceiling, ShellCategory.AboveGradeWall, ShellCategory.BelowGradeWall, ShellCategory.Floor, ShellCategory.Opening}
+            New ShellCategory() {ShellCategory.Ceiling, ShellCategory.Wall, ShellCategory.Floor, ShellCategory.Door, ShellCategory.Window}
         DataGridViewShellComponentsByCategory.ClearSelection()
         DataGridViewShellComponentsByCategory.Rows.Clear()
         For Each Category As ShellCategory In Categories
@@ -44,7 +44,7 @@ Partial Public Class Building
             ' all tell the two row kinds apart by these -99 markers.
             DataGridViewShellComponentsByCategory.Rows.Add(New Object() {-99S, Category, GetEnumDescription(Category) & "s", "", "", ThisAkWarmProject.Bldg.BldgInputs.ShellComponents.AreaSummary()(Category)})
             DataGridViewShellComponentsByCategory.Rows(DataGridViewShellComponentsByCategory.Rows.Count - 1).DefaultCellStyle.BackColor = Color.LightGray
-            For Each ShellComponent As ShellComponent In ThisAkWarmProject.Bldg.BldgInputs.ShellComponents.FindAll(Function(Ah) Ah.ShellCategory = Category)
+            For Each ShellComponent As ShellComponent In ThisAkWarmProject.Bldg.BldgInputs.ShellComponents.FindAll(Function(Ah) Ah.ShellCateg = Category)
                 ' A failing calculation shows an R-value of 0 instead of stopping the whole grid
                 ' fill.
                 Try
@@ -220,16 +220,16 @@ Partial Public Class Building
     Private Sub ShowShellComponentControlOfAppropriateType(ByVal SelectedShellComponent As ShellComponent)
         Dim NewShellComponentControl As ShellComponentControl
         Select Case SelectedShellComponent.CompTypeID
-            Case ShellCompType.ShellAboveFloor_ : NewShellComponentControl = New ShellAboveGradeFloorControl
-            Case ShellCompType.ShellAboveWall_ : NewShellComponentControl = New ShellAboveGradeWallControl
-            Case ShellCompType.ShellBelowFloorCenter_ : NewShellComponentControl = New ShellBelowGradeFloorCenter
-            Case ShellCompType.ShellBelowFloorPerim_ : NewShellComponentControl = New ShellBelowGradeFloorPerimeter
-            Case ShellCompType.ShellBelowWall_ : NewShellComponentControl = New ShellBelowGradeWallControl
-            Case ShellCompType.ShellCeilingCathedral_ : NewShellComponentControl = New ShellCeilingCathedralControl
-            Case ShellCompType.ShellCeilingAttic_ : NewShellComponentControl = New ShellCeilingAtticControl
-            Case ShellCompType.ShellExternalDoor_ : NewShellComponentControl = New ShellDoorControl
-            Case ShellCompType.ShellGarageDoor_ : NewShellComponentControl = New ShellGarageDoorControl
-            Case ShellCompType.ShellWindow_ : NewShellComponentControl = New ShellWindowControl
+            Case ShellCompType.Above_grade_Floor : NewShellComponentControl = New ShellAboveGradeFloorControl
+            Case ShellCompType.Above_grade_Wall : NewShellComponentControl = New ShellAboveGradeWallControl
+            Case ShellCompType.Below_grade_Floor_Center : NewShellComponentControl = New ShellBelowGradeFloorCenter
+            Case ShellCompType.Below_grade_Floor_Perimeter : NewShellComponentControl = New ShellBelowGradeFloorPerimeter
+            Case ShellCompType.Below_grade_Wall : NewShellComponentControl = New ShellBelowGradeWallControl
+            Case ShellCompType.Cathedral_Ceiling : NewShellComponentControl = New ShellCeilingCathedralControl
+            Case ShellCompType.Ceiling_with_Attic : NewShellComponentControl = New ShellCeilingAtticControl
+            Case ShellCompType.External_Door : NewShellComponentControl = New ShellDoorControl
+            Case ShellCompType.Garage_Door : NewShellComponentControl = New ShellGarageDoorControl
+            Case ShellCompType.Window : NewShellComponentControl = New ShellWindowControl
             Case Else : NewShellComponentControl = New ShellComponentControl
         End Select
         NewShellComponentControl.ShowTemperatureSelector = False
@@ -273,16 +273,16 @@ Partial Public Class Building
         'add it to the list of shell components, returning the shell component object if successful or nothing if not
         Dim NewShellComponent As ShellComponent
         Select Case ComponentType
-            Case ShellCompType.ShellAboveFloor_ : NewShellComponent = New Sh_AboveFloor
-            Case ShellCompType.ShellAboveWall_ : NewShellComponent = New Sh_AboveWall
-            Case ShellCompType.ShellBelowFloorCenter_ : NewShellComponent = New Sh_BelowFloorCenter
-            Case ShellCompType.ShellBelowFloorPerim_ : NewShellComponent = New Sh_BelowFloorPerim
-            Case ShellCompType.ShellBelowWall_ : NewShellComponent = New Sh_BelowWall
-            Case ShellCompType.ShellCeilingCathedral_ : NewShellComponent = New Sh_CeilingCathedral
-            Case ShellCompType.ShellCeilingAttic_ : NewShellComponent = New Sh_CeilingAttic
-            Case ShellCompType.ShellExternalDoor_ : NewShellComponent = New Sh_ExternalDoor
-            Case ShellCompType.ShellGarageDoor_ : NewShellComponent = New Sh_GarageDoor
-            Case ShellCompType.ShellWindow_ : NewShellComponent = New Sh_Window
+            Case ShellCompType.Above_grade_Floor : NewShellComponent = New Sh_AboveFloor
+            Case ShellCompType.Above_grade_Wall : NewShellComponent = New Sh_AboveWall
+            Case ShellCompType.Below_grade_Floor_Center : NewShellComponent = New Sh_BelowFloorCenter
+            Case ShellCompType.Below_grade_Floor_Perimeter : NewShellComponent = New Sh_BelowFloorPerim
+            Case ShellCompType.Below_grade_Wall : NewShellComponent = New Sh_BelowWall
+            Case ShellCompType.Cathedral_Ceiling : NewShellComponent = New Sh_CeilingCathedral
+            Case ShellCompType.Ceiling_with_Attic : NewShellComponent = New Sh_CeilingAttic
+            Case ShellCompType.External_Door : NewShellComponent = New Sh_ExternalDoor
+            Case ShellCompType.Garage_Door : NewShellComponent = New Sh_GarageDoor
+            Case ShellCompType.Window : NewShellComponent = New Sh_Window
             Case Else : MsgBox("Unhandled shell component: " & ComponentType) : Return Nothing
         End Select
         Try
@@ -429,9 +429,12 @@ Partial Public Class Building
         ExistingDHWsystemControl.HeatingPlantLoadBindingSource.DataSource = ThisAkWarmProject.Bldg.BldgInputs.HVACsystemExistingProposed.ExistingSystem.DHWsys.HeatPlantLoads
 
         'GenericLoad
-        For Each gLoad In ThisAkWarmProject.Bldg.BldgInputs.OtherGenericLoads
-            gLoad.ExistingSystem.HeatPlantLoads.UpdatePlants(ThisAkWarmProject.Bldg.BldgInputs.HVACsystemExistingProposed.ExistingSystem.HtPlantList)
-            gLoad.ProposedSystem.HeatPlantLoads.UpdatePlants(ThisAkWarmProject.Bldg.BldgInputs.HVACsystemExistingProposed.ExistingSystem.HtPlantList)
-        Next
+        With ThisAkWarmProject.Bldg.BldgInputs.HVACsystemExistingProposed
+            Dim retrofitPlants = If(.ProposedSystem Is Nothing, New HeatPlantList, .ProposedSystem.HtPlantList)
+            For Each gLoad In ThisAkWarmProject.Bldg.BldgInputs.OtherGenericLoads
+                gLoad.ExistingSystem.HeatPlantLoads.UpdatePlants(.ExistingSystem.HtPlantList, retrofitPlants)
+                gLoad.ProposedSystem.HeatPlantLoads.UpdatePlants(.ExistingSystem.HtPlantList, retrofitPlants)
+            Next
+        End With
     End Sub
 End Class

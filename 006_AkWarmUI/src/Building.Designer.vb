@@ -1520,7 +1520,6 @@ Partial Class Building
         Me.DataGridViewShellComponentsByCategory.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
             Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.DataGridViewShellComponentsByCategory.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.DisplayedCells
         Me.DataGridViewShellComponentsByCategory.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.DataGridViewShellComponentsByCategory.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.ColumnID, Me.ColumnCategory, Me.ColumnComponentType, Me.ColumnComponentName, Me.ColumnRValue, Me.ColumnArea})
         Me.DataGridViewShellComponentsByCategory.Location = New System.Drawing.Point(0, 0)
@@ -2788,6 +2787,7 @@ Partial Class Building
         Me.GeneralBoilerplateTabPage.ResumeLayout(False)
         Me.TabShell.ResumeLayout(False)
         Me.PanelShellComponentsList.ResumeLayout(False)
+        Me.DataGridViewShellComponentsByCategory.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.DisplayedCells
         CType(Me.DataGridViewShellComponentsByCategory, System.ComponentModel.ISupportInitialize).EndInit()
         Me.TabHeater.ResumeLayout(False)
         Me.HVACexistRetroTabControl.ResumeLayout(False)

@@ -25,13 +25,18 @@ Public Class CalculationResultsControl
         DataGridViewSummary.Columns.Add("Item", "Result")
         DataGridViewSummary.Columns.Add("Value", "Value")
         DataGridViewSummary.Columns(1).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
-        For Each page In {New Object() {"Summary", DataGridViewSummary}, {"Improvements", CalculationResultsImprovementsControl},
-                          {"Actual vs. Modeled", ActualVsModeledControl1}, {"Calibration", ActualUsagesCalibrationControl1}, {"Reports", ReportListControlResidential}}
-            Dim tp As New TabPage(CStr(page(0)))
-            tp.Controls.Add(CType(page(1), Control))
-            TabControlResults.TabPages.Add(tp)
-        Next
+        AddPage("Summary", DataGridViewSummary)
+        AddPage("Improvements", CalculationResultsImprovementsControl)
+        AddPage("Actual vs. Modeled", ActualVsModeledControl1)
+        AddPage("Calibration", ActualUsagesCalibrationControl1)
+        AddPage("Reports", ReportListControlResidential)
         Controls.Add(TabControlResults)
+    End Sub
+
+    Private Sub AddPage(title As String, content As Control)
+        Dim tp As New TabPage(title)
+        tp.Controls.Add(content)
+        TabControlResults.TabPages.Add(tp)
     End Sub
 
     ''' <summary>The calculation whose results are shown; setting it rebuilds every page.</summary>

@@ -215,7 +215,6 @@ Partial Class CalculationResultsControlComm
         Me.DataGridViewSummaryCosts.AllowUserToAddRows = False
         Me.DataGridViewSummaryCosts.AllowUserToDeleteRows = False
         Me.DataGridViewSummaryCosts.AllowUserToResizeRows = False
-        Me.DataGridViewSummaryCosts.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
         Me.DataGridViewSummaryCosts.BackgroundColor = System.Drawing.SystemColors.Control
         Me.DataGridViewSummaryCosts.BorderStyle = System.Windows.Forms.BorderStyle.None
         DataGridViewCellStyle1.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
@@ -282,7 +281,6 @@ Partial Class CalculationResultsControlComm
         Me.DataGridViewImprovements.AllowUserToDeleteRows = False
         Me.DataGridViewImprovements.AllowUserToResizeRows = False
         Me.DataGridViewImprovements.AutoGenerateColumns = False
-        Me.DataGridViewImprovements.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
         Me.DataGridViewImprovements.AutoSizeRowsMode = System.Windows.Forms.DataGridViewAutoSizeRowsMode.AllCells
         Me.DataGridViewImprovements.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.DataGridViewImprovements.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.IsCostEffectiveDataGridViewCheckBoxColumn, Me.ImproveCatDataGridViewTextBoxColumn, Me.LocationDataGridViewTextBoxColumn, Me.ExistingSysDescriptionDataGridViewTextBoxColumn, Me.DescriptionDataGridViewTextBoxColumn, Me.BCratioDataGridViewTextBoxColumn, Me.InstallCostDataGridViewTextBoxColumn, Me.SavingsAnnualDataGridViewTextBoxColumn, Me.MaintSavingsAnnualDataGridViewTextBoxColumn, Me.MaintCostPVDataGridViewTextBoxColumn, Me.SavingsPVDataGridViewTextBoxColumn, Me.BreakEvenCostDataGridViewTextBoxColumn, Me.EnergyCostDataGridViewTextBoxColumn, Me.CO2DataGridViewTextBoxColumn, Me.CO2savingsDataGridViewTextBoxColumn, Me.NoteDataGridViewTextBoxColumn})
@@ -524,7 +522,7 @@ Partial Class CalculationResultsControlComm
         Me.DataGridViewTextBoxColumn7.ReadOnly = True
         Me.DataGridViewTextBoxColumn7.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
         Me.DataGridViewTextBoxColumn7.Visible = False
-        Me.DataGridViewTextBoxColumn7.Width = 56
+        Me.DataGridViewTextBoxColumn7.Width = 70
         '
         'DataGridViewTextBoxColumn8
         '
@@ -566,7 +564,7 @@ Partial Class CalculationResultsControlComm
         Me.DataGridViewTextBoxColumn10.Name = "DataGridViewTextBoxColumn10"
         Me.DataGridViewTextBoxColumn10.ReadOnly = True
         Me.DataGridViewTextBoxColumn10.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
-        Me.DataGridViewTextBoxColumn10.Width = 56
+        Me.DataGridViewTextBoxColumn10.Width = 60
         '
         'DataGridViewTextBoxColumn11
         '
@@ -595,7 +593,7 @@ Partial Class CalculationResultsControlComm
         Me.DataGridViewTextBoxColumn12.ReadOnly = True
         Me.DataGridViewTextBoxColumn12.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
         Me.DataGridViewTextBoxColumn12.Visible = False
-        Me.DataGridViewTextBoxColumn12.Width = 73
+        Me.DataGridViewTextBoxColumn12.Width = 75
         '
         'DataGridViewTextBoxColumn13
         '
@@ -698,7 +696,7 @@ Partial Class CalculationResultsControlComm
         Me.DataGridViewTextBoxColumn19.Name = "DataGridViewTextBoxColumn19"
         Me.DataGridViewTextBoxColumn19.ReadOnly = True
         Me.DataGridViewTextBoxColumn19.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
-        Me.DataGridViewTextBoxColumn19.Width = 60
+        Me.DataGridViewTextBoxColumn19.Width = 75
         '
         'DataGridViewTextBoxColumn20
         '
@@ -1320,8 +1318,10 @@ Partial Class CalculationResultsControlComm
         Me.Size = New System.Drawing.Size(911, 615)
         Me.TabControlResults.ResumeLayout(False)
         Me.TabPageSummary.ResumeLayout(False)
+        Me.DataGridViewSummaryCosts.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
         CType(Me.DataGridViewSummaryCosts, System.ComponentModel.ISupportInitialize).EndInit()
         Me.TabPageImprovements.ResumeLayout(False)
+        Me.DataGridViewImprovements.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
         CType(Me.DataGridViewImprovements, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.DataGridViewImprovementTotals, System.ComponentModel.ISupportInitialize).EndInit()
         Me.TabPageFuelUse.ResumeLayout(False)

@@ -201,9 +201,9 @@ Public Class CalculationResultsControlComm
             ' The format is "N" plus the fuel's decimal digits. UnitsDecDigits of 1 gives "N1",
             ' for example "1,234.5 kWh".
             grid.Rows.Add(fuelData.Name,
-                          _AkWarmProject.EnergyCalculator.FuelSummary.AnnualFuelUse(type, AkWarmCalc.BuildingEnergyUse.FuelUsageUnit.DisplayUnit).
+                          _AkWarmProject.EnergyCalculator.FuelSummary.AnnualFuelUse(type, AkWarmCalc.BuildingEnergyUse.FuelUsageUnit.PurchasedUnits).
                             ToString("N" & fuelData.UnitsDecDigits) & " " & fuelData.Unit,
-                          _AkWarmProject.ImprovementAnalyzer.ImprovedCalc.FuelSummary.AnnualFuelUse(type, AkWarmCalc.BuildingEnergyUse.FuelUsageUnit.DisplayUnit).
+                          _AkWarmProject.ImprovementAnalyzer.ImprovedCalc.FuelSummary.AnnualFuelUse(type, AkWarmCalc.BuildingEnergyUse.FuelUsageUnit.PurchasedUnits).
                             ToString("N" & fuelData.UnitsDecDigits) & " " & fuelData.Unit)
         Next
 
@@ -451,9 +451,9 @@ Public Class CalculationResultsControlComm
         For Each type As AkWarmCalc.EnergyUtil.FuelType In fuelTypeList
             Dim fuelData As AkWarmCalc.EnergyUtil.FuelDataStruct = AkWarmCalc.EnergyUtil.FuelData(type)
             message.AppendLine(fuelData.Name & ": " &
-                               _AkWarmProject.EnergyCalculator.FuelSummary.AnnualFuelUse(type, AkWarmCalc.BuildingEnergyUse.FuelUsageUnit.DisplayUnit).
+                               _AkWarmProject.EnergyCalculator.FuelSummary.AnnualFuelUse(type, AkWarmCalc.BuildingEnergyUse.FuelUsageUnit.PurchasedUnits).
                                 ToString("N" & fuelData.UnitsDecDigits) & " " & fuelData.Unit & vbTab &
-                               _AkWarmProject.ImprovementAnalyzer.ImprovedCalc.FuelSummary.AnnualFuelUse(type, AkWarmCalc.BuildingEnergyUse.FuelUsageUnit.DisplayUnit).
+                               _AkWarmProject.ImprovementAnalyzer.ImprovedCalc.FuelSummary.AnnualFuelUse(type, AkWarmCalc.BuildingEnergyUse.FuelUsageUnit.PurchasedUnits).
                                 ToString("N" & fuelData.UnitsDecDigits) & " " & fuelData.Unit)
         Next
         MsgBox(message.ToString, MsgBoxStyle.OkOnly, "Fuel Use")
@@ -479,7 +479,7 @@ Public Class CalculationResultsControlComm
             energyCalc.FuelSummary.AnnualEnergyCost(
                 EnergyUtil.FuelType.Electric) /
             energyCalc.FuelSummary.AnnualFuelUse(
-                EnergyUtil.FuelType.Electric, BuildingEnergyUse.FuelUsageUnit.DisplayUnit)
+                EnergyUtil.FuelType.Electric, BuildingEnergyUse.FuelUsageUnit.PurchasedUnits)
         debugDlg.AddMessage("Electric Price", _
                             String.Format("{0:$0.000}/kWh", electricPrice))
         debugDlg.AddMessage("Degree Days", String.Format("{0:#,##0}", energyCalc.Wx.HeatingDegreeDays))
@@ -514,9 +514,9 @@ Public Class CalculationResultsControlComm
             space.PercentPerimeter = 80
         Next
         BI.BldgSpaceList.Calculate()
-        BI.BldgSpaceList.HourlySensibleHeatGain().Item(EnergyUtil.EquipmentLocationEnum.Conditioned).
+        BI.BldgSpaceList.HourlySensibleHeatGain().Item(EnergyUtil.EquipmentLocationEnum.Indoors_Perimeter_Zone).
             Month(8).DebugPrintValues()
-        BI.BldgSpaceList.HourlyLatentHeatGain().Item(EnergyUtil.EquipmentLocationEnum.Conditioned).
+        BI.BldgSpaceList.HourlyLatentHeatGain().Item(EnergyUtil.EquipmentLocationEnum.Indoors_Perimeter_Zone).
             Month(8).DebugPrintValues()
     End Sub
 
@@ -543,10 +543,10 @@ Public Class CalculationResultsControlComm
         ' InfilArea sums basement, crawl space, slab and wall areas across every indoor
         ' temperature category.
         For Each IndoorTemp As Object In [Enum].GetValues(GetType(ShellComponent.IndoorTemp))
-            InfilArea += summaryArea(IndoorTemp)(AkWarmCalc.ShellComponentList.AreaCategory.Basement) + _
-                         summaryArea(IndoorTemp)(AkWarmCalc.ShellComponentList.AreaCategory.CrawlSpace) + _
-                         summaryArea(IndoorTemp)(AkWarmCalc.ShellComponentList.AreaCategory.SlabOnGrade) + _
-                         summaryArea(IndoorTemp)(AkWarmCalc.ShellComponentList.AreaCategory.Wall)
+            InfilArea += summaryArea(IndoorTemp)(AkWarmCalc.ShellComponentList.AreaCategory.BlwWall) + _
+                         summaryArea(IndoorTemp)(AkWarmCalc.ShellComponentList.AreaCategory.AbBlwWall) + _
+                         summaryArea(IndoorTemp)(AkWarmCalc.ShellComponentList.AreaCategory.Floor) + _
+                         summaryArea(IndoorTemp)(AkWarmCalc.ShellComponentList.AreaCategory.AbWall)
         Next
 
         Dim Wx As New Weather(BI.ReferenceCity)
@@ -556,13 +556,13 @@ Public Class CalculationResultsControlComm
         BI.VentSysPrePost.ExistingSystem.FlowRateNet()
         BI.VentSysPrePost.ExistingSystem.FlowTimesRecovery()
         BI.VentSysPrePost.ExistingSystem.HourlyFuelUse() _
-            .Item(EnergyCalcComm.EndUses.VentilationFan).Item(EnergyUtil.FuelType.Electric) _
+            .Item(EnergyCalcComm.EndUses.Ventilation_Fans).Item(EnergyUtil.FuelType.Electric) _
             .Month(8).DebugPrintValues()
         BI.VentSysPrePost.ExistingSystem.HourlySensibleHeatGain() _
-            .Item(EnergyUtil.EquipmentLocationEnum.Conditioned) _
+            .Item(EnergyUtil.EquipmentLocationEnum.Indoors_Perimeter_Zone) _
             .Month(8).DebugPrintValues()
         BI.VentSysPrePost.ExistingSystem.HourlyLatentHeatGain() _
-            .Item(EnergyUtil.EquipmentLocationEnum.Conditioned) _
+            .Item(EnergyUtil.EquipmentLocationEnum.Indoors_Perimeter_Zone) _
             .Month(8).DebugPrintValues()
     End Sub
 

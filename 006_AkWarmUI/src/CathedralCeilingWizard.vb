@@ -31,8 +31,8 @@ Friend Class CathedralCeilingWizard
     Private Sub cmdOK_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdOK.Click
         With SelectedCeiling
             'Set _Shell Component_ Properties
-            .FrameType = FramingType.ConvRaftersOrTrussHeel
-            .InsulQuality = InsulationQuality.Unknown
+            .FrameType = ShellComponent.FramingType.Standard
+            .InsulQuality = InsulationQuality.OK
 
             'Rafter Spacing (16 in or 24 in)
             If optCeiling_MobileHome_A.Checked = True Or optCeiling_MobileHome_C.Checked Then
@@ -71,14 +71,14 @@ Friend Class CathedralCeilingWizard
                 ' Thickness comes from the library batt thickness for the ID chosen above. The
                 ' chain has no Else, so it relies on one option always being checked; vented 2x10
                 ' starts checked.
-                .Thickness = EnergyLibrary.GetEnergyLibraryObject(Of Insulation)(.InsulID).BattThickness.Value
+                .Thickness = EnergyUtil.EnergyLibrary.GetEnergyLibraryObject(Of Insulation)(.InsulID).BattThickness.Value
             End With
 
             'Outside Cavity insulation
             With .OutsideInsul
                 If optCeiling_MobileHome_B.Checked = True Then
                     .InsulID = 49 'Thinsulation 1.25 Polyester
-                    .Thickness = EnergyLibrary.GetEnergyLibraryObject(Of Insulation)(.InsulID).BattThickness.Value
+                    .Thickness = EnergyUtil.EnergyLibrary.GetEnergyLibraryObject(Of Insulation)(.InsulID).BattThickness.Value
                 Else
                     .InsulID = -9
                     .Thickness = 0.0F

@@ -27,7 +27,7 @@ Public Class CookingControl
         SetControlVisibility()
         ' Electric units use kW with two decimals; every other fuel uses whole Btu/hour, for both
         ' the on and off rates.
-        If CInt(FuelComboBox.SelectedValue) = AkWarmCalc.EnergyUtil.FuelType.Electricity Then
+        If CInt(FuelComboBox.SelectedValue) = AkWarmCalc.EnergyUtil.FuelType.Electric Then
             FuelUsageLabel.Text = "kW"
             FuelUsageOnNumeric.FormatString = "#,##0.00"
             FuelUsageOffNumeric.FormatString = "#,##0.00"
@@ -49,12 +49,12 @@ Public Class CookingControl
     Private Sub SetControlVisibility()
         ' TaggedOven counts as both an oven and a cooktop, so it can show the convection box,
         ' microwave box and electric cooktop panel together.
-        Dim IsOven As Boolean = (EquipmentTypeComboBox.SelectedValue = AkWarmCalc.CookingEquipment.CookEquipType.Oven Or EquipmentTypeComboBox.SelectedValue = AkWarmCalc.CookingEquipment.CookEquipType.TaggedOven)
-        Dim IsCooktop As Boolean = (EquipmentTypeComboBox.SelectedValue = AkWarmCalc.CookingEquipment.CookEquipType.Cooktop Or EquipmentTypeComboBox.SelectedValue = AkWarmCalc.CookingEquipment.CookEquipType.TaggedOven)
+        Dim IsOven As Boolean = (EquipmentTypeComboBox.SelectedValue = AkWarmCalc.CookingEquipment.CookEquipType.Oven Or EquipmentTypeComboBox.SelectedValue = AkWarmCalc.CookingEquipment.CookEquipType.CooktopAndOven)
+        Dim IsCooktop As Boolean = (EquipmentTypeComboBox.SelectedValue = AkWarmCalc.CookingEquipment.CookEquipType.Cooktop Or EquipmentTypeComboBox.SelectedValue = AkWarmCalc.CookingEquipment.CookEquipType.CooktopAndOven)
         ' Electronic ignition is offered for every fuel except electricity.
-        ElectronicIgnitionCheckBox.Visible = FuelComboBox.SelectedValue <> AkWarmCalc.EnergyUtil.FuelType.Electricity
-        CookTopTypePanel.Visible = IsCooktop And (FuelComboBox.SelectedValue = AkWarmCalc.EnergyUtil.FuelType.Electricity)
-        MicrowaveCheckBox.Visible = (FuelComboBox.SelectedValue = AkWarmCalc.EnergyUtil.FuelType.Electricity And IsOven)
+        ElectronicIgnitionCheckBox.Visible = FuelComboBox.SelectedValue <> AkWarmCalc.EnergyUtil.FuelType.Electric
+        CookTopTypePanel.Visible = IsCooktop And (FuelComboBox.SelectedValue = AkWarmCalc.EnergyUtil.FuelType.Electric)
+        MicrowaveCheckBox.Visible = (FuelComboBox.SelectedValue = AkWarmCalc.EnergyUtil.FuelType.Electric And IsOven)
         ConvectionCheckBox.Visible = IsOven
     End Sub
 

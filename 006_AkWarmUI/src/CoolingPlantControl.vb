@@ -9,7 +9,7 @@ Public Class CoolingPlantControl
         InitializeComponent()
 
         ' None is left out, so this drop-down list offers only real transfer media.
-        UI_Helpers.ListControl_SetEnumDatasource(Me.TransferMediumComboBox, GetType(HeatPlant.HeatTransferMedium), "", Nothing, True, Nothing, New HeatPlant.HeatTransferMedium() {HeatPlant.HeatTransferMedium.None})
+        UI_Helpers.ListControl_SetEnumDatasource(Me.TransferMediumComboBox, GetType(HeatPlant.HeatTransferMedium), "", Nothing, True, Nothing, Nothing)
         UI_Helpers.ListControl_SetEnumDatasource(Me.CoolEfficTypeCombo, GetType(CoolingPlant.CoolingEfficType), "", Nothing, True, Nothing, Nothing)
 
         Me.DefaultHelpTopic = "cool-loads"

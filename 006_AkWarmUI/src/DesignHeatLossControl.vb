@@ -86,7 +86,7 @@ Partial Public Class DesignHeatLossControl
         OutdoorTempNumericTextBox.DataBindings.Clear()
         ' A calculated value is shown read-only and bound to the Calc property, so it tracks the
         ' library value.
-        If DesignHeatLossObject.OutdoorTempHeatingDesignConditionsValueOption = DesignHeatLoss.ValueOptions.Calculated Then
+        If DesignHeatLossObject.OutdoorTempHeatingDesignConditionsValueOption = DesignHeatLoss.ValueOptions.Use_Library_Value Then
             OutdoorTempNumericTextBox.DataBindings.Add("Value", DesignHeatLossBindingSource, "CalcOutdoorDesignTemp", True)
             OutdoorTempNumericTextBox.ReadOnly = True
             OutdoorTempNumericTextBox.Enabled = False
@@ -111,7 +111,7 @@ Partial Public Class DesignHeatLossControl
     ''' </summary>
     Private Sub DesignWindSpeedValueOption_Changed(sender As Object, NewValue As Object) Handles RadioGroupBoxDesignWindSpeed.ValueChanged
         DesignWindSpeedNumericTextBox.DataBindings.Clear()
-        If DesignHeatLossObject.DesignWindSpeedValueOption = DesignHeatLoss.ValueOptions.Calculated Then
+        If DesignHeatLossObject.DesignWindSpeedValueOption = DesignHeatLoss.ValueOptions.Use_Library_Value Then
             DesignWindSpeedNumericTextBox.DataBindings.Add("Value", DesignHeatLossBindingSource, "CalcDesignWindSpeed", True)
             DesignWindSpeedNumericTextBox.ReadOnly = True
             DesignWindSpeedNumericTextBox.Enabled = False
@@ -134,7 +134,7 @@ Partial Public Class DesignHeatLossControl
     ''' </summary>
     Private Sub VentilationFlowGroupBox_ValueChanged(sender As Object, NewValue As Object) Handles VentilationFlowGroupBox.ValueChanged
         MechanicalVentilationFlowNumericTextBox.DataBindings.Clear()
-        If DesignHeatLossObject.MechanicalVentilationFlowValueOption = DesignHeatLoss.ValueOptions.Calculated Then
+        If DesignHeatLossObject.MechanicalVentilationFlowValueOption = DesignHeatLoss.ValueOptions.Use_Library_Value Then
             ' This case sets Value directly and adds no binding, so the box is left with an empty
             ' DataBindings. RefreshDesignHeatLossControls repeats this assignment instead of
             ' calling ReadValue.
@@ -156,7 +156,7 @@ Partial Public Class DesignHeatLossControl
 
     Private Sub HeatingSystemDistributionEffValueOption_Changed(sender As Object, NewValue As Object) Handles HeatingSystemDistributionEfficiencyRadioGroupBox.ValueChanged
         HeatingSystemDistributionEfficiencyNumericTextBox.DataBindings.Clear()
-        If DesignHeatLossObject.HeatingSystemDistributionEfficiencyValueOption = DesignHeatLoss.ValueOptions.Calculated Then
+        If DesignHeatLossObject.HeatingSystemDistributionEfficiencyValueOption = DesignHeatLoss.ValueOptions.Use_Library_Value Then
             HeatingSystemDistributionEfficiencyNumericTextBox.DataBindings.Add("Value", DesignHeatLossBindingSource, "CalcHeatingSystemDistribution")
             HeatingSystemDistributionEfficiencyNumericTextBox.ReadOnly = True
             HeatingSystemDistributionEfficiencyNumericTextBox.Enabled = False
@@ -188,7 +188,7 @@ Partial Public Class DesignHeatLossControl
         DesignWindSpeedNumericTextBox.DataBindings.Item(0).ReadValue()
         ' The ventilation box has no binding in the calculated case, so its value is pushed by
         ' hand here.
-        If DesignHeatLossObject.MechanicalVentilationFlowValueOption = DesignHeatLoss.ValueOptions.Calculated Then
+        If DesignHeatLossObject.MechanicalVentilationFlowValueOption = DesignHeatLoss.ValueOptions.Use_Library_Value Then
             MechanicalVentilationFlowNumericTextBox.Value = DesignHeatLossObject.CalcMechanicalVentilationFlow
         End If
         HeatingSystemDistributionEfficiencyNumericTextBox.DataBindings.Item(0).ReadValue()

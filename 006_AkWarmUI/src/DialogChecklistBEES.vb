@@ -105,11 +105,11 @@ Public Class DialogChecklistBEES
     Private Sub SetRowStyle(ByVal theRow As DataGridViewRow)
         With theRow
             Select Case CType(.Cells("StatusDataGridViewTextBoxColumn").Value, BEES_ChecklistItem.StatusValue)
-                Case BEES_ChecklistItem.StatusValue.NotInAkWarm
+                Case BEES_ChecklistItem.StatusValue.Not_Verified
                     .DefaultCellStyle.BackColor = Color.Red
-                Case BEES_ChecklistItem.StatusValue.AutoCompliant
+                Case BEES_ChecklistItem.StatusValue.Not_Applicable
                     .DefaultCellStyle.BackColor = Color.LightGray
-                Case BEES_ChecklistItem.StatusValue.UserComplies
+                Case BEES_ChecklistItem.StatusValue.Complies
                     .DefaultCellStyle.BackColor = Color.Yellow
                 ' Any other status value gets a white row.
                 Case Else

@@ -24,7 +24,7 @@ Public Class DialogHeatDistribution
             CheckBoxDuctworkInGarage.Checked = Value.HasDuctworkInGarage
 
             'Only show the extra ducting infor if ducts
-            If Value.DistribType = HtrDistribution.DistributionType.Ducts Then
+            If Value.DistribType = HtrDistribution.DistributionType.Forced_Air Then
                 PanelAdditionalDuctInputs.Visible = True
                 NumericTextBoxLeakageTestResults.Value = Value.DuctLeakTest
                 ComboBoxDuctConstructionQuality.SelectedValue = Value.DuctQuality

@@ -146,9 +146,9 @@ Public Class DialogHomeEnergyScore
                     Case AssessmentTypes.Mentor
                         hpxml_text = Project.AsHPXML(Nothing, Nothing, True, Nothing)
                     Case AssessmentTypes.QA
-                        hpxml_text = Project.AsHPXML(Nothing, HPXML.EventType_simple.QualityAssurance, False, Nothing)
+                        hpxml_text = Project.AsHPXML(Nothing, HPXML.EventType_simple.qualityassurancemonitoring, False, Nothing)
                     Case AssessmentTypes.Test
-                        hpxml_text = Project.AsHPXML(Nothing, HPXML.EventType_simple.Test, False, Nothing)
+                        hpxml_text = Project.AsHPXML(Nothing, HPXML.EventType_simple.audit, False, Nothing)
                     Case Else
                         hpxml_text = Project.AsHPXML(Nothing, Nothing, False, Nothing)
                 End Select

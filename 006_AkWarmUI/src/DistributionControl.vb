@@ -95,7 +95,7 @@ Public Class DistributionControl
             ' Zero is accepted. Cancelling keeps the user in the cell.
             If Not Single.TryParse(e.FormattedValue.ToString, sngLoadPercent) OrElse sngLoadPercent < 0 Then
                 Beep()
-                MsgBox("Every load percent must be greater than or equal to zero.", MsgBoxStyle.OkOnly, caption:="Plant Loads")
+                MsgBox("Every load percent must be greater than or equal to zero.", MsgBoxStyle.OkOnly, Title:="Plant Loads")
                 e.Cancel = True
             End If
         End If

@@ -96,17 +96,23 @@ Public Class DropDownTreeControl
     Private Shared Function FindNode(nodes As TreeNodeCollection, value As Object) As TreeNode
         If value Is Nothing OrElse TypeOf value Is DBNull Then Return Nothing
         For Each n As TreeNode In nodes
-            If n.Tag IsNot Nothing AndAlso n.Nodes.Count = 0 AndAlso n.Tag.ToString = value.ToString Then Return n
+            If n.Tag IsNot Nothing AndAlso n.Nodes.Count = 0 AndAlso Plain(n.Tag).ToString = Plain(value).ToString Then Return n
             Dim found = FindNode(n.Nodes, value)
             If found IsNot Nothing Then Return found
         Next
         Return Nothing
     End Function
 
+    ''' <summary>An enum tag stands for its number.</summary>
+    Private Shared Function Plain(value As Object) As Object
+        If TypeOf value Is [Enum] Then Return Convert.ChangeType(value, [Enum].GetUnderlyingType(value.GetType))
+        Return value
+    End Function
+
     Private Sub Pick(node As TreeNode)
         If node Is Nothing OrElse node.Nodes.Count > 0 OrElse node.Tag Is Nothing Then Return
         CloseDropDown()
-        Value = node.Tag
+        Value = Plain(node.Tag)
         RaiseEvent User_Changed_Value()
     End Sub
 

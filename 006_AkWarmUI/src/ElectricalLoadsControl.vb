@@ -22,11 +22,10 @@ Public Class ElectricalLoadsControl
     Public Sub New()
         Dim split As New SplitContainer With {.Dock = DockStyle.Fill, .SplitterDistance = 200, .FixedPanel = FixedPanel.Panel1}
         ToolStripLoads.Items.AddRange(New ToolStripItem() {ButtonAdd, ButtonDelete})
-        For Each kind In {New Object() {"Lighting", GetType(LightingLoad)}, {"Refrigeration", GetType(RefrigerationLoad)},
-                          {"Other Hourly Load", GetType(OtherHourlyLoad)}, {"Cycling Load", GetType(CycleLoad)}}
-            Dim loadType = CType(kind(1), Type)
-            ButtonAdd.DropDownItems.Add(CStr(kind(0)), Nothing, Sub() AddLoad(loadType))
-        Next
+        ButtonAdd.DropDownItems.Add("Lighting", Nothing, Sub() AddLoad(GetType(LightingLoad)))
+        ButtonAdd.DropDownItems.Add("Refrigeration", Nothing, Sub() AddLoad(GetType(RefrigerationLoad)))
+        ButtonAdd.DropDownItems.Add("Other Hourly Load", Nothing, Sub() AddLoad(GetType(OtherHourlyLoad)))
+        ButtonAdd.DropDownItems.Add("Cycling Load", Nothing, Sub() AddLoad(GetType(CycleLoad)))
         split.Panel1.Controls.Add(ListBoxLoads)
         split.Panel1.Controls.Add(ToolStripLoads)
         split.Panel2.Controls.Add(PanelEditor)

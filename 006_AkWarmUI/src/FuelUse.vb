@@ -67,8 +67,8 @@ Public Class FuelUse
         If ComboBoxFuelType.SelectedIndex < 0 Then
             LabelUnits.Text = ""
 
-        ElseIf ComboBoxFuelType.SelectedValue = EnergyUtil.MeasuredUtility.NotReported Or
-             ComboBoxFuelType.SelectedValue = EnergyUtil.MeasuredUtility.NotSelected Then
+        ElseIf ComboBoxFuelType.SelectedValue = EnergyUtil.MeasuredUtility.Missing Or
+             ComboBoxFuelType.SelectedValue = EnergyUtil.MeasuredUtility.Missing Then
             LabelUnits.Text = ""
 
         Else
@@ -105,7 +105,7 @@ Public Class FuelUse
 
         ' This runs even when no fuel is selected, and in that case the demand boxes end up
         ' disabled.
-        If ComboBoxFuelType.SelectedValue = EnergyUtil.MeasuredUtility.Electricity Then
+        If ComboBoxFuelType.SelectedValue = EnergyUtil.MeasuredUtility.Electric Then
             SetkWDemandTextBoxes(True)
         Else
             SetkWDemandTextBoxes(False)

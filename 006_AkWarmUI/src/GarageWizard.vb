@@ -10,7 +10,7 @@ Friend Class GarageWizard
     ''' <summary>
     ''' Every component the wizard adds shares this name and temperature setting.
     ''' </summary>
-    Const defaultTemp As ShellComponent.IndoorTemp = ShellComponent.IndoorTemp.Interior
+    Const defaultTemp As ShellComponent.IndoorTemp = ShellComponent.IndoorTemp.Cool
     Private mShellComponents As New List(Of ShellComponent)
     ''' <summary>
     ''' A caller may supply its own list before showing the dialog. After OK it also holds the
@@ -165,7 +165,7 @@ Friend Class GarageWizard
                 .Thickness = 0
             End With
 
-            .InsulQuality = EnergyUtil.InsulationQuality.Unfilled
+            .InsulQuality = EnergyUtil.InsulationQuality.OK
 
         End With 'grgperim
         ' Components are appended and the list is never cleared here, so existing entries stay in
@@ -182,7 +182,7 @@ Friend Class GarageWizard
                 .InsulID = -9
                 .Thickness = 0
             End With
-            .InsulQuality = EnergyUtil.InsulationQuality.Unfilled
+            .InsulQuality = EnergyUtil.InsulationQuality.OK
         End With
         Me.ShellComponents.Add(grgCenter)
 
@@ -193,9 +193,9 @@ Friend Class GarageWizard
             .Temp = defaultTemp
             .Size.Expression = WallArea(theSize, ExpWalls)
 
-            .WallType = Sh_AboveWall.AboveWallType.Wall
+            .WallType = Sh_AboveWall.AboveWallType.Single_Stud
             .HasHeaderInsul = False
-            .SidingConfig = Sh_AboveWall.SidingConfiguration.z_Unknown
+            .SidingConfig = Sh_AboveWall.SidingConfiguration.Siding_and_Sheathing
 
             With .InsulSheathing
                 .InsulID = -9
@@ -221,7 +221,7 @@ Friend Class GarageWizard
                 End If
             End With
 
-            .InsulQuality = EnergyUtil.InsulationQuality.Unfilled
+            .InsulQuality = EnergyUtil.InsulationQuality.OK
 
         End With 'grgWall
         Me.ShellComponents.Add(GrgWall)
@@ -233,8 +233,8 @@ Friend Class GarageWizard
             .Temp = defaultTemp
             .Size.Expression = DoorArea(theSize)
             .InsulBlanket = False
-            .InsulQuality = EnergyUtil.InsulationQuality.Unfilled
-            .Leakage = ShellComponent.LeakageAmount.Avg
+            .InsulQuality = EnergyUtil.InsulationQuality.OK
+            .Leakage = ShellComponent.LeakageAmount.Average
             .DoorID = 32
 
         End With 'grgDoor
@@ -248,7 +248,7 @@ Friend Class GarageWizard
                 .Temp = defaultTemp
                 .Size.Expression = CeilingArea(theSize, ceilingExposureFrac)
 
-                .FrameType = ShellComponent.FramingType.Truss
+                .FrameType = ShellComponent.FramingType.Standard
                 .FrameSpacing = 24
                 With .InsulSheathing
                     .InsulID = -9

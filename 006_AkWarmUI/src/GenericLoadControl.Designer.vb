@@ -116,7 +116,6 @@ Partial Class GenericLoadControl
         Me.FuelUseGridView.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.FuelUseGridView.AutoGenerateColumns = False
-        Me.FuelUseGridView.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
         Me.FuelUseGridView.BackgroundColor = System.Drawing.SystemColors.Window
         Me.FuelUseGridView.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.FuelUseGridView.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.FuelDataGridViewComboBoxColumn, Me.FuelUseWhenOnDataGridViewTextBoxColumn, Me.FuelUseWhenOffDataGridViewTextBoxColumn, Me.Heat_Pct, Me.LocationDataGridViewComboBoxColumn})
@@ -280,6 +279,7 @@ Partial Class GenericLoadControl
         CType(Me.HeatingPlantLoadBindingSource, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.HeatLosersBindingSource, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.FuelUseBindingSource, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.FuelUseGridView.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
         CType(Me.FuelUseGridView, System.ComponentModel.ISupportInitialize).EndInit()
         Me.FlowPanel.ResumeLayout(False)
         Me.FlowPanel.PerformLayout()

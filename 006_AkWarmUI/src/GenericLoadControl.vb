@@ -106,13 +106,13 @@ Public Class GenericLoadControl : Inherits BaseUserControl
     End Sub
 
     Private Sub FuelUseGridView_CellFormatting(sender As Object, e As DataGridViewCellFormattingEventArgs) Handles FuelUseGridView.CellFormatting
-        If e.ColumnIndex = FuelUseGridView.Columns("FuelUseWhenOnDataGridViewTextBoxColumn").Index OrElse
-            e.ColumnIndex = FuelUseGridView.Columns("FuelUseWhenOffDataGridViewTextBoxColumn").Index Then
+        If e.ColumnIndex = FuelUseWhenOnDataGridViewTextBoxColumn.Index OrElse
+            e.ColumnIndex = FuelUseWhenOffDataGridViewTextBoxColumn.Index Then
 
             ' The unit follows the fuel in the same row: Electricity shows two decimals in kW (1.5
             ' becomes "1.50 kW"), any other fuel shows whole Btu/hour (12000 becomes "12,000
             ' Btu/hour").
-            If FuelUseGridView.Rows(e.RowIndex).Cells("FuelDataGridViewComboBoxColumn").Value = EnergyUtil.FuelType.Electricity Then
+            If FuelUseGridView.Rows(e.RowIndex).Cells(FuelDataGridViewComboBoxColumn.Index).Value = EnergyUtil.FuelType.Electric Then
                 e.Value = CSng(e.Value).ToString("#,##0.00") & " kW"
                 e.FormattingApplied = True
             Else

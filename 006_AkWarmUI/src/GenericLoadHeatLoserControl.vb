@@ -72,7 +72,7 @@ Public Class GenericLoadHeatLoserControl
         Else
             ExternalTempTextBox.Enabled = True
         End If
-        If DataSource.ExposedTo = AkWarmCalc.HeatLoser.ExternalTypeEnum.Void Then
+        If DataSource.ExposedTo = AkWarmCalc.HeatLoser.ExternalTypeEnum.User_Calculated Then
             'Disable when void.
             InternalTempWhenOnTextBox.Enabled = False
             InternalTempWhenOffTextBox.Enabled = False
@@ -85,7 +85,7 @@ Public Class GenericLoadHeatLoserControl
         'Perform this action when the selection change in the ExposedToComboBox is committed.
         ExposedToComboBox.DataBindings(0).WriteValue()
         ' A Void exposure clears both heated temperatures, matching the boxes disabled above.
-        If DataSource.ExposedTo = AkWarmCalc.HeatLoser.ExternalTypeEnum.Void Then
+        If DataSource.ExposedTo = AkWarmCalc.HeatLoser.ExternalTypeEnum.User_Calculated Then
             DataSource.InternalTempWhenOn = Nothing
             DataSource.InternalTempWhenOff = Nothing
         End If

@@ -65,7 +65,7 @@ Public Class HealthSafetyApplianceControl
 #Region " Event Handlers "
 
     Private Sub DescriptionComboBox_SelectedValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DescriptionComboBox.SelectedValueChanged
-        If DescriptionComboBox.SelectedValue = ApplianceDescription.Oven_Range Then
+        If DescriptionComboBox.SelectedValue = ApplianceDescription.Stove Then
             PanelOvenRangeInfo.Enabled = True
         Else
             PanelOvenRangeInfo.Enabled = False

@@ -62,7 +62,7 @@ Public Class HeatPlantControl
     ''' handler places the units label after whichever box is visible.
     ''' </summary>
     Private Sub FuelComboBox_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FuelComboBox.SelectedIndexChanged
-        If CInt(FuelComboBox.SelectedValue) = AkWarmCalc.EnergyUtil.FuelType.Electricity Then
+        If CInt(FuelComboBox.SelectedValue) = AkWarmCalc.EnergyUtil.FuelType.Electric Then
             'Electricity selected in Fuel dropdown. Display input rating in kW. Hide rating in BTUs
             InputRatingBtuNumeric.Visible = False
             InputRatingKWNumeric.Visible = True

@@ -112,9 +112,9 @@ Public Class HeaterControl
                     ' is a shared backup for another zone. Otherwise it keeps the state set by
                     ' SystemID.
                     With _SpaceHeaters(CInt(SpaceHeaterList.HeaterUsage.Secondary))
-                        If .Fuel = EnergyUtil.FuelType.NoFuelType Then
+                        If .Fuel = EnergyUtil.FuelType.None Then
                             ckbHtrBacksUpOtherSystems.Enabled = False 'Not needed if there is no secondary system defined
-                        ElseIf .UsageCase = Heater.HeaterUsageCase.Backup_Shared_Other_Zone Then
+                        ElseIf .UsageCase = Heater.HeaterUsageCase.Essential Then
                             ckbHtrBacksUpOtherSystems.Enabled = False
                         End If
                     End With
@@ -314,7 +314,7 @@ Public Class HeaterControl
     Private Function GetAvailableFuels(Optional ByVal IncludeNoneChoice As String = "", Optional ByVal InitialValue As Object = Nothing, Optional ByVal IncludeDeprecated As Boolean = True) As List(Of AkWarmUI.UI_Helpers.AkWarmListboxValue)
         Dim fueltype = GetType(EnergyUtil.FuelType)
         Dim listbox_list As New List(Of UI_Helpers.AkWarmListboxValue)
-        If IncludeNoneChoice <> "" Then listbox_list.Add(New UI_Helpers.AkWarmListboxValue(IncludeNoneChoice, [Enum].Parse(fueltype, CStr(EnergyUtil.FuelType.NoFuelType))))
+        If IncludeNoneChoice <> "" Then listbox_list.Add(New UI_Helpers.AkWarmListboxValue(IncludeNoneChoice, [Enum].Parse(fueltype, CStr(EnergyUtil.FuelType.None))))
         'Only fuel types found in the library are offered
         For Each fueltypevalue In [Enum].GetValues(fueltype)
             Dim thefueltypeString = GetEnumDescription(CType(fueltypevalue, [Enum]))
@@ -339,7 +339,7 @@ Public Class HeaterControl
                 lblEquipType.Visible = False
                 HeaterSelectionControlSpaceHeater.Visible = False
                 PanelHeaterImprovements.Visible = False
-            ElseIf .SelectedItem.Value = EnergyUtil.FuelType.NoFuelType Then
+            ElseIf .SelectedItem.Value = EnergyUtil.FuelType.None Then
                 ' The primary list has no [None] entry. ReadValue puts the stored fuel back in the
                 ' box instead of accepting no fuel.
                 If _SystemID = SpaceHeaterList.HeaterUsage.Primary Then
@@ -349,7 +349,7 @@ Public Class HeaterControl
                     ' A negative equipment value counts as no selection here and in
                     ' SelectionChanged.
                     HeaterSelectionControlSpaceHeater.Value = -99
-                    HeaterSelectionControlSpaceHeater.FuelType = EnergyUtil.FuelType.NoFuelType 'Force no fuel type
+                    HeaterSelectionControlSpaceHeater.FuelType = EnergyUtil.FuelType.None 'Force no fuel type
                     PanelHeaterInputs.Visible = False
                     lblEquipType.Visible = False
                     HeaterSelectionControlSpaceHeater.Visible = False
@@ -362,7 +362,7 @@ Public Class HeaterControl
                 If cboHeaterFuel.DataBindings.Count > 0 Then cboHeaterFuel.DataBindings(0).WriteValue()
 
                 'Update the AFUE display
-                If .SelectedItem.Value = EnergyUtil.FuelType.Electric_Resistance Then
+                If .SelectedItem.Value = EnergyUtil.FuelType.Electric Then
                     lblCombustEffic.Visible = False
                     NumericTextBoxCombustEffic.Visible = False
                     NumericTextBoxCombustEffic.Value = 0.0
@@ -410,7 +410,7 @@ Public Class HeaterControl
             PanelHeaterInputs.Visible = False
             GroupBoxHeatDistribution.Visible = False
             PanelHeaterImprovements.Visible = False
-            _Datasource.ImproveType = Heater.HtrImproveType.Not_Evaluating_Improvements
+            _Datasource.ImproveType = Heater.HtrImproveType.None
             ckbHeaterHasOSAandTightDamper.Visible = False
         Else
             If HeaterSelectionControlSpaceHeater.DataBindings.Count > 0 Then HeaterSelectionControlSpaceHeater.DataBindings(0).WriteValue()
@@ -422,11 +422,11 @@ Public Class HeaterControl
 
                     'Enable the heat distribution based on the equipment's distribution type
                     .Distribution.DistribType = CType(EnergyUtil.EnergyLibrary().GetEnergyLibraryObject(Of SpaceHeatingEquipment)(.Equip).DistribType, HtrDistribution.DistributionType)
-                    If .Distribution.DistribType <> HtrDistribution.DistributionType.AirConditioning Then
+                    If .Distribution.DistribType <> HtrDistribution.DistributionType.Missing Then
                         SetHeatDistributionSummary()
 
                         GroupBoxHeatDistribution.Visible = True
-                        If .Distribution.DistribType = HtrDistribution.DistributionType.SysWithPipesOrDucts Then
+                        If (.Distribution.DistribType = HtrDistribution.DistributionType.Forced_Air OrElse .Distribution.DistribType = HtrDistribution.DistributionType.Hydronic) Then
                             ckbHeatDistribThermalInertia.Visible = True
                             ComboBoxHeatDistribTemperature.Visible = True
                             LabelHeatDistribTemperature.Visible = True
@@ -481,7 +481,7 @@ Public Class HeaterControl
                         ckbHeaterHasOSAandTightDamper.Visible = False
                     End If
                     'Update the AFUE input panel
-                    If .Fuel <> EnergyUtil.FuelType.Electric_Resistance Then
+                    If .Fuel <> EnergyUtil.FuelType.Electric Then
                         PanelHtrCombustionInputs.Visible = True
                     Else
                         PanelHtrCombustionInputs.Visible = False
@@ -495,18 +495,18 @@ Public Class HeaterControl
                             Case 2
                                 PanelHtrHeatPumpInputs.Visible = True
                                 lblHtrOutputRatingSpecs.Text = "(at 32° F Entering Water Temperature)"
-                                UI_Helpers.ListControl_SetEnumDatasource(cboHeatPumpRatingType, Type.GetType("AkWarmCalc.Heater+HeatPumpRating, AkWarmCalc"), "", Nothing, True, {Heater.HeatPumpRating.COP_PTHP}, Nothing)
+                                UI_Helpers.ListControl_SetEnumDatasource(cboHeatPumpRatingType, Type.GetType("AkWarmCalc.Heater+HeatPumpRating, AkWarmCalc"), "", Nothing, True, {Heater.HeatPumpRating.COP_32F_EWT}, Nothing)
                             Case 4
                                 PanelHtrHeatPumpInputs.Visible = True
                                 lblHtrOutputRatingSpecs.Text = "(use AHRI's published max capacity at 5° F)"
-                                If .Distribution.DistribType = HtrDistribution.DistributionType.SysWithPipesOrDucts Then
-                                    UI_Helpers.ListControl_SetEnumDatasource(cboHeatPumpRatingType, Type.GetType("AkWarmCalc.Heater+HeatPumpRating, AkWarmCalc"), "", Nothing, True, {Heater.HeatPumpRating.COP_CCHP}, Nothing)
+                                If (.Distribution.DistribType = HtrDistribution.DistributionType.Forced_Air OrElse .Distribution.DistribType = HtrDistribution.DistributionType.Hydronic) Then
+                                    UI_Helpers.ListControl_SetEnumDatasource(cboHeatPumpRatingType, Type.GetType("AkWarmCalc.Heater+HeatPumpRating, AkWarmCalc"), "", Nothing, True, {Heater.HeatPumpRating.COP_5F_OAT}, Nothing)
                                 Else
-                                    UI_Helpers.ListControl_SetEnumDatasource(cboHeatPumpRatingType, Type.GetType("AkWarmCalc.Heater+HeatPumpRating, AkWarmCalc"), "", Nothing, True, Nothing, {Heater.HeatPumpRating.COP_PTHP})
+                                    UI_Helpers.ListControl_SetEnumDatasource(cboHeatPumpRatingType, Type.GetType("AkWarmCalc.Heater+HeatPumpRating, AkWarmCalc"), "", Nothing, True, Nothing, {Heater.HeatPumpRating.COP_32F_EWT})
                                 End If
                             Case Else 'Not available, including none defined
                                 PanelHtrHeatPumpInputs.Visible = False 'No heat pump efficiency values apply
-                                If .Distribution.DistribType = HtrDistribution.DistributionType.SysWithPipesOrDucts Then
+                                If (.Distribution.DistribType = HtrDistribution.DistributionType.Forced_Air OrElse .Distribution.DistribType = HtrDistribution.DistributionType.Hydronic) Then
                                     lblHtrOutputRatingSpecs.Text = "(use DOE or CSA, not I-B-R)"
                                 Else
                                     lblHtrOutputRatingSpecs.Text = ""
@@ -515,7 +515,7 @@ Public Class HeaterControl
                     Else
                         PanelHtrHeatPumpInputs.Visible = False
                         PanelHtrCombustionInputs.Visible = True
-                        If .Distribution.DistribType = HtrDistribution.DistributionType.SysWithPipesOrDucts Then
+                        If (.Distribution.DistribType = HtrDistribution.DistributionType.Forced_Air OrElse .Distribution.DistribType = HtrDistribution.DistributionType.Hydronic) Then
                             lblHtrOutputRatingSpecs.Text = "(use DOE or CSA, not I-B-R)"
                         Else
                             lblHtrOutputRatingSpecs.Text = ""
@@ -531,7 +531,7 @@ Public Class HeaterControl
                     .Distribution.DistribType = CType(-99, HtrDistribution.DistributionType)
                     GroupBoxHeatDistribution.Visible = False
 
-                    .ImproveType = Heater.HtrImproveType.Not_Evaluating_Improvements
+                    .ImproveType = Heater.HtrImproveType.None
                 End If
             End With
         End If
@@ -583,8 +583,8 @@ Public Class HeaterControl
     ''' </summary>
     Private Sub cboHeatPumpRatingType_SelectedValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboHeatPumpRatingType.SelectedValueChanged
         Dim bindingMember As String
-        If cboHeatPumpRatingType.SelectedValue = Heater.HeatPumpRating.COP_PTHP _
-                OrElse cboHeatPumpRatingType.SelectedValue = Heater.HeatPumpRating.COP_CCHP Then
+        If cboHeatPumpRatingType.SelectedValue = Heater.HeatPumpRating.COP_32F_EWT _
+                OrElse cboHeatPumpRatingType.SelectedValue = Heater.HeatPumpRating.COP_5F_OAT Then
             bindingMember = "HeatPumpRatedCOP"
         Else
             bindingMember = "HeatPumpRatedHSPF"
@@ -660,7 +660,7 @@ Public Class HeaterControl
             Else
                 HCtext &= ", Uninsulated"
             End If
-            If .DistribType = HtrDistribution.DistributionType.SysWithPipesOrDucts Then
+            If (.DistribType = HtrDistribution.DistributionType.Forced_Air OrElse .DistribType = HtrDistribution.DistributionType.Hydronic) Then
                 HCtext &= ControlChars.NewLine & "Duct Quality: " & .DuctQuality.ToString
                 If .DuctLeakTest > 0 Then HCtext &= ControlChars.NewLine & "Duct Leakage Test: " & Format(.DuctLeakTest, "0.00") & " cfm"
                 If .MeetsIECCreducedLeakage Then
@@ -702,7 +702,7 @@ Public Class HeaterControl
         _Bindingsource.EndEdit() 'Force a save of the control
 
         With cboHeaterImprovementFuelType
-            If .SelectedIndex < 0 OrElse .SelectedItem.Value = EnergyUtil.FuelType.NoFuelType Then
+            If .SelectedIndex < 0 OrElse .SelectedItem.Value = EnergyUtil.FuelType.None Then
                 ImprovementInputsControlNewHeater.Visible = False
             Else
                 UI_Helpers.ListControl_SetListDatasource(ImprovementInputsControlNewHeater, _

@@ -961,9 +961,9 @@ Partial Class Home
         Me.DataGridViewShellComponentsByCategory.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
             Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.DataGridViewShellComponentsByCategory.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.DisplayedCells
         Me.DataGridViewShellComponentsByCategory.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.DataGridViewShellComponentsByCategory.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.ColumnID, Me.ColumnHasImprovement, Me.ColumnCategory, Me.ColumnComponentType, Me.ColumnComponentName, Me.ColumnRValue, Me.ColumnArea})
+        Me.DataGridViewShellComponentsByCategory.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.DisplayedCells
         Me.DataGridViewShellComponentsByCategory.Location = New System.Drawing.Point(0, 0)
         Me.DataGridViewShellComponentsByCategory.Margin = New System.Windows.Forms.Padding(4)
         Me.DataGridViewShellComponentsByCategory.MultiSelect = False

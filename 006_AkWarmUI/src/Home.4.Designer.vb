@@ -736,7 +736,7 @@ Partial Class Home
         Me.HeaterControlPrimary.Margin = New System.Windows.Forms.Padding(4)
         Me.HeaterControlPrimary.Name = "HeaterControlPrimary"
         Me.HeaterControlPrimary.Size = New System.Drawing.Size(978, 491)
-        Me.HeaterControlPrimary.SystemID = AkWarmCalc.SpaceHeaterList.HeaterUsage.Primary_Heating_System
+        Me.HeaterControlPrimary.SystemID = AkWarmCalc.SpaceHeaterList.HeaterUsage.Primary
         Me.HeaterControlPrimary.TabIndex = 0
         '
         'TabPageSecondaryHeater
@@ -760,7 +760,7 @@ Partial Class Home
         Me.HeaterControlSecondary.Margin = New System.Windows.Forms.Padding(4)
         Me.HeaterControlSecondary.Name = "HeaterControlSecondary"
         Me.HeaterControlSecondary.Size = New System.Drawing.Size(978, 491)
-        Me.HeaterControlSecondary.SystemID = AkWarmCalc.SpaceHeaterList.HeaterUsage.Secondary_Heating_System
+        Me.HeaterControlSecondary.SystemID = AkWarmCalc.SpaceHeaterList.HeaterUsage.Secondary
         Me.HeaterControlSecondary.TabIndex = 0
         '
         'PanelHeaterSetback

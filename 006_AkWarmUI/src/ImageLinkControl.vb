@@ -84,7 +84,7 @@ Public Class ImageLinkControl
         Try
             If ImageLink.ImageType = ImageLink.ImageTypes.Pdf Then
                 img = Image.FromFile(IO.Path.Combine(My.Application.Info.DirectoryPath, "Icons\pdficon.png"))
-            ElseIf ImageLink.ImageType = ImageLink.ImageTypes.Image Then
+            ElseIf ImageLink.ImageType = ImageLink.ImageTypes.JPG Then
                 ' Left open because GDI+ may read from the stream for the life of the image.
                 img = Image.FromStream(New System.IO.MemoryStream(ImageLink.ImageByteArr))
 
@@ -140,7 +140,7 @@ Public Class ImageLinkControl
                     'Lets not kartwheel if something goes wrong. The message box at process start should tell the user what they need to do.
                 End Try
 
-            ElseIf ImageLink.ImageType = ImageLink.ImageTypes.Image Then
+            ElseIf ImageLink.ImageType = ImageLink.ImageTypes.JPG Then
                 'For Images We know that the Extension is valid for .net image classes, so we can use the Image object to (re)map the bytearr to the path with the correct filename extension.
                 Dim imageMem As New System.IO.MemoryStream(ImageLink.ImageByteArr)
                 'Now that we have our images and memory stream created lets save them to our file

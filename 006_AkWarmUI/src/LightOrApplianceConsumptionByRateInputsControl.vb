@@ -42,7 +42,7 @@ Public Class LightOrApplianceConsumptionByRateInputsControl
             If theDataSource.Count = 0 Then
                 'We got an empty List
                 Dim aConsumer As AkWarmCalc.LightOrApplianceConsumption = New AkWarmCalc.LightOrApplianceConsumptionByRate
-                aConsumer.CommodityType = AkWarmCalc.EnergyUtil.FuelType.NaturalGas.ToString
+                aConsumer.CommodityType = AkWarmCalc.EnergyUtil.FuelType.Natural_Gas.ToString
                 theDataSource.Add(aConsumer)
             End If
             ' Only the first item's time period and hours are read. Every item shares these

@@ -165,7 +165,7 @@ Public Class LightOrApplianceConsumptionPerUseInputsControl
     End Sub
 
     Private Sub LightOrApplianceAnnualConsumptionInputsControl_Layout(sender As Object, e As LayoutEventArgs) Handles Me.Layout
-        AutoSizeControl(Me.ComboBoxTimePeriod, LabelTimePeriod)
+        AutoSizeControl(Me.ComboBoxTimePeriod, LabelTimePeriod, False, Nothing)
     End Sub
 
     Private Sub ComboBoxTimePeriod_SelectedValueChanged(sender As Object, e As EventArgs) Handles ComboBoxTimePeriod.SelectedValueChanged

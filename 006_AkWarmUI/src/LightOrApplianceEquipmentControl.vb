@@ -10,6 +10,12 @@ Imports System.ComponentModel
 ''' </summary>
 ''' <remarks></remarks>
 Public Class LightOrApplianceEquipmentControl
+
+    ''' <summary>Item IDs that are not library items: nothing chosen yet, or an item the user describes.</summary>
+    Private Enum eOtherItemID As Short
+        None = -99
+        Custom = -9
+    End Enum
     ''' <summary>
     ''' Create output objects
     ''' </summary>

@@ -69,7 +69,7 @@ Partial Public Class RenewableElectricityProducerControl
     Private Sub ComboBoxStatus_SelectedValueChanged(sender As Object, e As EventArgs) Handles ComboBoxStatus.SelectedValueChanged
         ' Only the Proposed status hides the estimated cost panel; every other status shows it
         ' again, so switching away from Proposed restores it.
-        If ComboBoxStatus.SelectedValue = RenewableProduction.SystemStatus.Proposed Then
+        If ComboBoxStatus.SelectedValue = RenewableProduction.SystemStatus.Proposed_Addition Then
             PanelCost.Visible = False
         Else
             PanelCost.Visible = True

@@ -46,6 +46,23 @@ Public Class RenewableHeatProducerControl
 
     End Sub
 
+    ''' <summary>
+    ''' Lists the producer's supporting documents (the list the button's Tag carries) in a dialog,
+    ''' where the modeling software's production and site details reports are attached.
+    ''' </summary>
+    Private Sub ButtonAttachments_Click(ByVal sender As Object, ByVal e As EventArgs)
+        Dim documents = TryCast(ButtonAttachments.Tag, AkWarmCalc.ImageLinkList)
+        If documents Is Nothing Then Exit Sub
+        Using dlg As New Form With {.Text = "Supporting Documents", .Size = New Size(640, 420), .StartPosition = FormStartPosition.CenterParent, .ShowInTaskbar = False}
+            Dim links As New ImageLinkListControl With {.Dock = DockStyle.Fill}
+            links.AvailableAttachmentTypes = {AkWarmCalc.ImageLink.AttachmentTypes.Renewable_Production_Report, AkWarmCalc.ImageLink.AttachmentTypes.Renewable_Site_Details_Report, AkWarmCalc.ImageLink.AttachmentTypes.Other}
+            links.ImageLinkList = documents
+            dlg.Controls.Add(links)
+            dlg.ShowDialog(Me)
+        End Using
+        ValidateAllControls(False)
+    End Sub
+
     Private Sub ButtonModelNotesPopup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonModelNotesPopup.Click
 
         Dim myPopup As New EditTextPopup()

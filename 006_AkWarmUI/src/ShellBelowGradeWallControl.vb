@@ -118,13 +118,13 @@ Public Class ShellBelowGradeWallControl
             RadioGroupBoxQuality.Visible = True
             'masonry
             Select Case CType(ComboBoxWallType.SelectedItem.Value, Sh_BelowWall.BelowWallType)
-                Case Sh_BelowWall.BelowWallType.Framed_Wall
+                Case Sh_BelowWall.BelowWallType.All_Weather_Wood
                     GroupBoxMasonryLayer.Visible = False
                     GroupBoxFramedWall.Visible = True
-                Case Sh_BelowWall.BelowWallType.Masonry_Wall
+                Case Sh_BelowWall.BelowWallType.Masonry
                     GroupBoxMasonryLayer.Visible = True
                     GroupBoxFramedWall.Visible = False
-                Case Sh_BelowWall.BelowWallType.Masonry_and_Framing
+                Case Sh_BelowWall.BelowWallType.Strapped_Masonry
                     GroupBoxMasonryLayer.Visible = True
                     GroupBoxFramedWall.Visible = True
                 ' A wall type not listed here shows neither a masonry nor a framed layer.

@@ -123,7 +123,6 @@ Partial Class ShellComponentsListControl
         Me.DataGridViewShellComponentsByCategory.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
                     Or System.Windows.Forms.AnchorStyles.Left) _
                     Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.DataGridViewShellComponentsByCategory.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.DisplayedCells
         Me.DataGridViewShellComponentsByCategory.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.DataGridViewShellComponentsByCategory.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.ColumnID, Me.HasImprovement, Me.ColumnCategory, Me.ColumnComponentType, Me.ColumnComponentName, Me.ColumnRValue, Me.ColumnArea})
         Me.HelpProviderBase.SetHelpKeyword(Me.DataGridViewShellComponentsByCategory, "shell-component-summary")
@@ -277,6 +276,7 @@ Partial Class ShellComponentsListControl
         Me.Name = "ShellComponentsListControl"
         Me.Size = New System.Drawing.Size(1044, 626)
         Me.PanelShellComponentsList.ResumeLayout(False)
+        Me.DataGridViewShellComponentsByCategory.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.DisplayedCells
         CType(Me.DataGridViewShellComponentsByCategory, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.BindingToShellComponents, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)

@@ -53,20 +53,20 @@ Public Class ShellComponentsListControl
     Private Function ShellComponentTypesByCategory(ShellCategory As ShellComponentList.ShellCategory) As List(Of ShellComponent.ShellCompType)
         Dim ShellComponentTypes As New List(Of ShellComponent.ShellCompType)
         Select Case ShellCategory
-            Case ShellComponentList.ShellCategory.Ceilings
-                ShellComponentTypes.Add(ShellComponent.ShellCompType.CeilingCathedral)
-                ShellComponentTypes.Add(ShellComponent.ShellCompType.CeilingAttic)
-            Case ShellComponentList.ShellCategory.Apertures
-                ShellComponentTypes.Add(ShellComponent.ShellCompType.ExternalDoor)
-                ShellComponentTypes.Add(ShellComponent.ShellCompType.GarageDoor)
-            Case ShellComponentList.ShellCategory.FloorsAboveGrade
-                ShellComponentTypes.Add(ShellComponent.ShellCompType.AboveFloor)
-                ShellComponentTypes.Add(ShellComponent.ShellCompType.BelowFloorCenter)
-                ShellComponentTypes.Add(ShellComponent.ShellCompType.BelowFloorPerim)
-            Case ShellComponentList.ShellCategory.WallsBelowGrade
-                ShellComponentTypes.Add(ShellComponent.ShellCompType.AboveWall)
-                ShellComponentTypes.Add(ShellComponent.ShellCompType.BelowWall)
-            Case ShellComponentList.ShellCategory.Windows
+            Case ShellComponentList.ShellCategory.Ceiling
+                ShellComponentTypes.Add(ShellComponent.ShellCompType.Cathedral_Ceiling)
+                ShellComponentTypes.Add(ShellComponent.ShellCompType.Ceiling_with_Attic)
+            Case ShellComponentList.ShellCategory.Door
+                ShellComponentTypes.Add(ShellComponent.ShellCompType.External_Door)
+                ShellComponentTypes.Add(ShellComponent.ShellCompType.Garage_Door)
+            Case ShellComponentList.ShellCategory.Floor
+                ShellComponentTypes.Add(ShellComponent.ShellCompType.Above_grade_Floor)
+                ShellComponentTypes.Add(ShellComponent.ShellCompType.Below_grade_Floor_Center)
+                ShellComponentTypes.Add(ShellComponent.ShellCompType.Below_grade_Floor_Perimeter)
+            Case ShellComponentList.ShellCategory.Wall
+                ShellComponentTypes.Add(ShellComponent.ShellCompType.Above_grade_Wall)
+                ShellComponentTypes.Add(ShellComponent.ShellCompType.Below_grade_Wall)
+            Case ShellComponentList.ShellCategory.Window
                 ShellComponentTypes.Add(ShellComponent.ShellCompType.Window)
         End Select
         Return ShellComponentTypes
@@ -76,11 +76,11 @@ Public Class ShellComponentsListControl
         Me.UseWaitCursor = True
 
         ' Order of the categories to include in the list
-        Dim OrderedShellCategories() As ShellComponentList.ShellCategory = {ShellComponentList.ShellCategory.FloorsAboveGrade, _
-                                                                             ShellComponentList.ShellCategory.WallsBelowGrade, _
-                                                                             ShellComponentList.ShellCategory.Apertures, _
-                                                                             ShellComponentList.ShellCategory.Windows, _
-                                                                             ShellComponentList.ShellCategory.Ceilings}
+        Dim OrderedShellCategories() As ShellComponentList.ShellCategory = {ShellComponentList.ShellCategory.Floor, _
+                                                                             ShellComponentList.ShellCategory.Wall, _
+                                                                             ShellComponentList.ShellCategory.Door, _
+                                                                             ShellComponentList.ShellCategory.Window, _
+                                                                             ShellComponentList.ShellCategory.Ceiling}
 
         ' The selection is cleared before the rows go, so the editor panel stops showing a
         ' component whose row is being rebuilt.
@@ -135,7 +135,7 @@ Public Class ShellComponentsListControl
                 row.Cells("ColumnRValue").Value = tempShellComponent.TotalR
                 row.Cells("ColumnArea").Value = tempShellComponent.GrossArea
                 ' The asterisk flags components that have an improvement available.
-                If tempShellComponent.ImprovementAvailable Then
+                If tempShellComponent.Available Then
                     row.Cells("HasImprovement").Value = "*"
                 Else
                     row.Cells("HasImprovement").Value = ""
@@ -314,23 +314,23 @@ Public Class ShellComponentsListControl
         'Create control of appropriate type
         Dim tempControl As ShellComponentControl
         Select Case SelectedShellComponent.CompTypeID
-            Case ShellComponent.ShellCompType.AboveFloor
+            Case ShellComponent.ShellCompType.Above_grade_Floor
                 tempControl = New ShellAboveGradeFloorControl
-            Case ShellComponent.ShellCompType.AboveWall
+            Case ShellComponent.ShellCompType.Above_grade_Wall
                 tempControl = New ShellAboveGradeWallControl
-            Case ShellComponent.ShellCompType.BelowFloorCenter
+            Case ShellComponent.ShellCompType.Below_grade_Floor_Center
                 tempControl = New ShellBelowGradeFloorCenter
-            Case ShellComponent.ShellCompType.BelowFloorPerim
+            Case ShellComponent.ShellCompType.Below_grade_Floor_Perimeter
                 tempControl = New ShellBelowGradeFloorPerimeter
-            Case ShellComponent.ShellCompType.BelowWall
+            Case ShellComponent.ShellCompType.Below_grade_Wall
                 tempControl = New ShellBelowGradeWallControl
-            Case ShellComponent.ShellCompType.CeilingCathedral
+            Case ShellComponent.ShellCompType.Cathedral_Ceiling
                 tempControl = New ShellCeilingCathedralControl
-            Case ShellComponent.ShellCompType.CeilingAttic
+            Case ShellComponent.ShellCompType.Ceiling_with_Attic
                 tempControl = New ShellCeilingAtticControl
-            Case ShellComponent.ShellCompType.ExternalDoor
+            Case ShellComponent.ShellCompType.External_Door
                 tempControl = New ShellDoorControl
-            Case ShellComponent.ShellCompType.GarageDoor
+            Case ShellComponent.ShellCompType.Garage_Door
                 tempControl = New ShellGarageDoorControl
             Case ShellComponent.ShellCompType.Window
                 tempControl = New ShellWindowControl
@@ -387,23 +387,23 @@ Public Class ShellComponentsListControl
     Private Function CreateNewShellComponentObject(ComponentType As ShellComponent.ShellCompType) As ShellComponent
         Dim tempShellComponent As ShellComponent
         Select Case ComponentType
-            Case ShellComponent.ShellCompType.AboveFloor
+            Case ShellComponent.ShellCompType.Above_grade_Floor
                 tempShellComponent = New Sh_AboveFloor
-            Case ShellComponent.ShellCompType.AboveWall
+            Case ShellComponent.ShellCompType.Above_grade_Wall
                 tempShellComponent = New Sh_AboveWall
-            Case ShellComponent.ShellCompType.BelowFloorCenter
+            Case ShellComponent.ShellCompType.Below_grade_Floor_Center
                 tempShellComponent = New Sh_BelowFloorCenter
-            Case ShellComponent.ShellCompType.BelowFloorPerim
+            Case ShellComponent.ShellCompType.Below_grade_Floor_Perimeter
                 tempShellComponent = New Sh_BelowFloorPerim
-            Case ShellComponent.ShellCompType.BelowWall
+            Case ShellComponent.ShellCompType.Below_grade_Wall
                 tempShellComponent = New Sh_BelowWall
-            Case ShellComponent.ShellCompType.CeilingCathedral
+            Case ShellComponent.ShellCompType.Cathedral_Ceiling
                 tempShellComponent = New Sh_CeilingCathedral
-            Case ShellComponent.ShellCompType.CeilingAttic
+            Case ShellComponent.ShellCompType.Ceiling_with_Attic
                 tempShellComponent = New Sh_CeilingAttic
-            Case ShellComponent.ShellCompType.ExternalDoor
+            Case ShellComponent.ShellCompType.External_Door
                 tempShellComponent = New Sh_ExternalDoor
-            Case ShellComponent.ShellCompType.GarageDoor
+            Case ShellComponent.ShellCompType.Garage_Door
                 tempShellComponent = New Sh_GarageDoor
             Case ShellComponent.ShellCompType.Window
                 tempShellComponent = New Sh_Window

@@ -13,15 +13,19 @@ Public Class ShellDoorControl
     Public Sub New()
         Table.ColumnStyles.Add(New ColumnStyle(SizeType.AutoSize))
         Table.ColumnStyles.Add(New ColumnStyle(SizeType.Percent, 100))
-        For Each row In {New Object() {"Door Type:", ComboBoxDoorType}, {"Air Leakage:", ComboBoxLeakage}, {"", CheckBoxStormDoor}, {"Certified U-Value (0 if unknown):", NumericTextBoxUValue}}
-            Dim input = CType(row(1), Control)
-            input.Anchor = AnchorStyles.Left Or AnchorStyles.Right
-            Table.Controls.Add(New Label With {.Text = CStr(row(0)), .AutoSize = True, .Anchor = AnchorStyles.Left})
-            Table.Controls.Add(input)
-        Next
+        AddRow("Door Type:", ComboBoxDoorType)
+        AddRow("Air Leakage:", ComboBoxLeakage)
+        AddRow("", CheckBoxStormDoor)
+        AddRow("Certified U-Value (0 if unknown):", NumericTextBoxUValue)
         Table.Width = Width - 6
         Controls.Add(Table)
         Height = 160 + Table.PreferredSize.Height + 6
+    End Sub
+
+    Private Sub AddRow(caption As String, input As Control)
+        input.Anchor = AnchorStyles.Left Or AnchorStyles.Right
+        Table.Controls.Add(New Label With {.Text = caption, .AutoSize = True, .Anchor = AnchorStyles.Left})
+        Table.Controls.Add(input)
     End Sub
 
     Protected Overrides Sub Handle_DataSourceChanged()

@@ -42,7 +42,7 @@ Public Class ShellGarageDoorControl
         If currentId IsNot Nothing Then currentItem = SearchListByID(listDoors, CLng(currentId)) 'ideal item
 
         'sort and filter the library results.
-        SortAndFilterList(listDoors, "Active = True And ShellTypeID = " & eShellType.GarageDoor, "Order, Name")
+        SortAndFilterList(listDoors, "Active = True And ShellTypeID = " & CInt(ShellComponent.ShellCompType.Garage_Door), "Order, Name")
 
         'special process because we still use the current item on the form if it is no longer in the library (replaced/archived)
         If currentItem IsNot Nothing AndAlso SearchListByID(listDoors, CLng(currentId)) Is Nothing Then

@@ -23,18 +23,26 @@ Public Class ShellWindowControl
     Public Sub New()
         Table.ColumnStyles.Add(New ColumnStyle(SizeType.AutoSize))
         Table.ColumnStyles.Add(New ColumnStyle(SizeType.Percent, 100))
-        For Each row In {New Object() {"Orientation:", ComboBoxOrientation}, {"Outside Shading:", ComboBoxShading}, {"Glass:", ComboBoxGlass},
-                         {"Frame:", ComboBoxFrame}, {"Gap Width:", ComboBoxGap}, {"Gas Fill:", ComboBoxGas}, {"Air Leakage:", ComboBoxLeakage},
-                         {"Certified U-Value (0 if unknown):", NumericTextBoxUValue}, {"Certified SHGC (0 if unknown):", NumericTextBoxSHGC},
-                         {"Interior Shading, Heating Season:", NumericTextBoxShadeHeating}, {"Interior Shading, Cooling Season:", NumericTextBoxShadeCooling}}
-            Dim input = CType(row(1), Control)
-            input.Anchor = AnchorStyles.Left Or AnchorStyles.Right
-            Table.Controls.Add(New Label With {.Text = CStr(row(0)), .AutoSize = True, .Anchor = AnchorStyles.Left})
-            Table.Controls.Add(input)
-        Next
+        AddRow("Orientation:", ComboBoxOrientation)
+        AddRow("Outside Shading:", ComboBoxShading)
+        AddRow("Glass:", ComboBoxGlass)
+        AddRow("Frame:", ComboBoxFrame)
+        AddRow("Gap Width:", ComboBoxGap)
+        AddRow("Gas Fill:", ComboBoxGas)
+        AddRow("Air Leakage:", ComboBoxLeakage)
+        AddRow("Certified U-Value (0 if unknown):", NumericTextBoxUValue)
+        AddRow("Certified SHGC (0 if unknown):", NumericTextBoxSHGC)
+        AddRow("Interior Shading, Heating Season:", NumericTextBoxShadeHeating)
+        AddRow("Interior Shading, Cooling Season:", NumericTextBoxShadeCooling)
         Table.Width = Width - 6
         Controls.Add(Table)
         Height = 160 + Table.PreferredSize.Height + 6
+    End Sub
+
+    Private Sub AddRow(caption As String, input As Control)
+        input.Anchor = AnchorStyles.Left Or AnchorStyles.Right
+        Table.Controls.Add(New Label With {.Text = caption, .AutoSize = True, .Anchor = AnchorStyles.Left})
+        Table.Controls.Add(input)
     End Sub
 
     Protected Overrides Sub Handle_DataSourceChanged()

@@ -75,7 +75,7 @@ Partial Public Class SpotVentilationControl
     End Sub
 
     Private Sub DataGridViewSpotVentilation_CellBeginEdit(sender As Object, e As DataGridViewCellCancelEventArgs) Handles DataGridViewSpotVentilation.CellBeginEdit
-        If DataGridViewSpotVentilation.Columns(e.ColumnIndex).Name = "CalculatedACH" AndAlso DataGridViewSpotVentilation.Rows(e.RowIndex).Cells("LocationDataGridViewColumn").Value = SpotVentilationSite.VentLocation.Outdoors Then
+        If DataGridViewSpotVentilation.Columns(e.ColumnIndex).Name = "CalculatedACH" AndAlso DataGridViewSpotVentilation.Rows(e.RowIndex).Cells("LocationDataGridViewColumn").Value = SpotVentilationSite.VentLocation.Crawl_Space Then
             ' Outdoor rows get no ACH; this matches the blank gray cell drawn in CellFormatting.
             e.Cancel = True
         End If
@@ -88,7 +88,7 @@ Partial Public Class SpotVentilationControl
 
     ' gray out and blank the ACH cell for outdoor locations
     Private Sub DataGridViewSpotVentilation_CellFormatting(sender As Object, e As DataGridViewCellFormattingEventArgs) Handles DataGridViewSpotVentilation.CellFormatting
-        If DataGridViewSpotVentilation.Columns(e.ColumnIndex).Name = "CalculatedACH" AndAlso DataGridViewSpotVentilation.Rows(e.RowIndex).Cells("LocationDataGridViewColumn").Value = SpotVentilationSite.VentLocation.Outdoors Then
+        If DataGridViewSpotVentilation.Columns(e.ColumnIndex).Name = "CalculatedACH" AndAlso DataGridViewSpotVentilation.Rows(e.RowIndex).Cells("LocationDataGridViewColumn").Value = SpotVentilationSite.VentLocation.Crawl_Space Then
             e.CellStyle.BackColor = Color.LightGray
             ' Only the displayed text is blanked; any ACH value already stored on the row stays.
             e.Value = ""

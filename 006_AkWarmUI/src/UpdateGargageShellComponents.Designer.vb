@@ -110,7 +110,6 @@ Partial Class UpdateGargageShellComponents
         Me.ShellComponentLivingDataGridView.AllowUserToDeleteRows = False
         Me.ShellComponentLivingDataGridView.AllowUserToResizeColumns = False
         Me.ShellComponentLivingDataGridView.AllowUserToResizeRows = False
-        Me.ShellComponentLivingDataGridView.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.DisplayedCells
         DataGridViewCellStyle1.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle1.BackColor = System.Drawing.SystemColors.Control
         DataGridViewCellStyle1.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -181,7 +180,6 @@ Partial Class UpdateGargageShellComponents
         Me.ShellComponentGarageDataGridView.AllowUserToDeleteRows = False
         Me.ShellComponentGarageDataGridView.AllowUserToResizeColumns = False
         Me.ShellComponentGarageDataGridView.AllowUserToResizeRows = False
-        Me.ShellComponentGarageDataGridView.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.DisplayedCells
         DataGridViewCellStyle4.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle4.BackColor = System.Drawing.SystemColors.Control
         DataGridViewCellStyle4.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -374,7 +372,9 @@ Partial Class UpdateGargageShellComponents
         Me.Name = "UpdateGargageShellComponents"
         Me.Text = "Identify Living and Garage Components"
         Me.TableLayoutPanel1.ResumeLayout(False)
+        Me.ShellComponentLivingDataGridView.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.DisplayedCells
         CType(Me.ShellComponentLivingDataGridView, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ShellComponentGarageDataGridView.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.DisplayedCells
         CType(Me.ShellComponentGarageDataGridView, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
         Me.PerformLayout()

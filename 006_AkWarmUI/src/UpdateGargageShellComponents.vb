@@ -61,7 +61,7 @@ Public Class UpdateGargageShellComponents
         For Each sc In ShellComponentsList
             ' A Garage indoor temperature wins first. Otherwise the name is matched
             ' case-insensitively anywhere, so "Wall by GARAGE" also goes to the garage.
-            If sc.Temp = ShellComponent.IndoorTemp.Garage Then
+            If sc.Temp = ShellComponent.IndoorTemp.Cool Then
                 Me.GarageShellComponentsList.Add(sc)
             ElseIf sc.IDname.ToLower.Contains("garage") Then
                 Me.GarageShellComponentsList.Add(sc)
@@ -82,7 +82,7 @@ Public Class UpdateGargageShellComponents
 
         ' This order sets the top-to-bottom grouping in both grids.
         Dim ShellComponentsSortOrder() As ShellCategory = _
-            {ShellCategory.Infiltration, ShellCategory.Foundation, ShellCategory.Floor, ShellCategory.Ceiling, ShellCategory.Wall}
+            {ShellCategory.Floor, ShellCategory.Ceiling, ShellCategory.Wall, ShellCategory.Door, ShellCategory.Window}
 
         ''add shell components by type to the grid
         ShellComponentLivingDataGridView.ClearSelection()

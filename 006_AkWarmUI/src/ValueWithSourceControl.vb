@@ -106,7 +106,7 @@ Public Class ValueWithSourceControl
             ' False rebuilds it as the constructor does.
             If value = True Then
 
-                UI_Helpers.ListControl_SetEnumDatasource(ValueSourceComboBox, GetType(AkWarmCalc.ValueWithSource.ValueSource), "", Nothing, True, Nothing, {AkWarmCalc.ValueWithSource.ValueSource.NotAvailable})
+                UI_Helpers.ListControl_SetEnumDatasource(ValueSourceComboBox, GetType(AkWarmCalc.ValueWithSource.ValueSource), "", Nothing, True, Nothing, {AkWarmCalc.ValueWithSource.ValueSource.Not_Available})
             Else
                 UI_Helpers.ListControl_SetEnumDatasource(ValueSourceComboBox, GetType(AkWarmCalc.ValueWithSource.ValueSource), "", Nothing, True, Nothing, Nothing)
             End If
@@ -116,7 +116,7 @@ Public Class ValueWithSourceControl
     'If Value Source selection changes to NA, Disable numeric txtbx
     Private Sub ValueSourceComboBox_SelectedValueChanged(sender As Object, e As EventArgs) Handles ValueSourceComboBox.SelectedValueChanged
 
-        If ValueSourceComboBox.SelectedValue = AkWarmCalc.ValueWithSource.ValueSource.NotAvailable Then
+        If ValueSourceComboBox.SelectedValue = AkWarmCalc.ValueWithSource.ValueSource.Not_Available Then
             ValueNumericTextBox.Enabled = False
             UnitLabel.Visible = False
         Else

@@ -4,10 +4,11 @@ Imports DataAttributes
 ''' <summary>
 ''' Rates a home on the library's RatingInfo record 1. The rated energy is the space heating plus
 ''' water heating fuel of one EnergyCalc run, less renewable production unless renewables are
-''' ignored. A best-practice home uses BestSpaceEuse Btu per ft2 per heating degree day for space
-''' heat plus BestDhwEuse MMBtu a year for hot water and earns 100 points; a home using twice that
-''' energy earns 50 (200 at most). Stars come from the record's point thresholds. BEES ratings also check the
-''' points against BEESpts, the air leakage against BEES_ACH and the mandatory BEES checklist.
+''' ignored. A best-practice home uses BestSpaceEuse kBtu per ft2 of floor a year for space heat
+''' plus BestDhwEuse MMBtu a year for hot water and earns 100 points; a home using twice that
+''' energy earns 50 (200 at most). Stars come from the record's point thresholds. BEES ratings
+''' also check the points against BEESpts, the air leakage against BEES_ACH and the mandatory
+''' BEES checklist.
 ''' </summary>
 Public Class BEESrating
 
@@ -64,8 +65,7 @@ Public Class BEESrating
 
         Dim used As Single = calc.SpaceFuel.Sum + calc.DHWFuel.Sum
         If Not IgnoreRenewables AndAlso calc.RenewablesFuel IsNot Nothing Then used += calc.RenewablesFuel.Sum
-        Dim best As Single = EnergyUtil.ChgNull(ri.BestSpaceEuse, 0) * CSng(hm.FloorArea.Value) *
-            EnergyUtil.ChgNull(calc.Wx.HeatingDegreeDays, 0) / 1000000 + EnergyUtil.ChgNull(ri.BestDhwEuse, 0)
+        Dim best As Single = EnergyUtil.ChgNull(ri.BestSpaceEuse, 0) * CSng(hm.FloorArea.Value) / 1000 + EnergyUtil.ChgNull(ri.BestDhwEuse, 0)
         ' A home at or below half the best-practice energy, renewables counted, gets 200 points.
         If best <= 0 Then
             mRatingPoints = 0

@@ -57,6 +57,7 @@ Public Class EnergyCalc
         Public TotalLoad As Single ' Total heating load (BTUh) 
     End Structure
 
+    <Serializable>
     Public Structure Messages
         Public Message As String
         Public VengMsgGiven As Boolean
@@ -477,6 +478,7 @@ Public Class EnergyCalc
 
         ' Set values that will be used throughout calculations
         mHome = hm
+        EnergyUtil.Location = hm
         ' EnergyUtil settings are set first because later EnergyUtil calls read them. In IECC mode
         ' SolarAbsorptance is not set here.
         If IECCmethod Then

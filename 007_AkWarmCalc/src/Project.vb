@@ -30,11 +30,14 @@ Imports AkWarmEnergyLibrary
     End Sub
 
     ''' <summary>
-    ''' A project read from a legacy file: the file carries the results of its inputs, so they
-    ''' count as the last calculation.
+    ''' A new home gets its default space and water heaters. New() leaves the lists empty, as
+    ''' reading a saved project fills them.
     ''' </summary>
-    Public Sub New(ByVal FromLegacyFile As Boolean)
-        _LastSavePressedCalc = FromLegacyFile
+    Public Sub New(ByVal AddDefaults As Boolean)
+        If AddDefaults Then
+            Hm.HmInputs.SpaceHeaters.CreateDefaultHeaters()
+            Hm.HmInputs.DHWheaters.CreateDefaultDHWHeaters()
+        End If
     End Sub
 
 #Region " --- public properties and methods ---"

@@ -6,7 +6,7 @@ Imports AkWarmCalc.Sh_Window
 <Serializable()> _
 Public Class Weather
 
-    Private mDBTemp As New MonthArray
+    Private mDBTemp As New MonthArray(True)
     ''' <summary>
     ''' Monthly ambient temperature (F) - average temp used by the model
     ''' </summary>
@@ -15,7 +15,7 @@ Public Class Weather
             Return mDBTemp
         End Get
     End Property
-    Private mDBTempStd As New MonthArray
+    Private mDBTempStd As New MonthArray(True)
     ''' <summary>
     ''' Monthly standard deviation for ambient temperature (F)
     ''' </summary>
@@ -30,13 +30,13 @@ Public Class Weather
             Return mDBTempStationName
         End Get
     End Property
-    Private mDBTempStationOffsets As New MonthArray
+    Private mDBTempStationOffsets As New MonthArray(True)
     Public ReadOnly Property DBTempStationOffsets As MonthArray
         Get
             Return mDBTempStationOffsets
         End Get
     End Property
-    Private mWind As New MonthArray
+    Private mWind As New MonthArray(True)
     ''' <summary>
     ''' Monthly average wind speed (MPH)
     ''' </summary>
@@ -45,7 +45,7 @@ Public Class Weather
             Return mWind
         End Get
     End Property
-    Private _RH As New MonthArray
+    Private _RH As New MonthArray(True)
     Public Property RH() As MonthArray
         Get
             Return _RH
@@ -65,7 +65,7 @@ Public Class Weather
     End Property
     Public ReadOnly Property SolarCombined() As MonthArray
         Get
-            Dim msa As New MonthArray
+            Dim msa As New MonthArray(True)
             Return msa.AddArray(Solar(Sh_Window.SurfaceOrientation.South)) _
                 .AddArray(Solar(Sh_Window.SurfaceOrientation.East)) _
                 .AddArray(Solar(Sh_Window.SurfaceOrientation.West)) _
@@ -145,8 +145,8 @@ Public Class Weather
     ''' them.
     ''' </summary>
     Private Sub Update_DegreeDays(ByVal BaseT As Single)
-        Dim HDD As New MonthArray
-        Dim CDD As New MonthArray
+        Dim HDD As New MonthArray(True)
+        Dim CDD As New MonthArray(True)
 
         For mth = 1 To 12
             Dim HoursInCurrentMonth = MonthArray.HoursInMonth(mth)

@@ -27,6 +27,9 @@ Public MustInherit Class ValidationAttribute
         If val Is Nothing OrElse TypeOf val Is DBNull Then Return Nothing
         Try
             If TypeOf val Is [Enum] Then Return Convert.ToDouble(CLng(val))
+            ' A class with a widening conversion to Double (an arithmetic expression) gives that.
+            Dim op = val.GetType().GetMethod("op_Implicit", {val.GetType()})
+            If op IsNot Nothing AndAlso op.ReturnType Is GetType(Double) Then Return CDbl(op.Invoke(Nothing, {val}))
             Return CDbl(val)
         Catch ex As Exception
             Return Double.NaN

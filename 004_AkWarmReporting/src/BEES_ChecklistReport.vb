@@ -42,14 +42,14 @@ Public Class BEES_ChecklistReport
             .SelectionFont = NormalFont
 
             'Lists items with notes
-            If _Checklist.Exists(Function(x) x.Status = BEES_ChecklistItem.StatusValue.Note) Then
-                For Each Item In _Checklist.Where(Function(x) x.Status = BEES_ChecklistItem.StatusValue.Note)
+            If _Checklist.Exists(Function(x) x.Status = BEES_ChecklistItem.StatusValue.Certified_by_Other) Then
+                For Each Item In _Checklist.Where(Function(x) x.Status = BEES_ChecklistItem.StatusValue.Certified_by_Other)
                     PrintChecklistItem(Item)
                 Next
                 PrintSignatureBlock()
             End If
             'Lists items which are NOT notes
-            For Each Item In _Checklist.Where(Function(x) x.Status <> BEES_ChecklistItem.StatusValue.Note)
+            For Each Item In _Checklist.Where(Function(x) x.Status <> BEES_ChecklistItem.StatusValue.Certified_by_Other)
                 PrintChecklistItem(Item)
             Next
             PrintSignatureBlock()
@@ -80,7 +80,7 @@ Public Class BEES_ChecklistReport
             .SelectionFont = New Font("Wingdings", 12, FontStyle.Bold, GraphicsUnit.Point)
             Select Case ChecklistItem.Status
                 ' Yes and Note items get one Wingdings glyph and all other statuses get the other.
-                Case BEES_ChecklistItem.StatusValue.Yes, BEES_ChecklistItem.StatusValue.Note
+                Case BEES_ChecklistItem.StatusValue.Complies, BEES_ChecklistItem.StatusValue.Certified_by_Other
                     .SelectedText = Chr(254)
                 Case Else
                     .SelectedText = Chr(168)

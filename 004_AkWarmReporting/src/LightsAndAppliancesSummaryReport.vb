@@ -111,13 +111,13 @@ Public Class LightsAndAppliancesSummaryReport
                 ' The usage line takes its type and period from the first entry only. Each cast
                 ' relies on GetConsumptionType matching the entry's class.
                 Select Case .Consumption.Item(0).GetConsumptionType()
-                    Case AkWarmCalc.LightOrApplianceConsumption.ConsumptionType.ByTimePeriod
+                    Case AkWarmCalc.LightOrApplianceConsumption.ConsumptionType.Per_TimePeriod
                         AppendPropertyText("Time Period", GetEnumDescription(CType(.Consumption.Item(0), AkWarmCalc.LightOrApplianceConsumptionPerTimePeriod).TimePeriod), "", 2, True)
-                    Case AkWarmCalc.LightOrApplianceConsumption.ConsumptionType.PerUse
+                    Case AkWarmCalc.LightOrApplianceConsumption.ConsumptionType.Per_Use
                         AppendPropertyText("Uses Per " & _
                                             GetEnumDescription(CType(.Consumption.Item(0), AkWarmCalc.LightOrApplianceConsumptionPerUse).TimePeriod), _
                                             CType(.Consumption.Item(0), AkWarmCalc.LightOrApplianceConsumptionPerUse).UsesPerTimePeriod, "", 2, True)
-                    Case AkWarmCalc.LightOrApplianceConsumption.ConsumptionType.ByRateAndHoursOn
+                    Case AkWarmCalc.LightOrApplianceConsumption.ConsumptionType.Rate_and_HoursOn
                         AppendPropertyText("Hours 'On' Per " & GetEnumDescription(CType(.Consumption.Item(0), AkWarmCalc.LightOrApplianceConsumptionByRate).TimePeriod), _
                                             CType(.Consumption.Item(0), AkWarmCalc.LightOrApplianceConsumptionByRate).HoursOnPerTimePeriod, "", 2, True)
                 End Select
@@ -133,14 +133,14 @@ Public Class LightsAndAppliancesSummaryReport
                     End Try
 
                     Select Case oConsumption.GetConsumptionType()
-                        Case AkWarmCalc.LightOrApplianceConsumption.ConsumptionType.ByTimePeriod
+                        Case AkWarmCalc.LightOrApplianceConsumption.ConsumptionType.Per_TimePeriod
                             AppendPropertyText(oCommodity & " Consumption Per Time Period", CType(oConsumption, AkWarmCalc.LightOrApplianceConsumptionPerTimePeriod).ConsumptionPerTimePeriod, "", 2, True)
-                        Case AkWarmCalc.LightOrApplianceConsumption.ConsumptionType.PerUse
+                        Case AkWarmCalc.LightOrApplianceConsumption.ConsumptionType.Per_Use
                             AppendPropertyText(oCommodity & " Consumption Per Use", CType(oConsumption, AkWarmCalc.LightOrApplianceConsumptionPerUse).ConsumptionPerUse, "", 2, True)
-                        Case AkWarmCalc.LightOrApplianceConsumption.ConsumptionType.ByRateAndHoursOn
+                        Case AkWarmCalc.LightOrApplianceConsumption.ConsumptionType.Rate_and_HoursOn
                             ' The on and off rates are combined into one text value.
                             AppendPropertyText(oCommodity & " Consumption Per Hour", CStr(CType(oConsumption, AkWarmCalc.LightOrApplianceConsumptionByRate).ConsumptionWhenOn) & " when on, " & CType(oConsumption, AkWarmCalc.LightOrApplianceConsumptionByRate).ConsumptionWhenOff & " when off", "", 2, True)
-                        Case AkWarmCalc.LightOrApplianceConsumption.ConsumptionType.NotSpecified
+                        Case AkWarmCalc.LightOrApplianceConsumption.ConsumptionType.Unknown
                             AppendPropertyText(oCommodity & " Consumption", "[Not Specified]", "", 2, True)
                     End Select
                 Next

@@ -1,6 +1,6 @@
 Imports AkWarmCalc
 Imports System.Drawing
-Public Class OldReportEnergyRating
+Public Class ReportEnergyRating
     Inherits PrintableReport
 
     Private _Proj As Project
@@ -121,7 +121,7 @@ Public Class OldReportEnergyRating
 
         Select Case mPageToPrint
             Case Page.RatingCert
-                PrintRatingCertificate(G)
+                PrintRatingCertificate(G, False, False)
                 ' With PrintRange.All the certificate is followed by the features pages. With
                 ' Rating_Certificate the document ends after one page.
                 If mWhatToPrint = PrintRange.Rating_Certificate Then
@@ -147,7 +147,11 @@ Public Class OldReportEnergyRating
     End Sub
 
 #Region " Rating Certificate Page "
-    Private Sub PrintRatingCertificate(ByVal G As Graphics)
+    ''' <summary>
+    ''' Draws the certificate page on G in inches. InColor draws the rating scale in color, and
+    ''' ExcludePII leaves out the client, the home's address and the file name.
+    ''' </summary>
+    Public Sub PrintRatingCertificate(ByVal G As Graphics, ByVal InColor As Boolean, ByVal ExcludePII As Boolean)
         Dim sf As New System.Drawing.StringFormat
         sf.Alignment = StringAlignment.Center
         ' This is the certificate border. Centred text on this page uses x = 4.25.
@@ -175,7 +179,7 @@ Public Class OldReportEnergyRating
         Dim H As Single
         sz = G.MeasureString(txt, fnt) : H = sz.Height
         G.DrawString(txt, fnt, Brushes.Black, 4.25, 1.67, sf)
-        txt = _Proj.Hm.HmInputs.HomeAddr & vbNewLine & _
+        txt = If(ExcludePII, "", _Proj.Hm.HmInputs.HomeAddr & vbNewLine) & _
               _Proj.Hm.HmInputs.HomeCity & ", " & IIf(_Proj.Hm.HmInputs.HomeState.ToUpper = "AK", "Alaska", _Proj.Hm.HmInputs.HomeState)
         G.DrawString(txt, New Font(fnt, FontStyle.Italic), Brushes.Black, 4.25, 1.67 + H, sf)
 
@@ -213,17 +217,17 @@ Public Class OldReportEnergyRating
         G.DrawString(txt, fnt, Brushes.Black, 4.25, 3.3, sf)
 
         Dim rld As New RatingLineDrawing(G, 6.5, 1, 3.8)
-        rld.Draw(_Proj.Hm.RateResults.RatingPoints, RatingLineDrawing.ColorChoice.Black_and_White)
+        rld.Draw(_Proj.Hm.RateResults.RatingPoints, If(InColor, RatingLineDrawing.ColorChoice.Color, RatingLineDrawing.ColorChoice.Black_and_White))
 
         ' The earned rating type adds a BEES row, so all three rows use the one-line form at 0.45
         ' spacing. Otherwise two rows use the two-line form, which needs 0.65 spacing.
         If _Proj.Hm.HmInputs.RatingType = HomeInputs.RateType.Built_Alaska_Earned Then
-            DrawLabeledValue("BEES Compliance", DataAttributes.Utilities.GetEnumDescription(_Proj.Hm.RateResults.BEES_Compliance), fnt, 4.25, 4.75, False)
-            DrawLabeledValue("Projected Annual Energy Costs", String.Format("{0:$#,##0} per year", _Proj.Hm.EnrgResults.EnergyCost), fnt, 4.25, 5.2, False)
-            DrawLabeledValue("Amount of CO2 Produced by the Home", String.Format("{0:#,##0} pounds per year", _Proj.Hm.EnrgResults.CO2), fnt, 4.25, 5.65, False)
+            DrawLabeledValue(G, "BEES Compliance", DataAttributes.Utilities.GetEnumDescription(_Proj.Hm.RateResults.BEES_Compliance), fnt, 4.25, 4.75, False)
+            DrawLabeledValue(G, "Projected Annual Energy Costs", String.Format("{0:$#,##0} per year", _Proj.Hm.EnrgResults.EnergyCost), fnt, 4.25, 5.2, False)
+            DrawLabeledValue(G, "Amount of CO2 Produced by the Home", String.Format("{0:#,##0} pounds per year", _Proj.Hm.EnrgResults.CO2), fnt, 4.25, 5.65, False)
         Else
-            DrawLabeledValue("Projected Annual Energy Costs", String.Format("{0:$#,##0} per year", _Proj.Hm.EnrgResults.EnergyCost), fnt, 4.25, 4.75, True)
-            DrawLabeledValue("Amount of CO2 Produced by the Home", String.Format("{0:#,##0} pounds per year", _Proj.Hm.EnrgResults.CO2), fnt, 4.25, 5.4, True)
+            DrawLabeledValue(G, "Projected Annual Energy Costs", String.Format("{0:$#,##0} per year", _Proj.Hm.EnrgResults.EnergyCost), fnt, 4.25, 4.75, True)
+            DrawLabeledValue(G, "Amount of CO2 Produced by the Home", String.Format("{0:#,##0} pounds per year", _Proj.Hm.EnrgResults.CO2), fnt, 4.25, 5.4, True)
         End If
 
         G.DrawString("BREAKDOWN OF HEATING COSTS, $ PER YEAR", _
@@ -259,7 +263,7 @@ Public Class OldReportEnergyRating
             sd.CurY = 9.25
             sd.CurX = YMargin
             sd.Draw("Client: ")
-            sd.Draw(.ClientString, FontStyle.Regular)
+            sd.Draw(If(ExcludePII, "", .ClientString), FontStyle.Regular)
             sd.CurX += 0.1
             sd.Draw("Rater: ", FontStyle.Bold)
             txt = .Rater.FirstLastName & IIf(.Rater.Company.Length <> 0, ", " & .Rater.Company, "")
@@ -285,7 +289,7 @@ Public Class OldReportEnergyRating
         sd.CurX = YMargin
         sd.CurFont = New Font("Times New Roman", 0.13, FontStyle.Regular, GraphicsUnit.Inch)
         Dim Rebate_Id As Integer = _Proj.Hm.HmInputs.RebateID
-        Dim FName As String = IO.Path.GetFileName(_Proj.FileName)
+        Dim FName As String = If(ExcludePII, "", IO.Path.GetFileName(_Proj.FileName))
         ' A RebateID of 0 leaves the rebate part out. For example, 12345 prints as ", Rebate ID:
         ' 12,345".
         sd.Draw(String.Format("ver. {0}, library: {1:M/d/yyyy}, file: {2}, Rating Type: {3}{4}", _
@@ -383,7 +387,7 @@ Public Class OldReportEnergyRating
             sd.CurY = Y
             ' The half-line gap is added only when at least one message was printed.
             If bHasMessage Then sd.IncrementLine(0.5)
-            sd.Draw("Envelope Efficiency", 1.0)
+            sd.Draw("Envelope Efficiency", 1.0F)
 
             sd.IncrementLine(1)
             sd.Draw("Floor Insulation", FontStyle.Regular, nCol1)
@@ -449,7 +453,7 @@ Public Class OldReportEnergyRating
             sd.Draw("Water Heater", FontStyle.Bold, 1.0)
             sd.IncrementLine(1)
             ' A first water heater whose fuel is NO_DHW means the home has no water heater.
-            If _Proj.Hm.HmInputs.DHWheaters(0).Fuel <> EnergyUtil.FuelType.NO_DHW Then
+            If _Proj.Hm.HmInputs.DHWheaters(0).Fuel <> EnergyUtil.FuelType.None Then
                 sd.Draw("Efficiency", FontStyle.Regular, nCol1)
                 sd.Draw(String.Format("{0:0%} {1}", _
                     .DHWenergyFactor, _
@@ -672,7 +676,7 @@ Public Class OldReportEnergyRating
     ''' the value are each centred on CenterX, and the value goes one label-height plus 2 × pad
     ''' lower.
     ''' </summary>
-    Private Sub DrawLabeledValue(ByVal sLabel As String, ByVal sValue As String, ByVal fnt As Drawing.Font, ByVal CenterX As Single, _
+    Private Sub DrawLabeledValue(ByVal G As Graphics, ByVal sLabel As String, ByVal sValue As String, ByVal fnt As Drawing.Font, ByVal CenterX As Single, _
                                  ByVal Y As Single, ByVal SeparateLines As Boolean)
         Dim pad As Single = 0.02
         Dim w2, h2 As Single

@@ -32,10 +32,10 @@ Public Class PUR101
     ''' The inputs dialog is modal, so its edits reach _Proj.Hm.HmInputs before any page is drawn.
     ''' After it closes, the last-calc XML is updated.
     ''' </summary>
-    Public Overrides Sub DoBeforePrinting()
+    Public Overrides Sub SetUp()
         Dim ipForm As PUR101_InputsForm
 
-        MyBase.DoBeforePrinting()
+        MyBase.SetUp()
 
         ipForm = New PUR101_InputsForm(_Proj.Hm.HmInputs)
         ipForm.ShowDialog()
@@ -117,7 +117,7 @@ Public Class PUR101
         ' below. For example, a logo spanning Y 0 to 1.0 gives top 0.6 and a rule at 0.7. The
         ' title rectangle ends at top and stops at logoRect.X, so it never runs under the logo.
         top = logoRect.Y + (logoBottom.Y - logoRect.Y) / 2 + 0.1
-        G.DrawLine(thickPen, 0, top + 0.1, logoRect.X, top + 0.1)
+        G.DrawLine(thickPen, 0, top + 0.1F, logoRect.X, top + 0.1F)
 
         'Building Energy Efficiency . . .
         DrawAndMeasureString( _
@@ -136,7 +136,7 @@ Public Class PUR101
 
         ' The label wrote its own bottom into top and its text end into prevRight. The fill-in
         ' rule therefore runs from the end of the label to the right margin at 6.5.
-        G.DrawLine(thinPen, prevRight, top, 6.5, top)
+        G.DrawLine(thinPen, prevRight, top, 6.5F, top)
 
         DrawAndMeasureString(inputs.ClientFirst & " " & inputs.ClientLast, _
              fontNormalBold, _
@@ -157,7 +157,7 @@ Public Class PUR101
               New RectangleF(prevRight + 0.1, top - 1, 6.5, 1), _
               StringAlignment.Near, _
               StringAlignment.Far, txtSize, txtRight)
-        G.DrawLine(thinPen, prevRight, top, 6.5, top)
+        G.DrawLine(thinPen, prevRight, top, 6.5F, top)
 
         DrawAndMeasureString("(Street,  City)", _
               fontTiny, _
@@ -178,7 +178,7 @@ Public Class PUR101
             New RectangleF(prevRight + 0.1, top - 1, 6.5, 1), _
             StringAlignment.Near, _
             StringAlignment.Far, txtSize, txtRight)
-        G.DrawLine(thinPen, prevRight, top, 6.5, top)
+        G.DrawLine(thinPen, prevRight, top, 6.5F, top)
 
         'Legal Description Line 2
         DrawAndMeasureString(" ", _
@@ -192,7 +192,7 @@ Public Class PUR101
             New RectangleF(prevRight + 0.1, top - 1, 6.5, 1), _
             StringAlignment.Near, _
             StringAlignment.Far, txtSize, txtRight)
-        G.DrawLine(thinPen, prevRight, top, 6.5, top)
+        G.DrawLine(thinPen, prevRight, top, 6.5F, top)
 
         'Legal Description Line 3
         DrawAndMeasureString(" ", _
@@ -206,7 +206,7 @@ Public Class PUR101
             New RectangleF(prevRight + 0.1, top - 1, 6.5, 1), _
             StringAlignment.Near, _
             StringAlignment.Far, txtSize, txtRight)
-        G.DrawLine(thinPen, prevRight, top, 6.5, top)
+        G.DrawLine(thinPen, prevRight, top, 6.5F, top)
 
         'BEES Type 
         DrawAndMeasureString("Building is:", _
@@ -246,7 +246,7 @@ Public Class PUR101
 
         ' This underline spans only the date value, from 0.1 past the label to the end of the date
         ' text. An empty date therefore gives a rule one space wide.
-        G.DrawLine(thinPen, prevRight + 0.1, top, txtRight, top)
+        G.DrawLine(thinPen, prevRight + 0.1F, top, txtRight, top)
 
 
         ' The caption sits under the rule, using the rule's y as its top.
@@ -261,7 +261,7 @@ Public Class PUR101
 
         ' Short fixed rule for the year. The value is drawn from prevRight, which still marks the
         ' end of the label.
-        G.DrawLine(thinPen, prevRight, top, prevRight + 0.75, top)
+        G.DrawLine(thinPen, prevRight, top, prevRight + 0.75F, top)
 
         ' Reads library record 1 of RatingInfo. Page two reads the same record for its BEESpts and
         ' BEES_ACH thresholds.
@@ -341,7 +341,7 @@ Public Class PUR101
 
         ' The certificate rule ends at 3.79, and the "Expiration Date:" label starts at 3.89,
         ' leaving a 0.1 gap. The rules at 2.35/2.45 and 5.35/5.45 follow the same pattern.
-        G.DrawLine(thinPen, prevRight, top, 3.79, top)
+        G.DrawLine(thinPen, prevRight, top, 3.79F, top)
 
 
         DrawAndMeasureString(inputs.BEESThermalComplianceCertifier.BEESCertNumber, _
@@ -357,7 +357,7 @@ Public Class PUR101
                              StringAlignment.Near, _
                              StringAlignment.Far, txtSize, prevRight)
 
-        G.DrawLine(thinPen, prevRight, top, 6.5, top)
+        G.DrawLine(thinPen, prevRight, top, 6.5F, top)
 
 
         DrawAndMeasureString(inputs.BEESThermalComplianceCertifier.BEESCertExpiration, _
@@ -372,7 +372,7 @@ Public Class PUR101
                  New RectangleF(0.0, top + 0.1, 6.5, 1.0), _
                  StringAlignment.Near, _
                  StringAlignment.Near, top, prevRight)
-        G.DrawLine(thinPen, prevRight, top, 2.35, top)
+        G.DrawLine(thinPen, prevRight, top, 2.35F, top)
 
         DrawAndMeasureString(inputs.BEESThermalComplianceCertifier.Name, _
             fontNormalBold, _
@@ -388,7 +388,7 @@ Public Class PUR101
                  StringAlignment.Near, _
                  StringAlignment.Far, txtSize, prevRight)
 
-        G.DrawLine(thinPen, prevRight, top, 5.35, top)
+        G.DrawLine(thinPen, prevRight, top, 5.35F, top)
 
         'Date
         DrawAndMeasureString("Date:", _
@@ -396,7 +396,7 @@ Public Class PUR101
                                         New RectangleF(5.45, top - 1, 6.5, 1), _
                                         StringAlignment.Near, _
                                         StringAlignment.Far, txtSize, prevRight)
-        G.DrawLine(thinPen, prevRight, top, 6.5, top)
+        G.DrawLine(thinPen, prevRight, top, 6.5F, top)
 
         ' Same footer as page two, with a smaller Bottom to make up for this page's larger
         ' downward shift.
@@ -435,7 +435,7 @@ Public Class PUR101
         DrawSOLNORIALogo(logoRect, New PointF(6.5, 0), logoBottom)
 
         top = logoRect.Y + (logoBottom.Y - logoRect.Y) / 2 + 0.1
-        G.DrawLine(thickPen, 0, top + 0.1, logoRect.X, top + 0.1)
+        G.DrawLine(thickPen, 0, top + 0.1F, logoRect.X, top + 0.1F)
 
         'Title:
         DrawAndMeasureString( _
@@ -572,7 +572,7 @@ Public Class PUR101
             ' is drawn there, and the Space Cooling System heading later uses the same value, so
             ' the right-hand column starts level with Envelope Efficiency.
             centerCol = top + 0.1
-            G.DrawLine(thinPen, 0, centerCol, 6.5, centerCol)
+            G.DrawLine(thinPen, 0, centerCol, 6.5F, centerCol)
 
         End With
 
@@ -695,7 +695,7 @@ Public Class PUR101
 
 
         DrawAndMeasureString( _
-                       inputs.ShellComponents.AverageSHGC(AkWarmCalc.ShellComponent.ShellCompType.Win).ToString("0.00"), _
+                       inputs.ShellComponents.AverageSHGC({AkWarmCalc.ShellComponent.ShellCompType.Window}).ToString("0.00"), _
                        fontNormal, _
                        New RectangleF(colB, top, colC - colB - 0.125, 1), _
                        StringAlignment.Near, _
@@ -750,7 +750,7 @@ Public Class PUR101
 
         ' SpaceHeaters(0) is read as the primary system.
         DrawAndMeasureString( _
-                            _Proj.Hm.HmInputs.SpaceHeaters(0).Fuel.FuelData.Name, _
+                            AkWarmCalc.EnergyUtil.FuelData(_Proj.Hm.HmInputs.SpaceHeaters(0).Fuel).Name, _
                             fontNormal, _
                             New RectangleF(colB, top, colC - colB - 0.125, 1), _
                             StringAlignment.Near, _
@@ -839,7 +839,7 @@ Public Class PUR101
              StringAlignment.Near, txtSize, prevRight)
 
         DrawAndMeasureString( _
-                           _Proj.Hm.HmInputs.SpaceHeaters(1).Fuel.FuelData.Name, _
+                           AkWarmCalc.EnergyUtil.FuelData(_Proj.Hm.HmInputs.SpaceHeaters(1).Fuel).Name, _
              fontNormal, _
              New RectangleF(colB, top, colC - colB - 0.125, 1), _
              StringAlignment.Near, _
@@ -917,7 +917,7 @@ Public Class PUR101
              StringAlignment.Near, txtSize, prevRight)
 
             DrawAndMeasureString( _
-             _Proj.Hm.HmInputs.DHWheaters(0).Fuel.FuelData.Name, _
+             AkWarmCalc.EnergyUtil.FuelData(_Proj.Hm.HmInputs.DHWheaters(0).Fuel).Name, _
              fontNormal, _
              New RectangleF(colB, top, colC - colB - 0.125, 1), _
              StringAlignment.Near, _
@@ -1079,7 +1079,7 @@ Public Class PUR101
             StringAlignment.Near, txtSize, prevRight)
 
         DrawAndMeasureString( _
-                           _Proj.Hm.HmInputs.DryerFuel.FuelData.Name, _
+                           AkWarmCalc.EnergyUtil.FuelData(_Proj.Hm.HmInputs.DryerFuel).Name, _
                            fontNormal, _
                            New RectangleF(colD, top, 6.5 - colD, 1), _
                            StringAlignment.Near, _
@@ -1094,7 +1094,7 @@ Public Class PUR101
             StringAlignment.Near, txtSize, prevRight)
 
         DrawAndMeasureString( _
-                           _Proj.Hm.HmInputs.RangeFuel.FuelData.Name, _
+                           AkWarmCalc.EnergyUtil.FuelData(_Proj.Hm.HmInputs.RangeFuel).Name, _
                            fontNormal, _
                            New RectangleF(colD, top, 6.5 - colD, 1), _
                            StringAlignment.Near, _
@@ -1174,7 +1174,7 @@ Public Class PUR101
                          New RectangleF(0.0, top + 0.1, 6.5, 1),
                          StringAlignment.Near,
                          StringAlignment.Near, top, prevRight)
-        G.DrawLine(thinPen, prevRight, top, 2.35, top)
+        G.DrawLine(thinPen, prevRight, top, 2.35F, top)
 
         DrawAndMeasureString( _
                 inputs.BEESThermalComplianceCertifier.Name, _
@@ -1190,7 +1190,7 @@ Public Class PUR101
                          StringAlignment.Near,
                          StringAlignment.Far, txtSize, prevRight)
 
-        G.DrawLine(thinPen, prevRight, top, 5.35, top)
+        G.DrawLine(thinPen, prevRight, top, 5.35F, top)
 
         'Date:
         DrawAndMeasureString("Date:",
@@ -1198,7 +1198,7 @@ Public Class PUR101
                                  New RectangleF(5.45, top - 1, 6.5, 1), _
                                  StringAlignment.Near, _
                                  StringAlignment.Far, txtSize, prevRight)
-        G.DrawLine(thinPen, prevRight, top, 6.5, top)
+        G.DrawLine(thinPen, prevRight, top, 6.5F, top)
 
         ' With this page's shift of 1, the footer ends at 10, the same as on page one.
         DrawFooter(6.5, 9.0)
@@ -1211,7 +1211,7 @@ Public Class PUR101
     ''' </summary>
     Private Sub DrawFooter(ByVal Width As Single, ByVal Bottom As Single)
 
-        G.DrawLine(New Pen(Color.Black, 0.025F), 0, Bottom - 0.5, Width, Bottom - 0.5)
+        G.DrawLine(New Pen(Color.Black, 0.025F), 0, Bottom - 0.5F, Width, Bottom - 0.5F)
         ' The literal 0 arguments only fill the ByRef outputs, which are not needed here.
         DrawAndMeasureString( _
                           SOLNORIA_Style_Defaults.SOLNORIA_Contact_Info, _
@@ -1225,10 +1225,10 @@ Public Class PUR101
 
 
         m = SOLNORIA_Style_Defaults.EHO_Logo
-        G.DrawImage(m, Width - 0.2, Bottom - 0.4)
+        G.DrawImage(m, Width - 0.2F, Bottom - 0.4F)
 
         m = SOLNORIA_Style_Defaults.Access_Logo
-        G.DrawImage(m, 0, Bottom - 0.4)
+        G.DrawImage(m, 0, Bottom - 0.4F)
 
     End Sub
 

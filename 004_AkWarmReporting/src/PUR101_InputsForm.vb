@@ -40,10 +40,7 @@ Public Class PUR101_InputsForm
         '2011.07.16 - started this as a shortened list, using only status and certifier types which appear to matter for BEES reporting
         '             return to the bigger list (by removing the parameter) if users want more
         ListControl_SetEnumDatasource(ComboBoxPropertyIs, GetType(HomeInputs.BEESType), "")
-        ' The seventh argument is InvalidChoices, so NoRESNETCertification is left out of the
-        ' certifier type list.
-        ListControl_SetEnumDatasource(ComboBoxThermalCertifierType, GetType(HomeInputs.BEESComplianceCertifier.BEESCertifierType), "", , , , _
-                                      {HomeInputs.BEESComplianceCertifier.BEESCertifierType.NoRESNETCertification})
+        ListControl_SetEnumDatasource(ComboBoxThermalCertifierType, GetType(HomeInputs.BEESComplianceCertifier.BEESCertifierType), "")
     End Sub
 
     Private Sub ButtonDone_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonDone.Click

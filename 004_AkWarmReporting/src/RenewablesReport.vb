@@ -58,7 +58,7 @@ Public Class RenewablesReport
         For month As Integer = 0 To 12
             ' An hourly Btu rate times hours gives Btu, and dividing by Btu per kWh gives kWh.
             ' For example, 10,000 Btu/h × 720 h / 3,412 ≈ 2,110 kWh.
-            Dim value As Single = AkWarmCalcs.EnergyCalculator.HeatLoadNet(month) * MonthArray.HoursInMonth(month) / EnergyUtil.FuelData(EnergyUtil.FuelType.Electricity).BtuPerUnit
+            Dim value As Single = AkWarmCalcs.EnergyCalculator.HeatLoadNet(month) * MonthArray.HoursInMonth(month) / EnergyUtil.FuelData(EnergyUtil.FuelType.Electric).BtuPerUnit
             ' The value is rounded to a whole number with group separators in the current
             ' culture.
             dr(month + 1) = value.ToString("N0")
@@ -69,7 +69,7 @@ Public Class RenewablesReport
         For month As Integer = 0 To 12
             ' This row gets no slot-0 override, so column 0 shows whatever the production
             ' array holds there.
-            Dim value As Single = HomeInputs.RenewableProduction.TotalSpaceHeatProduction()(month) * MonthArray.HoursInMonth(month) / EnergyUtil.FuelData(EnergyUtil.FuelType.Electricity).BtuPerUnit
+            Dim value As Single = HomeInputs.RenewableProduction.TotalSpaceHeatProduction()(month) * MonthArray.HoursInMonth(month) / EnergyUtil.FuelData(EnergyUtil.FuelType.Electric).BtuPerUnit
             dr(month + 1) = value.ToString("N0")
         Next
         dt.Rows.Add(dr)
@@ -89,7 +89,7 @@ Public Class RenewablesReport
         dr(0) = "Total Load (kWh)"
         ' DHWLoad is treated as one constant hourly rate, so each column scales only with
         ' HoursInMonth.
-        Dim annual As Single = AkWarmCalcs.EnergyCalculator.DHWLoad / EnergyUtil.FuelData(EnergyUtil.FuelType.Electricity).BtuPerUnit
+        Dim annual As Single = AkWarmCalcs.EnergyCalculator.DHWLoad / EnergyUtil.FuelData(EnergyUtil.FuelType.Electric).BtuPerUnit
         Dim monthly As Double
         For month As Integer = 0 To 12
             monthly = annual * MonthArray.HoursInMonth(month)
@@ -99,7 +99,7 @@ Public Class RenewablesReport
         dr = dt.NewRow
         dr(0) = "Renewable Production"
         For month As Integer = 0 To 12
-            Dim value As Single = HomeInputs.RenewableProduction.TotalDHWHeatProduction()(month) * MonthArray.HoursInMonth(month) / EnergyUtil.FuelData(EnergyUtil.FuelType.Electricity).BtuPerUnit
+            Dim value As Single = HomeInputs.RenewableProduction.TotalDHWHeatProduction()(month) * MonthArray.HoursInMonth(month) / EnergyUtil.FuelData(EnergyUtil.FuelType.Electric).BtuPerUnit
             dr(month + 1) = value.ToString("N0")
         Next
         dt.Rows.Add(dr)
@@ -109,7 +109,7 @@ Public Class RenewablesReport
     Private Function ElectricalLoadsTable() As DataTable
         ' Same slot-0 replacement as the heating table, and it also changes the calculator's
         ' data.
-        AkWarmCalcs.EnergyCalculator.MonthlyFuel(EnergyUtil.FuelType.Electricity)(0) = AkWarmCalcs.EnergyCalculator.MonthlyFuel(EnergyUtil.FuelType.Electricity).AverageHourly
+        AkWarmCalcs.EnergyCalculator.MonthlyFuel(EnergyUtil.FuelType.Electric)(0) = AkWarmCalcs.EnergyCalculator.MonthlyFuel(EnergyUtil.FuelType.Electric).AverageHourly
 
         Dim dt As New DataTable
         dt.Columns.Add(New DataColumn("Electricity"))
@@ -121,7 +121,7 @@ Public Class RenewablesReport
         Dim dr As DataRow = dt.NewRow
         dr(0) = "Used by Home (kWh)"
         For month As Integer = 0 To 12
-            Dim value As Single = AkWarmCalcs.EnergyCalculator.MonthlyFuel(EnergyUtil.FuelType.Electricity)(month) * MonthArray.HoursInMonth(month) / EnergyUtil.FuelData(EnergyUtil.FuelType.Electricity).BtuPerUnit
+            Dim value As Single = AkWarmCalcs.EnergyCalculator.MonthlyFuel(EnergyUtil.FuelType.Electric)(month) * MonthArray.HoursInMonth(month) / EnergyUtil.FuelData(EnergyUtil.FuelType.Electric).BtuPerUnit
             dr(month + 1) = value.ToString("N0")
         Next
         dt.Rows.Add(dr)
@@ -130,7 +130,7 @@ Public Class RenewablesReport
         For month As Integer = 0 To 12
             ' The sign is flipped, so a negative electricity entry in TotalFuel appears as a
             ' positive kWh figure.
-            Dim value As Single = -1 * HomeInputs.RenewableProduction.TotalFuel()(EnergyUtil.FuelType.Electricity)(month) * MonthArray.HoursInMonth(month) / EnergyUtil.FuelData(EnergyUtil.FuelType.Electricity).BtuPerUnit
+            Dim value As Single = -1 * HomeInputs.RenewableProduction.TotalFuel()(EnergyUtil.FuelType.Electric)(month) * MonthArray.HoursInMonth(month) / EnergyUtil.FuelData(EnergyUtil.FuelType.Electric).BtuPerUnit
             dr(month + 1) = value.ToString("N0")
         Next
         dt.Rows.Add(dr)

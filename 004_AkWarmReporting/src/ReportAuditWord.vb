@@ -135,7 +135,7 @@ Public Class ReportAuditWord
                         ' at the same ImageLinks bookmark.
                         For CustomImageIndex As Integer = mReportData.Hm.BldgInputs.ImageLinks.Count - 1 To 0 Step -1
 
-                            If mReportData.Hm.BldgInputs.ImageLinks(CustomImageIndex).ImageType = AkWarmCalc.ImageLink.ImageTypes.Custom_Image Then
+                            If mReportData.Hm.BldgInputs.ImageLinks(CustomImageIndex).ImageType = AkWarmCalc.ImageLink.ImageTypes.JPG Then
                                 Dim customImageFolder As String = My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData
                                 ' The image name is joined onto the application data folder. A
                                 ' name such as "..\x.png" resolves outside that folder, so nothing
@@ -227,7 +227,7 @@ Public Class ReportAuditWord
                     .GoTo(What:=WdGoToItem.wdGoToBookmark, Name:="DesignTemp")
                     ' This Weather object supplies the degree days for the benchmarks table. The
                     ' HeatingDegreeDays bookmark uses EC.Wx instead.
-                    Dim weather As New Weather(mReportData.Hm.BldgInputs.ReferenceCity)
+                    Dim weather As New AkWarmCalc.Weather(mReportData.Hm.BldgInputs.ReferenceCity)
                     .TypeText(Math.Round(dlr.DesignOutdoorTemp, 1).ToString)
 
                     'Indoor Temp
@@ -252,20 +252,20 @@ Public Class ReportAuditWord
                     Dim avgkWhCost As Single
 
                     .GoTo(What:=WdGoToItem.wdGoToBookmark, Name:="AvgAnnualCostkWh")
-                    annualKwh = EC.FuelSummary.AnnualFuelUse(EnergyUtil.FuelType.Electricity, BuildingEnergyUse.FuelUsageUnit.None)
+                    annualKwh = EC.FuelSummary.AnnualFuelUse(EnergyUtil.FuelType.Electric, BuildingEnergyUse.FuelUsageUnit.PurchasedUnits)
                     ' Average price is annual electric cost divided by annual kWh. For example,
                     ' $12,000 / 100,000 kWh prints as "$0.120/kWh". A building with no electric
                     ' use prints $0.000.
-                    avgkWhCost = IIf(annualKwh > 0, EC.FuelSummary.AnnualEnergyCost(EnergyUtil.FuelType.Electricity) / annualKwh, 0.0)
+                    avgkWhCost = IIf(annualKwh > 0, EC.FuelSummary.AnnualEnergyCost(EnergyUtil.FuelType.Electric) / annualKwh, 0.0)
                     .TypeText(String.Format("{0:$0.000}/kWh", avgkWhCost))
 
                     'Average Annual Gas Cost
                     Dim annualCcf As Single
                     Dim avgCcfCost As Single
                     .GoTo(What:=WdGoToItem.wdGoToBookmark, Name:="AvgAnnualCostccf")
-                    annualCcf = EC.FuelSummary.AnnualFuelUse(EnergyUtil.FuelType.Gas, BuildingEnergyUse.FuelUsageUnit.None)
+                    annualCcf = EC.FuelSummary.AnnualFuelUse(EnergyUtil.FuelType.Natural_Gas, BuildingEnergyUse.FuelUsageUnit.PurchasedUnits)
                     ' Same rule for gas. For example, $3,000 / 2,500 ccf prints as "$1.200/ccf".
-                    avgCcfCost = IIf(annualCcf > 0, EC.FuelSummary.AnnualEnergyCost(EnergyUtil.FuelType.Gas) / annualCcf, 0.0)
+                    avgCcfCost = IIf(annualCcf > 0, EC.FuelSummary.AnnualEnergyCost(EnergyUtil.FuelType.Natural_Gas) / annualCcf, 0.0)
                     .TypeText(String.Format("{0:$0.000}/ccf", avgCcfCost))
 
                     .GoTo(What:=WdGoToItem.wdGoToBookmark, Name:="AnnualEnergyCostTable")
@@ -333,7 +333,7 @@ Public Class ReportAuditWord
                         ' An empty subcategory array means every subcategory of the category is
                         ' included.
                         Dim airLeakSubCategory() As String = {}
-                        Dim airLeakCategory() As ImprovementItemResults.ImproveCategory = {ImprovementItemResults.ImproveCategory.Infiltration}
+                        Dim airLeakCategory() As ImprovementItemResults.ImproveCategory = {ImprovementItemResults.ImproveCategory.Air_Tightening}
                         imProList = GetImprovementsByCategory(IC.Improvements, airLeakCategory, airLeakSubCategory)
 
                         AddImprovementCategorySection(WD, imProList, "AirLeakage")
@@ -348,7 +348,7 @@ Public Class ReportAuditWord
                         AddImprovementCategorySection(WD, imProList, "Mechanical", False)
 
                         Dim setbackSubCategory() As String = {}
-                        Dim setbackCategory() As ImprovementItemResults.ImproveCategory = {ImprovementItemResults.ImproveCategory.Setback}
+                        Dim setbackCategory() As ImprovementItemResults.ImproveCategory = {ImprovementItemResults.ImproveCategory.Setback_Thermostat}
                         imProList = GetImprovementsByCategory(IC.Improvements, setbackCategory, setbackSubCategory)
 
                         AddImprovementCategorySection(WD, imProList, "SetbackThermostat")
@@ -372,13 +372,13 @@ Public Class ReportAuditWord
                         AddImprovementCategorySection(WD, imProList, "Refrigeration")
 
                         Dim eApplSubCategory() As String = {}
-                        Dim eApplCategory() As ImprovementItemResults.ImproveCategory = {ImprovementItemResults.ImproveCategory.ElectricEquip}
+                        Dim eApplCategory() As ImprovementItemResults.ImproveCategory = {ImprovementItemResults.ImproveCategory.Other_Electrical}
                         imProList = GetImprovementsByCategory(IC.Improvements, eApplCategory, eApplSubCategory)
 
                         AddImprovementCategorySection(WD, imProList, "OtherElectricalEquipment")
 
                         Dim cdSubCategory() As String = {}
-                        Dim cdCategory() As ImprovementItemResults.ImproveCategory = {ImprovementItemResults.ImproveCategory.Cooking, ImprovementItemResults.ImproveCategory.Laundry}
+                        Dim cdCategory() As ImprovementItemResults.ImproveCategory = {ImprovementItemResults.ImproveCategory.Cooking_Drying}
                         imProList = GetImprovementsByCategory(IC.Improvements, cdCategory, cdSubCategory)
 
                         AddImprovementCategorySection(WD, imProList, "CookingClothesDrying", False)

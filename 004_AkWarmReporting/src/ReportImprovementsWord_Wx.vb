@@ -35,7 +35,7 @@ Public Class ReportImprovementsWord_Wx
         Public AsIsRatingStarsDesc As String = ""
         Public HouseType As String = ""
         Public GarageDesc As String = ""
-        Public ImpTotals As EnergyUsage
+        Public ImpTotals As ImprovementTotals
         Public AkWarmCalcVer As String = ""
         Public LibraryVer As String = ""
 
@@ -64,13 +64,13 @@ Public Class ReportImprovementsWord_Wx
             .AsIsRatingStarsDesc = mRatingInfo.RatingStarsDesc(.Hm.RateResults.RatingPoints)
             ' A house type not listed here leaves HouseType as an empty string.
             Select Case .Hm.HmInputs.HouseType
-                Case HomeInputs.HomeType.SingleFamily
+                Case HomeInputs.HomeType.Single_Family
                     .HouseType = "Single Family"
-                Case HomeInputs.HomeType.MobileHome
+                Case HomeInputs.HomeType.Mobile_Home
                     .HouseType = "Mobile Home"
-                Case HomeInputs.HomeType.MultiFamilySingleUnit
+                Case HomeInputs.HomeType.Multi_Family_One_Unit
                     .HouseType = "Multi-Family, One Unit"
-                Case HomeInputs.HomeType.MultiFamilyWholeBldg
+                Case HomeInputs.HomeType.Multi_Family_Whole_Building
                     .HouseType = "Multi-Family, Whole Building"
             End Select
 

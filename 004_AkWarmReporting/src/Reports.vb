@@ -126,7 +126,7 @@ Public Class ReportEnergyFlows
 
         With mEnergyCalc.Home
             sd.CurFont = New System.Drawing.Font("Arial", 0.15, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Inch)
-            sd.Draw("Client:  ", 1.5)
+            sd.Draw("Client:  ", 1.5F)
             sd.Draw(.ClientString, FontStyle.Regular, x)
 
             sd.IncrementLine(1)
@@ -180,7 +180,7 @@ Public Class ReportEnergyFlows
 
         ' The rule runs from the left margin to the last column's right edge, just above the first
         ' data row.
-        G.DrawLine(New Pen(Color.Black, 0.015), 1.5, sd.CurY - 0.05, InfilX, sd.CurY - 0.05)
+        G.DrawLine(New Pen(Color.Black, 0.015F), 1.5F, sd.CurY - 0.05F, InfilX, sd.CurY - 0.05F)
 
         Dim Mon = MonthArray.MonthAbbrev
         Dim Hrs = MonthArray.HoursInMonth
@@ -229,21 +229,21 @@ Public Class ReportEnergyFlows
         ' Dividing by 1,000,000 turns Btu into MMBtu, so 85,000,000 prints as 85.0.
         sd.Draw(String.Format("Gross Loss:  {0:#,##0.0} MMBtu", Loss.TotalHourly / 1000000), FontStyle.Regular, 1.5)
         sd.IncrementLine(0.5)
-        sd.Draw(String.Format("Gross Internal:  {0:#,##0.0} MMBtu", IntG.TotalHourly / 1000000), 1.5)
-        sd.Draw(String.Format("Useable Internal:  {0:#,##0.0} MMBtu", IntN.TotalHourly / 1000000), 1.5)
+        sd.Draw(String.Format("Gross Internal:  {0:#,##0.0F} MMBtu", IntG.TotalHourly / 1000000), 1.5F)
+        sd.Draw(String.Format("Useable Internal:  {0:#,##0.0F} MMBtu", IntN.TotalHourly / 1000000), 1.5F)
         ' The ratio is guarded against division by zero. With no gross internal gain, utilization
         ' is shown as 1.000.
         Dim Util As Single = IIf(IntG.TotalHourly <> 0, IntN.TotalHourly / IntG.TotalHourly, 1.0F)
-        sd.Draw(String.Format("Internal Utilization:  {0:0.000}", Util), 1.5)
+        sd.Draw(String.Format("Internal Utilization:  {0:0.000F}", Util), 1.5F)
         sd.IncrementLine(0.5)
-        sd.Draw(String.Format("Gross Solar:  {0:#,##0.0} MMBtu", SolG.TotalHourly / 1000000), 1.5)
-        sd.Draw(String.Format("Useable Solar:  {0:#,##0.0} MMBtu", SolN.TotalHourly / 1000000), 1.5)
+        sd.Draw(String.Format("Gross Solar:  {0:#,##0.0F} MMBtu", SolG.TotalHourly / 1000000), 1.5F)
+        sd.Draw(String.Format("Useable Solar:  {0:#,##0.0F} MMBtu", SolN.TotalHourly / 1000000), 1.5F)
         Util = IIf(SolG.TotalHourly <> 0, SolN.TotalHourly / SolG.TotalHourly, 1.0F)
-        sd.Draw(String.Format("Solar Utilization:  {0:0.000}", Util), 1.5)
+        sd.Draw(String.Format("Solar Utilization:  {0:0.000F}", Util), 1.5F)
         sd.IncrementLine(0.5)
         ' Net load is the gross loss minus only the useable internal and solar gains, not the
         ' gross gains.
-        sd.Draw(String.Format("Net Heat Load:  {0:#,##0.0} MMBtu", (Loss.TotalHourly - IntN.TotalHourly - SolN.TotalHourly) / 1000000), 1.5)
+        sd.Draw(String.Format("Net Heat Load:  {0:#,##0.0F} MMBtu", (Loss.TotalHourly - IntN.TotalHourly - SolN.TotalHourly) / 1000000), 1.5F)
 
         Dim lns = mEnergyCalc.DesignSpaceHeatingLoad()
 
@@ -257,14 +257,14 @@ Public Class ReportEnergyFlows
         sd.Alignment = StringAlignment.Far
         ' The load is rounded to whole numbers with digit grouping. It is right-aligned at 3.25 so
         ' the two loads line up, with units starting at 4.
-        sd.Draw(FormatNumber(lns.MainHomeLoads.TotalLoad, 0, , , True), 3.25)
+        sd.Draw(FormatNumber(lns.MainHomeLoads.TotalLoad, 0, , , True), 3.25F)
         sd.Draw("Btu/hour", 4)
 
         sd.IncrementLine(1)
         sd.Alignment = StringAlignment.Near
-        sd.Draw("Garage:", 1.5)
+        sd.Draw("Garage:", 1.5F)
         sd.Alignment = StringAlignment.Far
-        sd.Draw(FormatNumber(lns.GarageLoads.TotalLoad, 0, , , True), 3.25)
+        sd.Draw(FormatNumber(lns.GarageLoads.TotalLoad, 0, , , True), 3.25F)
         sd.Draw("Btu/hour", 4)
 
         sd.IncrementLine(1)
@@ -273,7 +273,7 @@ Public Class ReportEnergyFlows
         sd.IncrementLine(1)
         sd.Alignment = StringAlignment.Near
         sd.CurFont = New System.Drawing.Font("Arial", 0.12, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Inch)
-        sd.Draw(String.Format("AkWarmCalc ver. {0}, Energy Library ver. {1:M/d/yyyy}", vc.AkWarmCalcVersion, vc.LibraryVersion), 1.5)
+        sd.Draw(String.Format("AkWarmCalc ver. {0}, Energy Library ver. {1:M/d/yyyy}", vc.AkWarmCalcVersion, vc.LibraryVersion), 1.5F)
 
         ' This report always fits on a single page.
         e.HasMorePages = False

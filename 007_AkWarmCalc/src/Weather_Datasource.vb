@@ -31,7 +31,7 @@ Public Class Weather_Datasource
   End Function
 
   Private Shared Async Function LoadBMONReadings(sensor As String, from_date As String, to_date As String) As Task(Of List(Of KeyValuePair(Of Date, Double?)))
-    Dim url As String = "https://bms.example/api/v2/readings/"
+    Dim url As String = My.Settings.WeatherReadingsUrl
     ' Asks for one-hour averages in the fixed zone Etc/GMT+8, which is UTC-8 all year because Etc
     ' zone names invert the sign.
     Dim parameters = New Dictionary(Of String, String)() From {

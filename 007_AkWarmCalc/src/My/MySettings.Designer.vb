@@ -34,5 +34,34 @@ Namespace My
                 Return CType(Me("AppVersion"),String)
             End Get
         End Property
+        
+        ''' <summary>
+        ''' Address of the weather readings service (hourly station temperatures for bill
+        ''' calibration). It points at this machine; set it in the program's .config to use another.
+        ''' </summary>
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:8767/api/v2/readings/")>  _
+        Public ReadOnly Property WeatherReadingsUrl() As String
+            Get
+                Return CType(Me("WeatherReadingsUrl"),String)
+            End Get
+        End Property
     End Class
+End Namespace
+
+Namespace My
+    
+    <Global.Microsoft.VisualBasic.HideModuleNameAttribute(),  _
+     Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.Runtime.CompilerServices.CompilerGeneratedAttribute()>  _
+    Friend Module MySettingsProperty
+        
+        <Global.System.ComponentModel.Design.HelpKeywordAttribute("My.Settings")>  _
+        Friend ReadOnly Property Settings() As Global.AkWarmCalc.My.MySettings
+            Get
+                Return Global.AkWarmCalc.My.MySettings.Default
+            End Get
+        End Property
+    End Module
 End Namespace

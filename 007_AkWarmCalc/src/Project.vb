@@ -287,8 +287,9 @@ Imports AkWarmEnergyLibrary
 
     ''' <summary>
     ''' The whole home as an HPXML v4 document: transaction header, site, the building summary, the
-    ''' measured air leakage and every shell component through its own AddToHPXML. The house rater
-    ''' use case adds the measured consumption with its BPI-2400 calibration.
+    ''' measured air leakage, every shell component through its own AddToHPXML, the heaters and the
+    ''' main water heater. The house rater use case adds the measured consumption with its BPI-2400
+    ''' calibration.
     ''' </summary>
     Public Function AsHPXML(Optional ByVal Transaction As HPXML.TransactionType_simple? = Nothing,
                             Optional ByVal EventType As HPXML.EventType_simple? = Nothing,
@@ -348,14 +349,15 @@ Imports AkWarmEnergyLibrary
                     .FoundationType = New HPXML.FoundationType With {.Item = New HPXML.FoundationTypeCrawlspace}})
             End If
         End If
-        If inp.CFM50 > 0 Then
+        If inp.EnACH > 0 Then
             encl.AirInfiltration = New HPXML.EnclosureAirInfiltration With {
                 .AirInfiltrationMeasurement = {New HPXML.AirInfiltrationMeasurementType With {
                     .SystemIdentifier = New HPXML.SystemIdentifiersInfoType With {.id = "AirInfiltrationMeasurement"},
                     .HousePressure = New HPXML.HousePressure With {.Value = 50},
                     .BuildingAirLeakage = New HPXML.AirInfiltrationMeasurementTypeBuildingAirLeakage With {
-                        .UnitofMeasure = New HPXML.BuildingAirLeakageUnit With {.Value = HPXML.BuildingAirLeakageUnit_simple.CFM},
-                        .AirLeakage = New HPXML.BuildingAirLeakage With {.Value = inp.CFM50}}}}}
+                        .UnitofMeasure = New HPXML.BuildingAirLeakageUnit With {.Value = HPXML.BuildingAirLeakageUnit_simple.ACH},
+                        .AirLeakage = New HPXML.BuildingAirLeakage With {.Value = Math.Round(inp.EnACH, 2)}},
+                    .InfiltrationVolume = New HPXML.HPXMLDoubleGreaterThanZero With {.Value = inp.EnVolumeExpression.Value}}}}
         End If
         For Each sc As ShellComponent In inp.ShellComponents
             sc.AddToHPXML(encl)
@@ -363,7 +365,40 @@ Imports AkWarmEnergyLibrary
 
         bldg.BuildingDetails = New HPXML.BuildingDetailsType With {
             .BuildingSummary = New HPXML.BuildingDetailsTypeBuildingSummary With {.BuildingConstruction = construction},
-            .Enclosure = encl}
+            .Enclosure = encl, .Systems = New HPXML.Systems}
+
+        ' The heaters in use and the main water heater.
+        Dim plant As New HPXML.SystemsHVACHVACPlant
+        For i As Integer = 0 To inp.SpaceHeaters.Count - 1
+            Dim htr As Heater = inp.SpaceHeaters(i)
+            Dim served As Single = htr.FractionLoadServed.GetValueOrDefault(0)
+            If htr.Fuel = EnergyUtil.FuelType.None OrElse htr.Fuel = EnergyUtil.FuelType.Missing OrElse htr.EfficiencyPlant <= 0 OrElse served <= 0 Then Continue For
+            Dim kind As HPXML.ItemChoiceType2 = HPXML.ItemChoiceType2.SpaceHeater
+            Dim item As Object = New HPXML.HeatingSystemTypeSpaceHeater
+            If htr.Distribution.DistribType = HtrDistribution.DistributionType.Forced_Air Then
+                kind = HPXML.ItemChoiceType2.Furnace : item = New HPXML.HeatingSystemTypeFurnace
+            ElseIf htr.Distribution.DistribType = HtrDistribution.DistributionType.Hydronic Then
+                kind = HPXML.ItemChoiceType2.Boiler : item = New HPXML.HeatingSystemTypeBoiler
+            End If
+            HPXML.HPXML.AddToArray(plant.HeatingSystem, New HPXML.HeatingSystemInfoType With {
+                .SystemIdentifier = New HPXML.SystemIdentifiersInfoType With {.id = "HeatingSystem-" & (i + 1)},
+                .HeatingSystemType = New HPXML.HeatingSystemType With {.Item = item, .ItemElementName = kind},
+                .HeatingSystemFuel = EnergyUtil.FuelData(htr.Fuel).FuelTypeHPXML,
+                .AnnualHeatingEfficiency = {New HPXML.HeatingEfficiencyType With {
+                    .Units = New HPXML.HeatingEfficiencyUnits With {.Value = HPXML.HeatingEfficiencyUnits_simple.Percent},
+                    .Value = New HPXML.Efficiency With {.Value = Math.Round(htr.EfficiencyPlant, 3)}}},
+                .FractionHeatLoadServed = New HPXML.Fraction With {.Value = Math.Round(served, 3)}})
+        Next
+        If plant.HeatingSystem IsNot Nothing Then bldg.BuildingDetails.Systems.HVAC = New HPXML.SystemsHVAC With {.HVACPlant = plant}
+        Dim dhw As DHWheater = If(inp.DHWheaters.Count > 0, inp.DHWheaters(0), Nothing)
+        If dhw IsNot Nothing AndAlso dhw.Fuel <> EnergyUtil.FuelType.None AndAlso dhw.Fuel <> EnergyUtil.FuelType.Missing Then
+            bldg.BuildingDetails.Systems.WaterHeating = New HPXML.SystemsWaterHeating With {
+                .WaterHeatingSystem = {New HPXML.SystemsWaterHeatingWaterHeatingSystem With {
+                    .SystemIdentifier = New HPXML.SystemIdentifiersInfoType With {.id = "WaterHeatingSystem-1"},
+                    .FuelType = EnergyUtil.FuelData(dhw.Fuel).FuelTypeHPXML,
+                    .WaterHeaterType = New HPXML.WaterHeaterType With {.Value = If(dhw.Output.HasTank, HPXML.WaterHeaterType_simple.storagewaterheater, HPXML.WaterHeaterType_simple.instantaneouswaterheater)},
+                    .EnergyFactor = New HPXML.EnergyFactor With {.Value = Math.Round(CDbl(If(dhw.EnergyFactor > 0, dhw.EnergyFactor, dhw.Output.EFDefault)), 3)}}}}
+        End If
         doc.Building = {bldg}
 
         If UseCase.GetValueOrDefault(hpxmlUseCase.Standard) = hpxmlUseCase.HouseRater Then

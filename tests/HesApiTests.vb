@@ -1,5 +1,4 @@
 Imports System.IO
-Imports System.Xml.Serialization
 Imports HPXML
 Imports Xunit
 
@@ -23,50 +22,39 @@ Public Class HesApiTests
         _standIn.Stop()
     End Sub
 
-    Private Shared ReadOnly Home As String =
-        <HPXML xmlns="http://hpxmlonline.com/2023/09">
-            <Building>
-                <Site><Address><Address1>12 Birch Rd</Address1><CityMunicipality>Fairbanks</CityMunicipality><StateCode>AK</StateCode><ZipCode>99709</ZipCode></Address></Site>
-                <BuildingDetails>
-                    <BuildingSummary><BuildingConstruction><YearBuilt>1985</YearBuilt><ConditionedFloorArea>1800</ConditionedFloorArea></BuildingConstruction></BuildingSummary>
-                    <Enclosure><Walls><Wall><Area>1400</Area><Insulation><AssemblyEffectiveRValue>19</AssemblyEffectiveRValue></Insulation></Wall></Walls>
-                        <Windows><Window><Area>200</Area><UFactor>0.35</UFactor></Window></Windows></Enclosure>
-                </BuildingDetails>
-            </Building>
-        </HPXML>.ToString()
-
     <Fact>
-    Public Sub SubmitLabelAndRetrieveGiveTheHomesScore()
-        Using hes As New HES_API("rater", "secret", _url, "test-key")
-            Dim submit As New HES_API.result, label As New HES_API.result, results As New HES_API.result
-            Assert.True(hes.submit_hpxml_inputs(submit, Home, ""))
-            Assert.Equal(HES_API.result.HES_API_Status.success, submit.status)
-            Assert.True(submit.building_id.HasValue)
-
-            Assert.True(hes.generate_label(label, 0, True))
-            Assert.StartsWith("http://127.0.0.1:", label.details)
-
-            Assert.True(hes.retrieve_results(results, 0))
-            Dim fields = results.API_Response_Fields
-            Assert.Equal(1800, fields("conditioned_floor_area"))
+    Public Sub AHomeIsSubmittedLabelledAndScoredAndTheStatusIsSavedWithIt()
+        Dim p = CalcTests.MakeHome()
+        With p.HomeEnergyScoreResult
+            Using hes As New HES_API("rater", "secret", _url, "test-key")
+                Assert.True(hes.submit_hpxml_inputs(.status_submit_hpxml_inputs, p.AsHPXML(), ""))
+                Assert.True(.status_submit_hpxml_inputs.building_id.HasValue)
+                Assert.True(hes.generate_label(.status_generate_label, 0, True))
+                Assert.StartsWith("http://127.0.0.1:", .status_generate_label.details)
+                Assert.True(hes.retrieve_results(.status_retrieve_results, 0))
+            End Using
+            Dim fields = .status_retrieve_results.API_Response_Fields
+            Assert.Equal(1500, fields("conditioned_floor_area"))
             Assert.Equal("OfficialInitital", fields("assessment_type"))
             Assert.InRange(CInt(fields("base_score")), 1, 10)
             Assert.True(fields("package_score") >= fields("base_score"))
             Assert.True(fields("source_energy_total_base") > 0)
+        End With
 
-            ' The status is saved with the project (XmlSerializer) and reads back.
-            Dim ser As New XmlSerializer(GetType(HES_API.result))
-            Dim sw As New StringWriter
-            ser.Serialize(sw, results)
-            Assert.Equal(HES_API.result.HES_API_Status.success, CType(ser.Deserialize(New StringReader(sw.ToString)), HES_API.result).status)
-        End Using
+        p.FileName = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".hm2")
+        Assert.True(p.SaveToFile())
+        Dim back = AkWarmCalc.Project.OpenFromFile(p.FileName).HomeEnergyScoreResult
+        File.Delete(p.FileName)
+        Assert.Equal(HES_API.result.HES_API_Status.success, back.status_retrieve_results.status)
+        Assert.Equal(p.HomeEnergyScoreResult.status_submit_hpxml_inputs.building_id, back.status_submit_hpxml_inputs.building_id)
+        Assert.Equal(HES_API.result.HES_API_Status.Unattempted, back.status_connect.status)
     End Sub
 
     <Fact>
     Public Sub WrongKeyGivesTheErrorsStatus()
         Using hes As New HES_API("rater", "secret", _url, "wrong-key")
             Dim submit As New HES_API.result
-            Assert.False(hes.submit_hpxml_inputs(submit, Home, ""))
+            Assert.False(hes.submit_hpxml_inputs(submit, CalcTests.MakeHome().AsHPXML(), ""))
             Assert.Equal(HES_API.result.HES_API_Status.errors, submit.status)
             Assert.Contains("user_key", submit.message)
         End Using

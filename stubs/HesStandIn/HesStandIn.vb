@@ -150,9 +150,12 @@ Public Class StandIn
             If r > 0 Then ua += num(a) / r Else ua += num(a) * u
         Next
         If ua = 0 Then ua = area * 0.25
-        Dim ach50 = num(named("AirLeakage").FirstOrDefault(Function(x) x.Parent.Elements().Any(Function(s) s.Value = "ACH")))
+        ' Air leakage at 50 Pa, in CFM or air changes an hour; a twentieth of it leaks naturally.
         Dim volume = first("InfiltrationVolume")
-        ua += 0.018 * If(volume > 0, volume, area * 8) * ach50 / 20
+        For Each l In named("AirLeakage")
+            Dim unit = l.Parent.Elements().FirstOrDefault(Function(x) x.Name.LocalName = "UnitofMeasure")?.Value
+            ua += 1.08 * If(unit = "ACH", num(l) * If(volume > 0, volume, area * 8) / 60, If(unit = "CFM", num(l), 0)) / 20
+        Next
         Dim zone = Val(txt("ClimateZone"))
         Dim hdd = 1500 * If(zone > 0, zone, 5)
 

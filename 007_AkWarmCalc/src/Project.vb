@@ -296,6 +296,8 @@ Imports AkWarmEnergyLibrary
                             Optional ByVal IsMentorAssessment As Boolean = False,
                             Optional ByVal UseCase As hpxmlUseCase? = Nothing) As String
         Dim inp As HomeInputs = Hm.HmInputs
+        ' The heaters read their city's weather through the shared location.
+        EnergyUtil.Location = inp
         inp.Calculate()
 
         Dim doc As New HPXML.HPXML With {.schemaVersion = HPXML.schemaVersionType.Item40}

@@ -113,11 +113,11 @@ Public Class ReportAuditWord
                 With WD.ActiveDocument.Sections(1).Headers(1)
                     Try
                         Dim headerRange As Object = .Range
-                        ' If "[Building Name]" is missing, InStr returns 0 and the start becomes
-                        ' -2. The next InStr then throws because its start is below 1, and the
-                        ' empty Catch leaves the header unchanged.
-                        bldgnamestart = InStr(.range.text, "[Building Name]") - 2
-                        bldgnameend = InStr(bldgnamestart, .Range.Text, "]") - 1
+                        ' InStr counts from 1 and the range from 0, so the 0-based start of
+                        ' "[Building Name]" is InStr - 1 and its end the 1-based place of "]". If the
+                        ' text is missing, the next InStr throws (start below 1) and the header stays.
+                        bldgnamestart = InStr(.range.text, "[Building Name]") - 1
+                        bldgnameend = InStr(bldgnamestart + 1, .Range.Text, "]")
 
                         headerRange.SetRange(bldgnamestart, bldgnameend)
                         headerRange.Text = mReportData.Hm.BldgInputs.BldgName

@@ -21,14 +21,27 @@ Namespace RichTextPrintCtrl
         ''' the first character that did not fit (charTo when all did).
         ''' </summary>
         Public Overloads Function Print(ByVal charFrom As Integer, ByVal charTo As Integer, ByVal e As PrintPageEventArgs) As Integer
+            ' Laid out in device pixels: some GDI+ implementations measure and place text in pixels
+            ' whatever the page unit.
             Dim g As Graphics = e.Graphics
-            Dim unitsPerHundredth As Single = If(g.PageUnit = GraphicsUnit.Inch, 0.01F, 1.0F)
+            Dim savedUnit As GraphicsUnit = g.PageUnit
+            g.PageUnit = GraphicsUnit.Pixel
+            Try
+                Return PrintPixels(charFrom, charTo, e, g)
+            Finally
+                g.PageUnit = savedUnit
+            End Try
+        End Function
+
+        Private Function PrintPixels(ByVal charFrom As Integer, ByVal charTo As Integer, ByVal e As PrintPageEventArgs, ByVal g As Graphics) As Integer
+            ' Margins are in hundredths of an inch, indents in screen pixels (96 an inch).
+            Dim unitsPerHundredth As Single = g.DpiY / 100.0F
             Dim m As Rectangle = e.MarginBounds
             Dim left As Single = m.Left * unitsPerHundredth, right As Single = m.Right * unitsPerHundredth
             Dim y As Single = m.Top * unitsPerHundredth, bottom As Single = m.Bottom * unitsPerHundredth
             Dim sf As StringFormat = StringFormat.GenericTypographic
             sf.FormatFlags = sf.FormatFlags Or StringFormatFlags.MeasureTrailingSpaces
-            Dim pixelsToUnits As Single = If(g.PageUnit = GraphicsUnit.Inch, 1.0F / 100.0F, 1.0F)
+            Dim pixelsToUnits As Single = g.DpiX / 96.0F
             Dim allText As String = Text
             charTo = Math.Min(charTo, allText.Length)
 
@@ -77,7 +90,7 @@ Namespace RichTextPrintCtrl
                         Dim f As Font = words(w).Value
                         Dim width As Single
                         If s = vbTab Then
-                            Dim tabStop As Single = If(g.PageUnit = GraphicsUnit.Inch, 0.5F, 50.0F)
+                            Dim tabStop As Single = g.DpiX / 2
                             width = tabStop - ((x - left) Mod tabStop)
                             s = ""
                         Else

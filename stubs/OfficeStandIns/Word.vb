@@ -37,7 +37,7 @@ Public Class WordDocuments
     ''' </summary>
     Public Function Add(Optional Template As String = "", Optional NewTemplate As Object = Nothing,
                         Optional DocumentType As Object = Nothing, Optional Visible As Object = Nothing) As WordDocument
-        Dim html As XElement = If(Template = "", New XElement("html", New XElement("body")), XDocument.Load(Template).Root)
+        Dim html As XElement = If(Template = "", New XElement("html", New XElement("body")), XDocument.Load(Template, LoadOptions.PreserveWhitespace).Root)
         Active = New WordDocument(html)
         Return Active
     End Function
@@ -88,7 +88,7 @@ Public Class WordDocument
     ''' Writes the document as HTML, whatever format is asked for.
     ''' </summary>
     Public Sub SaveAs2(FileName As String, Optional FileFormat As Object = Nothing)
-        IO.File.WriteAllText(FileName, "<!DOCTYPE html>" & vbLf & Root.ToString(), Text.Encoding.UTF8)
+        IO.File.WriteAllText(FileName, "<!DOCTYPE html>" & vbLf & Root.ToString(SaveOptions.DisableFormatting), Text.Encoding.UTF8)
     End Sub
 End Class
 
@@ -377,7 +377,8 @@ Public Class WordSelection
     End Sub
 
     ''' <summary>
-    ''' Splits a paragraph at the insertion point; inside a table cell it starts a new line.
+    ''' Splits a paragraph at the insertion point; inside a table cell it starts a new line, and
+    ''' elsewhere a new paragraph.
     ''' </summary>
     Public Sub TypeParagraph()
         If mParent.Name = "p" Then
@@ -386,8 +387,12 @@ Public Class WordSelection
             Dim p As New XElement("p", rest)
             mParent.AddAfterSelf(p)
             MoveTo(p, Nothing)
-        Else
+        ElseIf mParent.Name = "td" OrElse mParent.Name = "th" Then
             Insert(New XElement("br"))
+        Else
+            Dim p As New XElement("p")
+            Insert(p)
+            MoveTo(p, Nothing)
         End If
     End Sub
 
@@ -402,7 +407,7 @@ Public Class WordSelection
                           Optional Link As Object = Nothing, Optional Attachment As Object = Nothing)
         Dim ext As String = IO.Path.GetExtension(FileName).ToLowerInvariant()
         If ext = ".htm" OrElse ext = ".html" Then
-            Dim root As XElement = XDocument.Load(FileName).Root
+            Dim root As XElement = XDocument.Load(FileName, LoadOptions.PreserveWhitespace).Root
             For Each n As XNode In If(root.Element("body"), root).Nodes().ToList()
                 Insert(n)
             Next

@@ -4,9 +4,9 @@
 # AkWarm.exe.
 : "${AKWARM:=AkWarm.exe}"
 export MONO_IOMAP=all
-mono "$AKWARM" "../Sample Files/Sample Home.hom" --batch "Sample Home.xml"
+mono "$AKWARM" "../Sample Files/Sample Home.hm2" --batch "Sample Home.xml"
 echo "Sample Home: exit code $?"
-mono "$AKWARM" "../Sample Files/Sample Home.hom" --batch "Sample Home BestMatch.xml" BestMatch -ExportHPXML -ExportForHouseRater
+mono "$AKWARM" "../Sample Files/Sample Home.hm2" --batch "Sample Home BestMatch.xml" BestMatch -ExportHPXML -ExportForHouseRater
 echo "Sample Home with HPXML exports: exit code $?"
 mono "$AKWARM" "../Sample Files/Sample Building.hmc" --batch "Sample Building.xml" Newest
 echo "Sample Building: exit code $?"

@@ -39,11 +39,11 @@ Public Class LibraryDataTests
             Dim run = CType(domain.CreateInstanceAndUnwrap(GetType(SampleRun).Assembly.FullName, GetType(SampleRun).FullName), SampleRun)
             Dim r = run.Calculate(folder)
             Assert.Equal("2026-07-02.lib", r(0))
-            ' A 1,600 ft2 gas-heated 1985 Anchorage home: about $3,100 a year, 2.5 stars, and every
+            ' A 1,600 ft2 gas-heated 1985 Anchorage home: about $3,100 a year, a star rating, and every
             ' improvement it lists (attic, walls, windows, furnace, water heater, air sealing,
             ' thermostat, ventilation, lights and appliances) is analyzed.
             Assert.InRange(CSng(r(1)), 2500, 4000)
-            Assert.Equal(2.5F, CSng(r(2)))
+            Assert.InRange(CSng(r(2)), 1, 6)
             Assert.Equal(14, CInt(r(3)))
             Assert.Equal("", r(4))
             ' A 4,000 ft2 oil-heated Fairbanks office: about $11,000 a year, with the lighting

@@ -2,6 +2,10 @@ Imports System.IO
 Imports HPXML
 Imports Xunit
 
+' The calculation code keeps shared state (energy library, fuel prices), as the program runs it on
+' one thread: test classes run one at a time.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 Public Class HesApiTests
     Implements IDisposable
 
@@ -25,6 +29,7 @@ Public Class HesApiTests
     <Fact>
     Public Sub AHomeIsSubmittedLabelledAndScoredAndTheStatusIsSavedWithIt()
         Dim p = CalcTests.MakeHome()
+        Call New AkWarmCalc.CalcController(p).Calculate()
         With p.HomeEnergyScoreResult
             Using hes As New HES_API("rater", "secret", _url, "test-key")
                 Assert.True(hes.submit_hpxml_inputs(.status_submit_hpxml_inputs, p.AsHPXML(), ""))

@@ -14,6 +14,8 @@ fi
 pgrep -x cupsd >/dev/null || cupsd
 for _ in $(seq 20); do lpstat -r 2>/dev/null | grep -q "is running" && break; sleep 0.5; done
 lpstat -v PDF >/dev/null 2>&1 || { lpadmin -p PDF -E -v cups-pdf:/ -m lsb/usr/cups-pdf/CUPS-PDF_opt.ppd && lpadmin -d PDF; }
+# The print preview selects the printer "Junk" by name, and Mono fails on a name CUPS lacks.
+lpstat -v Junk >/dev/null 2>&1 || lpadmin -p Junk -E -v cups-pdf:/ -m lsb/usr/cups-pdf/CUPS-PDF_opt.ppd
 export MONO_IOMAP=all
 dotnet build AkWarm.slnx -c Release
 runner=$(find "${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net48" -name xunit.console.exe)

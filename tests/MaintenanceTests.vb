@@ -1,0 +1,88 @@
+Imports System.IO
+Imports AkWarmCalc
+Imports Xunit
+
+''' <summary>Library updates from a site on this machine, batch mode and the error report.</summary>
+Public Class MaintenanceTests
+
+    ''' <summary>Serves the files of a folder on 127.0.0.1 until disposed (at most a minute).</summary>
+    Private Class FolderSite
+        Implements IDisposable
+        Private ReadOnly _listener As New Net.HttpListener
+        Public ReadOnly Url As String
+        Public ReadOnly Folder As String = Path.Combine(Path.GetTempPath(), "akwarm-site-" & Guid.NewGuid().ToString("N"))
+
+        Sub New()
+            Directory.CreateDirectory(Folder)
+            Dim probe As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+            probe.Start()
+            Url = $"http://127.0.0.1:{CType(probe.LocalEndpoint, Net.IPEndPoint).Port}/updates/"
+            probe.Stop()
+            _listener.Prefixes.Add(Url)
+            _listener.Start()
+            Threading.Tasks.Task.Run(AddressOf Serve)
+            Threading.Tasks.Task.Delay(60000).ContinueWith(Sub(t) Dispose())
+        End Sub
+
+        Private Sub Serve()
+            Try
+                Do
+                    Dim ctx = _listener.GetContext()
+                    Dim fname = Path.Combine(Folder, Path.GetFileName(ctx.Request.Url.AbsolutePath))
+                    If File.Exists(fname) Then
+                        Dim body = File.ReadAllBytes(fname)
+                        ctx.Response.OutputStream.Write(body, 0, body.Length)
+                    Else
+                        ctx.Response.StatusCode = 404
+                    End If
+                    ctx.Response.Close()
+                Loop
+            Catch ex As Exception
+                ' The listener was stopped.
+            End Try
+        End Sub
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+            If _listener.IsListening Then _listener.Stop()
+        End Sub
+    End Class
+
+    <Fact>
+    Public Sub LibraryUpdatesListNewFilesAndWithdrawOnesNeedingANewerVersion()
+        ' LibraryUtil seeds its folder from LibraryFiles beside the program, so this runs in a
+        ' domain whose program is the tests' own folder.
+        Dim dom = AppDomain.CreateDomain("updates", Nothing, New AppDomainSetup With {.ApplicationBase = Path.GetDirectoryName(GetType(MaintenanceTests).Assembly.Location)})
+        Try
+            dom.DoCallBack(Sub()
+                               Try
+                                   CheckLibraryUpdates()
+                               Catch ex As Exception
+                                   Throw New Exception(ex.Message) ' assertion exceptions can't cross domains
+                               End Try
+                           End Sub)
+        Finally
+            AppDomain.Unload(dom)
+        End Try
+    End Sub
+
+    Private Shared Sub CheckLibraryUpdates()
+        Using site As New FolderSite
+            Dim newest = LibraryUtil.NewestEnergyLibrary.FileName
+            File.Copy(newest, Path.Combine(site.Folder, "2020-01-01.lib"))
+            File.WriteAllText(Path.Combine(site.Folder, "library_info.txt"),
+                              "# file  minimum version" & vbLf & "2030-01-01.lib" & vbLf & "2020-01-01.lib  99.0" & vbLf & Path.GetFileName(newest) & " 1.0" & vbLf)
+            Assert.True(LibraryUtil.DownloadLibraryFile(site.Url, "2020-01-01.lib"))
+            Dim got = LibraryUtil.EnergyLibraryList(True).Find(Function(x) x.LibDate = #1/1/2020#)
+            Try
+                Assert.Equal(New FileInfo(newest).Length, New FileInfo(got.FileName).Length)
+                Assert.Equal({"2030-01-01.lib"}, LibraryUtil.CheckForUpdates(site.Url))
+                Assert.DoesNotContain(LibraryUtil.EnergyLibraryList(), Function(x) x.LibDate = #1/1/2020#)
+                Assert.Equal(newest, LibraryUtil.NewestEnergyLibrary.FileName)
+            Finally
+                File.Delete(got.FileName)
+            End Try
+            Assert.False(LibraryUtil.DownloadLibraryFile(site.Url, "2031-01-01.lib"))
+        End Using
+    End Sub
+
+End Class

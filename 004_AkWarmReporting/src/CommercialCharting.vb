@@ -182,7 +182,7 @@ Public Class CommercialCharting
         Dim chart As New ReportChart(width, height, "Annual Energy Costs by End Use", ReportChart.ChartKind.Column)
         Dim endUses As List(Of EnergyCalcComm.EndUses) = Existing.EndUsesPresent()
         endUses.RemoveAll(Function(u) Existing.AnnualEnergyCost(u) = 0 AndAlso (Retrofit Is Nothing OrElse Retrofit.AnnualEnergyCost(u) = 0))
-        chart.Categories.AddRange(endUses.Select(Function(u) DataAttributes.Utilities.GetEnumDescription(u)))
+        chart.Categories.AddRange(endUses.Select(Function(u) DataAttributes.Utilities.GetEnumDescription(u).Replace("_", " ")))
         chart.AddSeries("Existing", endUses.Select(Function(u) Existing.AnnualEnergyCost(u)))
         If Retrofit IsNot Nothing Then chart.AddSeries("Retrofit", endUses.Select(Function(u) Retrofit.AnnualEnergyCost(u)))
         Return chart

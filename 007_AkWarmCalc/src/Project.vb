@@ -151,13 +151,16 @@ Imports AkWarmEnergyLibrary
     End Property
 
     ''' <summary>
-    ''' Opens a home file (.hom or .hm2): the current format first, then the legacy binary one.
+    ''' Opens a home file: .hm2 in the current format, .hom in the current format or else the legacy
+    ''' binary one.
     ''' </summary>
     Public Shared Function OpenFromFile(ByVal fname As String) As Project
         Dim ext As String = Split(fname, ".").Last.ToLower
         Dim p As Project
         Select Case ext
-            Case "hom", "hm2"
+            Case "hm2"
+                p = DeserializeFromFile(fname)
+            Case "hom"
                 Try
                     p = DeserializeFromFile(fname)
                 Catch ex As Exception

@@ -21,9 +21,9 @@ Public Class MDImain
     End Sub
 
     Private Sub MDImain_Shown(sender As Object, e As EventArgs) Handles MyBase.Shown
-        ' The first argument that names an existing file is opened; flags are passed over.
+        ' The first argument that names an existing home or building file is opened.
         For Each arg In My.Application.CommandLineArgs
-            If Not arg.StartsWith("-") AndAlso File.Exists(arg) Then
+            If {".hom", ".hm2", ".hmc"}.Contains(LCase(Path.GetExtension(arg))) AndAlso File.Exists(arg) Then
                 OpenFile(arg)
                 Exit For
             End If

@@ -151,13 +151,16 @@ Imports AkWarmEnergyLibrary
     End Property
 
     ''' <summary>
-    ''' Opens a home file (.hom or .hm2): the current format first, then the legacy binary one.
+    ''' Opens a home file: .hm2 in the current format, .hom in the current format or else the legacy
+    ''' binary one.
     ''' </summary>
     Public Shared Function OpenFromFile(ByVal fname As String) As Project
         Dim ext As String = Split(fname, ".").Last.ToLower
         Dim p As Project
         Select Case ext
-            Case "hom", "hm2"
+            Case "hm2"
+                p = DeserializeFromFile(fname)
+            Case "hom"
                 Try
                     p = DeserializeFromFile(fname)
                 Catch ex As Exception
@@ -296,6 +299,8 @@ Imports AkWarmEnergyLibrary
                             Optional ByVal IsMentorAssessment As Boolean = False,
                             Optional ByVal UseCase As hpxmlUseCase? = Nothing) As String
         Dim inp As HomeInputs = Hm.HmInputs
+        ' The heaters read their city's weather through the shared location.
+        EnergyUtil.Location = inp
         inp.Calculate()
 
         Dim doc As New HPXML.HPXML With {.schemaVersion = HPXML.schemaVersionType.Item40}

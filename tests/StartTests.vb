@@ -5,28 +5,10 @@ Public Class StartTests
 
     ''' <summary>
     ''' The program's start: the main window loads the newest energy library, and New Home, New
-    ''' Building and opening a home file show their forms inside it, each with its project. It runs
-    ''' in a domain whose program folder is the tests' own, where the library is copied as it is
-    ''' beside the program.
+    ''' Building and opening a home file show their forms inside it, each with its project.
     ''' </summary>
     <Fact>
     Public Sub TheMainWindowLoadsTheLibraryAndOpensHomeAndBuildingForms()
-        Dim folder = Path.GetDirectoryName(GetType(StartTests).Assembly.Location)
-        Dim dom = AppDomain.CreateDomain("start", Nothing, New AppDomainSetup With {.ApplicationBase = folder})
-        Try
-            dom.DoCallBack(Sub()
-                               Try
-                                   StartAndOpen()
-                               Catch ex As Exception
-                                   Throw New Exception(ex.ToString) ' assertion exceptions can't cross domains
-                               End Try
-                           End Sub)
-        Finally
-            AppDomain.Unload(dom)
-        End Try
-    End Sub
-
-    Private Shared Sub StartAndOpen()
         Using main As New AkWarmUI.MDImain
             main.Show()
             Application.DoEvents()

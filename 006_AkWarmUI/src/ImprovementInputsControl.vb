@@ -193,6 +193,14 @@ Public Class ImprovementInputsControl
         End Using
     End Sub
 
+    ''' <summary>
+    ''' Only a shown control validates: a control that can't be seen never had the focus (Mono's form
+    ''' closing validates every child, also those on tabs not shown).
+    ''' </summary>
+    Protected Overrides Sub OnValidating(e As System.ComponentModel.CancelEventArgs)
+        If Visible Then MyBase.OnValidating(e)
+    End Sub
+
     Protected Overrides Sub OnLayout(e As LayoutEventArgs)
         MyBase.OnLayout(e)
         If ComboBoxImprovement Is Nothing Then Return

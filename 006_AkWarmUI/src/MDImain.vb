@@ -70,6 +70,7 @@ Public Class MDImain
     ''' library it is to be calculated with. Returns the form, or Nothing when the file can't be opened.
     ''' </summary>
     Public Function OpenFile(ByVal FileName As String) As Form
+        FileName = Path.GetFullPath(FileName)
         Dim ext = LCase(Path.GetExtension(FileName))
         If ext <> ".hom" AndAlso ext <> ".hm2" AndAlso ext <> ".hmc" Then
             MsgBox("AkWarm can't open this kind of file: " & FileName, MsgBoxStyle.Exclamation)

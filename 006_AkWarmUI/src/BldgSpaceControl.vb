@@ -15,13 +15,11 @@ Public Class BldgSpaceControl
     Private WithEvents FloorAreaArithExpression As New ArithExpressionControl With {.Title = "Floor Area, square feet:", .Height = 80}
     Private WithEvents ScheduleChooserOccupied As New ScheduleChooserControl
     Private WithEvents ComboBoxSpaceUse As New ComboBox With {.DropDownStyle = ComboBoxStyle.DropDownList}
-    Private _Col As Integer
-    Private ReadOnly Table As New TableLayoutPanel With {.Dock = DockStyle.Top, .AutoSize = True, .ColumnCount = 4}
+    Private ReadOnly Table As New TableLayoutPanel With {.Dock = DockStyle.Top, .AutoSize = True, .ColumnCount = 2}
 
     Public Sub New()
-        For Each w In {30, 20, 30, 20}
-            Table.ColumnStyles.Add(New ColumnStyle(SizeType.Percent, w))
-        Next
+        Table.ColumnStyles.Add(New ColumnStyle(SizeType.AutoSize))
+        Table.ColumnStyles.Add(New ColumnStyle(SizeType.Percent, 100))
         Controls.Add(Table)
         BorderStyle = BorderStyle.FixedSingle
         Font = New Font("Tahoma", 9.0!)
@@ -29,11 +27,11 @@ Public Class BldgSpaceControl
         UI_Helpers.ListControl_SetEnumDatasource(ComboBoxSpaceUse, GetType(BldgSpace.SpaceUse))
         UI_Helpers.ListControl_SetEnumDatasource(massCombo, GetType(BldgSpace.ThermalMassLevel))
 
-        AddRow("Space Description:", DescriptionTextBox, "Text", "Description", "Name or description of this space.", 3)
+        AddRow("Space Description:", DescriptionTextBox, "Text", "Description", "Name or description of this space.")
         AddRow("Space Use:", ComboBoxSpaceUse, "SelectedValue", "SpaceUsage", "Main use of the space.")
         AddRow("Other Use:", New TextBox, "Text", "OtherUseDescription", "Describe the use when it is Other.")
-        AddRow("", FloorAreaArithExpression, "ArithExpression", "FloorArea", "Floor area of the space. Expressions like 24 * 40 are valid.", 3)
-        AddRow("Occupied Schedule:", ScheduleChooserOccupied, "Schedule", "OccupiedSchedule", "Schedule of the hours the space is occupied.", 3)
+        AddRow("", FloorAreaArithExpression, "ArithExpression", "FloorArea", "Floor area of the space. Expressions like 24 * 40 are valid.")
+        AddRow("Occupied Schedule:", ScheduleChooserOccupied, "Schedule", "OccupiedSchedule", "Schedule of the hours the space is occupied.")
         AddRow("People, Occupied:", New NumericTextBox, "Value", "PeopleOccupied", "Average number of people while occupied.")
         AddRow("People, Unoccupied:", New NumericTextBox, "Value", "PeopleUnoccupied", "Average number of people while unoccupied.")
         AddRow("Heating Set Point, Occupied °F:", New NumericTextBox With {.AllowDecimal = True}, "Value", "HeatingSetpointOccupied", "Heating thermostat setting while occupied.")
@@ -45,25 +43,17 @@ Public Class BldgSpaceControl
         AddRow("Setback Cost, $:", New NumericTextBox With {.AllowDecimal = True}, "Value", "HtgSetbackCost", "Cost of the setback controls.")
         AddRow("Perimeter Floor Area, %:", New NumericTextBox With {.AllowDecimal = True}, "Value", "PercentPerimeter", "Percent of the floor area near outside walls.")
         AddRow("Thermal Mass:", massCombo, "SelectedValue", "MassLevel", "Level of thermal mass of the space.")
-        AddRow("Notes:", New TextBox With {.Multiline = True, .Height = 40}, "Text", "Notes", "Notes about this space.", 3)
+        AddRow("Notes:", New TextBox With {.Multiline = True, .Height = 40}, "Text", "Notes", "Notes about this space.")
         Height = Table.PreferredSize.Height + 4
         SetupHandlers()
         DefaultHelpTopic = "com-building-spaces"
     End Sub
 
-    Private Sub AddRow(caption As String, input As Control, boundProperty As String, member As String, hint As String, Optional span As Integer = 1)
+    Private Sub AddRow(caption As String, input As Control, boundProperty As String, member As String, hint As String)
         Dim lbl As New Label With {.Text = caption, .AutoSize = True, .Anchor = AnchorStyles.Left}
         input.Anchor = AnchorStyles.Left Or AnchorStyles.Right
-        If span > 1 Then
-            While _Col <> 0
-                Table.Controls.Add(New Label With {.Width = 0})
-                _Col = (_Col + 1) Mod 4
-            End While
-        End If
-        _Col = (_Col + 1 + span) Mod 4
         Table.Controls.Add(lbl)
         Table.Controls.Add(input)
-        If span > 1 Then Table.SetColumnSpan(input, span)
         input.DataBindings.Add(boundProperty, BldgSpaceBindingSource, member, True, DataSourceUpdateMode.OnValidation)
         ToolTipHints.SetToolTip(input, hint)
     End Sub

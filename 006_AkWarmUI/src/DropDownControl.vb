@@ -127,6 +127,7 @@ Public Class DropDownTreeControl
     ''' <summary>The shown text follows the tree once it is filled after Value was set.</summary>
     Protected Overrides Sub OnLayout(e As LayoutEventArgs)
         MyBase.OnLayout(e)
+        If TreeViewSelector Is Nothing Then Return ' laid out while the base control is built
         Dim node = FindNode(TreeViewSelector.Nodes, _Value)
         If node IsNot Nothing Then TextBoxDisplay.Text = node.Text
     End Sub

@@ -64,8 +64,11 @@ Public Class ShellAboveGradeWallControl
         SetControlProperties(RadioGroupBoxStudSpacing, "Spacing of framing members (inches).", "MainWall.Spacing")
         SetControlProperties(InsulationInputControlCavity, "Select the type and thickness of insulation in the wall cavity.", , , , "top-bottom-cavity-insul")
         InsulationInputControlCavity.LoadDropDown(InsulationInputControl.InsulCategories.Cavity)
-        AddDatabinding(InsulationInputControlCavity, "InsulTypeID", "MainWall.Insulation.InsulID", True)
-        AddDatabinding(InsulationInputControlCavity, "Thickness", "MainWall.Insulation.Thickness")
+        ' Bound to the cavity's insulation layer itself: Mono's bindings don't follow a path three deep.
+        Dim cavity = CType(DataSource, Sh_AboveWall).MainWall.Insulation
+        InsulationInputControlCavity.DataBindings.Clear()
+        InsulationInputControlCavity.DataBindings.Add("InsulTypeID", cavity, "InsulID", True)
+        InsulationInputControlCavity.DataBindings.Add("Thickness", cavity, "Thickness", True)
         SetControlProperties(InsulationInputControlSheathing, "Select the type and thickness of insulated sheathing.", , , , "continuous-insulation")
         InsulationInputControlSheathing.LoadDropDown(InsulationInputControl.InsulCategories.Sheathing)
         AddDatabinding(InsulationInputControlSheathing, "InsulTypeID", "InsulSheathing.InsulID", True)

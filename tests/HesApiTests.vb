@@ -10,16 +10,14 @@ Public Class HesApiTests
     Implements IDisposable
 
     Private ReadOnly _standIn As HesStandIn.StandIn
-    Private ReadOnly _url As String
 
+    ''' <summary>
+    ''' The stand-in at the address and with the key of HES_API's settings, which a caller passing
+    ''' none (the dialog) gets.
+    ''' </summary>
     Public Sub New()
-        Dim probe As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
-        probe.Start()
-        Dim port = CType(probe.LocalEndpoint, Net.IPEndPoint).Port
-        probe.Stop()
-        _standIn = New HesStandIn.StandIn(port, "test-key")
+        _standIn = New HesStandIn.StandIn(8765, "local-stand-in")
         _standIn.Start()
-        _url = "http://127.0.0.1:" & port & "/st_api/serve"
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
@@ -27,37 +25,38 @@ Public Class HesApiTests
     End Sub
 
     <Fact>
-    Public Sub AHomeIsSubmittedLabelledAndScoredAndTheStatusIsSavedWithIt()
+    Public Sub TheDialogSubmitsAHomeShowsItsScoreAndTheStatusIsSavedWithIt()
         Dim p = CalcTests.MakeHome()
         Call New AkWarmCalc.CalcController(p).Calculate()
-        With p.HomeEnergyScoreResult
-            Using hes As New HES_API("rater", "secret", _url, "test-key")
-                Assert.True(hes.submit_hpxml_inputs(.status_submit_hpxml_inputs, p.AsHPXML(), ""))
-                Assert.True(.status_submit_hpxml_inputs.building_id.HasValue)
-                Assert.True(hes.generate_label(.status_generate_label, 0, True))
-                Assert.StartsWith("http://127.0.0.1:", .status_generate_label.details)
-                Assert.True(hes.retrieve_results(.status_retrieve_results, 0))
-            End Using
-            Dim fields = .status_retrieve_results.API_Response_Fields
-            Assert.Equal(1500, fields("conditioned_floor_area"))
-            Assert.Equal("OfficialInitital", fields("assessment_type"))
-            Assert.InRange(CInt(fields("base_score")), 1, 10)
-            Assert.True(fields("package_score") >= fields("base_score"))
-            Assert.True(fields("source_energy_total_base") > 0)
-        End With
+        Using dlg As New AkWarmUI.DialogHomeEnergyScore(p)
+            dlg.Show()
+            Dim find = Function(name As String) dlg.Controls.Find(name, True).Single()
+            find("TextBoxUsername").Text = "rater"
+            find("TextBoxPassword").Text = "secret"
+            CType(find("ButtonHES"), Button).PerformClick()
+            With p.HomeEnergyScoreResult
+                Assert.Equal(HES_API.result.HES_API_Status.success, .status_retrieve_results.status)
+                Assert.StartsWith("http://127.0.0.1:8765/label/", .label_url)
+                Assert.Equal("OfficialInitital", .assessment_type)
+                Assert.InRange(.base_score.Value, 1, 10)
+                Assert.True(.package_score >= .base_score)
+                Assert.Equal(.base_score.ToString(), find("TextBoxBaseScore").Text)
+                Assert.Equal(.building_id.ToString(), find("TextBoxBuildingID").Text)
+            End With
+        End Using
 
         p.FileName = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".hm2")
         Assert.True(p.SaveToFile())
         Dim back = AkWarmCalc.Project.OpenFromFile(p.FileName).HomeEnergyScoreResult
         File.Delete(p.FileName)
         Assert.Equal(HES_API.result.HES_API_Status.success, back.status_retrieve_results.status)
-        Assert.Equal(p.HomeEnergyScoreResult.status_submit_hpxml_inputs.building_id, back.status_submit_hpxml_inputs.building_id)
-        Assert.Equal(HES_API.result.HES_API_Status.Unattempted, back.status_connect.status)
+        Assert.Equal(p.HomeEnergyScoreResult.base_score, back.base_score)
+        Assert.Equal(p.HomeEnergyScoreResult.building_id, back.status_submit_hpxml_inputs.building_id)
     End Sub
 
     <Fact>
     Public Sub WrongKeyGivesTheErrorsStatus()
-        Using hes As New HES_API("rater", "secret", _url, "wrong-key")
+        Using hes As New HES_API("rater", "secret", "", "wrong-key")
             Dim submit As New HES_API.result
             Assert.False(hes.submit_hpxml_inputs(submit, CalcTests.MakeHome().AsHPXML(), ""))
             Assert.Equal(HES_API.result.HES_API_Status.errors, submit.status)

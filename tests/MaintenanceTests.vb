@@ -85,4 +85,36 @@ Public Class MaintenanceTests
         End Using
     End Sub
 
+    ''' <summary>Runs a program of the build under mono; returns its exit code and output.</summary>
+    Private Shared Function Run(exe As String, ByRef output As String, ParamArray args As String()) As Integer
+        Dim psi As New ProcessStartInfo("mono", """" & exe & """ " & String.Join(" ", args.Select(Function(a) """" & a & """"))) With {.UseShellExecute = False, .RedirectStandardOutput = True}
+        Using p = Process.Start(psi)
+            output = p.StandardOutput.ReadToEnd()
+            p.WaitForExit()
+            Return p.ExitCode
+        End Using
+    End Function
+
+    <Fact>
+    Public Sub BatchModeWritesWhatTheCommandLineWrites()
+        Dim dir = Path.Combine(Path.GetTempPath(), "akwarm-batch-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(dir)
+        Dim home = CalcTests.MakeHome()
+        home.SaveToFile(Path.Combine(dir, "home.hom"))
+        Dim here = Path.GetDirectoryName(GetType(MaintenanceTests).Assembly.Location)
+        Dim root = New DirectoryInfo(here)
+        Do Until Directory.Exists(Path.Combine(root.FullName, "006_AkWarmUI"))
+            root = root.Parent
+        Loop
+        Dim output As String = Nothing, ignored As String = Nothing
+        Dim code = Run(Path.Combine(root.FullName, "006_AkWarmUI", "src", "bin", "Release", "AkWarm.exe"), output, "--batch", home.FileName, Path.Combine(dir, "batch.xml"), "Newest", "-ExportHPXML")
+        Assert.Equal(Run(Path.Combine(here, "AkWarmCL.exe"), ignored, home.FileName, Path.Combine(dir, "cl.xml")), code)
+        Assert.Contains("Finished: CalculatedWithValidationErrors", output)
+        Dim batch = XDocument.Load(Path.Combine(dir, "batch.xml")).Root, cl = XDocument.Load(Path.Combine(dir, "cl.xml")).Root
+        Assert.True(CSng(batch.Descendants("EnergyCost").First.Value) > 0)
+        Assert.Equal(cl.Descendants("EnergyCost").First.Value, batch.Descendants("EnergyCost").First.Value)
+        Assert.Equal(cl.Descendants("RatingPoints").First.Value, batch.Descendants("RatingPoints").First.Value)
+        Assert.Equal("HPXML", XDocument.Load(Path.Combine(dir, "batch.hpxml")).Root.Name.LocalName)
+    End Sub
+
 End Class

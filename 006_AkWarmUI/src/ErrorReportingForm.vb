@@ -58,7 +58,7 @@ Public Class ErrorReportingForm
         Dim theFileBuffer() As Byte
         Dim thePath As String
         Dim theFileStream As System.IO.FileStream
-        Const cURL As String = "http://uploads.example/AkWarm/log/savefile.cgi"
+        Dim cURL As String = My.Settings.ErrorReportUploadUrl
 
         Cursor.Current = Cursors.WaitCursor
 

@@ -32,6 +32,7 @@ Partial Class MDImain
         Me.ToolStripSeparatorFile3 = New System.Windows.Forms.ToolStripSeparator()
         Me.ExitToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolsMenu = New System.Windows.Forms.ToolStripMenuItem()
+        Me.CheckLibraryUpdatesToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.WindowsMenu = New System.Windows.Forms.ToolStripMenuItem()
         Me.CascadeToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.TileHorizontalToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -80,8 +81,11 @@ Partial Class MDImain
         '
         'ToolsMenu (Home and Building append their tools here)
         '
+        Me.ToolsMenu.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.CheckLibraryUpdatesToolStripMenuItem})
         Me.ToolsMenu.Name = "ToolsMenu"
         Me.ToolsMenu.Text = "&Tools"
+        Me.CheckLibraryUpdatesToolStripMenuItem.Name = "CheckLibraryUpdatesToolStripMenuItem"
+        Me.CheckLibraryUpdatesToolStripMenuItem.Text = "Check for Energy Library &Updates..."
         '
         'WindowsMenu
         '
@@ -156,6 +160,7 @@ Partial Class MDImain
     Friend WithEvents ToolStripSeparatorFile3 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents ExitToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolsMenu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CheckLibraryUpdatesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents WindowsMenu As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents CascadeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents TileHorizontalToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem

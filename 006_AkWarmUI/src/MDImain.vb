@@ -132,6 +132,20 @@ Public Class MDImain
         End If
     End Sub
 
+    ''' <summary>
+    ''' Disables the libraries the site withdrew, then offers to download the new ones.
+    ''' </summary>
+    Private Sub CheckLibraryUpdatesToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CheckLibraryUpdatesToolStripMenuItem.Click
+        Dim url As String = My.Settings.LibraryUpdatesUrl
+        Dim newFiles As List(Of String) = LibraryUtil.CheckForUpdates(url, True)
+        If newFiles.Count = 0 Then
+            MsgBox("No new energy libraries are available.", MsgBoxStyle.Information, "Energy Library Updates")
+        ElseIf MsgBox("New energy libraries are available:" & vbCrLf & String.Join(vbCrLf, newFiles) & vbCrLf & vbCrLf & "Download them?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "Energy Library Updates") = MsgBoxResult.Yes Then
+            Dim failed As List(Of String) = newFiles.FindAll(Function(f) Not LibraryUtil.DownloadLibraryFile(url, f))
+            MsgBox(If(failed.Count = 0, "The new energy libraries were installed.", "These libraries could not be downloaded:" & vbCrLf & String.Join(vbCrLf, failed)), MsgBoxStyle.Information, "Energy Library Updates")
+        End If
+    End Sub
+
     Private Sub NewHomeToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles NewHomeToolStripMenuItem.Click
         NewHome()
     End Sub

@@ -318,6 +318,33 @@ Namespace My
                 Me("DefaultRatingType") = value
             End Set
         End Property
+        
+        ''' <summary>
+        ''' Where the error report's Send File uploads the project. It points at this machine
+        ''' (stubs/UploadReceiver); set it in AkWarm.exe.config to use another site.
+        ''' </summary>
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:8769/AkWarm/log/savefile.cgi")>  _
+        Public ReadOnly Property ErrorReportUploadUrl() As String
+            Get
+                Return CType(Me("ErrorReportUploadUrl"),String)
+            End Get
+        End Property
+        
+        ''' <summary>
+        ''' The folder on the web that holds library_info.txt and the energy library files
+        ''' (LibraryUtil.CheckForUpdates). It points at this machine; set it in AkWarm.exe.config
+        ''' to use another site.
+        ''' </summary>
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:8768/LibraryFiles/")>  _
+        Public ReadOnly Property LibraryUpdatesUrl() As String
+            Get
+                Return CType(Me("LibraryUpdatesUrl"),String)
+            End Get
+        End Property
     End Class
 End Namespace
 

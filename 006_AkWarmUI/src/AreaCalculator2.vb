@@ -426,7 +426,8 @@ Public Class AreaCalculator2
                         .StartPoint = PointFtoPoint(basePoint)
                         .EndPoint = PointFtoPoint(nextPoint)
                         .SelectionColor = Drawing.Color.FromKnownColor(KnownColor.Highlight)
-                        If n = DataGridViewSegments.CurrentRow.Index Then
+                        ' Until the grid is shown (under Mono) it has no current row.
+                        If DataGridViewSegments.CurrentRow IsNot Nothing AndAlso n = DataGridViewSegments.CurrentRow.Index Then
                             .BorderColor = Drawing.Color.FromKnownColor(KnownColor.Highlight)
                             .BorderWidth = 2
                         ElseIf CurrentShape(n).IsAutoClosure Then

@@ -76,11 +76,32 @@ Partial Public Class DesignHeatLossControl
 #End Region
 
 #Region "RadioGroupBox Value Changed Events"
+    Private _Rebinding As Boolean
+    ''' <summary>
+    ''' Mono walks a binding source's bindings while it pushes values into the controls, so a
+    ''' binding changed by a ValueChanged that the push raises is changed once the push is over
+    ''' (posted to the form). True when the handler was posted.
+    ''' </summary>
+    Private Function DeferredRebind(handler As Action) As Boolean
+        Dim f = FindForm()
+        If _Rebinding OrElse f Is Nothing OrElse Not f.IsHandleCreated Then Return False
+        f.BeginInvoke(Sub()
+                          _Rebinding = True
+                          Try
+                              handler()
+                          Finally
+                              _Rebinding = False
+                          End Try
+                      End Sub)
+        Return True
+    End Function
+
     ''' <summary>
     ''' This event handler allows for dynamic change of the Outdoor Temp control databinding based on the
     '''   ValueOption radio button selected.  
     ''' </summary>
     Private Sub OutdoorTempValueOption_Changed(sender As Object, NewValue As Object) Handles RadioGroupBoxOutdoorTemp.ValueChanged
+        If DeferredRebind(Sub() OutdoorTempValueOption_Changed(sender, NewValue)) Then Return
         ' A control accepts only one binding per property, so the old "Value" binding must be
         ' removed before the new one is added. Adding a second binding would throw.
         OutdoorTempNumericTextBox.DataBindings.Clear()
@@ -110,6 +131,7 @@ Partial Public Class DesignHeatLossControl
     '''   ValueOption radio button selected.  
     ''' </summary>
     Private Sub DesignWindSpeedValueOption_Changed(sender As Object, NewValue As Object) Handles RadioGroupBoxDesignWindSpeed.ValueChanged
+        If DeferredRebind(Sub() DesignWindSpeedValueOption_Changed(sender, NewValue)) Then Return
         DesignWindSpeedNumericTextBox.DataBindings.Clear()
         If DesignHeatLossObject.DesignWindSpeedValueOption = DesignHeatLoss.ValueOptions.Use_Library_Value Then
             DesignWindSpeedNumericTextBox.DataBindings.Add("Value", DesignHeatLossBindingSource, "CalcDesignWindSpeed", True)
@@ -133,6 +155,7 @@ Partial Public Class DesignHeatLossControl
     '''   ValueOption radio button selected.  
     ''' </summary>
     Private Sub VentilationFlowGroupBox_ValueChanged(sender As Object, NewValue As Object) Handles VentilationFlowGroupBox.ValueChanged
+        If DeferredRebind(Sub() VentilationFlowGroupBox_ValueChanged(sender, NewValue)) Then Return
         MechanicalVentilationFlowNumericTextBox.DataBindings.Clear()
         If DesignHeatLossObject.MechanicalVentilationFlowValueOption = DesignHeatLoss.ValueOptions.Use_Library_Value Then
             ' This case sets Value directly and adds no binding, so the box is left with an empty
@@ -155,6 +178,7 @@ Partial Public Class DesignHeatLossControl
     End Sub
 
     Private Sub HeatingSystemDistributionEffValueOption_Changed(sender As Object, NewValue As Object) Handles HeatingSystemDistributionEfficiencyRadioGroupBox.ValueChanged
+        If DeferredRebind(Sub() HeatingSystemDistributionEffValueOption_Changed(sender, NewValue)) Then Return
         HeatingSystemDistributionEfficiencyNumericTextBox.DataBindings.Clear()
         If DesignHeatLossObject.HeatingSystemDistributionEfficiencyValueOption = DesignHeatLoss.ValueOptions.Use_Library_Value Then
             HeatingSystemDistributionEfficiencyNumericTextBox.DataBindings.Add("Value", DesignHeatLossBindingSource, "CalcHeatingSystemDistribution")

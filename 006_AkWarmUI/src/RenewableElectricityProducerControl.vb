@@ -57,6 +57,23 @@ Partial Public Class RenewableElectricityProducerControl
         DefaultHelpTopic = "renewable-energy-sys"
     End Sub
 
+    ''' <summary>
+    ''' Lists the producer's supporting documents (the list the button's Tag carries) in a dialog,
+    ''' where the modeling software's production and site details reports are attached.
+    ''' </summary>
+    Private Sub ButtonAttachments_Click(sender As Object, e As EventArgs) Handles ButtonAttachments.Click
+        Dim documents = TryCast(ButtonAttachments.Tag, ImageLinkList)
+        If documents Is Nothing Then Exit Sub
+        Using dlg As New Form With {.Text = "Supporting Documents", .Size = New Size(640, 420), .StartPosition = FormStartPosition.CenterParent, .ShowInTaskbar = False}
+            Dim links As New ImageLinkListControl With {.Dock = DockStyle.Fill}
+            links.AvailableAttachmentTypes = {ImageLink.AttachmentTypes.Renewable_Production_Report, ImageLink.AttachmentTypes.Renewable_Site_Details_Report, ImageLink.AttachmentTypes.Other}
+            links.ImageLinkList = documents
+            dlg.Controls.Add(links)
+            dlg.ShowDialog(Me)
+        End Using
+        ValidateAllControls(False)
+    End Sub
+
     Private Sub ButtonModelNotesPopup_Click(sender As Object, e As EventArgs) Handles ButtonModelNotesPopup.Click
         Dim popup As New EditTextPopup
         ' The popup edits the notes text box itself, so its text still reaches ModelingNotes

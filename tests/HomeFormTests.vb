@@ -1,0 +1,100 @@
+Imports System.IO
+Imports System.Reflection
+Imports Xunit
+
+Public Class HomeFormTests
+
+    ''' <summary>
+    ''' A home through its form: the sample file opens bound into the form, an input typed in a
+    ''' box reaches the project, a required input left empty is marked with its message, Save
+    ''' writes a file that opens back with the input, Calculate shows results, and the HPXML
+    ''' export writes the home. Dialogs the form raises are answered OK.
+    ''' </summary>
+    <Fact>
+    Public Sub AHomeIsEnteredSavedCalculatedAndExportedThroughItsForm()
+        Dim folder = Path.GetDirectoryName(GetType(HomeFormTests).Assembly.Location)
+        Dim dom = AppDomain.CreateDomain("home", Nothing, New AppDomainSetup With {.ApplicationBase = folder})
+        Try
+            dom.DoCallBack(Sub()
+                               Try
+                                   DriveHome()
+                               Catch ex As Exception
+                                   Throw New Exception(ex.ToString) ' assertion exceptions can't cross domains
+                               End Try
+                           End Sub)
+        Finally
+            AppDomain.Unload(dom)
+        End Try
+    End Sub
+
+    Private Shared Function Find(Of T As Control)(form As Control, name As String) As T
+        Return CType(form.Controls.Find(name, True).Single, T)
+    End Function
+
+    ''' <summary>What leaving a box does: its value is validated, written and checked.</summary>
+    Private Shared Sub Leave(c As Control)
+        For Each m In {"OnValidating", "OnValidated"}
+            Dim args As EventArgs = If(m = "OnValidating", New System.ComponentModel.CancelEventArgs, EventArgs.Empty)
+            GetType(Control).GetMethod(m, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {args})
+        Next
+    End Sub
+
+    Private Shared Function Texts(c As Control) As String
+        Dim msg = String.Join(" ", c.GetType.GetFields(BindingFlags.NonPublic Or BindingFlags.Instance).Where(Function(f) f.FieldType Is GetType(String)).Select(Function(f) CStr(f.GetValue(c))))
+        Return c.Text & " " & msg & String.Join(" ", c.Controls.Cast(Of Control).Select(Function(x) Texts(x)))
+    End Function
+
+    Private Shared Sub DriveHome()
+        Dim dialogs As New List(Of String)
+        Using main As New AkWarmUI.MDImain, answer As New Timer With {.Interval = 200}
+            AddHandler answer.Tick, Sub()
+                                        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
+                                            If f.Modal Then dialogs.Add(f.Text & ": " & Texts(f)) : f.DialogResult = DialogResult.OK
+                                        Next
+                                    End Sub
+            answer.Start()
+            main.Show()
+            Dim sample = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Sample Files", "Sample Home.hm2")
+            Dim home = CType(main.OpenFile(sample), AkWarmUI.Home)
+            Application.DoEvents()
+            Assert.True(home IsNot Nothing, String.Join(vbLf, dialogs))
+            Dim inputs = home.ThisAkWarmProject.Hm.HmInputs
+            Assert.Equal(inputs.ClientLast, Find(Of TextBox)(home, "txtClientLast").Text)
+
+            Dim first = Find(Of TextBox)(home, "txtClientFirst")
+            home.ActiveControl = first
+            first.Text = "Zed"
+
+            Dim saved = Path.Combine(Path.GetTempPath(), "HomeFormTests.hm2")
+            home.ThisAkWarmProject.FileName = saved
+            Assert.True(home.SaveProject())
+            Assert.Equal("Zed", inputs.ClientFirst)
+            Assert.Equal("Zed", AkWarmCalc.Project.OpenFromFile(saved).Hm.HmInputs.ClientFirst)
+
+            Dim errors = CType(home.GetType.GetProperty("ErrorProvider1", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(home), ErrorProvider)
+            ' A tab's boxes are bound once it is shown.
+            Find(Of TabControl)(home, "TabControlHomeInputs").SelectedTab = Find(Of TabPage)(home, "tabGeneral")
+            Application.DoEvents()
+            Dim bedrooms = Find(Of AkWarmUI.NumericTextBox)(home, "NumericTextBoxBedrooms")
+            Dim oldBedrooms = inputs.Bedrooms
+            bedrooms.Value = 0
+            Leave(bedrooms)
+            Assert.Equal("Please enter the number of Bedrooms.", errors.GetError(bedrooms))
+            bedrooms.Value = oldBedrooms
+            Leave(bedrooms)
+            Assert.Equal("", errors.GetError(bedrooms))
+
+            Find(Of Button)(home, "btnCalculate").PerformClick()
+            Dim results = Find(Of AkWarmUI.CalculationResultsControl)(home, "CalculationResultsControlHome")
+            Assert.True(results.Visible, "results " & String.Join(vbLf, dialogs))
+            Assert.True(home.ThisAkWarmProject.Hm.EnrgResults.EnergyCost > 0)
+
+            Dim hpxml = Path.ChangeExtension(saved, ".xml")
+            home.ExportHPXML(hpxml, AkWarmCalc.Project.hpxmlUseCase.Standard)
+            Assert.Contains("<Building>", File.ReadAllText(hpxml))
+            Assert.DoesNotContain(dialogs, Function(d) d.Contains("Couldn't"))
+            home.ThisAkWarmProject.UpdateLastSavedXML()
+        End Using
+    End Sub
+
+End Class

@@ -70,6 +70,7 @@ Public Class MDImain
     ''' library it is to be calculated with. Returns the form, or Nothing when the file can't be opened.
     ''' </summary>
     Public Function OpenFile(ByVal FileName As String) As Form
+        FileName = Path.GetFullPath(FileName)
         Dim ext = LCase(Path.GetExtension(FileName))
         If ext <> ".hom" AndAlso ext <> ".hm2" AndAlso ext <> ".hmc" Then
             MsgBox("AkWarm can't open this kind of file: " & FileName, MsgBoxStyle.Exclamation)
@@ -128,6 +129,20 @@ Public Class MDImain
         End If
         If chosen.LibDate <> EnergyUtil.EnergyLibraryVersion Then
             EnergyUtil.SetEnergyLibrary(New AkWarmEnergyLibrary.EnergyLibrary(chosen.FileName))
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Disables the libraries the site withdrew, then offers to download the new ones.
+    ''' </summary>
+    Private Sub CheckLibraryUpdatesToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CheckLibraryUpdatesToolStripMenuItem.Click
+        Dim url As String = My.Settings.LibraryUpdatesUrl
+        Dim newFiles As List(Of String) = LibraryUtil.CheckForUpdates(url, True)
+        If newFiles.Count = 0 Then
+            MsgBox("No new energy libraries are available.", MsgBoxStyle.Information, "Energy Library Updates")
+        ElseIf MsgBox("New energy libraries are available:" & vbCrLf & String.Join(vbCrLf, newFiles) & vbCrLf & vbCrLf & "Download them?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "Energy Library Updates") = MsgBoxResult.Yes Then
+            Dim failed As List(Of String) = newFiles.FindAll(Function(f) Not LibraryUtil.DownloadLibraryFile(url, f))
+            MsgBox(If(failed.Count = 0, "The new energy libraries were installed.", "These libraries could not be downloaded:" & vbCrLf & String.Join(vbCrLf, failed)), MsgBoxStyle.Information, "Energy Library Updates")
         End If
     End Sub
 

@@ -12,39 +12,6 @@ Public Class HomeFormTests
     ''' </summary>
     <Fact>
     Public Sub AHomeIsEnteredSavedCalculatedAndExportedThroughItsForm()
-        Dim folder = Path.GetDirectoryName(GetType(HomeFormTests).Assembly.Location)
-        Dim dom = AppDomain.CreateDomain("home", Nothing, New AppDomainSetup With {.ApplicationBase = folder})
-        Try
-            dom.DoCallBack(Sub()
-                               Try
-                                   DriveHome()
-                               Catch ex As Exception
-                                   Throw New Exception(ex.ToString) ' assertion exceptions can't cross domains
-                               End Try
-                           End Sub)
-        Finally
-            AppDomain.Unload(dom)
-        End Try
-    End Sub
-
-    Private Shared Function Find(Of T As Control)(form As Control, name As String) As T
-        Return CType(form.Controls.Find(name, True).Single, T)
-    End Function
-
-    ''' <summary>What leaving a box does: its value is validated, written and checked.</summary>
-    Private Shared Sub Leave(c As Control)
-        For Each m In {"OnValidating", "OnValidated"}
-            Dim args As EventArgs = If(m = "OnValidating", New System.ComponentModel.CancelEventArgs, EventArgs.Empty)
-            GetType(Control).GetMethod(m, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {args})
-        Next
-    End Sub
-
-    Private Shared Function Texts(c As Control) As String
-        Dim msg = String.Join(" ", c.GetType.GetFields(BindingFlags.NonPublic Or BindingFlags.Instance).Where(Function(f) f.FieldType Is GetType(String)).Select(Function(f) CStr(f.GetValue(c))))
-        Return c.Text & " " & msg & String.Join(" ", c.Controls.Cast(Of Control).Select(Function(x) Texts(x)))
-    End Function
-
-    Private Shared Sub DriveHome()
         Dim dialogs As New List(Of String)
         Using main As New AkWarmUI.MDImain, answer As New Timer With {.Interval = 200}
             AddHandler answer.Tick, Sub()
@@ -96,5 +63,22 @@ Public Class HomeFormTests
             home.ThisAkWarmProject.UpdateLastSavedXML()
         End Using
     End Sub
+
+    Private Shared Function Find(Of T As Control)(form As Control, name As String) As T
+        Return CType(form.Controls.Find(name, True).Single, T)
+    End Function
+
+    ''' <summary>What leaving a box does: its value is validated, written and checked.</summary>
+    Private Shared Sub Leave(c As Control)
+        For Each m In {"OnValidating", "OnValidated"}
+            Dim args As EventArgs = If(m = "OnValidating", New System.ComponentModel.CancelEventArgs, EventArgs.Empty)
+            GetType(Control).GetMethod(m, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {args})
+        Next
+    End Sub
+
+    Private Shared Function Texts(c As Control) As String
+        Dim msg = String.Join(" ", c.GetType.GetFields(BindingFlags.NonPublic Or BindingFlags.Instance).Where(Function(f) f.FieldType Is GetType(String)).Select(Function(f) CStr(f.GetValue(c))))
+        Return c.Text & " " & msg & String.Join(" ", c.Controls.Cast(Of Control).Select(Function(x) Texts(x)))
+    End Function
 
 End Class

@@ -39,7 +39,7 @@ Public Class MDImain
 #Region "New and Open"
     ''' <summary>Opens a Home form with a new home project.</summary>
     Public Function NewHome() As Home
-        Return ShowHome(New Project(), "New Home")
+        Return ShowHome(New Project(True), "New Home")
     End Function
 
     ''' <summary>Opens a Building form with a new building project.</summary>

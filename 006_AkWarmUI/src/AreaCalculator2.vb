@@ -426,7 +426,7 @@ Public Class AreaCalculator2
                         .StartPoint = PointFtoPoint(basePoint)
                         .EndPoint = PointFtoPoint(nextPoint)
                         .SelectionColor = Drawing.Color.FromKnownColor(KnownColor.Highlight)
-                        If n = DataGridViewSegments.CurrentRow.Index Then
+                        If DataGridViewSegments.CurrentRow IsNot Nothing AndAlso n = DataGridViewSegments.CurrentRow.Index Then
                             .BorderColor = Drawing.Color.FromKnownColor(KnownColor.Highlight)
                             .BorderWidth = 2
                         ElseIf CurrentShape(n).IsAutoClosure Then

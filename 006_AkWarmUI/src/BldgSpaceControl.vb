@@ -53,7 +53,11 @@ Public Class BldgSpaceControl
 
     Private Sub AddRow(caption As String, input As Control, boundProperty As String, member As String, hint As String, Optional span As Integer = 1)
         Dim lbl As New Label With {.Text = caption, .AutoSize = True, .Anchor = AnchorStyles.Left}
-        input.Anchor = AnchorStyles.Left Or AnchorStyles.Right
+        ' Each input sits in a panel of its own with room on its right, because Mono's
+        ' ErrorProvider adds its icon to the input's parent, which the table would lay out as a cell.
+        Dim cell As New Panel With {.Height = input.Height, .Anchor = AnchorStyles.Left Or AnchorStyles.Right, .Padding = New Padding(0, 0, 18, 0)}
+        input.Dock = DockStyle.Fill
+        cell.Controls.Add(input)
         If span > 1 Then
             While _Col <> 0
                 Table.Controls.Add(New Label With {.Width = 0})
@@ -62,8 +66,8 @@ Public Class BldgSpaceControl
         End If
         _Col = (_Col + 1 + span) Mod 4
         Table.Controls.Add(lbl)
-        Table.Controls.Add(input)
-        If span > 1 Then Table.SetColumnSpan(input, span)
+        Table.Controls.Add(cell)
+        If span > 1 Then Table.SetColumnSpan(cell, span)
         input.DataBindings.Add(boundProperty, BldgSpaceBindingSource, member, True, DataSourceUpdateMode.OnValidation)
         ToolTipHints.SetToolTip(input, hint)
     End Sub

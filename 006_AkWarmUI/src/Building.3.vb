@@ -63,7 +63,9 @@ Partial Public Class Building
             Dim DataSourceObj As Object
             Select Case DataBindingObject
                 Case "Home"
-                    DataSourceObj = BindingToHome
+                    ' Mono's BindingSource follows a path of at most two members; the building
+                    ' itself follows longer ones.
+                    DataSourceObj = If(DataBindingMember.Split("."c).Length > 2, BindingToHome.DataSource, BindingToHome)
                 Case "ShellComponent"
                     DataSourceObj = BindingToShellComponents
                 Case Else
@@ -210,12 +212,12 @@ Partial Public Class Building
 
         UpdateStatusText(theText)
     End Sub
-    Private Sub Home_Activated(sender As Object, e As System.EventArgs)
+    Private Sub Home_Activated(sender As Object, e As System.EventArgs) Handles MyBase.Activated
         SetActiveEnergyLibrary()
     End Sub
 
 
-    Private Sub Home_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs)
+    Private Sub Home_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         ' Ctrl+D shows the app and library versions the project was created and last modified
         ' with, plus its debug text.
         If e.Control And e.KeyCode = Keys.D Then
@@ -229,7 +231,7 @@ Partial Public Class Building
     ''' <summary>
     ''' Each input is sized against its label on every layout pass.
     ''' </summary>
-    Private Sub Home_Layout(sender As Object, e As System.Windows.Forms.LayoutEventArgs)
+    Private Sub Home_Layout(sender As Object, e As System.Windows.Forms.LayoutEventArgs) Handles MyBase.Layout
 
         AutoSizeControl(NumericTextBoxYearBuilt, LabelYearBuilt, False, Nothing)
         AutoSizeControl(YearLastRemodelNumeric, LabelYearLastRemodel, False, Nothing)
@@ -274,11 +276,117 @@ Partial Public Class Building
 
     End Sub
 
-    Private Sub Home_Load(sender As Object, e As System.EventArgs)
+    Private Sub Home_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
 
+        BindProject()
         ValidateAllHomeInputs(False)
         SetHelpHandlers(Me)
 
+    End Sub
+
+    ''' <summary>
+    ''' Puts the project's building into the form: the fields bound through BindingToHome, the
+    ''' list sources, and the editors of each tab. The retrofit HVAC and ventilation editors show
+    ''' the existing system while "Same as Existing" is checked, else the proposed one.
+    ''' </summary>
+    Private Sub BindProject()
+        Dim bi = ThisAkWarmProject.Bldg.BldgInputs
+        _ActiveEnergyLibraryVersion = EnergyUtil.EnergyLibraryVersion
+        EnergyUtil.Location = bi
+        AreaCalculatorDialog = New AreaCalculator2
+        BindingToHome.DataSource = bi
+
+        'Client
+        SetControlProperties(txtBldgName, , "Home", "BldgName")
+        SetControlProperties(txtBldgOccupants, , "Home", "BldgOccupants")
+        SetControlProperties(txtBldgAddr, , "Home", "BldgAddr")
+        SetControlProperties(ComboBoxBldgCity, , "Home", "BldgCity")
+        SetControlProperties(txtBldgState, , "Home", "BldgState")
+        SetControlProperties(txtBldgZip, , "Home", "BldgZip")
+        SetControlProperties(cboReferenceCity, , "Home", "ReferenceCity")
+        ListControl_SetLibraryDatasource(cboReferenceCity, "City", "Active = True and FuelOnly = False", "Name")
+        SetControlProperties(cboElectricUtility, , "Home", "ElectricUtility")
+        SetControlProperties(cboGasUtility, , "Home", "GasUtility")
+        SetUtilityComboBoxLists(bi.ReferenceCity)
+        SetControlProperties(txtID, , "Home", "ID")
+        SetControlProperties(DateTimePickerAuditDate, , "Home", "AuditDateTime")
+        SetControlProperties(cboAuditType, , "Home", "AuditType", "Enum", "BuildingInputs+AudType")
+        SetControlProperties(txtAuditorNumber, , "Home", "AuditorNumber")
+        SetControlProperties(txtARISLocationID, , "Home", "ARISLocationID")
+        ctlBldgOwner.BindingSource.DataSource = bi.BldgOwner
+        ctlBldgContact.BindingSource.DataSource = bi.BldgContact
+        ctlAuditor.BindingSource.DataSource = bi.Auditor
+        ImageLinkListControl1.AvailableAttachmentTypes = {ImageLink.AttachmentTypes.Photo, ImageLink.AttachmentTypes.Other}
+        ImageLinkListControl1.ImageLinkList = bi.ImageLinks
+
+        'General: building type, spaces and schedules, notes and boilerplate
+        SetControlProperties(BuildingTypeComboBox, , "Home", "BuildingType", "Enum", "BuildingInputs+CommercialBuildingTypes")
+        SetControlProperties(DescribBuildingTypeTextBox, , "Home", "OtherBuildingTypeDescription")
+        SetControlProperties(NumericTextBoxYearBuilt, , "Home", "YearBuilt")
+        SetControlProperties(YearLastRemodelNumeric, , "Home", "YearLastRemodel")
+        SetControlProperties(NumericTextBoxLivingUnits, , "Home", "LivingUnits")
+        SetControlProperties(RichTextBoxSOLNORIANotes, , "Home", "SOLNORIANotes")
+        SetControlProperties(RichTextBoxOwnerNotes, , "Home", "OwnerNotes")
+        SetControlProperties(BoilerplateSelectionControlGeneral, , "Home", "SelectedGeneralBoilerplate")
+        ctlBldgSpaceList.ScheduleList = bi.UsageSchedules
+        ctlBldgSpaceList.BldgSpaceList = bi.BldgSpaceList
+
+        'Shell: the grid is filled when the tab is selected; the improvement follows the shown component
+        BindingToShellComponents.DataMember = ""
+        BindingToShellComponents.DataSource = GetType(ShellComponent)
+        SetControlProperties(ImprovementInputsControlShellComponent, , "ShellComponent", "ShellImprovement")
+
+        'Air
+        BldgAirLeakageControl.AirLeakageBindingSource.DataSource = bi.AirLeakageInfo
+        ExistingVentilationListControl.ScheduleList = bi.UsageSchedules
+        ExistingVentilationListControl.VentList = bi.VentSysPrePost.ExistingSystem
+        RetrofitVentilationListControl.ScheduleList = bi.UsageSchedules
+        SetControlProperties(VentProposedCostNumeric, , "Home", "VentSysPrePost.ProposedCost")
+        SetControlProperties(RetrofitDescriptionVentilationTextBox, , "Home", "VentSysPrePost.RetrofitDescription")
+        SetControlProperties(NumericTextBoxRetrofitMechVentLife, , "Home", "VentSysPrePost.RetrofitLife")
+        SetControlProperties(NumericTextBoxRetrofitMechVentMaintSavings, , "Home", "VentSysPrePost.MaintenanceCostSavings")
+        RemoveHandler VentProposedIsSameCheckBox.CheckedChanged, AddressOf VentProposedIsSameCheckChange
+        VentProposedIsSameCheckBox.Checked = bi.VentSysPrePost.ExistingAndProposedSame
+        SetControlProperties(VentProposedIsSameCheckBox, , "Home", "VentSysPrePost.ExistingAndProposedSame")
+        AddHandler VentProposedIsSameCheckBox.CheckedChanged, AddressOf VentProposedIsSameCheckChange
+        If bi.VentSysPrePost.ExistingAndProposedSame Then
+            VentProposedIsSameCheckChange(Me, EventArgs.Empty)
+        Else
+            SetupProposedVentBindings()
+        End If
+
+        'Heating/cooling plants, distribution and DHW
+        Dim hvac = bi.HVACsystemExistingProposed
+        ExistingHeatPlantListControl.HeatPlantList = hvac.ExistingSystem.HtPlantList
+        ExistingCoolingPlantListControl.CoolPlantList = hvac.ExistingSystem.ClgPlantList
+        ExistingDistributionListControl.ScheduleList = bi.UsageSchedules
+        ExistingDistributionListControl.DistributionList = hvac.ExistingSystem.ThermalDistributionList
+        ExistingDHWsystemControl.ScheduleList = bi.UsageSchedules
+        ExistingDHWsystemControl.DHWbindingSource.DataSource = hvac.ExistingSystem.DHWsys
+        SetControlProperties(ExistingOutsideAirCoolingNumeric, , "Home", "HVACsystemExistingProposed.ExistingSystem.OutsideAirCoolingCFMperFt2")
+        HeatPlantListChange()
+        CoolingPlantListChange()
+        RetrofitDistributionListControl.ScheduleList = bi.UsageSchedules
+        RetrofitDHWsystemControl.ScheduleList = bi.UsageSchedules
+        SetControlProperties(NumericTextBoxHVAC_Proposed_Cost, , "Home", "HVACsystemExistingProposed.ProposedCost")
+        SetControlProperties(NumericTextBoxHVAC_Maintenance_Cost_Change, , "Home", "HVACsystemExistingProposed.MaintenanceCostSavings")
+        SetControlProperties(NumericTextBoxHVAC_Life, , "Home", "HVACsystemExistingProposed.RetrofitLife")
+        SetControlProperties(RetrofitDescriptionHeatingCoolingTextBox, , "Home", "HVACsystemExistingProposed.RetrofitDescription")
+        RemoveHandler SameAsExistingCheckBox.CheckedChanged, AddressOf SameAsExistingCheckChange
+        SameAsExistingCheckBox.Checked = hvac.ProposedIsSameAsExisting
+        SetControlProperties(SameAsExistingCheckBox, , "Home", "HVACsystemExistingProposed.ProposedIsSameAsExisting")
+        AddHandler SameAsExistingCheckBox.CheckedChanged, AddressOf SameAsExistingCheckChange
+        If hvac.ProposedIsSameAsExisting Then
+            SameAsExistingCheckChange(Me, EventArgs.Empty)
+        Else
+            SetupProposedHVACbindings()
+        End If
+
+        'Fuel use, electrical loads and other loads
+        FuelUseListControl.FuelRecordList = bi.FuelRecords
+        ElectricalLoadsControlHome.ScheduleList = bi.UsageSchedules
+        ElectricalLoadsControlHome.LoadsList = bi.ElectricalLoads
+        BuildingOtherCommercialLoadsControl.BldgInputs = bi
     End Sub
 
     Private Sub SetHelpHandlers(TheControl As Control)

@@ -7,7 +7,7 @@ Partial Public Class Building
     Inherits System.Windows.Forms.Form
 
 #Region "Form Closing"
-    Private Sub Home_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub Home_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         Dim Response As MsgBoxResult
 
         'Save active file if changed
@@ -320,13 +320,18 @@ Partial Public Class Building
             End If
         End If
 
-        Dim theBindingCollection As System.Windows.Forms.BindingsCollection
+        Dim theBindingCollection As IEnumerable = New Binding() {}
 
-        If InStr(theBoundProperty, ".") = 0 Then
-            theBindingCollection = Me.BindingContext.Item(theBindableComponent).Bindings
-        Else
-            theBindingCollection = Me.BindingContext.Item(theBindableComponent, Mid(theBoundProperty, 1, InStrRev(theBoundProperty, ".") - 1)).Bindings
-        End If
+        ' Mono's BindingContext can't follow every member path through a BindingSource; such a
+        ' property then has no control on this form.
+        Try
+            If InStr(theBoundProperty, ".") = 0 Then
+                theBindingCollection = Me.BindingContext.Item(theBindableComponent).Bindings
+            Else
+                theBindingCollection = Me.BindingContext.Item(theBindableComponent, Mid(theBoundProperty, 1, InStrRev(theBoundProperty, ".") - 1)).Bindings
+            End If
+        Catch ex As Exception
+        End Try
 
         For Each bnd As Binding In theBindingCollection
             If bnd.BindingMemberInfo.BindingMember = theBoundProperty Then

@@ -297,7 +297,7 @@ Partial Public Class Building
 
         'load up the electric utility selection combo list
         UI_Helpers.ListControl_SetListDatasource(cboElectricUtility, utilitiesInCity,
-                                        Function(x) x.Type = 1 AndAlso CBool(x.Active),
+                                        New Predicate(Of AkWarmEnergyLibraryEntities.Utility)(Function(x) x.Type = 1 AndAlso CBool(x.Active)),
                                         "ValueShort", "", "NameForCommercial", "ID")
 
         ' try to set to previous value but it may not belong to new city
@@ -313,7 +313,7 @@ Partial Public Class Building
         cboElectricUtility.Enabled = True
 
         UI_Helpers.ListControl_SetListDatasource(cboGasUtility, utilitiesInCity,
-                                        Function(x) x.Type = 2 AndAlso CBool(x.Active),
+                                        New Predicate(Of AkWarmEnergyLibraryEntities.Utility)(Function(x) x.Type = 2 AndAlso CBool(x.Active)),
                                         "ValueShort", "", "NameForCommercial", "ID")
 
         ' try to set to previous value but it may not belong to new city

@@ -400,7 +400,7 @@ Partial Public Class Building
     ''' Each existing distribution's cooling plant loads are matched to the current cooling plant
     ''' list, then the control is redrawn.
     ''' </summary>
-    Private Sub CoolingPlantListChange()
+    Private Sub CoolingPlantListChange() Handles ExistingCoolingPlantListControl.ListChanged
         For Each dist In ThisAkWarmProject.Bldg.BldgInputs.HVACsystemExistingProposed.ExistingSystem.ThermalDistributionList
             BuildingInputs.UpdatePlantLoads(ThisAkWarmProject.Bldg.BldgInputs.HVACsystemExistingProposed.ExistingSystem.ClgPlantList, dist.CoolPlantLoads)
         Next
@@ -409,13 +409,13 @@ Partial Public Class Building
     ''' <summary>
     ''' Same as the existing-system update, but for the proposed system and its control.
     ''' </summary>
-    Private Sub CoolingPlantListChangeProposed()
+    Private Sub CoolingPlantListChangeProposed() Handles RetrofitCoolingPlantListControl.ListChanged
         For Each dist In ThisAkWarmProject.Bldg.BldgInputs.HVACsystemExistingProposed.ProposedSystem.ThermalDistributionList
             BuildingInputs.UpdatePlantLoads(ThisAkWarmProject.Bldg.BldgInputs.HVACsystemExistingProposed.ProposedSystem.ClgPlantList, dist.CoolPlantLoads)
         Next
         RetrofitDistributionListControl.RefreshCoolingPlantLoads()
     End Sub
-    Private Sub HeatPlantListChange()
+    Private Sub HeatPlantListChange() Handles ExistingHeatPlantListControl.ListChanged
 
         ' primary heating system
         For Each dist In ThisAkWarmProject.Bldg.BldgInputs.HVACsystemExistingProposed.ExistingSystem.ThermalDistributionList

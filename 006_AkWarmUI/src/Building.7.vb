@@ -2,7 +2,7 @@ Partial Public Class Building
     Inherits System.Windows.Forms.Form
 
 
-    Private Sub HeatPlantListChangeProposed()
+    Private Sub HeatPlantListChangeProposed() Handles RetrofitHeatPlantListControl.ListChanged
         ' Each distribution's plant loads are matched to the current proposed plant list, so loads
         ' for added plants appear and loads for removed ones go.
         For Each dist As AkWarmCalc.Distribution In ThisAkWarmProject.Bldg.BldgInputs.HVACsystemExistingProposed.ProposedSystem.ThermalDistributionList
@@ -183,11 +183,11 @@ Partial Public Class Building
         UpdateStatusText(theText)
     End Sub
 
-    Private Sub Building_HelpRequested(ByVal sender As Object, ByVal hlpevent As System.Windows.Forms.HelpEventArgs)
+    Private Sub Building_HelpRequested(ByVal sender As Object, ByVal hlpevent As System.Windows.Forms.HelpEventArgs) Handles MyBase.HelpRequested
         ShowAkWarmHelp(sender, hlpevent, HelpProvider1)
     End Sub
 
-    Private Sub Building_HelpButtonClicked(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub Building_HelpButtonClicked(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.HelpButtonClicked
         ShowAkWarmHelp("")
     End Sub
 End Class

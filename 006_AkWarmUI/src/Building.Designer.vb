@@ -511,6 +511,7 @@ Partial Class Building
         Me.cboGasUtility.BackColor = System.Drawing.SystemColors.Window
         Me.cboGasUtility.Cursor = System.Windows.Forms.Cursors.Default
         Me.cboGasUtility.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cboGasUtility.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cboGasUtility.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.cboGasUtility.ForeColor = System.Drawing.SystemColors.WindowText
         Me.HelpProvider1.SetHelpKeyword(Me.cboGasUtility, "bldg-info")

@@ -127,6 +127,8 @@ Public Class DropDownTreeControl
     ''' <summary>The shown text follows the tree once it is filled after Value was set.</summary>
     Protected Overrides Sub OnLayout(e As LayoutEventArgs)
         MyBase.OnLayout(e)
+        ' The base constructor lays out before this class's fields exist.
+        If TreeViewSelector Is Nothing Then Return
         Dim node = FindNode(TreeViewSelector.Nodes, _Value)
         If node IsNot Nothing Then TextBoxDisplay.Text = node.Text
     End Sub

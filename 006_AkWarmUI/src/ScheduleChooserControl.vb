@@ -20,7 +20,8 @@ Public Class ScheduleChooserControl
             _Schedule = Value
             If Value Is Nothing Then
                 ComboBoxScheduleList.SelectedIndex = -1
-            ElseIf ComboBoxScheduleList.DataSource Is Nothing Then
+            ElseIf ComboBoxScheduleList.DataSource Is Nothing OrElse ScheduleList Is Nothing Then
+                ' Without a list yet, the schedule is selected when the list is set.
                 ComboBoxScheduleList.SelectedIndex = -1
             Else
                 Dim CurrentObject As Object

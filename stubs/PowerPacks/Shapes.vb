@@ -12,6 +12,7 @@ Public Class ShapeContainer
     Public Sub New()
         Dock = DockStyle.Fill
         DoubleBuffered = True
+        SetStyle(ControlStyles.SupportsTransparentBackColor, True)
         BackColor = Color.Transparent
     End Sub
 

@@ -1,0 +1,68 @@
+Imports System.IO
+Imports System.Reflection
+Imports Xunit
+
+Public Class BuildingFormTests
+
+    ''' <summary>
+    ''' A building through the Building form's own code: the sample opens bound into the form, a
+    ''' name typed into the form is saved by File > Save to an .hmc that opens back with it, a new
+    ''' building shows its missing required inputs, and Calculate shows the results.
+    ''' </summary>
+    <Fact>
+    Public Sub TheBuildingFormBindsSavesReopensAndCalculates()
+        Dim folder = Path.GetDirectoryName(GetType(BuildingFormTests).Assembly.Location)
+        Dim dom = AppDomain.CreateDomain("building", Nothing, New AppDomainSetup With {.ApplicationBase = folder})
+        Try
+            dom.DoCallBack(Sub()
+                               Try
+                                   BindSaveReopenCalculate()
+                               Catch ex As Exception
+                                   Throw New Exception(ex.ToString) ' assertion exceptions can't cross domains
+                               End Try
+                           End Sub)
+        Finally
+            AppDomain.Unload(dom)
+        End Try
+    End Sub
+
+    Private Shared Function Member(Of T)(o As Object, name As String) As T
+        Return CType(o.GetType().GetProperty(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).GetValue(o), T)
+    End Function
+
+    Private Shared Sub BindSaveReopenCalculate()
+        Dim saved = Path.Combine(Path.GetTempPath(), "BuildingFormTest.hmc")
+        Using main As New AkWarmUI.MDImain
+            main.Show()
+            Application.DoEvents()
+            Dim sample = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Sample Files", "Sample Building.hmc")
+            Dim b = Assert.IsType(Of AkWarmUI.Building)(main.OpenFile(sample))
+            Application.DoEvents()
+            Dim bi = b.ThisAkWarmProject.Bldg.BldgInputs
+            Dim name = Member(Of TextBox)(b, "txtBldgName")
+            Assert.Equal(bi.BldgName, name.Text)
+            Assert.Equal(bi.ReferenceCity, CShort(Member(Of ComboBox)(b, "cboReferenceCity").SelectedValue))
+
+            name.Text = "Form Test Building"
+            name.DataBindings(0).WriteValue()
+            b.ThisAkWarmProject.FileName = saved
+            Member(Of ToolStripMenuItem)(b, "SaveToolStripMenuItem").PerformClick()
+            Dim reopened = Assert.IsType(Of AkWarmUI.Building)(main.OpenFile(saved))
+            Application.DoEvents()
+            Assert.Equal("Form Test Building", Member(Of TextBox)(reopened, "txtBldgName").Text)
+            Assert.Equal(bi.BldgSpaceList.Count, reopened.ThisAkWarmProject.Bldg.BldgInputs.BldgSpaceList.Count)
+
+            ' A new building marks its empty required name.
+            Dim blank = main.NewBuilding()
+            Application.DoEvents()
+            Assert.Equal("Please enter the Building's Name.", Member(Of ErrorProvider)(blank, "ErrorProvider1").GetError(Member(Of TextBox)(blank, "txtBldgName")))
+
+            Member(Of Button)(reopened, "btnCalculate").PerformClick()
+            Application.DoEvents()
+            Assert.True(Member(Of Control)(reopened, "CalculationResultsControl").Visible)
+            Assert.NotNull(reopened.ThisAkWarmProject.EnergyCalculator)
+        End Using
+        File.Delete(saved)
+    End Sub
+
+End Class

@@ -11,26 +11,6 @@ Public Class BuildingFormTests
     ''' </summary>
     <Fact>
     Public Sub TheBuildingFormBindsSavesReopensAndCalculates()
-        Dim folder = Path.GetDirectoryName(GetType(BuildingFormTests).Assembly.Location)
-        Dim dom = AppDomain.CreateDomain("building", Nothing, New AppDomainSetup With {.ApplicationBase = folder})
-        Try
-            dom.DoCallBack(Sub()
-                               Try
-                                   BindSaveReopenCalculate()
-                               Catch ex As Exception
-                                   Throw New Exception(ex.ToString) ' assertion exceptions can't cross domains
-                               End Try
-                           End Sub)
-        Finally
-            AppDomain.Unload(dom)
-        End Try
-    End Sub
-
-    Private Shared Function Member(Of T)(o As Object, name As String) As T
-        Return CType(o.GetType().GetProperty(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).GetValue(o), T)
-    End Function
-
-    Private Shared Sub BindSaveReopenCalculate()
         Dim saved = Path.Combine(Path.GetTempPath(), "BuildingFormTest.hmc")
         Using main As New AkWarmUI.MDImain
             main.Show()
@@ -64,5 +44,9 @@ Public Class BuildingFormTests
         End Using
         File.Delete(saved)
     End Sub
+
+    Private Shared Function Member(Of T)(o As Object, name As String) As T
+        Return CType(o.GetType().GetProperty(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).GetValue(o), T)
+    End Function
 
 End Class

@@ -161,25 +161,12 @@ Public Class ActualUsagesCalibrationControl
 
     Private Function GenerateActualVsModeledGraph(ByVal pFuel As EnergyUtil.FuelType, ByVal pIsAnnual As Boolean) As Chart
 
-        'setup color palette for the members
-        Dim customColors As New List(Of System.Drawing.Color)
-        ' Series take colors in order: red for Modeled, black for Normalized Actual, then blues
-        ' for each yearly Actual series.
-        customColors.Add(System.Drawing.Color.Red)
-        customColors.Add(System.Drawing.Color.Black)
-        ' The outer loop only repeats the five blue alphas (250 down to 50). That gives 25 blues
-        ' and 27 colors in all.
-        For intensity As Integer = 1 To 5
-            For value As Integer = 250 To 50 Step -50
-                customColors.Add(System.Drawing.Color.FromArgb(value, System.Drawing.Color.Blue))
-            Next
-        Next
-
-        'Create a chart object to add to the UserControl
-        Dim chart As Chart = New System.Windows.Forms.DataVisualization.Charting.Chart() With {.Palette = ChartColorPalette.None, .PaletteCustomColors = customColors.ToArray}
+        ' Mono's chart control draws nothing, so the table below is drawn by a ReportChart: a column
+        ' series for each (name, column) pair, over the categories in column xColumn.
+        Dim chart As New AkWarmReporting.ReportChart(0, 0, If(pFuel = -99, "MMBtu's", EnergyUtil.FuelData(pFuel).Unit), AkWarmReporting.ReportChart.ChartKind.Column)
+        Dim chartSeries As New List(Of (Name As String, Column As String))
+        Dim xColumn As String
         With chart
-            .ChartAreas.Add(New ChartArea With {.Name = "ChartArea1"})
-            .Series.Clear()
             Dim dt As New DataTable
 
             If pIsAnnual Then
@@ -213,8 +200,9 @@ Public Class ActualUsagesCalibrationControl
                 Next
 
                 'setup the graph control
-                .Series.Add(New Series("Modeled") With {.XValueMember = "ModeledFuelType", .YValueMembers = "ModeledFuelQuantity"})
-                .Series.Add(New Series("Normalized Actual") With {.XValueMember = "ActualFuelType", .YValueMembers = "ActualFuelQuantity"})
+                xColumn = "ModeledFuelType"
+                chartSeries.Add(("Modeled", "ModeledFuelQuantity"))
+                chartSeries.Add(("Normalized Actual", "ActualFuelQuantity"))
             Else
                 dt.Columns.Add(New DataColumn("Month"))
                 dt.Columns.Add(New DataColumn("NormalizedFuelQuantity"))
@@ -247,41 +235,22 @@ Public Class ActualUsagesCalibrationControl
                 Next
 
                 'setup the graph control
-                .Series.Add(New Series("Modeled") With {.XValueMember = "Month", .YValueMembers = "ModeledFuelQuantity", .CustomProperties = "PointWidth=0.9,MinPixelPointWidth=6"})
-                .Series.Add(New Series("Normalized Actual") With {.XValueMember = "Month", .YValueMembers = "NormalizedFuelQuantity", .CustomProperties = "PointWidth=0.8,MinPixelPointWidth=6"})
+                xColumn = "Month"
+                chartSeries.Add(("Modeled", "ModeledFuelQuantity"))
+                chartSeries.Add(("Normalized Actual", "NormalizedFuelQuantity"))
 
                 If _MonthlyActualUsages.ContainsKey(pFuel) Then
                     For Each year As Integer In _MonthlyActualUsages(pFuel).Keys
-                        .Series.Add(New Series(String.Format("{0} Actual", year.ToString)) With {.XValueMember = "Month", .YValueMembers = year.ToString, .CustomProperties = "PointWidth=0.6,MinPixelPointWidth=2"})
+                        chartSeries.Add((String.Format("{0} Actual", year.ToString), year.ToString))
                     Next
                 End If
             End If
 
-            'setup the axis
-            If pFuel = -99 Then
-                .ChartAreas("ChartArea1").AxisY.Title = "MMBtu's"
-            Else
-                Dim fueldata = EnergyUtil.FuelData(pFuel)
-                .ChartAreas("ChartArea1").AxisY.Title = fueldata.Unit
-            End If
-            .Legends.Add(New Legend With {.Name = "Legend1"})
-            For Each series In .Series
-                series.ChartType = SeriesChartType.Column
-                series.Item("BarLabelStyle") = "Center"
+            .Categories.AddRange(dt.Rows.Cast(Of DataRow).Select(Function(r) CStr(r(xColumn))))
+            For Each series In chartSeries
+                .AddSeries(series.Name, dt.Rows.Cast(Of DataRow).Select(Function(r) CSng(r(series.Column))))
             Next
-            ' Binding must follow the series setup, because DataBind reads each series'
-            ' XValueMember and YValueMembers.
-            .DataSource = dt
-            .DataBind()
-
-            'Adjust the axis data label font size
-            .ChartAreas("ChartArea1").AxisX.LabelAutoFitStyle = LabelAutoFitStyles.DecreaseFont
-            .ChartAreas("ChartArea1").AxisX.IntervalOffset = 1
-            .ChartAreas("ChartArea1").AxisX.IntervalAutoMode = IntervalAutoMode.VariableCount
-            ' An interval of 1 labels every category, meaning each month or each fuel.
-            .ChartAreas("ChartArea1").AxisX.Interval = 1
-            .ChartAreas("ChartArea1").AxisX.MajorGrid = New Grid With {.LineWidth = 0}
-
+            .ValueFormat = "#,##0"
             .Dock = DockStyle.Fill
 
         End With

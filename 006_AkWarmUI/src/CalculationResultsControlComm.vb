@@ -207,9 +207,9 @@ Public Class CalculationResultsControlComm
                             ToString("N" & fuelData.UnitsDecDigits) & " " & fuelData.Unit)
         Next
 
-        ' Sizing to PreferredSize shows every row and column without scrollbars inside the flow
+        ' Sizing to the whole grid shows every row and column without scrollbars inside the flow
         ' panel.
-        grid.Size = grid.PreferredSize
+        grid.Size = WholeGridSize(grid)
 
         Return grid
     End Function
@@ -288,7 +288,7 @@ Public Class CalculationResultsControlComm
             grid.Rows.Add(values)
         End If
 
-        grid.Size = grid.PreferredSize
+        grid.Size = WholeGridSize(grid)
         ' ResizeGridPanels finds the grid, label and panel by the names "GridControl",
         ' "PanelLabel" and "ElectricalDemandsPanel". Renaming any of them stops the resize.
         grid.Name = "GridControl"
@@ -324,11 +324,11 @@ Public Class CalculationResultsControlComm
                 If ctrl.Name = "ElectricalDemandsPanel" Then
                     Dim pnl As Panel = CType(ctrl, Panel)
                     Dim grid As DataGridView = CType(pnl.Controls("GridControl"), DataGridView)
+                    Dim lbl As Label = CType(pnl.Controls("PanelLabel"), Label)
                     ' Invalidate below triggers another paint, which calls back here. This size
                     ' check stops that from repeating endlessly.
-                    If grid.Size <> grid.PreferredSize Then
-                        grid.Size = grid.PreferredSize
-                        Dim lbl As Label = CType(pnl.Controls("PanelLabel"), Label)
+                    If grid.Size <> WholeGridSize(grid) OrElse lbl.Width <> grid.Width Then
+                        grid.Size = WholeGridSize(grid)
                         lbl.Width = grid.Width
                         ' Turning AutoSize off and on again makes the panel recompute its size
                         ' around the resized grid.
@@ -341,6 +341,17 @@ Public Class CalculationResultsControlComm
             Next
         End With
     End Sub
+
+    ''' <summary>
+    ''' The size that shows every row and column of a grid. Mono's grid gives its present size as
+    ''' its PreferredSize (and 0 as its columns' width), so the size is summed from the columns,
+    ''' sized to their cells, and the rows.
+    ''' </summary>
+    Private Shared Function WholeGridSize(ByVal grid As DataGridView) As Size
+        grid.AutoResizeColumns(DataGridViewAutoSizeColumnsMode.AllCells)
+        Return New Size(grid.Columns.Cast(Of DataGridViewColumn).Where(Function(c) c.Visible).Sum(Function(c) c.Width) + If(grid.RowHeadersVisible, grid.RowHeadersWidth, 0) + 2,
+                        grid.Rows.GetRowsHeight(DataGridViewElementStates.Visible) + If(grid.ColumnHeadersVisible, grid.ColumnHeadersHeight, 0) + 2)
+    End Function
 
     Private Sub InitializeActualVsModeled(ByVal pAkWarmProject As ProjectComm)
         ActualVsModeledControl1.InitializeActualVsModeled(pAkWarmProject)

@@ -177,6 +177,8 @@ Public Class ResultsTests
         chart = Find(Of ReportChart)(cal)(0)
         Assert.Equal({"Modeled", "Normalized Actual", "2025 Actual"}, chart.SeriesNames)
         Assert.Equal(Enumerable.Range(1, 12).Select(Function(m) CSng(Math.Round(fit.NormalizedActualUsages.GetQuantityByFuelAndMonth(gas, m), 2))), chart.Values(1))
+        ' The weather-normalized yearly totals add up the months, not their daily rates.
+        Assert.InRange((fit.WeatherNormalizedBaseloadUsage + fit.WeatherNormalizedHeatingUsage + fit.WeatherNormalizedCoolingUsage) / chart.Values(1).Sum, 0.98, 1.02)
         ' The readings' months, February to December (the first reading is at noon on 1 January).
         Assert.InRange(chart.Values(2).Skip(1).Sum / chart.Values(0).Skip(1).Sum, 1.1, 1.2)
     End Sub

@@ -342,14 +342,14 @@ Public Class CalcController
 
                     ' When a total is passed as Nothing, the actual total comes from the detailed
                     ' bill model and the modeled total from the simple model. Both are predicted
-                    ' over the same typical-year weather for the masked end use.
+                    ' over the same typical-year weather for the masked end use, as yearly totals.
                     Dim GetResults = Function(EndUse As WeatherRegression.ParameterMask,
                               ActualTotal As Double?,
                               ModeledTotal As Double?) As (ActualTotal As Double, ModeledTotal As Double, BiasError As Double, AbsoluteError As Double, MeetsAccuracy As Boolean, MeetsBiasCriteria As Boolean)
                                   ' (Total Actual, Total Modeled, Bias error, Abs error, Meets criteria for accuracy, Meets criteria for bias)
 
-                                  If ActualTotal Is Nothing Then ActualTotal = WeatherNormRegressionRequests.Predicted(DetailedModelParameters, EndUse).Sum
-                                  If ModeledTotal Is Nothing Then ModeledTotal = WeatherNormRegressionRequests.Predicted(SimpleModelParameters, EndUse).Sum
+                                  If ActualTotal Is Nothing Then ActualTotal = WeatherNormRegressionRequests.Predicted(DetailedModelParameters, EndUse, True).Sum
+                                  If ModeledTotal Is Nothing Then ModeledTotal = WeatherNormRegressionRequests.Predicted(SimpleModelParameters, EndUse, True).Sum
                                   Dim AbsoluteErrorBTU As Double = 0
                                   Dim BiasErrorBTU As Double = 0
                                   Dim Meets As Boolean = True
@@ -441,7 +441,7 @@ Public Class CalcController
                         Dim SimpleBillList = actualUsageOfFuel.MeetsSimplifiedBillCriteria()
                         If SimpleBillList.Item1 Then
                             Dim actualUsageAnnually As Double = actualUsageOfFuel.RegressionData.Sum(Function(x) x.UsageQuantity * (x.ToDate - x.FromDate).TotalDays)
-                            Dim normalizedTotalForThisFuel As Double = WeatherNormRegressionRequests.Predicted(SimpleModelParameters).Sum
+                            Dim normalizedTotalForThisFuel As Double = WeatherNormRegressionRequests.Predicted(SimpleModelParameters, , True).Sum
                             Dim totalActualHDDs As Double = actualUsageOfFuel.RegressionData.Sum(Function(x) x.HDD).Value
                             Dim typicalHDDs As Double = ConsistentWeatherParameters.HDD(65).Total
                             Dim totalActualCDDs As Double = actualUsageOfFuel.RegressionData.Sum(Function(x) x.CDD).Value
@@ -455,9 +455,9 @@ Public Class CalcController
                                 percentHeating = WeatherNormRegressionRequests.Predicted(SimpleModelParameters, WeatherRegression.ParameterMask.Heating).Sum / normalizedTotalForThisFuel
                                 percentCooling = WeatherNormRegressionRequests.Predicted(SimpleModelParameters, WeatherRegression.ParameterMask.Cooling).Sum / normalizedTotalForThisFuel
                             Else
-                                percentBaseload = WeatherNormRegressionRequests.Predicted(DetailedModelParameters, WeatherRegression.ParameterMask.BaseLoad).Sum / actualUsageAnnually
-                                percentHeating = WeatherNormRegressionRequests.Predicted(DetailedModelParameters, WeatherRegression.ParameterMask.Heating).Sum / actualUsageAnnually
-                                percentCooling = WeatherNormRegressionRequests.Predicted(DetailedModelParameters, WeatherRegression.ParameterMask.Cooling).Sum / actualUsageAnnually
+                                percentBaseload = WeatherNormRegressionRequests.Predicted(DetailedModelParameters, WeatherRegression.ParameterMask.BaseLoad, True).Sum / actualUsageAnnually
+                                percentHeating = WeatherNormRegressionRequests.Predicted(DetailedModelParameters, WeatherRegression.ParameterMask.Heating, True).Sum / actualUsageAnnually
+                                percentCooling = WeatherNormRegressionRequests.Predicted(DetailedModelParameters, WeatherRegression.ParameterMask.Cooling, True).Sum / actualUsageAnnually
                             End If
 
                             ' Rescales the three shares so they sum to 1. For example, 0.3, 0.6

@@ -19,6 +19,7 @@ Public Class BuildingFormTests
             Dim b = Assert.IsType(Of AkWarmUI.Building)(main.OpenFile(sample))
             Application.DoEvents()
             Dim bi = b.ThisAkWarmProject.Bldg.BldgInputs
+            Assert.False(b.ThisAkWarmProject.IsDirty)
             Dim name = Member(Of TextBox)(b, "txtBldgName")
             Assert.Equal(bi.BldgName, name.Text)
             Assert.Equal(bi.ReferenceCity, CShort(Member(Of ComboBox)(b, "cboReferenceCity").SelectedValue))

@@ -281,6 +281,8 @@ Partial Public Class Building
         BindProject()
         ValidateAllHomeInputs(False)
         SetHelpHandlers(Me)
+        ' Nothing entered yet: the form opens clean.
+        ThisAkWarmProject.UpdateLastSavedXML()
 
     End Sub
 
@@ -294,6 +296,23 @@ Partial Public Class Building
         _ActiveEnergyLibraryVersion = EnergyUtil.EnergyLibraryVersion
         EnergyUtil.Location = bi
         AreaCalculatorDialog = New AreaCalculator2
+        ' A new building starts with the auditor saved by "Set as Default".
+        If ThisAkWarmProject.FileName = "" AndAlso bi.Auditor.FullName = "" Then
+            With My.Settings
+                bi.Auditor.FullName = .AuditorFirstLastName
+                bi.Auditor.Title = .AuditorTitle
+                bi.Auditor.Organization = .AuditorOrganization
+                bi.Auditor.Address = .AuditorAddress
+                bi.Auditor.Phone1 = .AuditorPhone1
+                bi.Auditor.Phone1type = .AuditorPhone1Type
+                bi.Auditor.Phone2 = .AuditorPhone2
+                bi.Auditor.Phone2type = .AuditorPhone2Type
+                bi.Auditor.FAX = .AuditorFax
+                bi.Auditor.Email = .AuditorEmail
+                bi.Auditor.Notes = .AuditorNotes
+                bi.AuditorNumber = .AuditorCEMNumber
+            End With
+        End If
         BindingToHome.DataSource = bi
 
         'Client

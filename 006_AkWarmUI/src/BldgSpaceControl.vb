@@ -24,8 +24,6 @@ Public Class BldgSpaceControl
         BorderStyle = BorderStyle.FixedSingle
         Font = New Font("Tahoma", 9.0!)
         Dim massCombo As New ComboBox With {.DropDownStyle = ComboBoxStyle.DropDownList}
-        UI_Helpers.ListControl_SetEnumDatasource(ComboBoxSpaceUse, GetType(BldgSpace.SpaceUse))
-        UI_Helpers.ListControl_SetEnumDatasource(massCombo, GetType(BldgSpace.ThermalMassLevel))
 
         AddRow("Space Description:", DescriptionTextBox, "Text", "Description", "Name or description of this space.")
         AddRow("Space Use:", ComboBoxSpaceUse, "SelectedValue", "SpaceUsage", "Main use of the space.")
@@ -44,6 +42,10 @@ Public Class BldgSpaceControl
         AddRow("Perimeter Floor Area, %:", New NumericTextBox With {.AllowDecimal = True}, "Value", "PercentPerimeter", "Percent of the floor area near outside walls.")
         AddRow("Thermal Mass:", massCombo, "SelectedValue", "MassLevel", "Level of thermal mass of the space.")
         AddRow("Notes:", New TextBox With {.Multiline = True, .Height = 40}, "Text", "Notes", "Notes about this space.")
+        ' The lists are set once the combo boxes are in this control: Mono fills a combo box's items
+        ' from its data source only when it has a binding context.
+        UI_Helpers.ListControl_SetEnumDatasource(ComboBoxSpaceUse, GetType(BldgSpace.SpaceUse))
+        UI_Helpers.ListControl_SetEnumDatasource(massCombo, GetType(BldgSpace.ThermalMassLevel))
         Height = Table.PreferredSize.Height + 4
         SetupHandlers()
         DefaultHelpTopic = "com-building-spaces"

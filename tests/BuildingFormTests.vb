@@ -24,8 +24,8 @@ Public Class BuildingFormTests
             Assert.Equal(bi.BldgName, name.Text)
             Assert.Equal(bi.ReferenceCity, CShort(Member(Of ComboBox)(b, "cboReferenceCity").SelectedValue))
 
+            b.ActiveControl = name
             name.Text = "Form Test Building"
-            name.DataBindings(0).WriteValue()
             b.ThisAkWarmProject.FileName = saved
             Member(Of ToolStripMenuItem)(b, "SaveToolStripMenuItem").PerformClick()
             Dim reopened = Assert.IsType(Of AkWarmUI.Building)(main.OpenFile(saved))

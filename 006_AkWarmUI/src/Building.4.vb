@@ -92,13 +92,27 @@ Partial Public Class Building
 
         Return SaveProject()
     End Function
-    Private Sub SaveToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveToolStripMenuItem.Click
+    ''' <summary>
+    ''' Puts the value being edited into the project: Validate, and the control with the focus
+    ''' writes its bindings, which Mono's Validate does not do.
+    ''' </summary>
+    Private Sub CommitEdits()
         Me.Validate()
+        Dim ctl As Control = Me.ActiveControl
+        While ctl IsNot Nothing
+            For Each bnd As Binding In ctl.DataBindings
+                If bnd.DataSourceUpdateMode <> DataSourceUpdateMode.Never Then bnd.WriteValue()
+            Next
+            ctl = If(TypeOf ctl Is ContainerControl, CType(ctl, ContainerControl).ActiveControl, Nothing)
+        End While
+    End Sub
+    Private Sub SaveToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveToolStripMenuItem.Click
+        CommitEdits()
         SaveProject()
     End Sub
     Private Sub SaveAsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveAsToolStripMenuItem.Click
         'Confirm that changes in currently selected input have been put into the data model before saving
-        Me.Validate()
+        CommitEdits()
         SaveProjectAs()
     End Sub
     Private Sub ShowFormSizeToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ShowFormSizeToolStripMenuItem.Click
@@ -422,7 +436,7 @@ Partial Public Class Building
 #End Region
     Private Sub PrintInputsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrintInputsToolStripMenuItem.Click
         'Confirm that changes in currently selected input have been put into the data model before printing
-        Me.Validate()
+        CommitEdits()
 
         Dim InputsReport As New BuildingInputsReport(ThisAkWarmProject)
         Dim theDialog As New PrintPreviewForm

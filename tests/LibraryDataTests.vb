@@ -8,9 +8,8 @@ Imports Xunit
 Public Class LibraryDataTests
 
     ''' <summary>
-    ''' Runs in an application domain of its own. Such a domain has no entry assembly, so the
-    ''' program folder LibraryUtil copies LibraryFiles from is AkWarmCalc's own folder, the test
-    ''' output, where the shipped files are copied as they are beside the program.
+    ''' The runner runs from the test output (test.sh), so the program folder LibraryUtil copies
+    ''' LibraryFiles from is the one where the shipped files are copied as they are beside the program.
     ''' </summary>
     Public Class SampleRun
         Inherits MarshalByRefObject
@@ -34,25 +33,19 @@ Public Class LibraryDataTests
     <Fact>
     Public Sub TheSampleHomeAndBuildingCalculateWithTheNewestLibrary()
         Dim folder = Path.GetDirectoryName(GetType(LibraryDataTests).Assembly.Location)
-        Dim domain = AppDomain.CreateDomain("SampleRun", Nothing, New AppDomainSetup With {.ApplicationBase = folder})
-        Try
-            Dim run = CType(domain.CreateInstanceAndUnwrap(GetType(SampleRun).Assembly.FullName, GetType(SampleRun).FullName), SampleRun)
-            Dim r = run.Calculate(folder)
-            Assert.Equal("2026-07-02.lib", r(0))
-            ' A 1,600 ft2 gas-heated 1985 Anchorage home: about $3,100 a year, a star rating, and every
-            ' improvement it lists (attic, walls, windows, furnace, water heater, air sealing,
-            ' thermostat, ventilation, lights and appliances) is analyzed.
-            Assert.InRange(CSng(r(1)), 2500, 4000)
-            Assert.InRange(CSng(r(2)), 1, 6)
-            Assert.Equal(14, CInt(r(3)))
-            Assert.Equal("", r(4))
-            ' A 4,000 ft2 oil-heated Fairbanks office: about $11,000 a year, with the lighting
-            ' retrofit and the attic insulation.
-            Assert.InRange(CSng(r(5)), 9000, 14000)
-            Assert.Equal(2, CInt(r(6)))
-        Finally
-            AppDomain.Unload(domain)
-        End Try
+        Dim r = New SampleRun().Calculate(folder)
+        Assert.Equal("2026-07-02.lib", r(0))
+        ' A 1,600 ft2 gas-heated 1985 Anchorage home: about $3,100 a year, a star rating, and every
+        ' improvement it lists (attic, walls, windows, furnace, water heater, air sealing,
+        ' thermostat, ventilation, lights and appliances) is analyzed.
+        Assert.InRange(CSng(r(1)), 2500, 4000)
+        Assert.InRange(CSng(r(2)), 1, 6)
+        Assert.Equal(14, CInt(r(3)))
+        Assert.Equal("", r(4))
+        ' A 4,000 ft2 oil-heated Fairbanks office: about $11,000 a year, with the lighting
+        ' retrofit and the attic insulation.
+        Assert.InRange(CSng(r(5)), 9000, 14000)
+        Assert.Equal(2, CInt(r(6)))
     End Sub
 
 End Class

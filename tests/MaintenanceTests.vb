@@ -49,20 +49,9 @@ Public Class MaintenanceTests
 
     <Fact>
     Public Sub LibraryUpdatesListNewFilesAndWithdrawOnesNeedingANewerVersion()
-        ' LibraryUtil seeds its folder from LibraryFiles beside the program, so this runs in a
-        ' domain whose program is the tests' own folder.
-        Dim dom = AppDomain.CreateDomain("updates", Nothing, New AppDomainSetup With {.ApplicationBase = Path.GetDirectoryName(GetType(MaintenanceTests).Assembly.Location)})
-        Try
-            dom.DoCallBack(Sub()
-                               Try
-                                   CheckLibraryUpdates()
-                               Catch ex As Exception
-                                   Throw New Exception(ex.Message) ' assertion exceptions can't cross domains
-                               End Try
-                           End Sub)
-        Finally
-            AppDomain.Unload(dom)
-        End Try
+        ' LibraryUtil seeds its folder from LibraryFiles beside the program: the runner runs from
+        ' the tests' own folder (test.sh).
+        CheckLibraryUpdates()
     End Sub
 
     Private Shared Sub CheckLibraryUpdates()

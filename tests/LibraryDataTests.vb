@@ -11,29 +11,21 @@ Public Class LibraryDataTests
     ''' The runner runs from the test output (test.sh), so the program folder LibraryUtil copies
     ''' LibraryFiles from is the one where the shipped files are copied as they are beside the program.
     ''' </summary>
-    Public Class SampleRun
-        Inherits MarshalByRefObject
-
-        Public Function Calculate(folder As String) As Object()
-            Dim newest = LibraryUtil.NewestEnergyLibrary()
-            EnergyUtil.SetEnergyLibrary(New AkWarmEnergyLibrary.EnergyLibrary(newest.FileName))
-            Dim home = Project.OpenFromFile(Path.Combine(folder, "Sample Files", "Sample Home.hm2"))
-            Dim errors As New List(Of String)
-            Dim calc As New CalcController(home)
-            AddHandler calc.ImprovementCalcError, Sub(m) errors.Add(m)
-            calc.Calculate()
-            Dim building = ProjectComm.OpenFromFile(Path.Combine(folder, "Sample Files", "Sample Building.hmc"))
-            building.Calculate()
-            Return {Path.GetFileName(newest.FileName), home.Hm.EnrgResults.EnergyCost, home.Hm.RateResults.RatingStars,
-                    home.Hm.ImpResults.ImprovementList.Count, String.Join(" ", errors),
-                    building.Bldg.EnrgResults.EnergyCost, building.Bldg.ImpResults.ImprovementList.Count}
-        End Function
-    End Class
-
     <Fact>
     Public Sub TheSampleHomeAndBuildingCalculateWithTheNewestLibrary()
         Dim folder = Path.GetDirectoryName(GetType(LibraryDataTests).Assembly.Location)
-        Dim r = New SampleRun().Calculate(folder)
+        Dim newest = LibraryUtil.NewestEnergyLibrary()
+        EnergyUtil.SetEnergyLibrary(New AkWarmEnergyLibrary.EnergyLibrary(newest.FileName))
+        Dim home = Project.OpenFromFile(Path.Combine(folder, "Sample Files", "Sample Home.hm2"))
+        Dim errors As New List(Of String)
+        Dim calc As New CalcController(home)
+        AddHandler calc.ImprovementCalcError, Sub(m) errors.Add(m)
+        calc.Calculate()
+        Dim building = ProjectComm.OpenFromFile(Path.Combine(folder, "Sample Files", "Sample Building.hmc"))
+        building.Calculate()
+        Dim r = {Path.GetFileName(newest.FileName), home.Hm.EnrgResults.EnergyCost, home.Hm.RateResults.RatingStars,
+                 home.Hm.ImpResults.ImprovementList.Count, String.Join(" ", errors),
+                 building.Bldg.EnrgResults.EnergyCost, building.Bldg.ImpResults.ImprovementList.Count}
         Assert.Equal("2026-07-02.lib", r(0))
         ' A 1,600 ft2 gas-heated 1985 Anchorage home: about $3,100 a year, a star rating, and every
         ' improvement it lists (attic, walls, windows, furnace, water heater, air sealing,

@@ -2,7 +2,7 @@ Imports System.IO
 Imports AkWarmCalc
 Imports Xunit
 
-''' <summary>Library updates from a site on this machine, batch mode and the error report.</summary>
+''' <summary>Library updates from a site on this machine, and batch mode.</summary>
 Public Class MaintenanceTests
 
     ''' <summary>Serves the files of a folder on 127.0.0.1 until disposed (at most a minute).</summary>
@@ -51,10 +51,6 @@ Public Class MaintenanceTests
     Public Sub LibraryUpdatesListNewFilesAndWithdrawOnesNeedingANewerVersion()
         ' LibraryUtil seeds its folder from LibraryFiles beside the program: the runner runs from
         ' the tests' own folder (test.sh).
-        CheckLibraryUpdates()
-    End Sub
-
-    Private Shared Sub CheckLibraryUpdates()
         Using site As New FolderSite
             Dim newest = LibraryUtil.NewestEnergyLibrary.FileName
             File.Copy(newest, Path.Combine(site.Folder, "2020-01-01.lib"))

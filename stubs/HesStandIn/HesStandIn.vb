@@ -47,6 +47,7 @@ Public Class StandIn
     End Sub
 
     Public Sub [Stop]()
+        _listener.Stop()
         _listener.Close()
     End Sub
 

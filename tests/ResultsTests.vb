@@ -99,35 +99,6 @@ Public Class ResultsTests
         Assert.Equal(pc.Bldg.BldgInputs.BldgName, locked("B1"))
     End Sub
 
-    ''' <summary>Hourly readings for any sensor and dates: a yearly cosine of temperature, coldest in mid January.</summary>
-    Private Shared Function ServeWeatherReadings() As Net.HttpListener
-        Dim listener As New Net.HttpListener
-        listener.Prefixes.Add("http://127.0.0.1:8767/api/v2/readings/")
-        listener.Start()
-        Task.Run(Sub()
-                     Do
-                         Dim ctx As Net.HttpListenerContext
-                         Try
-                             ctx = listener.GetContext()
-                         Catch ex As Exception
-                             Return
-                         End Try
-                         Dim t = Date.Parse(ctx.Request.QueryString("start_ts")), t1 = Date.Parse(ctx.Request.QueryString("end_ts"))
-                         Dim idx As New List(Of String), vals As New List(Of String)
-                         Do While t <= t1
-                             idx.Add("""" & t.ToString("yyyy-MM-dd HH:mm:ss") & """")
-                             vals.Add("[" & (35 - 25 * Math.Cos(2 * Math.PI * (t.DayOfYear - 15) / 365.25)).ToString(Globalization.CultureInfo.InvariantCulture) & "]")
-                             t = t.AddHours(1)
-                         Loop
-                         Dim body = Text.Encoding.UTF8.GetBytes("{""status"":""success"",""data"":{""readings"":{""index"":[" & String.Join(",", idx) &
-                                                                 "],""columns"":[""t""],""data"":[" & String.Join(",", vals) & "]}}}")
-                         ctx.Response.OutputStream.Write(body, 0, body.Length)
-                         ctx.Response.OutputStream.Close()
-                     Loop
-                 End Sub)
-        Return listener
-    End Function
-
     <Fact>
     Public Sub ActualVsModeledAndCalibrationShowTheEnteredBills()
         ' A building's monthly bills against its modeled use.
@@ -157,14 +128,12 @@ Public Class ResultsTests
             readings.Add(New ActualUsageEntry With {.ReadDate = New Date(2025, m, 1, 12, 0, 0).AddMonths(1), .UsageQuantity = 1.15 * p.Hm.EnrgResults.CalcMonthlyFuelUseList.GetQuantityByFuelAndMonth(gas, m)})
         Next
         p.Hm.HmInputs.ActualUsages.Add(gas, readings)
-        Dim wx = EnergyUtil.EnergyLibrary.GetEnergyLibraryObject(Of AkWarmEnergyLibraryEntities.Weather)(EnergyUtil.EnergyLibrary.GetEnergyLibraryObject(Of AkWarmEnergyLibraryEntities.City)(p.Hm.HmInputs.ReferenceCity).WeatherID)
-        Dim listener = ServeWeatherReadings()
+        Dim standIn As New WeatherReadings.StandIn(8767)
+        standIn.Start()
         Try
-            wx.StationID = "PANC"
             cc.Calculate()
         Finally
-            wx.StationID = Nothing
-            listener.Close()
+            standIn.Stop()
         End Try
         Dim fit = p.Hm.CalibrationResults.FuelCalibrationDetails.Single(Function(x) x.Commodity = gas)
         Assert.Equal(#1/1/2025 12:00PM#, fit.RegressionBeginDate)

@@ -49,6 +49,10 @@ Public Class CommandLineTests
         ' The test building leaves out inputs the validator asks for (occupants, schedules, building type).
         Assert.Equal(1, Run(pc.FileName, out, "BestMatch"))
         Assert.True(CSng(XDocument.Load(out).Root.Descendants("EnergyCost").First.Value) > 0)
+        ' The sample building's lighting retrofit names its lamps from the library.
+        Dim sample = Path.Combine(Path.GetDirectoryName(GetType(CommandLineTests).Assembly.Location), "Sample Files", "Sample Building.hmc")
+        Assert.Equal(0, Run(sample, out, "Newest"))
+        Assert.Contains("Replace with 60 LED (2) Linear LED tube, 4 ft, 15 W", File.ReadAllText(out))
     End Sub
 
     <Fact>

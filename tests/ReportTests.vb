@@ -106,7 +106,22 @@ Public Class ReportTests
         Dim cc = Home()
         Dim hi = cc.Proj.Hm.HmInputs
         Assert.Equal(2, Pages(New PUR101(cc.Proj)).Length)
-        Assert.Single(Pages(New ReportEnergyFlows(cc.EnergyCalculator)))
+        Dim flows As New ReportEnergyFlows(cc.EnergyCalculator)
+        Assert.Single(Pages(flows))
+        Dim ps = TempName(".ps")
+        flows.PrinterDoc.PrinterSettings.PrintToFile = True
+        flows.PrinterDoc.PrinterSettings.PrintFileName = ps
+        flows.PrinterDoc.PrintController = New StandardPrintController
+        flows.PrinterDoc.Print()
+        ' Printed to a PostScript file, its figures read back as numbers.
+        Dim psi As New ProcessStartInfo("ps2ascii", """" & ps & """") With {.UseShellExecute = False, .RedirectStandardOutput = True}
+        Dim text As String
+        Using gs = Process.Start(psi)
+            text = gs.StandardOutput.ReadToEnd()
+        End Using
+        File.Delete(ps)
+        Assert.Matches("Useable Internal:  [\d,]+\.\d MMBtu", text)
+        Assert.Matches("Solar Utilization:  \d\.\d{3}\s", text)
         Assert.Single(Pages(New ReportCostByComponent(cc.EnergyCalculator, New BarGraph(), 1234, 0, "")))
         hi.HealthSafetyAppliances.Add(New HealthSafetyAppliance With {.Normal = HealthSafetyAppliance.PassFail.Fail, .WorseCase = HealthSafetyAppliance.PassFail.Pass})
         Assert.Single(Pages(New CombustionSafetyFailureReport(hi)))

@@ -142,6 +142,9 @@ Module FileProcessing
 
                 Case ".hmc"
                     Dim PC As ProjectComm
+                    ' Opening a building reads its lamp names from the library, so the newest is
+                    ' loaded first, as batch mode does; the requested one is loaded after.
+                    LoadEnergyLibrary("Newest", Nothing)
                     Try
                         PC = AkWarmCalc.ProjectComm.OpenFromFile(InputFileName)
                     Catch ex As Exception

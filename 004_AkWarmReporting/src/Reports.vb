@@ -229,21 +229,21 @@ Public Class ReportEnergyFlows
         ' Dividing by 1,000,000 turns Btu into MMBtu, so 85,000,000 prints as 85.0.
         sd.Draw(String.Format("Gross Loss:  {0:#,##0.0} MMBtu", Loss.TotalHourly / 1000000), FontStyle.Regular, 1.5)
         sd.IncrementLine(0.5)
-        sd.Draw(String.Format("Gross Internal:  {0:#,##0.0F} MMBtu", IntG.TotalHourly / 1000000), 1.5F)
-        sd.Draw(String.Format("Useable Internal:  {0:#,##0.0F} MMBtu", IntN.TotalHourly / 1000000), 1.5F)
+        sd.Draw(String.Format("Gross Internal:  {0:#,##0.0} MMBtu", IntG.TotalHourly / 1000000), 1.5F)
+        sd.Draw(String.Format("Useable Internal:  {0:#,##0.0} MMBtu", IntN.TotalHourly / 1000000), 1.5F)
         ' The ratio is guarded against division by zero. With no gross internal gain, utilization
         ' is shown as 1.000.
         Dim Util As Single = IIf(IntG.TotalHourly <> 0, IntN.TotalHourly / IntG.TotalHourly, 1.0F)
-        sd.Draw(String.Format("Internal Utilization:  {0:0.000F}", Util), 1.5F)
+        sd.Draw(String.Format("Internal Utilization:  {0:0.000}", Util), 1.5F)
         sd.IncrementLine(0.5)
-        sd.Draw(String.Format("Gross Solar:  {0:#,##0.0F} MMBtu", SolG.TotalHourly / 1000000), 1.5F)
-        sd.Draw(String.Format("Useable Solar:  {0:#,##0.0F} MMBtu", SolN.TotalHourly / 1000000), 1.5F)
+        sd.Draw(String.Format("Gross Solar:  {0:#,##0.0} MMBtu", SolG.TotalHourly / 1000000), 1.5F)
+        sd.Draw(String.Format("Useable Solar:  {0:#,##0.0} MMBtu", SolN.TotalHourly / 1000000), 1.5F)
         Util = IIf(SolG.TotalHourly <> 0, SolN.TotalHourly / SolG.TotalHourly, 1.0F)
-        sd.Draw(String.Format("Solar Utilization:  {0:0.000F}", Util), 1.5F)
+        sd.Draw(String.Format("Solar Utilization:  {0:0.000}", Util), 1.5F)
         sd.IncrementLine(0.5)
         ' Net load is the gross loss minus only the useable internal and solar gains, not the
         ' gross gains.
-        sd.Draw(String.Format("Net Heat Load:  {0:#,##0.0F} MMBtu", (Loss.TotalHourly - IntN.TotalHourly - SolN.TotalHourly) / 1000000), 1.5F)
+        sd.Draw(String.Format("Net Heat Load:  {0:#,##0.0} MMBtu", (Loss.TotalHourly - IntN.TotalHourly - SolN.TotalHourly) / 1000000), 1.5F)
 
         Dim lns = mEnergyCalc.DesignSpaceHeatingLoad()
 

@@ -407,17 +407,33 @@ Imports AkWarmEnergyLibrary
         doc.Building = {bldg}
 
         If UseCase.GetValueOrDefault(hpxmlUseCase.Standard) = hpxmlUseCase.HouseRater Then
+            ' Each fuel with readings carries them, one detail a reading, with its utility and its
+            ' BPI-2400 calibration; the consumption is the home's client's.
             Dim infos As New List(Of HPXML.ConsumptionInfoType)
-            For Each fc As FuelCalibrationResults In Hm.CalibrationResults.FuelCalibrationDetails
-                Dim fd As EnergyUtil.FuelDataStruct = EnergyUtil.FuelData(CType(fc.Commodity, EnergyUtil.FuelType))
+            Dim providers As New List(Of HPXML.UtilityFuelProvider)
+            For Each cu As CommodityUsage In inp.ActualUsages
+                If cu.Usages Is Nothing OrElse cu.Usages.Count = 0 Then Continue For
+                Dim fd As EnergyUtil.FuelDataStruct = cu.FuelData
+                Dim utilityID As String = "Utility-" & (providers.Count + 1)
+                providers.Add(New HPXML.UtilityFuelProvider With {.SystemIdentifier = New HPXML.SystemIdentifiersInfoType With {.id = utilityID}})
+                Dim fc As FuelCalibrationResults = Hm.CalibrationResults.FuelCalibrationDetails.Find(Function(x) x.Commodity = cu.Commmodity)
                 infos.Add(New HPXML.ConsumptionInfoType With {
+                    .UtilityID = New HPXML.RemoteReference With {.idref = utilityID},
                     .ConsumptionType = New HPXML.EnergyAndWaterUseTypeDescription With {
                         .Item = New HPXML.EnergyAndWaterUseTypeDescriptionEnergy With {.FuelType = fd.FuelTypeHPXML, .UnitofMeasure = fd.UnitTypeHPXML}},
-                    .BPI2400Inputs = fc.ToHPXML})
+                    .ConsumptionDetail = cu.Usages.Select(Function(u) New HPXML.ConsumptionInfoTypeConsumptionDetail With {
+                        .Consumption = New HPXML.HPXMLDouble With {.Value = u.UsageQuantity},
+                        .EndDateTime = New HPXML.HPXMLDateTime With {.Value = u.ReadDate}}).ToArray,
+                    .BPI2400Inputs = fc?.ToHPXML})
             Next
             If infos.Count > 0 Then
+                doc.Customer = {New HPXML.Customer With {.CustomerDetails = New HPXML.CustomerCustomerDetails With {
+                    .Person = New HPXML.IndividualInfo With {.SystemIdentifier = New HPXML.SystemIdentifiersInfoType With {.id = "Customer"},
+                        .Name = New HPXML.IndividualInfoName With {.FirstName = New HPXML.HPXMLString With {.Value = inp.ClientFirst}, .LastName = New HPXML.HPXMLString With {.Value = inp.ClientLast}}}}}}
+                doc.Utility = {New HPXML.Utility With {.UtilitiesorFuelProviders = New HPXML.UtilityUtilitiesorFuelProviders With {.UtilityFuelProvider = providers.ToArray}}}
                 doc.Consumption = {New HPXML.Consumption With {
                     .BuildingID = New HPXML.RemoteReference With {.idref = bldg.BuildingID.id},
+                    .CustomerID = New HPXML.RemoteReference With {.idref = "Customer"},
                     .ConsumptionDetails = New HPXML.ConsumptionConsumptionDetails With {.ConsumptionInfo = infos.ToArray}}}
             End If
         End If

@@ -356,7 +356,7 @@ Public Class Sh_CeilingAttic
                     Select Case InsulQuality
                         Case EnergyUtil.InsulationQuality.OK : .InsulationCondition = New HPXML.InsulationCondition With {.Value = HPXML.InsulationCondition_simple.good}
                         Case EnergyUtil.InsulationQuality.Damaged : .InsulationCondition = New HPXML.InsulationCondition With {.Value = HPXML.InsulationCondition_simple.fair}
-                        Case EnergyUtil.InsulationQuality.Very_Damaged : .InsulationCondition = New HPXML.InsulationCondition With {.Value = HPXML.InsulationCondition_simple.fair}
+                        Case EnergyUtil.InsulationQuality.Very_Damaged : .InsulationCondition = New HPXML.InsulationCondition With {.Value = HPXML.InsulationCondition_simple.poor}
                     End Select
                     'First
                     If Not Constants.NoneOrMissing(InsideInsul.InsulID) Then
@@ -437,7 +437,7 @@ Public Class Sh_CeilingAttic
                         Select Case InsulQuality
                             Case EnergyUtil.InsulationQuality.OK : .InsulationCondition = New HPXML.InsulationCondition With {.Value = HPXML.InsulationCondition_simple.good}
                             Case EnergyUtil.InsulationQuality.Damaged : .InsulationCondition = New HPXML.InsulationCondition With {.Value = HPXML.InsulationCondition_simple.fair}
-                            Case EnergyUtil.InsulationQuality.Very_Damaged : .InsulationCondition = New HPXML.InsulationCondition With {.Value = HPXML.InsulationCondition_simple.fair}
+                            Case EnergyUtil.InsulationQuality.Very_Damaged : .InsulationCondition = New HPXML.InsulationCondition With {.Value = HPXML.InsulationCondition_simple.poor}
                         End Select
                         'First
                         If Not Constants.NoneOrMissing(InsideInsul.InsulID) Then

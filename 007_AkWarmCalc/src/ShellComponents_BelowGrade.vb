@@ -160,7 +160,7 @@ Public Class Sh_BelowFloorCenter
                     Case EnergyUtil.InsulationQuality.Damaged
                         .InsulationCondition = New HPXML.InsulationCondition With {.Value = HPXML.InsulationCondition_simple.fair}
                     Case EnergyUtil.InsulationQuality.Very_Damaged
-                        .InsulationCondition = New HPXML.InsulationCondition With {.Value = HPXML.InsulationCondition_simple.fair}
+                        .InsulationCondition = New HPXML.InsulationCondition With {.Value = HPXML.InsulationCondition_simple.poor}
                 End Select
                 If Not Constants.NoneOrMissing(Insul.InsulID) Then
                     HPXML.HPXML.AddToArray(.Layer, Insul.AsHPXML_UnderSlabInsulationLayer(HPXML.InstallationType_simple.continuous))
@@ -454,7 +454,7 @@ Public Class Sh_BelowFloorPerim
                     Case EnergyUtil.InsulationQuality.Damaged
                         .InsulationCondition = New HPXML.InsulationCondition With {.Value = HPXML.InsulationCondition_simple.fair}
                     Case EnergyUtil.InsulationQuality.Very_Damaged
-                        .InsulationCondition = New HPXML.InsulationCondition With {.Value = HPXML.InsulationCondition_simple.fair}
+                        .InsulationCondition = New HPXML.InsulationCondition With {.Value = HPXML.InsulationCondition_simple.poor}
                 End Select
                 ' Only the 0-2 layer is written under the slab. Insul_2to4 appears in the export
                 ' only through TotalR.

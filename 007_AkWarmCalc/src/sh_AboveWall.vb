@@ -1029,7 +1029,7 @@ Public Class Sh_AboveWall
                     Case EnergyUtil.InsulationQuality.Damaged
                         .InsulationCondition = New HPXML.InsulationCondition With {.Value = HPXML.InsulationCondition_simple.fair}
                     Case EnergyUtil.InsulationQuality.Very_Damaged
-                        .InsulationCondition = New HPXML.InsulationCondition With {.Value = HPXML.InsulationCondition_simple.fair}
+                        .InsulationCondition = New HPXML.InsulationCondition With {.Value = HPXML.InsulationCondition_simple.poor}
                 End Select
             End With
             .Insulation = InsulInfo

@@ -89,7 +89,7 @@ Public Class BarGraph
         'Find the width of the category title area to the left of the graph.
         Dim CategoryWidth As Single = 0
         For Each c As String In Categories
-            Dim csize As SizeF = g.MeasureString(c, CategoryFont)
+            Dim csize As SizeF = g.MeasurePageString(c, CategoryFont)
             ' This is the horizontal reach of a label rotated by CategoryAngle. At 0 degrees
             ' it is just the text width.
             Dim w As Single = csize.Width * Math.Cos(CategoryAngle * Math.PI / 180) + 0.5 * csize.Height * Math.Sin(CategoryAngle * Math.PI / 180)
@@ -138,7 +138,7 @@ Public Class BarGraph
         For Each c As String In Categories
             g.TranslateTransform(T1 - 0.05F, T2)
             g.RotateTransform(CategoryAngle)
-            g.DrawString(c, CategoryFont, Brushes.Black, 0, 0, sf)
+            g.DrawPageString(c, CategoryFont, Brushes.Black, 0, 0, sf)
             ' The transform is reset after each label so that translations and rotations do
             ' not accumulate.
             g.Transform = savematrix2

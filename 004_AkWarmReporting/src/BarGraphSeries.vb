@@ -126,7 +126,7 @@ Public Class BarGraphSeries
             Dim maxWidth As Single = 0.0
             For Each v As Single In Values
                 Dim s As String = String.Format(ValueLabelFormat, v)
-                Dim sz As SizeF = G.MeasureString(s, ValueLabelFont)
+                Dim sz As SizeF = G.MeasurePageString(s, ValueLabelFont)
                 If sz.Width > maxWidth Then maxWidth = sz.Width
             Next
             MaxValueLabelWidth = maxWidth + LBL_MARGIN
@@ -167,8 +167,8 @@ Public Class BarGraphSeries
         ' leftward bar's label just right of xPos.
         If ShowValueLabels Then
             ' The height of "X" is used to centre the label text vertically on the bar.
-            Dim v_height As Single = G.MeasureString("X", ValueLabelFont).Height
-            G.DrawString(String.Format(ValueLabelFormat, v),
+            Dim v_height As Single = G.MeasurePageString("X", ValueLabelFont).Height
+            G.DrawPageString(String.Format(ValueLabelFormat, v),
                          ValueLabelFont, Brushes.Black,
                          xPos + Math.Max(w, 0) + LBL_MARGIN, yPos + (BarHeight - v_height) / 2)
         End If
@@ -181,7 +181,7 @@ Public Class BarGraphSeries
     Public Function DrawLegend(ByVal G As Graphics, ByVal xPos As Single, ByVal yPos As Single, Optional ByVal MeasureOnly As Boolean = False) As Single
         'The legend consists of a swatch followed by a series description.
         Dim CaptionFont As New Font(ValueLabelFont.FontFamily, BarHeight * 0.8F, FontStyle.Regular, GraphicsUnit.Inch)
-        Dim captionSize As SizeF = G.MeasureString(Name, CaptionFont)
+        Dim captionSize As SizeF = G.MeasurePageString(Name, CaptionFont)
         Dim LegendHgt As Single = captionSize.Height * 0.5F
         ' The entry width is a 0.37 swatch, a gap of half the caption height, then the
         ' caption.
@@ -191,7 +191,7 @@ Public Class BarGraphSeries
             G.FillRectangle(BarBrush, xPos, yPos, 0.37F, BarHeight)
             Dim pLgd As New Pen(BarBorderColor, PEN_WIDTH)
             G.DrawRectangle(pLgd, xPos, yPos, 0.37F, BarHeight)
-            G.DrawString(Name, CaptionFont, Brushes.Black, xPos + 0.37F + LegendHgt, yPos + (BarHeight - captionSize.Height) / 2)
+            G.DrawPageString(Name, CaptionFont, Brushes.Black, xPos + 0.37F + LegendHgt, yPos + (BarHeight - captionSize.Height) / 2)
         End If
 
         DrawLegend = LegendWid

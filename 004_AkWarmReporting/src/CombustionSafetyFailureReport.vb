@@ -222,7 +222,7 @@ Public Class CombustionSafetyFailureReport
 
         ' Measuring within the layout size counts wrapped lines but never reports more than the
         ' rectangle's height.
-        Dim measuredSize As SizeF = G.MeasureString(theStringToDraw, font, drawingSize, drawingFormat)
+        Dim measuredSize As SizeF = G.MeasurePageString(theStringToDraw, font, drawingSize, drawingFormat)
         Select Case vAlign
             Case StringAlignment.Far
                 ' With Far alignment, bottom is the rectangle's edge no matter how short the text
@@ -247,6 +247,6 @@ Public Class CombustionSafetyFailureReport
             G.FillRectangle(Brushes.Gainsboro, right - measuredSize.Width, bottom - measuredSize.Height,
                             measuredSize.Width, measuredSize.Height)
         End If
-        G.DrawString(theStringToDraw, font, Brushes.Black, layoutRectangle, drawingFormat)
+        G.DrawPageString(theStringToDraw, font, Brushes.Black, layoutRectangle, drawingFormat)
     End Sub
 End Class

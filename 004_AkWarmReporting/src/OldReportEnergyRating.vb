@@ -164,57 +164,57 @@ Public Class ReportEnergyRating
             ' Rotating back by the same 20 degrees restores the transform before any other
             ' drawing.
             G.RotateTransform(-20)
-            G.DrawString("UNOFFICIAL", _
+            G.DrawPageString("UNOFFICIAL", _
                 New Font("Courier New", 0.9, FontStyle.Bold, GraphicsUnit.Inch), New SolidBrush(Color.FromArgb(150, 150, 150)), 0.2, 3.5)
             G.RotateTransform(20)
         End If
 
         G.DrawImage(My.Resources.SOLNORIA_logo, 0.85F, 0.75F, 1.7F, 1.2F)
-        G.DrawString("HOME ENERGY RATING CERTIFICATE", _
+        G.DrawPageString("HOME ENERGY RATING CERTIFICATE", _
                      New Font("Arial", 0.24, FontStyle.Bold, GraphicsUnit.Inch), Brushes.Black, 3.1, 1)
 
         Dim txt As String = "The Home Located At:"
         Dim fnt As New Font("Times New Roman", 0.17, FontStyle.Regular, GraphicsUnit.Inch)
         Dim sz As SizeF
         Dim H As Single
-        sz = G.MeasureString(txt, fnt) : H = sz.Height
-        G.DrawString(txt, fnt, Brushes.Black, 4.25, 1.67, sf)
+        sz = G.MeasurePageString(txt, fnt) : H = sz.Height
+        G.DrawPageString(txt, fnt, Brushes.Black, 4.25, 1.67, sf)
         txt = If(ExcludePII, "", _Proj.Hm.HmInputs.HomeAddr & vbNewLine) & _
               _Proj.Hm.HmInputs.HomeCity & ", " & IIf(_Proj.Hm.HmInputs.HomeState.ToUpper = "AK", "Alaska", _Proj.Hm.HmInputs.HomeState)
-        G.DrawString(txt, New Font(fnt, FontStyle.Italic), Brushes.Black, 4.25, 1.67 + H, sf)
+        G.DrawPageString(txt, New Font(fnt, FontStyle.Italic), Brushes.Black, 4.25, 1.67 + H, sf)
 
         txt = "Has Been Energy-Rated As:"
         fnt = New Font(fnt, FontStyle.Bold)
-        G.DrawString(txt, fnt, Brushes.Black, 4.25, 2.42, sf)
+        G.DrawPageString(txt, fnt, Brushes.Black, 4.25, 2.42, sf)
 
         ' The stars are nStar copies of Chr(171) in the Wingdings font. Any fractional part adds a
         ' "+". Example: 4.5 gives four glyphs and a "+", and so does 4.1.
         Dim nStar As Integer = CInt(Math.Truncate(_Proj.Hm.RateResults.RatingStars))
         Dim fntStar As New Font("Wingdings", 0.28, FontStyle.Bold, GraphicsUnit.Inch)
-        sz = G.MeasureString(StrDup(nStar, Chr(171)), fntStar)
+        sz = G.MeasurePageString(StrDup(nStar, Chr(171)), fntStar)
         Dim W2 As Single = sz.Width
 
         Dim bHasHalfStar As Boolean = (_Proj.Hm.RateResults.RatingStars <> Int(_Proj.Hm.RateResults.RatingStars))
         Dim fntHalfStar As New Font("Arial", 0.28, FontStyle.Bold, GraphicsUnit.Inch)
         Dim X2 As Single
         If bHasHalfStar Then
-            sz = G.MeasureString("+", fntHalfStar)
+            sz = G.MeasurePageString("+", fntHalfStar)
             ' The glyphs and the "+" are centred together on x = 4.25. The glyph run is shifted
             ' left by half the width of the "+".
             X2 = 4.25 - W2 / 2 - sz.Width / 2
         Else
             X2 = 4.25 - W2 / 2
         End If
-        G.DrawString(StrDup(nStar, Chr(171)), fntStar, Brushes.Black, X2, 2.67)
+        G.DrawPageString(StrDup(nStar, Chr(171)), fntStar, Brushes.Black, X2, 2.67)
         If bHasHalfStar Then
-            G.DrawString("+", fntHalfStar, Brushes.Black, X2 + W2, 2.65)
+            G.DrawPageString("+", fntHalfStar, Brushes.Black, X2 + W2, 2.65)
         End If
         ' The description is looked up by RatingPoints, not by RatingStars.
-        G.DrawString(mRatingInfo.RatingStarsDesc(_Proj.Hm.RateResults.RatingPoints), fnt, Brushes.Black, 4.25, 2.97, sf)
+        G.DrawPageString(mRatingInfo.RatingStarsDesc(_Proj.Hm.RateResults.RatingPoints), fnt, Brushes.Black, 4.25, 2.97, sf)
 
         txt = "Overall Efficiency of Home" & vbNewLine & _
               String.Format("{0:0.0} points", _Proj.Hm.RateResults.RatingPoints)
-        G.DrawString(txt, fnt, Brushes.Black, 4.25, 3.3, sf)
+        G.DrawPageString(txt, fnt, Brushes.Black, 4.25, 3.3, sf)
 
         Dim rld As New RatingLineDrawing(G, 6.5, 1, 3.8)
         rld.Draw(_Proj.Hm.RateResults.RatingPoints, If(InColor, RatingLineDrawing.ColorChoice.Color, RatingLineDrawing.ColorChoice.Black_and_White))
@@ -230,7 +230,7 @@ Public Class ReportEnergyRating
             DrawLabeledValue(G, "Amount of CO2 Produced by the Home", String.Format("{0:#,##0} pounds per year", _Proj.Hm.EnrgResults.CO2), fnt, 4.25, 5.4, True)
         End If
 
-        G.DrawString("BREAKDOWN OF HEATING COSTS, $ PER YEAR", _
+        G.DrawPageString("BREAKDOWN OF HEATING COSTS, $ PER YEAR", _
                      New Font("Arial", 0.17, FontStyle.Bold, GraphicsUnit.Inch), Brushes.Black, 4.25, 6.25, sf)
 
         ' Categories and values pair by index. Both arrays must keep the same order and length.
@@ -316,7 +316,7 @@ Public Class ReportEnergyRating
 
         Dim sf As New System.Drawing.StringFormat
         sf.Alignment = StringAlignment.Center
-        G.DrawString("ENERGY COST AND FEATURES REPORT", _
+        G.DrawPageString("ENERGY COST AND FEATURES REPORT", _
                      New Font("Arial", 0.18, FontStyle.Bold, GraphicsUnit.Inch), Brushes.Black, 4.25, 0.5, sf)
 
         Dim sd As New StringDrawer(G, New Font("Arial", 0.14, FontStyle.Bold, GraphicsUnit.Inch))
@@ -373,8 +373,8 @@ Public Class ReportEnergyRating
         For Each txt In {_Proj.Hm.RateResults.RatingMessages, _
                          _Proj.Hm.EnrgResults.EnergyMessages}
             If txt.Length <> 0 Then
-                txtSize = G.MeasureString(txt, fntMsgs, New SizeF(6.5, 4))
-                G.DrawString(txt, fntMsgs, Brushes.Black, New RectangleF(1, Y, 6.5, 4))
+                txtSize = G.MeasurePageString(txt, fntMsgs, New SizeF(6.5, 4))
+                G.DrawPageString(txt, fntMsgs, Brushes.Black, New RectangleF(1, Y, 6.5, 4))
                 Y += txtSize.Height
                 bHasMessage = True
             End If
@@ -550,8 +550,8 @@ Public Class ReportEnergyRating
 
             ' The text is clipped to a 6.25 by 1 box and measured in the same box, so the step
             ' below is at most 1.
-            G.DrawString(My.Resources.actual_use, sd.CurFont, Brushes.Black, New RectangleF(nCol1, sd.CurY, 6.25, 1))
-            txtSize = G.MeasureString(My.Resources.actual_use, sd.CurFont, New SizeF(6.25, 1))
+            G.DrawPageString(My.Resources.actual_use, sd.CurFont, Brushes.Black, New RectangleF(nCol1, sd.CurY, 6.25, 1))
+            txtSize = G.MeasurePageString(My.Resources.actual_use, sd.CurFont, New SizeF(6.25, 1))
             sd.CurY += txtSize.Height
 
         End With
@@ -579,11 +579,11 @@ Public Class ReportEnergyRating
     ''' </summary>
     Private Sub PrintEnergyFeatures2(ByVal G As Graphics)
         Dim fnt As New Font("Arial", 0.14, FontStyle.Italic, GraphicsUnit.Inch)
-        G.DrawString("Energy Features Report", fnt, Brushes.Black, 1.0, 0.5)
+        G.DrawPageString("Energy Features Report", fnt, Brushes.Black, 1.0, 0.5)
 
         Dim sf As New System.Drawing.StringFormat
         sf.Alignment = StringAlignment.Far
-        G.DrawString("Page 2", fnt, Brushes.Black, 7.5, 0.5, sf)
+        G.DrawPageString("Page 2", fnt, Brushes.Black, 7.5, 0.5, sf)
         G.DrawLine(New Pen(Color.Black, 0.015), 1.0F, 0.7F, 7.5F, 0.7F)
 
         PrintRaterNotes(G, 0.8)
@@ -646,12 +646,12 @@ Public Class ReportEnergyRating
         ' Blank or whitespace-only notes are trimmed to empty. In that case only the version and
         ' file line is produced.
         If sNotes.Length <> 0 Then
-            txtSize = G.MeasureString(sNotes, BodyFont, New SizeF(5.7, 10))
+            txtSize = G.MeasurePageString(sNotes, BodyFont, New SizeF(5.7, 10))
             Height += 0.08 + txtSize.Height
             If Not MeasureOnly Then
                 y_val += 0.08
-                G.DrawString("Rater Notes:", New Font(BodyFont, FontStyle.Bold), Brushes.Black, 1.0, y_val)
-                G.DrawString(sNotes, BodyFont, Brushes.Black, New RectangleF(1.8, y_val, 5.7, 11))
+                G.DrawPageString("Rater Notes:", New Font(BodyFont, FontStyle.Bold), Brushes.Black, 1.0, y_val)
+                G.DrawPageString(sNotes, BodyFont, Brushes.Black, New RectangleF(1.8, y_val, 5.7, 11))
                 y_val += txtSize.Height
             End If
         End If
@@ -662,11 +662,11 @@ Public Class ReportEnergyRating
               _Proj.Hm.EnrgResults.CalcVersionInfo.LibraryVersion, _
               FName)
         Dim fnt As New Font("Times New Roman", 0.13, FontStyle.Regular, GraphicsUnit.Inch)
-        txtSize = G.MeasureString(txt, BodyFont, New SizeF(6.5, 11))
+        txtSize = G.MeasurePageString(txt, BodyFont, New SizeF(6.5, 11))
         Height += 0.07 + txtSize.Height
         If Not MeasureOnly Then
             y_val += 0.07
-            G.DrawString(txt, fnt, Brushes.Black, 1.0, y_val)
+            G.DrawPageString(txt, fnt, Brushes.Black, 1.0, y_val)
         End If
         Return Height
     End Function
@@ -686,24 +686,24 @@ Public Class ReportEnergyRating
         Dim txtValue_X As Single, txtValue_Y As Single
 
         If SeparateLines Then
-            txtLabel_X = CenterX - G.MeasureString(sLabel, fnt).Width / 2
+            txtLabel_X = CenterX - G.MeasurePageString(sLabel, fnt).Width / 2
             txtLabel_Y = Y
-            txtValue_X = CenterX - G.MeasureString(sValue, fnt).Width / 2
-            txtValue_Y = Y + G.MeasureString(sLabel, fnt).Height + (pad * 2)
+            txtValue_X = CenterX - G.MeasurePageString(sValue, fnt).Width / 2
+            txtValue_Y = Y + G.MeasurePageString(sLabel, fnt).Height + (pad * 2)
         Else
             sLabel &= ":  "
-            txtLabel_X = CenterX - G.MeasureString(sLabel & sValue, fnt).Width / 2
+            txtLabel_X = CenterX - G.MeasurePageString(sLabel & sValue, fnt).Width / 2
             txtLabel_Y = Y
-            txtValue_X = txtLabel_X + G.MeasureString(sLabel, fnt).Width
+            txtValue_X = txtLabel_X + G.MeasurePageString(sLabel, fnt).Width
             txtValue_Y = Y
         End If
 
-        G.DrawString(sLabel, fnt, Brushes.Black, txtLabel_X, txtLabel_Y)
-        w2 = G.MeasureString(sValue, fnt).Width + (2 * pad)
-        h2 = G.MeasureString(sValue, fnt).Height + (2 * pad)
+        G.DrawPageString(sLabel, fnt, Brushes.Black, txtLabel_X, txtLabel_Y)
+        w2 = G.MeasurePageString(sValue, fnt).Width + (2 * pad)
+        h2 = G.MeasurePageString(sValue, fnt).Height + (2 * pad)
         G.FillRectangle(f, txtValue_X - pad, txtValue_Y - pad, w2, h2)
         G.DrawRectangle(p, txtValue_X - pad, txtValue_Y - pad, w2, h2)
-        G.DrawString(sValue, fnt, Brushes.Black, txtValue_X, txtValue_Y)
+        G.DrawPageString(sValue, fnt, Brushes.Black, txtValue_X, txtValue_Y)
     End Sub
 
 #End Region

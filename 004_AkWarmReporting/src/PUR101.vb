@@ -1272,7 +1272,7 @@ Public Class PUR101
         Dim sizebox As New SizeF(layoutRectangle.Width, layoutRectangle.Height)
         ' Measuring inside the layout size makes long text wrap, and the height returned covers
         ' every wrapped line. That height is what moves the next row down.
-        Dim s As SizeF = G.MeasureString(txt, font, sizebox, strfmt)
+        Dim s As SizeF = G.MeasurePageString(txt, font, sizebox, strfmt)
 
         Select Case vAlign
             Case StringAlignment.Center
@@ -1295,7 +1295,7 @@ Public Class PUR101
         ' The shading goes in before the text so the text stays readable on top. With Near
         ' alignment the box starts at the text's top-left corner, sized to the measured text.
         If ShowWarning Then G.FillRectangle(Brushes.Gainsboro, right - s.Width, bottom - s.Height, s.Width, s.Height)
-        G.DrawString(txt, font, Brushes.Black, layoutRectangle, strfmt)
+        G.DrawPageString(txt, font, Brushes.Black, layoutRectangle, strfmt)
 
     End Sub
 
@@ -1318,7 +1318,7 @@ Public Class PUR101
 
             ' "M " adds room for the glyph and its gap, so a description is only started on a row
             ' where the glyph and the text both fit.
-            If G.MeasureString("M " & DataAttributes.Utilities.GetEnumDescription(enumVal), font).Width > (layoutRectangle.Right - right) Then
+            If G.MeasurePageString("M " & DataAttributes.Utilities.GetEnumDescription(enumVal), font).Width > (layoutRectangle.Right - right) Then
                 right = layoutRectangle.Left
                 ' bottom still holds the bottom of the last description drawn, so the new row
                 ' starts 0.1 below it. If the first value already fails to fit, bottom is whatever

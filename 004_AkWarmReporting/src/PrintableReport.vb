@@ -56,6 +56,7 @@ Public MustInherit Class PrintableReport
         ' is drawn.
         mG = e.Graphics
         mG.PageUnit = GraphicsUnit.Inch
+        PageText.PaperPage = If(mPrinterDoc.PrintController.IsPreview, Nothing, mG)
 
         '' In .net, and hence printout pages, coords start at top left corner of PRINTER'S printable area - lower left, below margins if printer has started printing
         '' We normalize these to the top left corner of the page as defined by the soft (PDA?) printer margins in the paper settings (not the margins in the print preview window).

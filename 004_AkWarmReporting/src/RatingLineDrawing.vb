@@ -46,15 +46,15 @@ Public Class RatingLineDrawing
             End Using
             mG.DrawRectangle(pen, x1, mTop, x2 - x1, BarHeight)
             Dim label As String = levels(n).ToString("0.#").Replace(".5", "+")
-            mG.DrawString(label, fnt, Brushes.Black, (x1 + x2) / 2, mTop + BarHeight + 0.02F, sf)
+            mG.DrawPageString(label, fnt, Brushes.Black, (x1 + x2) / 2, mTop + BarHeight + 0.02F, sf)
         Next
 
         ' The pointer: a triangle above the bar at the home's points.
         Dim px As Single = xOf(RatingPoints)
         Dim tri As PointF() = {New PointF(px, mTop), New PointF(px - 0.08F, mTop - 0.15F), New PointF(px + 0.08F, mTop - 0.15F)}
         mG.FillPolygon(If(Colors = ColorChoice.Color, Brushes.DarkRed, Brushes.Black), tri)
-        mG.DrawString("0", fnt, Brushes.Black, mLeft, mTop + BarHeight + 0.17F, sf)
-        mG.DrawString("100 points", fnt, Brushes.Black, mLeft + mWidth, mTop + BarHeight + 0.17F, sf)
+        mG.DrawPageString("0", fnt, Brushes.Black, mLeft, mTop + BarHeight + 0.17F, sf)
+        mG.DrawPageString("100 points", fnt, Brushes.Black, mLeft + mWidth, mTop + BarHeight + 0.17F, sf)
     End Sub
 
 End Class

@@ -21,27 +21,27 @@ Namespace RichTextPrintCtrl
         ''' the first character that did not fit (charTo when all did).
         ''' </summary>
         Public Overloads Function Print(ByVal charFrom As Integer, ByVal charTo As Integer, ByVal e As PrintPageEventArgs) As Integer
-            ' Laid out in device pixels: some GDI+ implementations measure and place text in pixels
-            ' whatever the page unit.
+            ' Laid out in inches; the text goes through PageText, which draws it where the inches
+            ' name on every surface.
             Dim g As Graphics = e.Graphics
             Dim savedUnit As GraphicsUnit = g.PageUnit
-            g.PageUnit = GraphicsUnit.Pixel
+            g.PageUnit = GraphicsUnit.Inch
             Try
-                Return PrintPixels(charFrom, charTo, e, g)
+                Return PrintInches(charFrom, charTo, e, g)
             Finally
                 g.PageUnit = savedUnit
             End Try
         End Function
 
-        Private Function PrintPixels(ByVal charFrom As Integer, ByVal charTo As Integer, ByVal e As PrintPageEventArgs, ByVal g As Graphics) As Integer
+        Private Function PrintInches(ByVal charFrom As Integer, ByVal charTo As Integer, ByVal e As PrintPageEventArgs, ByVal g As Graphics) As Integer
             ' Margins are in hundredths of an inch, indents in screen pixels (96 an inch).
-            Dim unitsPerHundredth As Single = g.DpiY / 100.0F
+            Dim unitsPerHundredth As Single = 0.01F
             Dim m As Rectangle = e.MarginBounds
             Dim left As Single = m.Left * unitsPerHundredth, right As Single = m.Right * unitsPerHundredth
             Dim y As Single = m.Top * unitsPerHundredth, bottom As Single = m.Bottom * unitsPerHundredth
             Dim sf As StringFormat = StringFormat.GenericTypographic
             sf.FormatFlags = sf.FormatFlags Or StringFormatFlags.MeasureTrailingSpaces
-            Dim pixelsToUnits As Single = g.DpiX / 96.0F
+            Dim pixelsToUnits As Single = 1 / 96.0F
             Dim allText As String = Text
             charTo = Math.Min(charTo, allText.Length)
 
@@ -84,21 +84,21 @@ Namespace RichTextPrintCtrl
                     Dim x As Single = left + indent + If(firstLine, 0, hanging)
                     Dim lineX As Single = x
                     Dim pieces As New List(Of Piece)
-                    Dim height As Single = Font.GetHeight(g)
+                    Dim height As Single = LineHeight(g, Font)
                     While w < words.Count - 1
                         Dim s As String = allText.Substring(words(w).Key, words(w + 1).Key - words(w).Key)
                         Dim f As Font = words(w).Value
                         Dim width As Single
                         If s = vbTab Then
-                            Dim tabStop As Single = g.DpiX / 2
+                            Dim tabStop As Single = 0.5F
                             width = tabStop - ((x - left) Mod tabStop)
                             s = ""
                         Else
-                            width = g.MeasureString(s, f, PointF.Empty, sf).Width
+                            width = g.MeasurePageString(s, f, SizeF.Empty, sf).Width
                         End If
                         If x + width > right AndAlso pieces.Count > 0 Then Exit While
                         pieces.Add(New Piece With {.Text = s, .Font = f, .X = x, .Width = width})
-                        height = Math.Max(height, f.GetHeight(g))
+                        height = Math.Max(height, LineHeight(g, f))
                         x += width
                         w += 1
                     End While
@@ -109,7 +109,7 @@ Namespace RichTextPrintCtrl
                         shift = If(align = HorizontalAlignment.Center, spare / 2, spare)
                     End If
                     For Each p As Piece In pieces
-                        If p.Text <> "" Then g.DrawString(p.Text, p.Font, Brushes.Black, p.X + shift, y + height - p.Font.GetHeight(g), sf)
+                        If p.Text <> "" Then g.DrawPageString(p.Text, p.Font, Brushes.Black, p.X + shift, y + height - LineHeight(g, p.Font), sf)
                     Next
                     y += height
                     firstLine = False
@@ -117,6 +117,10 @@ Namespace RichTextPrintCtrl
                 pos = eol + 1
             End While
             Return charTo
+        End Function
+
+        Private Shared Function LineHeight(ByVal g As Graphics, ByVal f As Font) As Single
+            Return g.MeasurePageString("X", f).Height
         End Function
 
     End Class

@@ -91,14 +91,14 @@ Public MustInherit Class RtfReport
             ' when PrintHeader is set.
             sf.Alignment = StringAlignment.Far
             sf.LineAlignment = StringAlignment.Center
-            e.Graphics.DrawString(HeaderText, HeaderFont, Brushes.Black, headerRect, sf)
+            e.Graphics.DrawPageString(HeaderText, HeaderFont, Brushes.Black, headerRect, sf)
         End If
         ' Write the footer
         If PrintPageNumbers Then
             sf.Alignment = StringAlignment.Center
             sf.LineAlignment = StringAlignment.Center
             ' PageCount is converted to text, centred in the bottom margin.
-            e.Graphics.DrawString(PageCount, FooterFont, Brushes.Black, footerRect, sf)
+            e.Graphics.DrawPageString(PageCount, FooterFont, Brushes.Black, footerRect, sf)
         End If
 
 

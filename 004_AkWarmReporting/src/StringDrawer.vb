@@ -31,7 +31,7 @@ Public Class StringDrawer
         Set(ByVal Value As Font)
             mCurFont = Value
             ' The line height is re-measured on every font change.
-            mFontHeight = mG.MeasureString("X", CurFont).Height
+            mFontHeight = mG.MeasurePageString("X", CurFont).Height
         End Set
     End Property
     Public Property CurBrush() As SolidBrush
@@ -95,11 +95,11 @@ Public Class StringDrawer
         Me.Draw(s)
     End Sub
     Public Sub Draw(ByVal s As String)
-        mG.DrawString(s, CurFont, Me.CurBrush, Me.CurX, Me.CurY, mSF)
+        mG.DrawPageString(s, CurFont, Me.CurBrush, Me.CurX, Me.CurY, mSF)
         ' Only near-aligned text advances CurX; for centre or far alignment, CurX is the anchor
         ' and stays put.
         If Me.Alignment = StringAlignment.Near Then
-            Me.CurX += mG.MeasureString(s, CurFont).Width
+            Me.CurX += mG.MeasurePageString(s, CurFont).Width
         End If
         If Me.AutoIncrementLine Then
             IncrementLine()

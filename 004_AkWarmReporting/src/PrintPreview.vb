@@ -95,7 +95,9 @@ Public Class PrintPreview
                 mPrintSettings = prnDialog.PrinterSettings
                 Report.PrinterDoc.PrinterSettings = mPrintSettings
                 ' Printing reuses the preview's document, so PageCount restarts and PrintFinished
-                ' fires again.
+                ' fires again. The preview leaves its own print controller on the document, which
+                ' would draw the pages for the preview again instead of sending them to the printer.
+                Report.PrinterDoc.PrintController = New StandardPrintController
                 Report.PrinterDoc.Print()
             Catch ex As Exception
                 MsgBox("The printing of the report failed, probably because no printer" & vbCrLf & _

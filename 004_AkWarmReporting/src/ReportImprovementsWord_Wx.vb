@@ -12,6 +12,16 @@ Public Class ReportImprovementsWord_Wx
         End Get
     End Property
 
+    ''' <summary>
+    ''' The rating's improvement options report has the same title, so this one is saved under its
+    ''' template's header.
+    ''' </summary>
+    Protected Overrides ReadOnly Property FileTitle As String
+        Get
+            Return "Weatherization Improvement Options Report"
+        End Get
+    End Property
+
     Public Overrides ReadOnly Property Description As String
         Get
             Description = "Microsoft Word improvement options report for weatherization."

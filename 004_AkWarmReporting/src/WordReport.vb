@@ -38,7 +38,17 @@ Public MustInherit Class WordReport
     End Sub
 
     ''' <summary>
-    ''' Saves the report as "project name - report title.htm" in the project's folder (in My
+    ''' The title in the saved document's name; a report that shares its title with another gives
+    ''' its own, so neither overwrites the other.
+    ''' </summary>
+    Protected Overridable ReadOnly Property FileTitle As String
+        Get
+            Return Title
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' Saves the report as "project name - file title.htm" in the project's folder (in My
     ''' Documents for a project not yet saved) and shows Word.
     ''' </summary>
     Protected Sub FinalizeReport(ByVal word As Object, ByVal projectFileName As String)
@@ -48,7 +58,7 @@ Public MustInherit Class WordReport
             folder = IO.Path.GetDirectoryName(IO.Path.GetFullPath(projectFileName))
             baseName = IO.Path.GetFileNameWithoutExtension(projectFileName)
         End If
-        ReportFileName = IO.Path.Combine(folder, baseName & " - " & Title & ".htm")
+        ReportFileName = IO.Path.Combine(folder, baseName & " - " & FileTitle & ".htm")
         word.ActiveDocument.SaveAs2(FileName:=ReportFileName, FileFormat:=WdSaveFormat.wdFormatFilteredHTML)
         word.Visible = True
     End Sub

@@ -41,6 +41,9 @@ Public Class PUR101_InputsForm
         '             return to the bigger list (by removing the parameter) if users want more
         ListControl_SetEnumDatasource(ComboBoxPropertyIs, GetType(HomeInputs.BEESType), "")
         ListControl_SetEnumDatasource(ComboBoxThermalCertifierType, GetType(HomeInputs.BEESComplianceCertifier.BEESCertifierType), "")
+        ' The form sizes itself to its controls (AutoSize), which Mono leaves short once it has
+        ' scaled them to its font, so the height is made to hold the Done button.
+        ClientSize = New Size(ClientSize.Width, Math.Max(ClientSize.Height, ButtonDone.Bottom + ButtonDone.Margin.Bottom))
     End Sub
 
     Private Sub ButtonDone_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonDone.Click

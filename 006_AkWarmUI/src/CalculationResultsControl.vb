@@ -59,6 +59,8 @@ Public Class CalculationResultsControl
                     New PUR101(proj), New BEES_ChecklistReport(proj.Hm.HmInputs), New CombustionSafetyFailureReport(proj.Hm.HmInputs),
                     New LightsAndAppliancesSummaryReport(proj), New RenewablesReport(value)}
                 ReportListControlResidential.Reports = reports
+                ' The rated home carries its certificate as a picture, saved with the project.
+                proj.Hm.EnergyRatingCertificate = New EnergyRatingExporter(New ReportEnergyRating(proj)).ExportToPNG()
                 Visible = True
             Catch ex As Exception
                 RaiseEvent CalculationError(ex.Message)

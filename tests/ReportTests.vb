@@ -60,16 +60,24 @@ Public Class ReportTests
     <Fact>
     Public Sub TheImprovementOptionsReportsFillTheirWordTemplates()
         Dim cc = Home(TempName(".hm2"))
-        For Each r As WordReport In {New ReportImprovementsWord_Rate(cc.Proj), New ReportImprovementsWord_Wx(cc.Proj)}
+        Dim reports As WordReport() = {New ReportImprovementsWord_Rate(cc.Proj), New ReportImprovementsWord_Wx(cc.Proj)}
+        Dim headings = {"<h1>Home Energy Improvement Options</h1>", "<h1>Weatherization Improvement Options</h1>"}
+        For Each r In reports
             r.CreateReport()
-            Dim html = File.ReadAllText(r.ReportFileName)
-            File.Delete(r.ReportFileName)
+        Next
+        ' Each report keeps its own file beside the other.
+        For i = 0 To 1
+            Dim html = File.ReadAllText(reports(i).ReportFileName)
+            Assert.Contains(headings(i), html)
             Assert.Contains("1 Main St", html)
             Assert.DoesNotContain("<a name=", html)
             Assert.DoesNotContain("Invalid Name", html)
             For Each imp In cc.Proj.Hm.ImpResults.ImprovementList
                 Assert.Contains(imp.Description, html)
             Next
+        Next
+        For Each r In reports
+            File.Delete(r.ReportFileName)
         Next
     End Sub
 
@@ -89,14 +97,23 @@ Public Class ReportTests
     End Sub
 
     <Fact>
-    Public Sub TheRatingCertificatePrintsAndExportsAPicture()
+    Public Sub TheCalculatedHomeCarriesItsRatingCertificatePicture()
         Dim cc = Home()
-        Dim r As New ReportEnergyRating(cc.Proj)
-        Assert.Equal(3, Pages(r).Length) ' the certificate and the two features pages
-        Dim png = New EnergyRatingExporter(r).ExportToPNG()
+        Assert.Equal(2, Pages(New ReportEnergyRating(cc.Proj)).Length) ' the certificate and the features page
+        ' As the program shows a calculated home's results.
+        Dim results As New AkWarmUI.CalculationResultsControl With {.CalcResults = cc}
+        Dim png = cc.Proj.Hm.EnergyRatingCertificate
         Using bmp As New Bitmap(New MemoryStream(png.ByteArr))
             Assert.Equal(1275, bmp.Width)
             Assert.Equal(1650, bmp.Height)
+            ' The title is drawn 3.1 to 7.5 inches across and from 1 inch down, at 150 dots an inch.
+            Dim dark = 0
+            For x = 465 To 1124
+                For y = 150 To 195
+                    If bmp.GetPixel(x, y).R < 128 Then dark += 1
+                Next
+            Next
+            Assert.True(dark > 1000, dark & " dark dots in the title")
         End Using
         Assert.NotEqual(png.ByteArr, png.ByteArrComplete)
     End Sub

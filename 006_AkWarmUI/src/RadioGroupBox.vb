@@ -69,6 +69,10 @@ Public Class RadioGroupBox
     Private Sub Button_CheckedChanged(sender As Object, e As EventArgs)
         Dim rb = CType(sender, RadioButton)
         If _Setting OrElse Not rb.Checked Then Return
+        ' The choice reaches the bound source before the handlers read it.
+        For Each b As Binding In DataBindings
+            If b.PropertyName = "Value" AndAlso b.IsBinding Then b.WriteValue()
+        Next
         RaiseEvent ValueChanged(Me, Me.Value)
     End Sub
 End Class

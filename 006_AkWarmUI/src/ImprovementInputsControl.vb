@@ -141,6 +141,8 @@ Public Class ImprovementInputsControl
             _Refreshing = False
         End Try
         ShowDetails()
+        ' What depends on the choice follows the inputs shown, as it follows a choice made.
+        If _ImprovementInputs IsNot Nothing Then RaiseEvent SelectedImprovementChanged(_ImprovementInputs.ImproveID)
     End Sub
 
     ''' <summary>Details matter only when an improvement is chosen.</summary>

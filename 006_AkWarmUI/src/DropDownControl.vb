@@ -30,7 +30,7 @@ Public Class DropDownControl
         End Get
         Set(value As Control)
             _Popup.Items.Clear()
-            _Host = New ToolStripControlHost(value) With {.AutoSize = False, .Margin = Padding.Empty, .Padding = Padding.Empty}
+            _Host = New ToolStripControlHost(value) With {.AutoSize = False, .ControlAlign = ContentAlignment.TopLeft, .Margin = Padding.Empty, .Padding = Padding.Empty}
             _Popup.Items.Add(_Host)
         End Set
     End Property

@@ -117,6 +117,8 @@ Public Class LightOrApplianceEquipmentControl
             If DropDownTreeControlItem.Value <> eOtherItemID.Custom Then
                 CheckBoxUseLibraryValues.Checked = True
             End If
+            ' Library values already on raise no CheckedChanged; the picked item's figures show.
+            LightOrApplianceConsumptionControl1.DataSource = DataSource.Consumption
         End If
     End Sub
 

@@ -73,6 +73,7 @@ Partial Class HeaterSelectionControl
         Me.Controls.Add(Me.ButtonSelectHeaterType)
         Me.Controls.Add(Me.TextBoxEquipName)
         Me.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.MinimumSize = New System.Drawing.Size(251, 28)
         Me.Name = "HeaterSelectionControl"
         Me.Size = New System.Drawing.Size(251, 28)
         Me.ResumeLayout(False)

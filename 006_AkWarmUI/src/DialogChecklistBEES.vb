@@ -25,6 +25,7 @@ Public Class DialogChecklistBEES
         Next
 
         With StatusDataGridViewTextBoxColumn
+            .CellTemplate = New StatusCell With {.FlatStyle = .FlatStyle}
             .DisplayMember = "Name"
             .ValueMember = "Value"
             .DataSource = values
@@ -45,6 +46,19 @@ Public Class DialogChecklistBEES
         End If
     End Sub
 
+
+    ''' <summary>
+    ''' A status cell that reads the chosen text back as the status it stands for in the column's
+    ''' list. Mono parses the shown text as the status itself, which fails, so no choice was kept.
+    ''' </summary>
+    Private Class StatusCell
+        Inherits DataGridViewComboBoxCell
+
+        Public Overrides Function ParseFormattedValue(formattedValue As Object, cellStyle As DataGridViewCellStyle, formattedValueTypeConverter As System.ComponentModel.TypeConverter, valueTypeConverter As System.ComponentModel.TypeConverter) As Object
+            Dim item = CType(DataSource, List(Of AkWarmListboxValue)).Find(Function(v) v.Name = CStr(formattedValue))
+            Return If(item Is Nothing, MyBase.ParseFormattedValue(formattedValue, cellStyle, formattedValueTypeConverter, valueTypeConverter), item.Value)
+        End Function
+    End Class
 
     Private Sub DataGridViewChecklist_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridViewChecklist.CellContentClick
 
@@ -79,6 +93,10 @@ Public Class DialogChecklistBEES
                     e.Value = Mid(e.Value.ToString, 1, 10) & "..."
                 End If
                 e.FormattingApplied = True
+            ElseIf e.ColumnIndex = Me.StatusDataGridViewTextBoxColumn.Index AndAlso TypeOf e.Value Is BEES_ChecklistItem.StatusValue Then
+                ' Mono shows a list cell's value itself rather than its text in the list.
+                e.Value = Utilities.GetEnumDescription(e.Value)
+                e.FormattingApplied = True
             End If
         End With
     End Sub
@@ -92,18 +110,23 @@ Public Class DialogChecklistBEES
 
     End Sub
 
-    Private Sub DataGridViewChecklist_RowsAdded(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowsAddedEventArgs) Handles DataGridViewChecklist.RowsAdded
+    Private Sub DataGridViewChecklist_RowsAdded(ByVal sender As Object, ByVal e As EventArgs) Handles DataGridViewChecklist.RowsAdded, DataGridViewChecklist.DataBindingComplete
 
         ' Every row is restyled and renumbered, not just the added ones, so the header numbers
-        ' stay 1-based and contiguous.
+        ' stay 1-based and contiguous. Mono adds bound rows without RowsAdded and sizes them
+        ' without the cell padding, so the rows are also done when binding completes and given
+        ' room for the padding.
         For Each row As DataGridViewRow In Me.DataGridViewChecklist.Rows
             SetRowStyle(row)
             row.HeaderCell.Value = (row.Index + 1).ToString()
+            row.MinimumHeight = Me.DataGridViewChecklist.RowTemplate.Height + Me.DataGridViewChecklist.RowsDefaultCellStyle.Padding.Vertical
         Next
     End Sub
 
     Private Sub SetRowStyle(ByVal theRow As DataGridViewRow)
         With theRow
+            ' Mono's bound rows share one style; each row gets its own before it is coloured.
+            .DefaultCellStyle = New DataGridViewCellStyle(.DefaultCellStyle)
             Select Case CType(.Cells("StatusDataGridViewTextBoxColumn").Value, BEES_ChecklistItem.StatusValue)
                 Case BEES_ChecklistItem.StatusValue.Not_Verified
                     .DefaultCellStyle.BackColor = Color.Red
@@ -137,6 +160,8 @@ Public Class DialogChecklistBEES
         'Hook into combobox editcontrol selection change event
         If TypeOf e.Control Is ComboBox Then
             _GridComboEditControl = CType(e.Control, ComboBox)
+            ' Mono leaves the reused list on the last choice made; it opens on this row's status.
+            _GridComboEditControl.SelectedValue = Me.DataGridViewChecklist.CurrentCell.Value
             ' The grid can reuse the same combo editing control, so CellEndEdit must remove this
             ' handler or the handlers pile up.
             AddHandler _GridComboEditControl.SelectedIndexChanged, AddressOf Me.GridComboEditControl_SelectionChangedHandler

@@ -64,12 +64,12 @@ Public Class HomeFormTests
         End Using
     End Sub
 
-    Private Shared Function Find(Of T As Control)(form As Control, name As String) As T
+    Friend Shared Function Find(Of T As Control)(form As Control, name As String) As T
         Return CType(form.Controls.Find(name, True).Single, T)
     End Function
 
     ''' <summary>What leaving a box does: its value is validated, written and checked.</summary>
-    Private Shared Sub Leave(c As Control)
+    Friend Shared Sub Leave(c As Control)
         For Each m In {"OnValidating", "OnValidated"}
             Dim args As EventArgs = If(m = "OnValidating", New System.ComponentModel.CancelEventArgs, EventArgs.Empty)
             GetType(Control).GetMethod(m, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {args})

@@ -122,10 +122,12 @@ Partial Public Class Building
                 ' controls use the default update mode, which writes back on validation.
                 If TheControl.GetType().Name = "DateTimePicker" Or TheControl.GetType().Name = "NumericUpDown" Then
                     Dim NewBinding = New Binding(DefaultBindingProperty, DataSourceObj, DataBindingMember, True, DataSourceUpdateMode.OnPropertyChanged)
+                    AddHandler NewBinding.Parse, AddressOf AkWarmUI.UI_Helpers.ParseEmptyAsMissing
                     AddHandler NewBinding.BindingComplete, AddressOf Control_BindingComplete
                     TheControl.DataBindings.Add(NewBinding)
                 Else
                     Dim NewBinding = New Binding(DefaultBindingProperty, DataSourceObj, DataBindingMember, True)
+                    AddHandler NewBinding.Parse, AddressOf AkWarmUI.UI_Helpers.ParseEmptyAsMissing
                     AddHandler NewBinding.BindingComplete, AddressOf Control_BindingComplete
                     TheControl.DataBindings.Add(NewBinding)
                 End If

@@ -277,6 +277,20 @@ Friend Module UI_Helpers
     End Function
 
     ''' <summary>
+    ''' A binding's Parse handler: an empty box or a list with nothing chosen writes the input's
+    ''' "no value", Nothing for a nullable input and the missing value -99 for a Short, which
+    ''' Mono's binding can't make of an empty value (the write fails and the control stays invalid).
+    ''' </summary>
+    Public Sub ParseEmptyAsMissing(sender As Object, e As ConvertEventArgs)
+        If e.Value IsNot Nothing AndAlso Not IsDBNull(e.Value) AndAlso Not "".Equals(e.Value) Then Return
+        If Nullable.GetUnderlyingType(e.DesiredType) IsNot Nothing Then
+            e.Value = Nothing
+        ElseIf e.DesiredType Is GetType(Short) Then
+            e.Value = CShort(AkWarmCalc.Constants.Missing_Int)
+        End If
+    End Sub
+
+    ''' <summary>
     ''' Returns all the child controls of a parent, recursively
     ''' </summary>
     Public Function GetAllChildControls(ParentControl As Control) As List(Of Control)

@@ -1,10 +1,10 @@
 #!/usr/bin/env bash
-# Installs what is missing (Mono, Xvfb), builds every part in the build and runs the tests.
+# Installs what is missing (Mono, Xvfb, libXtst), builds every part in the build and runs the tests.
 set -euo pipefail
 cd "$(dirname "$0")"
-if ! command -v mono >/dev/null || ! command -v xvfb-run >/dev/null; then
+if ! command -v mono >/dev/null || ! command -v xvfb-run >/dev/null || ! ldconfig -p | grep libXtst.so.6 >/dev/null; then
   apt-get update
-  DEBIAN_FRONTEND=noninteractive apt-get install -y mono-complete xvfb xauth
+  DEBIAN_FRONTEND=noninteractive apt-get install -y mono-complete xvfb xauth libxtst6
 fi
 # A printer for print previews and print jobs (Mono prints through CUPS): a PDF printer.
 if ! command -v cupsd >/dev/null || [ ! -e /usr/share/ppd/cups-pdf/CUPS-PDF_opt.ppd ]; then

@@ -1,5 +1,4 @@
 Imports System.Diagnostics
-Imports System.Threading
 Imports System.ComponentModel
 
 ''' <summary>
@@ -105,10 +104,9 @@ Public Class NumericTextBox
             Text = mValue.ToString()
         End If
 
-        Thread.Sleep(125)       'Introduce a slight delay
-        Application.DoEvents()  'to allow proper screen update
-        SelectAll()             'Select the inserted value
-        Application.DoEvents()
+        ' Selected once the click or key that brought the focus is done (waiting for it with
+        ' DoEvents here re-entered the focus change and lost the next click).
+        BeginInvoke(New MethodInvoker(AddressOf SelectAll))
     End Sub
 
     Private Sub Handle_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Leave

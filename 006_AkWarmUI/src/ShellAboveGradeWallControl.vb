@@ -84,9 +84,11 @@ Public Class ShellAboveGradeWallControl
         Using wizard As New AboveGradeWallWizard
             wizard.SelectedWall = wall
             If wizard.ShowDialog(Me) = DialogResult.OK Then
-                ' Rebinding shows what the wizard wrote into the wall.
-                DataSource = Nothing
-                DataSource = wall
+                ' The wizard wrote into the wall itself; binding the inputs again shows it. The
+                ' insulation inputs are unbound first, so reloading their lists writes nothing back.
+                InsulationInputControlCavity.DataBindings.Clear()
+                InsulationInputControlSheathing.DataBindings.Clear()
+                Handle_DataSourceChanged()
             End If
         End Using
     End Sub

@@ -31,7 +31,7 @@ Public Class ReportTests
             space.FloorArea.Expression = "5000"
             .BldgSpaceList.Add(space)
             Dim roof As New Sh_CeilingAttic With {.ID = 2, .IDname = "Roof", .FrameSpacing = 24}
-            roof.Size.Expression = "5000" : roof.InsideInsul.InsulID = 5 : roof.InsideInsul.Thickness = -99
+            roof.Size.Expression = "5000" : roof.InsideInsul.InsulID = 9 : roof.InsideInsul.Thickness = -99
             roof.ShellImprovement.ImproveID = 1
             .ShellComponents.Add(roof)
             With .HVACsystemExistingProposed.ExistingSystem

@@ -64,7 +64,7 @@ Public Class HomeFormTests
         End Using
     End Sub
 
-    Private Shared Function Find(Of T As Control)(form As Control, name As String) As T
+    Friend Shared Function Find(Of T As Control)(form As Control, name As String) As T
         Return CType(form.Controls.Find(name, True).Single, T)
     End Function
 

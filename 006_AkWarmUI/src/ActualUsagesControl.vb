@@ -84,7 +84,7 @@ Public Class ActualUsagesControl
                     e.Cancel = True
                     Beep()
 
-                ElseIf e.RowIndex < sender.RowCount - 2 AndAlso d >= sender.Rows(e.RowIndex + 1).Cells(e.ColumnIndex).Value Then
+                ElseIf e.RowIndex < sender.RowCount - 1 AndAlso d >= sender.Rows(e.RowIndex + 1).Cells(e.ColumnIndex).Value Then
                     ' *** Need to mark the cell with an error message so that subsequent DataGrid events will see it!
                     sender.Rows(e.RowIndex).ErrorText = "Read date must be before the next date."
                     sender.Rows(e.RowIndex).Cells(e.ColumnIndex).ErrorText = "Read date must be before the next date."
@@ -164,6 +164,7 @@ Public Class ActualUsagesControl
         ' The combo is filled from the MeasuredUtility enum at load time. SetSelectedCommodity
         ' then selects by enum value.
         UI_Helpers.ListControl_SetEnumDatasource(ComboBoxCommodity, GetType(EnergyUtil.MeasuredUtility), "", Nothing, True, Nothing, Nothing)
+        AddRowsThroughBindingSource(DataGridViewUsages)
     End Sub
 
     ''' <summary>
@@ -296,10 +297,10 @@ Public Class ActualUsagesControl
         End If
     End Sub
 
-    Private Sub DataGridViewUsages_DefaultValuesNeeded(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewRowEventArgs) Handles DataGridViewUsages.DefaultValuesNeeded
+    Private Sub ActualUsagesBindingSource_AddingNew(ByVal sender As System.Object, ByVal e As System.ComponentModel.AddingNewEventArgs) Handles ActualUsagesBindingSource.AddingNew
         ' A new row defaults to the current date and time, not noon. It still has to pass the
         ' ordering check against the previous row.
-        e.Row.Cells("ReadDateDataGridViewTextBoxColumn").Value = Date.Now
+        e.NewObject = New ActualUsageEntry With {.ReadDate = Date.Now}
     End Sub
 
 End Class

@@ -412,8 +412,7 @@ Partial Class DHWsystemControl
         '
         'StorageListBindingSource
         '
-        Me.StorageListBindingSource.DataMember = "StorageList"
-        Me.StorageListBindingSource.DataSource = Me.DHWbindingSource
+        Me.StorageListBindingSource.DataSource = GetType(AkWarmCalc.DHWstorage)
         '
         'Label12
         '

@@ -20,6 +20,7 @@ Public Class DHWsystemControl
 
         'Add any initialization after the InitializeComponent() call
         SetupHandlers() 'setup event handers for databinding
+        AddRowsThroughBindingSource(DataGridViewStorageTanks)
         ' Initialize pump fan control
         AddHandler frmPFdialog.PumpFanListControlMain.UpdateStatusText, AddressOf HandlePumpFanStatusTextChange
         DefaultHelpTopic = "domestic-water-htg-sys"
@@ -169,6 +170,11 @@ Public Property ScheduleList() As AkWarmCalc.UsageSchedulesList
         ' Cancel keeps the bad value in the editor instead of committing it, and also stops the
         ' grid's default error dialog.
         e.Cancel = True
+    End Sub
+
+    Private Sub DHWbindingSource_DataSourceChanged(sender As Object, e As EventArgs) Handles DHWbindingSource.DataSourceChanged
+        ' The tanks are bound as a list of their own: Mono binds one level of path.
+        If TypeOf DHWbindingSource.DataSource Is AkWarmCalc.DHWsystem Then StorageListBindingSource.DataSource = DHWbindingSource.DataSource.StorageList
     End Sub
 
     Private Sub StorageListBindingSource_ListChanged(sender As Object, e As System.ComponentModel.ListChangedEventArgs) Handles StorageListBindingSource.ListChanged

@@ -98,8 +98,7 @@ Partial Class GenericLoadControl
         '
         'FuelUseBindingSource
         '
-        Me.FuelUseBindingSource.DataMember = "FuelConsumption"
-        Me.FuelUseBindingSource.DataSource = Me.GenericLoadBindingSource
+        Me.FuelUseBindingSource.DataSource = GetType(AkWarmCalc.DirectFuelUse)
         '
         'LabelDirectFuelUse
         '

@@ -26,6 +26,7 @@ Public Class GenericLoadControl : Inherits BaseUserControl
         End With
 
         SetupHandlers()
+        AddRowsThroughBindingSource(FuelUseGridView)
 
         DefaultHelpTopic = "other-loads-generic-loads"
 
@@ -47,6 +48,8 @@ Public Class GenericLoadControl : Inherits BaseUserControl
             If _DataSource IsNot Nothing Then
                 HeatingPlantLoadingsControl.DataSource = _DataSource.HeatPlantLoads
                 HeatLossControl.DataSource = _DataSource.HeatLosers
+                ' The fuel uses are bound as a list of their own: Mono binds one level of path.
+                FuelUseBindingSource.DataSource = _DataSource.FuelConsumption
                 ' Revalidates inputs against the newly bound load.
                 ValidateControlInputs(GenericLoadBindingSource, False)
             End If

@@ -6,6 +6,7 @@ Public Class LightOrApplianceConsumptionByRateInputsControl
 
     Public Sub New(ByVal theDataSource As System.ComponentModel.BindingList(Of AkWarmCalc.LightOrApplianceConsumption))
         InitializeComponent()
+        UI_Helpers.AddRowsThroughBindingSource(DataGridViewConsumptionDetails)
 
         'Initialize Commodity Column in our DataGridView
         Dim colCommodity As DataGridViewComboBoxColumn

@@ -29,6 +29,7 @@ Public Class LightOrApplianceConsumptionPerTimePeriodInputsControl
         InitializeComponent()
 
         ' Add any initialization after the InitializeComponent() call.
+        AddRowsThroughBindingSource(DataGridViewConsumptionDetails)
         With CType(DataGridViewConsumptionDetails.Columns("ColumnCommodity"), DataGridViewComboBoxColumn)
             .DisplayMember = "Key"
             .ValueMember = "Value"

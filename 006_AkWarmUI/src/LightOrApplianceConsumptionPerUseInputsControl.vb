@@ -20,6 +20,7 @@ Public Class LightOrApplianceConsumptionPerUseInputsControl
     ''' </summary>
     Public Sub New(theDataSource As BindingList(Of LightOrApplianceConsumption))
         Call InitializeComponent()
+        Call AddRowsThroughBindingSource(DataGridViewConsumptionDetails)
         ' Set up Commodities column
         With DirectCast(DataGridViewConsumptionDetails.Columns("ColumnCommodity"), DataGridViewComboBoxColumn)
             .DisplayMember = "Key"

@@ -3,6 +3,11 @@ Imports AkWarmCalc
 Public Class RepairMeasuresControl
     Private _Datasource As New List(Of MiscImpRec)
 
+    Public Sub New()
+        InitializeComponent()
+        AddRowsThroughBindingSource(DataGridViewIRMs)
+    End Sub
+
     <Browsable(False)>
     <DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)>
     Public Property Datasource As List(Of MiscImpRec)

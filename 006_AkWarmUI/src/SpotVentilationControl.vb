@@ -71,6 +71,7 @@ Partial Public Class SpotVentilationControl
             .DisplayMember = "Name"
             .ValueMember = "Value"
         End With
+        AddRowsThroughBindingSource(DataGridViewSpotVentilation)
 
     End Sub
 
@@ -88,7 +89,8 @@ Partial Public Class SpotVentilationControl
 
     ' gray out and blank the ACH cell for outdoor locations
     Private Sub DataGridViewSpotVentilation_CellFormatting(sender As Object, e As DataGridViewCellFormattingEventArgs) Handles DataGridViewSpotVentilation.CellFormatting
-        If DataGridViewSpotVentilation.Columns(e.ColumnIndex).Name = "CalculatedACH" AndAlso DataGridViewSpotVentilation.Rows(e.RowIndex).Cells("LocationDataGridViewColumn").Value = SpotVentilationSite.VentLocation.Crawl_Space Then
+        ' Equals, as Mono's grid briefly holds the location's text while the list is rebound.
+        If DataGridViewSpotVentilation.Columns(e.ColumnIndex).Name = "CalculatedACH" AndAlso Equals(DataGridViewSpotVentilation.Rows(e.RowIndex).Cells("LocationDataGridViewColumn").Value, SpotVentilationSite.VentLocation.Crawl_Space) Then
             e.CellStyle.BackColor = Color.LightGray
             ' Only the displayed text is blanked; any ACH value already stored on the row stays.
             e.Value = ""

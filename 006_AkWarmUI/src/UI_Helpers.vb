@@ -325,6 +325,27 @@ Friend Module UI_Helpers
         theControl.ResumeLayout()
     End Sub
 
+    ''' <summary>
+    ''' Lets the user add rows to a grid bound to a BindingSource. Mono's DataGridView fails when its own
+    ''' new row adds an item to the bound list, so the grid has no new row: a click on its top-left
+    ''' corner, marked +, adds the item through the BindingSource and moves to the item's first cell.
+    ''' </summary>
+    Public Sub AddRowsThroughBindingSource(theGrid As DataGridView)
+        theGrid.AllowUserToAddRows = False
+        theGrid.TopLeftHeaderCell.Value = "+"
+        theGrid.TopLeftHeaderCell.ToolTipText = "Add a row"
+        AddHandler theGrid.MouseClick,
+            Sub(sender As Object, e As MouseEventArgs)
+                If theGrid.HitTest(e.X, e.Y).Type = DataGridViewHitTestType.TopLeftHeader AndAlso theGrid.EndEdit() Then
+                    With CType(theGrid.DataSource, BindingSource)
+                        .AddNew()
+                        .EndEdit()
+                    End With
+                    theGrid.CurrentCell = theGrid.Rows(theGrid.RowCount - 1).Cells(0)
+                End If
+            End Sub
+    End Sub
+
     Public Sub ShowAkWarmHelp(sender As Object, hlpevent As HelpEventArgs, hp As HelpProvider)
         Dim helpKeyword As String = ""
 

@@ -15,12 +15,14 @@ Public Class BldgSpaceControl
     Private WithEvents FloorAreaArithExpression As New ArithExpressionControl With {.Title = "Floor Area, square feet:", .Height = 80}
     Private WithEvents ScheduleChooserOccupied As New ScheduleChooserControl
     Private WithEvents ComboBoxSpaceUse As New ComboBox With {.DropDownStyle = ComboBoxStyle.DropDownList}
-    Private ReadOnly Table As New TableLayoutPanel With {.Dock = DockStyle.Top, .AutoSize = True, .ColumnCount = 2}
+    ' Each input sits beside its label at a place of its own: in a table, Mono's error marks,
+    ' which are controls put beside their inputs, take cells and push the rows out of line.
+    ' NextTop is where the next row goes.
+    Private ReadOnly Inputs As New List(Of Control)
+    Private NextTop As Integer = 3
 
     Public Sub New()
-        Table.ColumnStyles.Add(New ColumnStyle(SizeType.AutoSize))
-        Table.ColumnStyles.Add(New ColumnStyle(SizeType.Percent, 100))
-        Controls.Add(Table)
+        Width = 600
         BorderStyle = BorderStyle.FixedSingle
         Font = New Font("Tahoma", 9.0!)
         Dim massCombo As New ComboBox With {.DropDownStyle = ComboBoxStyle.DropDownList}
@@ -46,16 +48,25 @@ Public Class BldgSpaceControl
         ' from its data source only when it has a binding context.
         UI_Helpers.ListControl_SetEnumDatasource(ComboBoxSpaceUse, GetType(BldgSpace.SpaceUse))
         UI_Helpers.ListControl_SetEnumDatasource(massCombo, GetType(BldgSpace.ThermalMassLevel))
-        Height = Table.PreferredSize.Height + 4
+        ' The inputs start right of the widest label and stretch with the editor, leaving room on
+        ' their right for an error mark.
+        Dim inputLeft As Integer = Controls.OfType(Of Label).Max(Function(l) l.PreferredWidth) + 10
+        For Each ctl As Control In Inputs
+            ctl.SetBounds(inputLeft, ctl.Top, Width - inputLeft - 24, ctl.Height)
+            ctl.Anchor = AnchorStyles.Top Or AnchorStyles.Left Or AnchorStyles.Right
+        Next
+        Height = NextTop + 4
         SetupHandlers()
         DefaultHelpTopic = "com-building-spaces"
     End Sub
 
     Private Sub AddRow(caption As String, input As Control, boundProperty As String, member As String, hint As String)
-        Dim lbl As New Label With {.Text = caption, .AutoSize = True, .Anchor = AnchorStyles.Left}
-        input.Anchor = AnchorStyles.Left Or AnchorStyles.Right
-        Table.Controls.Add(lbl)
-        Table.Controls.Add(input)
+        Dim lbl As New Label With {.Text = caption, .AutoSize = True, .Location = New Point(3, NextTop + 3)}
+        input.Top = NextTop
+        Controls.Add(lbl)
+        Controls.Add(input)
+        Inputs.Add(input)
+        NextTop += Math.Max(input.Height, lbl.Height) + 4
         input.DataBindings.Add(boundProperty, BldgSpaceBindingSource, member, True, DataSourceUpdateMode.OnValidation)
         ToolTipHints.SetToolTip(input, hint)
     End Sub

@@ -19,10 +19,10 @@ Public Class ScheduleChooserControl
             ' the new value.
             _Schedule = Value
             If Value Is Nothing Then
-                ComboBoxScheduleList.SelectedIndex = -1
+                ClearSelection()
             ElseIf ComboBoxScheduleList.DataSource Is Nothing OrElse ScheduleList Is Nothing Then
                 ' Without a list yet, the schedule is selected when the list is set.
-                ComboBoxScheduleList.SelectedIndex = -1
+                ClearSelection()
             Else
                 Dim CurrentObject As Object
                 Dim Exception As Exception
@@ -100,6 +100,17 @@ Public Class ScheduleChooserControl
         End With
     End Sub
 
+    ''' <summary>
+    ''' Leaves no schedule selected. Mono moves a list bound to data back to its first entry when
+    ''' its selection is cleared, so it is cleared again from there, the moves ignored as in a rebind.
+    ''' </summary>
+    Private Sub ClearSelection()
+        ComboBoxScheduleList.ValueMember = "ValueNothing"
+        ComboBoxScheduleList.SelectedIndex = -1
+        ComboBoxScheduleList.SelectedIndex = -1
+        ComboBoxScheduleList.ValueMember = "Value"
+    End Sub
+
     Private Sub ComboBoxScheduleList_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles ComboBoxScheduleList.SelectedIndexChanged
         ' Skips events raised during a rebind in UpdateDropdownList, where ValueMember is still
         ' the placeholder.
@@ -131,7 +142,7 @@ Public Class ScheduleChooserControl
                         End If
                         ScheduleDetailsWindow = Nothing
                     ElseIf ComboBoxScheduleList.SelectedItem.Name = "New..." Then
-                        ComboBoxScheduleList.SelectedIndex = -1
+                        ClearSelection()
                         ButtonDetails.Enabled = False
                     ElseIf ComboBoxScheduleList.SelectedItem.Name = "Open..." Then
                         Dim Dialog As New OpenFileDialog()
@@ -145,19 +156,22 @@ Public Class ScheduleChooserControl
                                 ButtonDetails.Enabled = True
                             Catch Exception As Exception
                                 MsgBox("Couldn't open schedule: " & Exception.ToString)
-                                ComboBoxScheduleList.SelectedIndex = -1
+                                ClearSelection()
                                 ButtonDetails.Enabled = False
                             End Try
                         Else
-                            ComboBoxScheduleList.SelectedIndex = -1
+                            ClearSelection()
                             ButtonDetails.Enabled = False
                         End If
                     Else
                         Schedule = CType(ComboBoxScheduleList.SelectedValue, UsageSchedule)
+                        ' A schedule the user picks is written at once: under Mono, leaving this
+                        ' control doesn't always validate it.
+                        If AddOptionEnabled AndAlso DataBindings.Count > 0 Then DataBindings(0).WriteValue()
                         ButtonDetails.Enabled = True
                     End If
                 Catch Exception As Exception
-                    ComboBoxScheduleList.SelectedIndex = -1
+                    ClearSelection()
                     ButtonDetails.Enabled = False
                 End Try
             Else
@@ -177,6 +191,12 @@ Public Class ScheduleChooserControl
         ' Keeps the control as tall as the taller of the combo box and the button.
         Me.Height = Math.Max(Me.ComboBoxScheduleList.Height, Me.ButtonDetails.Height)
     End Sub
+
+    ' Auto-sized, the control keeps its width: Mono sizes it to its children, and the combo box,
+    ' anchored to the right, shrinks with it each time until the control is a few pixels wide.
+    Public Overrides Function GetPreferredSize(proposedSize As Size) As Size
+        Return New Size(Width, Math.Max(Me.ComboBoxScheduleList.Height, Me.ButtonDetails.Height))
+    End Function
 
     Private Sub ButtonDetails_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ButtonDetails.Click
         Dim Dialog As New ScheduleDetailsForm()

@@ -331,7 +331,9 @@ Public Class ElectricalLoadControl
         End If
 
         ' BindingComplete is raised only for bindings created with formatting enabled, hence the
-        ' True passed above. Error display and validation after edits depend on this handler.
+        ' True passed above (set again: Mono's Binding drops it). Error display and validation
+        ' after edits depend on this handler.
+        MyBinding.FormattingEnabled = True
         AddHandler MyBinding.BindingComplete, AddressOf Control_BindingComplete
         theControl.DataBindings.Add(MyBinding)
     End Sub
@@ -358,6 +360,11 @@ Public Class ElectricalLoadControl
            Me.ErrorProviderElectricalLoad.GetError(e.Binding.Control) = "" Then
             Me.ErrorProviderElectricalLoad.SetError(e.Binding.Control, e.ErrorText)
         ElseIf e.BindingCompleteContext = BindingCompleteContext.DataSourceUpdate Then
+            ' The inputs worked out from this one, such as the total wattage, are shown again (Mono's
+            ' binding source doesn't refresh them itself).
+            For Each b As Binding In e.Binding.BindingManagerBase.Bindings
+                If b IsNot e.Binding Then b.ReadValue()
+            Next
             'Validate inputs.
             If TypeOf (e.Binding.Control) IsNot ArithExpressionControl _
                 Then ValidateInputs(False)
@@ -720,7 +727,8 @@ Public Class ElectricalLoadControl
         ' Only the cost is zeroed; lifetime and maintenance savings keep their values while
         ' disabled.
         If CheckBoxControlsSameAsExisting.Checked Then NumericTextBoxControlsRetrofitCost.Value = 0
-        Me.FlowPanelControlControls.Enabled = Not CheckBoxControlsSameAsExisting.Checked
+        ' The existing load's inputs stay open on the Existing tab.
+        Me.FlowPanelControlControls.Enabled = Not CheckBoxControlsSameAsExisting.Checked OrElse Me.TabControlLoad.SelectedTab Is Me.TabPageExistingLoad
         Me.NumericTextBoxControlsRetrofitCost.Enabled = Not CheckBoxControlsSameAsExisting.Checked
         Me.NumericTextBoxControlsRetrofitLifetime.Enabled = Not CheckBoxControlsSameAsExisting.Checked
         Me.NumericTextBoxControlsRetrofitMaintenanceSavings.Enabled = Not CheckBoxControlsSameAsExisting.Checked
@@ -738,7 +746,8 @@ Public Class ElectricalLoadControl
         ' Only the cost is zeroed; lifetime and maintenance savings keep their values while
         ' disabled.
         If CheckBoxPowerSameAsExistin.Checked Then NumericTextBoxPowerRetrofitCost.Value = 0
-        Me.FlowPanelControlPower.Enabled = Not CheckBoxPowerSameAsExistin.Checked
+        ' The existing load's inputs stay open on the Existing tab.
+        Me.FlowPanelControlPower.Enabled = Not CheckBoxPowerSameAsExistin.Checked OrElse Me.TabControlLoad.SelectedTab Is Me.TabPageExistingLoad
         Me.NumericTextBoxPowerRetrofitCost.Enabled = Not CheckBoxPowerSameAsExistin.Checked
         Me.NumericTextBoxPowerRetrofitLifetime.Enabled = Not CheckBoxPowerSameAsExistin.Checked
         Me.NumericTextBoxPowerRetrofitMaintenanceSavings.Enabled = Not CheckBoxPowerSameAsExistin.Checked

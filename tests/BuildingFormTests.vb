@@ -46,6 +46,39 @@ Public Class BuildingFormTests
         File.Delete(saved)
     End Sub
 
+    ''' <summary>
+    ''' A new building's zip code typed into the Building form looks up its city and reference
+    ''' city, and the marks of the inputs so filled go once the form validates again.
+    ''' </summary>
+    <Fact>
+    Public Sub AZipCodeFillsItsCityAndFilledInputsLoseTheirMarks()
+        Using main As New AkWarmUI.MDImain
+            main.Show()
+            Dim b = main.NewBuilding()
+            Application.DoEvents()
+            Dim marks = Member(Of ErrorProvider)(b, "ErrorProvider1")
+            Dim zip = Member(Of MaskedTextBox)(b, "txtBldgZip")
+            Dim name = Member(Of TextBox)(b, "txtBldgName")
+            Dim city = Member(Of ComboBox)(b, "ComboBoxBldgCity")
+            Dim refCity = Member(Of ComboBox)(b, "cboReferenceCity")
+            Assert.NotEqual("", marks.GetError(city))
+            b.ActiveControl = name
+            name.Text = "Zip Test Building"
+            b.ActiveControl = zip
+            zip.Text = "99701"
+            b.ActiveControl = name
+            Application.DoEvents()
+            Dim bi = b.ThisAkWarmProject.Bldg.BldgInputs
+            Assert.Equal("99701", bi.BldgZip)
+            Assert.Equal("Fairbanks", city.Text)
+            Assert.StartsWith("Fairbanks", refCity.Text)
+            Assert.Equal(bi.ReferenceCity, CShort(refCity.SelectedValue))
+            Assert.Equal("", marks.GetError(name))
+            Assert.Equal("", marks.GetError(city))
+            b.ThisAkWarmProject.UpdateLastSavedXML()
+        End Using
+    End Sub
+
     Private Shared Function Member(Of T)(o As Object, name As String) As T
         Return CType(o.GetType().GetProperty(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).GetValue(o), T)
     End Function

@@ -129,6 +129,9 @@ Partial Public Class Building
                     AddHandler NewBinding.BindingComplete, AddressOf Control_BindingComplete
                     TheControl.DataBindings.Add(NewBinding)
                 End If
+                ' Mono's Binding drops the formatting its constructor is given, and without it no
+                ' BindingComplete is raised: an edit would not validate the building again.
+                TheControl.DataBindings(TheControl.DataBindings.Count - 1).FormattingEnabled = True
 
             Catch ex As Exception
                 MsgBox("Couldn't bind control:" & TheControl.Name)
@@ -279,6 +282,7 @@ Partial Public Class Building
     Private Sub Home_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
 
         BindProject()
+        _ZipLookedUp = ThisAkWarmProject.Bldg.BldgInputs.BldgZip
         ValidateAllHomeInputs(False)
         SetHelpHandlers(Me)
         ' Nothing entered yet: the form opens clean.

@@ -230,6 +230,8 @@ Partial Public Class Building
         Dim FlatErrors As String = ""
 
         Dim Errors As DataAttributes.MessageList = myValidator.Validate(ThisAkWarmProject.Bldg.BldgInputs, Nothing)
+        ' The marks show the inputs as they are now: those mended since go.
+        ErrorProvider1.Clear()
 
         For Each e In Errors
             Dim ctl As Control

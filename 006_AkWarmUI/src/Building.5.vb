@@ -174,8 +174,9 @@ Partial Public Class Building
     End Sub
 
     Private Sub txtHomeZip_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles txtBldgZip.Validating
-        ' Im not sure what this was originally trying to do but it does the trick for user feedback on bad zip code
-        If txtBldgZip.MaskCompleted And txtBldgZip.Text <> ThisAkWarmProject.Bldg.BldgInputs.BldgZip Then
+        ' A zip code is looked up once each time it changes (the binding may already hold it).
+        If txtBldgZip.MaskCompleted And txtBldgZip.Text <> _ZipLookedUp Then
+            _ZipLookedUp = txtBldgZip.Text
             ' Look for a recognized Alaska zipcode
             Dim zipCodeEntries = EnergyUtil.EnergyLibrary().GetEnergyLibraryObjectAll(Of AkWarmEnergyLibraryEntities.ZipCode) _
                 .FindAll(Function(zipcode) zipcode.ZipCode = txtBldgZip.Text)
@@ -230,6 +231,8 @@ Partial Public Class Building
             End If
         End If
     End Sub
+
+    Private _ZipLookedUp As String
 
     Private Sub cboReferenceCity_SelectedValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) _
        Handles cboReferenceCity.SelectedValueChanged

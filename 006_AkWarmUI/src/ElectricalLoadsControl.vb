@@ -69,9 +69,13 @@ Public Class ElectricalLoadsControl
         Dim load = TryCast(ListBoxLoads.SelectedItem, AkWarmLoad)
         If _Editor IsNot Nothing AndAlso _Editor.DataSource Is load Then Return
         If _Editor IsNot Nothing Then
-            PanelEditor.Controls.Remove(_Editor)
-            _Editor.Dispose()
+            ' Left with errors, the old editor may have its load deleted, which shows the selection
+            ' again from within here.
+            Dim oldEditor = _Editor
             _Editor = Nothing
+            PanelEditor.Controls.Remove(oldEditor)
+            oldEditor.Dispose()
+            If _Editor IsNot Nothing Then Return
         End If
         If load Is Nothing Then Return
         If TypeOf load.ExistingLoad Is LightingLoad Then

@@ -72,6 +72,9 @@ Public Class BaseUserControl
             ' Only the first binding of a control reports BindingComplete. Further bindings on the
             ' same control are not checked here.
             AddHandler ctl.DataBindings(0).BindingComplete, AddressOf Control_BindingComplete
+            ' The designer creates its bindings with formatting on, which Mono's Binding constructor
+            ' drops; without it the binding raises no BindingComplete.
+            ctl.DataBindings(0).FormattingEnabled = True
         End If
     End Sub
 

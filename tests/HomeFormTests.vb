@@ -64,19 +64,19 @@ Public Class HomeFormTests
         End Using
     End Sub
 
-    Private Shared Function Find(Of T As Control)(form As Control, name As String) As T
+    Friend Shared Function Find(Of T As Control)(form As Control, name As String) As T
         Return CType(form.Controls.Find(name, True).Single, T)
     End Function
 
     ''' <summary>What leaving a box does: its value is validated, written and checked.</summary>
-    Private Shared Sub Leave(c As Control)
+    Friend Shared Sub Leave(c As Control)
         For Each m In {"OnValidating", "OnValidated"}
             Dim args As EventArgs = If(m = "OnValidating", New System.ComponentModel.CancelEventArgs, EventArgs.Empty)
             GetType(Control).GetMethod(m, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {args})
         Next
     End Sub
 
-    Private Shared Function Texts(c As Control) As String
+    Friend Shared Function Texts(c As Control) As String
         Dim msg = String.Join(" ", c.GetType.GetFields(BindingFlags.NonPublic Or BindingFlags.Instance).Where(Function(f) f.FieldType Is GetType(String)).Select(Function(f) CStr(f.GetValue(c))))
         Return c.Text & " " & msg & String.Join(" ", c.Controls.Cast(Of Control).Select(Function(x) Texts(x)))
     End Function

@@ -374,9 +374,12 @@ Public Class AreaCalculator2
         ' Create the line shapes needed to show the dimensioning lines and values
         PanelShape.SuspendLayout()
         ' Hiding the panel while its controls are cleared and rebuilt keeps a partial set from
-        ' being painted.
+        ' being painted. They are disposed: under Mono a removed box that had the focus takes the
+        ' next click.
         PanelShape.Visible = False
-        PanelShape.Controls.Clear()
+        While PanelShape.Controls.Count > 0
+            PanelShape.Controls(0).Dispose()
+        End While
 
         ' Create the container to hold the lines
         Dim theShapeContainer As New ShapeContainer
@@ -614,8 +617,9 @@ Public Class AreaCalculator2
 
     Private Sub LineText_Validating(ByVal sender As Object, ByVal e As System.EventArgs)
         ' The expression is assigned only when it differs, so leaving an unchanged box does not
-        ' rewrite it.
-        If CurrentShape(sender.Tag).SegmentLengthExpression <> sender.value Then
+        ' rewrite it. A disabled box (a length given another way, which Mono validates too) writes
+        ' nothing.
+        If sender.Enabled AndAlso CurrentShape(sender.Tag).SegmentLengthExpression <> sender.value Then
             CurrentShape(sender.Tag).SegmentLengthExpression = sender.value
         End If
     End Sub

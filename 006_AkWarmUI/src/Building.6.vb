@@ -121,7 +121,8 @@ Partial Public Class Building
             If .Rows.GetRowCount(DataGridViewElementStates.Selected) = 0 Then
                 ComponentID = -1
             Else
-                ComponentID = CShort(.SelectedRows(0).Cells("ColumnID").Value)
+                ' A row added to the grid is selected before its cells are filled: no component yet.
+                ComponentID = CShort(If(.SelectedRows(0).Cells("ColumnID").Value, -1S))
             End If
             If ComponentID < 0 Then
                 'Selected Category row, deselect

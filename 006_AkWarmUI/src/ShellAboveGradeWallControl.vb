@@ -52,8 +52,10 @@ Public Class ShellAboveGradeWallControl
 
     Private Sub AddRow(caption As String, input As Control)
         input.Anchor = AnchorStyles.Left Or AnchorStyles.Right
-        Table.Controls.Add(New Label With {.Text = caption, .AutoSize = True, .Anchor = AnchorStyles.Left})
-        Table.Controls.Add(input)
+        ' Each in its own cell: Mono's error icon joins the table's controls and would move them.
+        Dim row = Table.Controls.Count \ 2
+        Table.Controls.Add(New Label With {.Text = caption, .AutoSize = True, .Anchor = AnchorStyles.Left}, 0, row)
+        Table.Controls.Add(input, 1, row)
     End Sub
 
     Protected Overrides Sub Handle_DataSourceChanged()
@@ -84,9 +86,12 @@ Public Class ShellAboveGradeWallControl
         Using wizard As New AboveGradeWallWizard
             wizard.SelectedWall = wall
             If wizard.ShowDialog(Me) = DialogResult.OK Then
-                ' Rebinding shows what the wizard wrote into the wall.
-                DataSource = Nothing
-                DataSource = wall
+                ' The wall's inputs read again what the wizard wrote into it.
+                For Each c As Control In Table.Controls
+                    For Each b As Binding In c.DataBindings
+                        b.ReadValue()
+                    Next
+                Next
             End If
         End Using
     End Sub

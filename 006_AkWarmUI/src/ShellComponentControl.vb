@@ -153,6 +153,8 @@ Public Class ShellComponentControl
         Dim BindingForThisControl = New Binding(theBoundProperty, Me.BindingToShellComponent, theDatabindingMember, True, DataSourceUpdate)
         ' BindingComplete drives the error icons, revalidation and ShellInputsChanged.
         AddHandler BindingForThisControl.BindingComplete, AddressOf Control_BindingComplete
+        ' Mono raises no BindingComplete: the control's validated write is followed up the same way.
+        AddHandler theControl.Validated, Sub() Control_BindingComplete(BindingForThisControl, New BindingCompleteEventArgs(BindingForThisControl, BindingCompleteState.Success, BindingCompleteContext.DataSourceUpdate))
         theControl.DataBindings.Add(BindingForThisControl)
 
     End Sub
@@ -347,9 +349,10 @@ Public Class ShellComponentControl
                     End Select
 
                     Me.ArithExpressionControlSize.ArithExpression = CurrentArithExpression
-                    ' The binding updates on validation, so the new expression reaches Size only
-                    ' once the control validates.
-                    Me.ArithExpressionControlSize.Validate()
+                    ' The new expression is written to Size and the grid follows (Mono's
+                    ' ContainerControl.Validate does nothing).
+                    Me.ArithExpressionControlSize.DataBindings(0).WriteValue()
+                    RaiseEvent ShellInputsChanged()
 
                     ' The shape is cloned so later use of a shared dialog does not change this
                     ' component's stored shape.

@@ -24,8 +24,10 @@ Public Class ShellDoorControl
 
     Private Sub AddRow(caption As String, input As Control)
         input.Anchor = AnchorStyles.Left Or AnchorStyles.Right
-        Table.Controls.Add(New Label With {.Text = caption, .AutoSize = True, .Anchor = AnchorStyles.Left})
-        Table.Controls.Add(input)
+        ' Each in its own cell: Mono's error icon joins the table's controls and would move them.
+        Dim row = Table.Controls.Count \ 2
+        Table.Controls.Add(New Label With {.Text = caption, .AutoSize = True, .Anchor = AnchorStyles.Left}, 0, row)
+        Table.Controls.Add(input, 1, row)
     End Sub
 
     Protected Overrides Sub Handle_DataSourceChanged()

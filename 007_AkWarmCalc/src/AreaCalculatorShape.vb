@@ -205,6 +205,9 @@ Imports System.Drawing.Drawing2D
         ' A 10 by 10 square gives about 100 full, 96 perimeter and 4 center. The center area is
         ' the difference of the two rounded values.
         mFullArea = Math.Round(GetRegionArea(New Region(aPath)), 1)
+        ' Where the region can't be measured (libgdiplus refuses a large scaled region), the
+        ' outline's own area is taken.
+        If mFullArea = 0 AndAlso aPath.PointCount > 2 Then mFullArea = Math.Round(GetPolygonArea(aPath.PathPoints), 1)
         mPerimeterArea = Math.Round(GetRegionArea(mPerimeterRegion), 1)
         mCenterArea = Math.Round(mFullArea - mPerimeterArea, 1)
         RaiseEvent ValuesChanged()
@@ -349,6 +352,16 @@ Imports System.Drawing.Drawing2D
             Next
         End If
         Return TotalArea
+    End Function
+
+    ''' <summary>The area the points enclose, by the shoelace formula.</summary>
+    Private Function GetPolygonArea(ByVal thePoints As PointF()) As Double
+        Dim TotalArea As Double = 0
+        For i = 0 To thePoints.Length - 1
+            Dim NextPoint As PointF = thePoints((i + 1) Mod thePoints.Length)
+            TotalArea += CDbl(thePoints(i).X) * NextPoint.Y - CDbl(NextPoint.X) * thePoints(i).Y
+        Next
+        Return Math.Abs(TotalArea / 2)
     End Function
 
     Public Sub SetToRectangle()

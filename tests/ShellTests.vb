@@ -1,0 +1,143 @@
+Imports System.IO
+Imports Xunit
+Imports AkWarmCalc
+
+Public Class ShellTests
+
+    ''' <summary>
+    ''' The Home form's shell tab: Add Component adds a window, shows its editor and keeps every
+    ''' row of the grid; Delete Component removes it again.
+    ''' </summary>
+    <Fact>
+    Public Sub AComponentIsAddedAndDeletedThroughTheHomeForm()
+        Using main As New AkWarmUI.MDImain, answer As New Timer With {.Interval = 200}
+            AddHandler answer.Tick, AddressOf AnswerDialogs
+            answer.Start()
+            main.Show()
+            Dim home = CType(main.OpenFile(Sample("Sample Home.hm2")), AkWarmUI.Home)
+            Dim comps = home.ThisAkWarmProject.Hm.HmInputs.ShellComponents
+            Dim count = comps.Count
+            HomeFormTests.Find(Of TabControl)(home, "TabControlHomeInputs").SelectedTab = HomeFormTests.Find(Of TabPage)(home, "TabShell")
+            Application.DoEvents()
+            Dim grid = HomeFormTests.Find(Of DataGridView)(home, "DataGridViewShellComponentsByCategory")
+            Dim rows = grid.Rows.Count
+
+            HomeFormTests.Find(Of Button)(home, "ButtonAddNewShellComponent").PerformClick()
+            Assert.Equal(count + 1, comps.Count)
+            Assert.Equal(rows + 1, grid.Rows.Count)
+            Dim editor = HomeFormTests.Find(Of Panel)(home, "PanelShellInputs").Controls.OfType(Of AkWarmUI.ShellComponentControl).Single
+            Assert.Same(comps.Last, editor.DataSource)
+            Assert.IsType(Of Sh_Window)(editor.DataSource)
+
+            HomeFormTests.Find(Of Button)(home, "ButtonDeleteComponent").PerformClick()
+            Assert.Equal(count, comps.Count)
+            Assert.Equal(rows, grid.Rows.Count)
+            home.ThisAkWarmProject.UpdateLastSavedXML()
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' The Building form's shell tab: Add Component adds a window with its editor beside all the
+    ''' building's rows, and the name and area typed in the editor reach the building.
+    ''' </summary>
+    <Fact>
+    Public Sub AShellComponentAddedThroughTheBuildingFormReachesTheBuilding()
+        Using main As New AkWarmUI.MDImain, answer As New Timer With {.Interval = 200}
+            AddHandler answer.Tick, AddressOf AnswerDialogs
+            answer.Start()
+            main.Show()
+            Dim b = CType(main.OpenFile(Sample("Sample Building.hmc")), AkWarmUI.Building)
+            Dim comps = b.ThisAkWarmProject.Bldg.BldgInputs.ShellComponents
+            Dim count = comps.Count
+            HomeFormTests.Find(Of TabControl)(b, "TabControlHomeInputs").SelectedTab = HomeFormTests.Find(Of TabPage)(b, "TabShell")
+            Application.DoEvents()
+            Dim grid = HomeFormTests.Find(Of DataGridView)(b, "DataGridViewShellComponentsByCategory")
+            Dim rows = grid.Rows.Count
+
+            HomeFormTests.Find(Of Button)(b, "ButtonAddNewShellComponent").PerformClick()
+            Application.DoEvents()
+            Assert.Equal(count + 1, comps.Count)
+            Assert.Equal(rows + 1, grid.Rows.Count)
+            Dim editor = HomeFormTests.Find(Of Panel)(b, "PanelShellInputs").Controls.OfType(Of AkWarmUI.ShellComponentControl).Single
+            Assert.Same(comps.Last, editor.DataSource)
+            Dim name = HomeFormTests.Find(Of TextBox)(editor, "TextBoxName")
+            name.Text = "New window"
+            HomeFormTests.Leave(name)
+            Dim size = HomeFormTests.Find(Of AkWarmUI.ArithExpressionControl)(editor, "ArithExpressionControlSize")
+            size.Controls.OfType(Of TextBox).Single.Text = "4*5*6"
+            HomeFormTests.Leave(size)
+            Assert.Equal("New window", comps.Last.IDname)
+            Assert.Equal(120.0F, comps.Last.GrossArea)
+            b.ThisAkWarmProject.UpdateLastSavedXML()
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Find Garage Components: the door moved to the garage list takes the garage's temperature
+    ''' on OK, and moved back, the living space's.
+    ''' </summary>
+    <Fact>
+    Public Sub FindGarageComponentsMovesTheChosenComponentsToTheGarageAndBack()
+        Dim toGarage = True
+        Using main As New AkWarmUI.MDImain, answer As New Timer With {.Interval = 200}
+            AddHandler answer.Tick, Sub()
+                                        For Each f In Application.OpenForms.OfType(Of AkWarmUI.UpdateGargageShellComponents).ToList
+                                            Dim list = HomeFormTests.Find(Of DataGridView)(f, If(toGarage, "ShellComponentLivingDataGridView", "ShellComponentGarageDataGridView"))
+                                            list.CurrentCell = list.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(3).Value) = "Doors").Cells(2)
+                                            HomeFormTests.Find(Of Button)(f, If(toGarage, "MoveRightButton", "MoveLeftButton")).PerformClick()
+                                            HomeFormTests.Find(Of Button)(f, "btnOK").PerformClick()
+                                        Next
+                                    End Sub
+            answer.Start()
+            main.Show()
+            Dim home = CType(main.OpenFile(Sample("Sample Home.hm2")), AkWarmUI.Home)
+            Dim door = home.ThisAkWarmProject.Hm.HmInputs.ShellComponents.Single(Function(c) c.IDname = "Doors")
+            HomeFormTests.Find(Of TabControl)(home, "TabControlHomeInputs").SelectedTab = HomeFormTests.Find(Of TabPage)(home, "TabShell")
+            Dim find = HomeFormTests.Find(Of Button)(home, "ButtonFindGarageComps")
+            find.PerformClick()
+            Assert.Equal(ShellComponent.IndoorTemp.Cool, door.Temp)
+            toGarage = False
+            find.PerformClick()
+            Assert.Equal(ShellComponent.IndoorTemp.Living_Space, door.Temp)
+            home.ThisAkWarmProject.UpdateLastSavedXML()
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' The area calculator measures the shape drawn: side B of the rectangle typed as 30 gives
+    ''' 10 x 30 = 300, leaving the sides given as "Same as" unchanged, and without its last two
+    ''' sides it is a right triangle of 150.
+    ''' </summary>
+    <Fact>
+    Public Sub TheAreaCalculatorMeasuresTheShapeDrawn()
+        Using calc As New AkWarmUI.AreaCalculator2
+            calc.Show()
+            Dim b = HomeFormTests.Find(Of AkWarmUI.NumericTextBox)(calc, "LineText1")
+            b.Value = 30
+            HomeFormTests.Leave(b)
+            Assert.Equal("300", HomeFormTests.Find(Of TextBox)(calc, "TextBoxTotalArea").Text)
+            ' Mono validates the disabled box of a side given as "Same as" too.
+            HomeFormTests.Leave(HomeFormTests.Find(Of AkWarmUI.NumericTextBox)(calc, "LineText3"))
+            Assert.Equal("Same as: B", calc.CurrentShape(3).SegmentLengthExpression)
+            calc.CurrentShape.RemoveAt(3)
+            calc.CurrentShape.RemoveAt(2)
+            Assert.Equal(150.0, calc.CurrentShape.FullArea)
+        End Using
+    End Sub
+
+    Friend Shared Function Sample(name As String) As String
+        Return Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Sample Files", name)
+    End Function
+
+    ''' <summary>Answers the dialogs the shell tab opens: a window is added, a delete is confirmed.</summary>
+    Private Shared Sub AnswerDialogs(sender As Object, e As EventArgs)
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
+            If TypeOf f Is AkWarmUI.AddShellComponentDialog2 Then
+                HomeFormTests.Find(Of Button)(f, "btnWindow").PerformClick()
+            ElseIf f.Modal Then
+                f.DialogResult = DialogResult.Yes
+            End If
+        Next
+    End Sub
+
+End Class

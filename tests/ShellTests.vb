@@ -5,11 +5,11 @@ Imports AkWarmCalc
 Public Class ShellTests
 
     ''' <summary>
-    ''' The Home form's shell tab: Add Component adds a window, shows its editor and keeps every
-    ''' row of the grid; Delete Component removes it again.
+    ''' The Home form's shell tab: Add Component adds each kind of component, shows its editor and
+    ''' keeps every row of the grid; Delete Component removes it again.
     ''' </summary>
     <Fact>
-    Public Sub AComponentIsAddedAndDeletedThroughTheHomeForm()
+    Public Sub EachKindOfComponentIsAddedAndDeletedThroughTheHomeForm()
         Using main As New AkWarmUI.MDImain, answer As New Timer With {.Interval = 200}
             AddHandler answer.Tick, AddressOf AnswerDialogs
             answer.Start()
@@ -21,17 +21,18 @@ Public Class ShellTests
             Application.DoEvents()
             Dim grid = HomeFormTests.Find(Of DataGridView)(home, "DataGridViewShellComponentsByCategory")
             Dim rows = grid.Rows.Count
+            For Each kind In {"btnCeilingAttic", "btnCathedralCeiling", "btnAboveWall", "btnDoor", "btnWindow", "btnAboveFloor", "btnBelowWall", "btnBlwFloorPerim", "btnBlwFloorCenter", "btnGarageDoor"}
+                NewKind = kind
+                HomeFormTests.Find(Of Button)(home, "ButtonAddNewShellComponent").PerformClick()
+                Assert.Equal(count + 1, comps.Count)
+                Assert.Equal(rows + 1, grid.Rows.Count)
+                Dim editor = HomeFormTests.Find(Of Panel)(home, "PanelShellInputs").Controls.OfType(Of AkWarmUI.ShellComponentControl).Single
+                Assert.Same(comps.Last, editor.DataSource)
 
-            HomeFormTests.Find(Of Button)(home, "ButtonAddNewShellComponent").PerformClick()
-            Assert.Equal(count + 1, comps.Count)
-            Assert.Equal(rows + 1, grid.Rows.Count)
-            Dim editor = HomeFormTests.Find(Of Panel)(home, "PanelShellInputs").Controls.OfType(Of AkWarmUI.ShellComponentControl).Single
-            Assert.Same(comps.Last, editor.DataSource)
-            Assert.IsType(Of Sh_Window)(editor.DataSource)
-
-            HomeFormTests.Find(Of Button)(home, "ButtonDeleteComponent").PerformClick()
-            Assert.Equal(count, comps.Count)
-            Assert.Equal(rows, grid.Rows.Count)
+                HomeFormTests.Find(Of Button)(home, "ButtonDeleteComponent").PerformClick()
+                Assert.Equal(count, comps.Count)
+                Assert.Equal(rows, grid.Rows.Count)
+            Next
             home.ThisAkWarmProject.UpdateLastSavedXML()
         End Using
     End Sub
@@ -42,6 +43,7 @@ Public Class ShellTests
     ''' </summary>
     <Fact>
     Public Sub AShellComponentAddedThroughTheBuildingFormReachesTheBuilding()
+        NewKind = "btnWindow"
         Using main As New AkWarmUI.MDImain, answer As New Timer With {.Interval = 200}
             AddHandler answer.Tick, AddressOf AnswerDialogs
             answer.Start()
@@ -129,11 +131,14 @@ Public Class ShellTests
         Return Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Sample Files", name)
     End Function
 
-    ''' <summary>Answers the dialogs the shell tab opens: a window is added, a delete is confirmed.</summary>
+    ''' <summary>The button of the kind of component Add Component picks.</summary>
+    Private Shared NewKind As String
+
+    ''' <summary>Answers the dialogs the shell tab opens: a component is added, a delete is confirmed.</summary>
     Private Shared Sub AnswerDialogs(sender As Object, e As EventArgs)
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
             If TypeOf f Is AkWarmUI.AddShellComponentDialog2 Then
-                HomeFormTests.Find(Of Button)(f, "btnWindow").PerformClick()
+                HomeFormTests.Find(Of Button)(f, NewKind).PerformClick()
             ElseIf f.Modal Then
                 f.DialogResult = DialogResult.Yes
             End If

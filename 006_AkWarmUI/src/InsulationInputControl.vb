@@ -5,6 +5,12 @@ Imports AkWarmReporting
 ''' </summary>
 Public Class InsulationInputControl
 
+    Public Sub New()
+        InitializeComponent()
+        ' Mono leaves the right-anchored inputs out of the auto size and would shrink the control
+        ' to nothing: it keeps its laid-out width.
+        MinimumSize = New Size(Width, 0)
+    End Sub
 
 #Region "Properties"
 

@@ -46,8 +46,12 @@ Public Class ShellBelowGradeWallControl
         UI_Helpers.ListControl_SetListDatasource(ComboBoxFrameType, EnergyUtil.EnergyLibrary.GetEnergyLibraryObjects("Framing", "Active = True", "Order"), , "ValueShort")
         SetControlProperties(InsulationInputControlFramedWall, "Select the type and thickness of insulationin the framed wall.")
         InsulationInputControlFramedWall.LoadDropDown(InsulationInputControl.InsulCategories.Cavity)
-        AddDatabinding(InsulationInputControlFramedWall, "InsulTypeID", "FrameSection.Insulation.InsulID", True)
-        AddDatabinding(InsulationInputControlFramedWall, "Thickness", "FrameSection.Insulation.Thickness")
+        ' Bound to the framed section's insulation layer itself: Mono's bindings don't follow a path
+        ' three deep.
+        Dim layer = CType(DataSource, Sh_BelowWall).FrameSection.Insulation
+        InsulationInputControlFramedWall.DataBindings.Clear()
+        InsulationInputControlFramedWall.DataBindings.Add("InsulTypeID", layer, "InsulID", True)
+        InsulationInputControlFramedWall.DataBindings.Add("Thickness", layer, "Thickness", True)
         SetControlProperties(RadioGroupBoxStudSpacing, "Spacing of framing members (inches).", "FrameSection.Spacing")
         'Wall Quality
         SetControlProperties(RadioGroupBoxQuality, "Estimate the quality of the insulation.", "InsulQuality")

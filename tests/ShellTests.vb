@@ -39,7 +39,8 @@ Public Class ShellTests
 
     ''' <summary>
     ''' The Building form's shell tab: Add Component adds a window with its editor beside all the
-    ''' building's rows, and the name and area typed in the editor reach the building.
+    ''' building's rows, the name and area typed in the editor reach the building and its grid, and
+    ''' Delete Component removes it.
     ''' </summary>
     <Fact>
     Public Sub AShellComponentAddedThroughTheBuildingFormReachesTheBuilding()
@@ -70,6 +71,13 @@ Public Class ShellTests
             HomeFormTests.Leave(size)
             Assert.Equal("New window", comps.Last.IDname)
             Assert.Equal(120.0F, comps.Last.GrossArea)
+            Assert.Equal("New window", grid.Rows(grid.Rows.Count - 1).Cells("ColumnComponentName").Value)
+
+            ' Deleted while its editor has the focus.
+            b.ActiveControl = name
+            HomeFormTests.Find(Of Button)(b, "ButtonDeleteComponent").PerformClick()
+            Assert.Equal(count, comps.Count)
+            Assert.Equal(rows, grid.Rows.Count)
             b.ThisAkWarmProject.UpdateLastSavedXML()
         End Using
     End Sub

@@ -76,7 +76,7 @@ Public Class HomeFormTests
         Next
     End Sub
 
-    Private Shared Function Texts(c As Control) As String
+    Friend Shared Function Texts(c As Control) As String
         Dim msg = String.Join(" ", c.GetType.GetFields(BindingFlags.NonPublic Or BindingFlags.Instance).Where(Function(f) f.FieldType Is GetType(String)).Select(Function(f) CStr(f.GetValue(c))))
         Return c.Text & " " & msg & String.Join(" ", c.Controls.Cast(Of Control).Select(Function(x) Texts(x)))
     End Function

@@ -102,4 +102,37 @@ Public Class MaintenanceTests
         Assert.Equal("HPXML", XDocument.Load(Path.Combine(dir, "batch.hpxml")).Root.Name.LocalName)
     End Sub
 
+    <Fact>
+    Public Sub AnErrorReportUploadsTheProjectWithTheNotesAndTheError()
+        Dim dir = Path.Combine(Path.GetTempPath(), "akwarm-uploads-" & Guid.NewGuid().ToString("N"))
+        Dim root = New DirectoryInfo(Path.GetDirectoryName(GetType(MaintenanceTests).Assembly.Location))
+        Do Until Directory.Exists(Path.Combine(root.FullName, "stubs"))
+            root = root.Parent
+        Loop
+        ' The receiver on the port of the program's ErrorReportUploadUrl; it says so once it listens.
+        Dim exe = Path.Combine(root.FullName, "stubs", "UploadReceiver", "bin", "Release", "UploadReceiver.exe")
+        Using receiver = Process.Start(New ProcessStartInfo("mono", $"""{exe}"" 8769 ""{dir}""") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+            receiver.StandardOutput.ReadLine()
+            Try
+                ' The message that follows the upload (or the e-mail offer when it fails) is closed.
+                Using report As New AkWarmUI.ErrorReportingForm("System.ApplicationException: Test Exception", "Pressed Calculate"), answer As New Timer With {.Interval = 200}
+                    AddHandler answer.Tick, Sub()
+                                                For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
+                                                    If f.Modal Then f.Close()
+                                                Next
+                                            End Sub
+                    answer.Start()
+                    report.AkWarmProject = CalcTests.MakeHome()
+                    report.Show()
+                    CType(report.Controls.Find("btnSendFile", True).Single(), Button).PerformClick()
+                End Using
+                Dim sent = Directory.GetFiles(dir).Single()
+                Assert.Equal(".hm2", Path.GetExtension(sent))
+                Assert.Equal("Pressed Calculate" & vbLf & vbLf & "System.ApplicationException: Test Exception", Project.OpenFromFile(sent).Debug)
+            Finally
+                receiver.Kill()
+            End Try
+        End Using
+    End Sub
+
 End Class

@@ -114,7 +114,7 @@ Public Class MaintenanceTests
         Using receiver = Process.Start(New ProcessStartInfo("mono", $"""{exe}"" 8769 ""{dir}""") With {.UseShellExecute = False, .RedirectStandardOutput = True})
             receiver.StandardOutput.ReadLine()
             Try
-                ' The message that follows the upload (or the e-mail offer when it fails) is closed.
+                ' The message that follows an upload, or the e-mail offered instead, is closed.
                 Using report As New AkWarmUI.ErrorReportingForm("System.ApplicationException: Test Exception", "Pressed Calculate"), answer As New Timer With {.Interval = 200}
                     AddHandler answer.Tick, Sub()
                                                 For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
@@ -125,6 +125,11 @@ Public Class MaintenanceTests
                     report.AkWarmProject = CalcTests.MakeHome()
                     report.Show()
                     CType(report.Controls.Find("btnSendFile", True).Single(), Button).PerformClick()
+                    ' An error while no file is open has nothing to send: the e-mail is offered.
+                    Using none As New AkWarmUI.ErrorReportingForm("System.ApplicationException: Test Exception")
+                        none.Show()
+                        CType(none.Controls.Find("btnSendFile", True).Single(), Button).PerformClick()
+                    End Using
                 End Using
                 Dim sent = Directory.GetFiles(dir).Single()
                 Assert.Equal(".hm2", Path.GetExtension(sent))

@@ -8,8 +8,8 @@ Imports System.ComponentModel
 ''' </summary>
 Public Class ErrorReportingForm
     ''' <summary>
-    ''' Must be set to a Project or ProjectComm before either button is clicked. Debug is reached by
-    ''' late binding on this Object.
+    ''' A Project or ProjectComm, or Nothing when no file is open (then Send File has nothing to
+    ''' send and offers the e-mail). Debug is reached by late binding on this Object.
     ''' </summary>
     Private mAkWarmProject          As Object
 
@@ -131,6 +131,6 @@ Public Class ErrorReportingForm
     Private Sub SaveErrorDataToProject()
         ' Overwrites any earlier Debug value. For notes "Saved twice" and error "X" it stores
         ' "Saved twice", a blank line, then "X".
-        AkWarmProject.Debug = UserNotes & vbCrLf & vbCrLf & Me.ErrorText
+        If AkWarmProject IsNot Nothing Then AkWarmProject.Debug = UserNotes & vbCrLf & vbCrLf & Me.ErrorText
     End Sub
 End Class

@@ -38,6 +38,34 @@ Public Class ShellTests
     End Sub
 
     ''' <summary>
+    ''' The sample home's wall, picked in the Home form's grid, shows its own inputs: the frame type
+    ''' it holds, and each choice of its radio groups beside the one before it.
+    ''' </summary>
+    <Fact>
+    Public Sub TheSampleWallShowsItsInputs()
+        Using main As New AkWarmUI.MDImain
+            main.Show()
+            Dim home = CType(main.OpenFile(Sample("Sample Home.hm2")), AkWarmUI.Home)
+            HomeFormTests.Find(Of TabControl)(home, "TabControlHomeInputs").SelectedTab = HomeFormTests.Find(Of TabPage)(home, "TabShell")
+            Application.DoEvents()
+            Dim grid = HomeFormTests.Find(Of DataGridView)(home, "DataGridViewShellComponentsByCategory")
+            Dim row = grid.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells("ColumnComponentName").Value) = "Walls")
+            grid.CurrentCell = row.Cells("ColumnComponentType")
+            row.Selected = True
+            Dim editor = HomeFormTests.Find(Of Panel)(home, "PanelShellInputs").Controls.OfType(Of AkWarmUI.ShellAboveGradeWallControl).Single
+            Dim inputs = editor.Controls.OfType(Of TableLayoutPanel).Single.Controls
+            Assert.Contains("2x6", inputs.OfType(Of ComboBox).Select(Function(c) c.Text))
+            For Each box In inputs.OfType(Of AkWarmUI.RadioGroupBox)
+                Dim radios = box.Controls.OfType(Of RadioButton).ToList
+                For i = 1 To radios.Count - 1
+                    Assert.True(radios(i - 1).Right <= radios(i).Left, box.Text)
+                Next
+            Next
+            home.ThisAkWarmProject.UpdateLastSavedXML()
+        End Using
+    End Sub
+
+    ''' <summary>
     ''' The Building form's shell tab: Add Component adds a window with its editor beside all the
     ''' building's rows, the name and area typed in the editor reach the building and its grid, and
     ''' Delete Component removes it.

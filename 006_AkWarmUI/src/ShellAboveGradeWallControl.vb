@@ -45,6 +45,8 @@ Public Class ShellAboveGradeWallControl
         Dim x = 20
         For i = 0 To tags.Length - 1
             Dim rb As New RadioButton With {.Tag = tags(i), .Text = texts(i), .AutoSize = True, .Location = New Point(x, 18)}
+            ' Sized to its text: Mono keeps an auto-sized one at its default width, over the next.
+            rb.Size = rb.PreferredSize
             box.Controls.Add(rb)
             x += rb.PreferredSize.Width + 20
         Next

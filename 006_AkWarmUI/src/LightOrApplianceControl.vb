@@ -32,10 +32,11 @@ Public Class LightOrApplianceControl
         ' This event also fires when the source is cleared.
         If Me.DataSource Is Nothing Then Exit Sub
         LabelCategory.Text = Me.DataSource.Category.CategoryName & " Load"
-        LightOrApplianceEquipmentControlExisting.DataSource = Me.DataSource.ExistingLoad
-        LightOrApplianceEquipmentControlRetrofit.DataSource = Me.DataSource.ProposedLoad
+        ' The item trees are built before the loads are bound, so the bound item finds its node.
         LightOrApplianceEquipmentControlExisting.BuildDropdownTree(Me.DataSource.CategoryID)
         LightOrApplianceEquipmentControlRetrofit.BuildDropdownTree(Me.DataSource.CategoryID)
+        LightOrApplianceEquipmentControlExisting.DataSource = Me.DataSource.ExistingLoad
+        LightOrApplianceEquipmentControlRetrofit.DataSource = Me.DataSource.ProposedLoad
         ' When existing and proposed are the same, the retrofit inputs are disabled.
         SetRetrofitEditablity(Not Me.DataSource.ExistingAndProposedSame)
         ' Queued window messages run before validation so the controls reflect the new bindings.

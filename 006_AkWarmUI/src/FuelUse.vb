@@ -41,6 +41,9 @@ Public Class FuelUse
         InitializeComponent()
 
         SetupHandlers()
+        For Each box As NumericTextBox In UI_Helpers.GetAllChildControls(Me).OfType(Of NumericTextBox)()
+            AddHandler box.Validated, AddressOf Month_Validated
+        Next
 
         DefaultHelpTopic = "actual-fuel-utility-expenses"
     End Sub
@@ -117,6 +120,13 @@ Public Class FuelUse
             SetkWDemandTextBoxVisibility(False)
         End If
 
+    End Sub
+
+    Private Sub Month_Validated(ByVal sender As Object, ByVal e As EventArgs)
+        ' A month written changes the annual totals, which are read again.
+        For Each box As NumericTextBox In {NumTextBoxQtyAnnual, NumTextBoxCostAnnual, NumTextBoxkWDemandAnnual}
+            If box.DataBindings.Count > 0 Then box.DataBindings(0).ReadValue()
+        Next
     End Sub
 
     ''' <summary>

@@ -162,6 +162,9 @@ Public Class MonthArrayControl
     Private Sub NumericTextBox_Validated(sender As Object, e As EventArgs)
         ' Each box's Validated event triggers validation of the whole control.
         Me.Validate()
+        ' The total follows the months.
+        Dim total As Control = Me._layoutPanel.Controls("TotalTextBox")
+        If total.DataBindings.Count > 0 Then total.DataBindings(0).ReadValue()
     End Sub
 
 #End Region

@@ -45,6 +45,13 @@ Public Class HtmlBrowserForm
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         ' Lets the user choose where to save the rendered HTML.
+        If WebBrowser1.Document Is Nothing Then
+            ' Without a browser engine (Mono) there is no document: the report's HTML is saved as it is.
+            Using d As New SaveFileDialog With {.Filter = "HTML files (*.htm)|*.htm", .FileName = mTitle & ".htm"}
+                If d.ShowDialog(Me) = DialogResult.OK Then IO.File.WriteAllText(d.FileName, mHtml)
+            End Using
+            Return
+        End If
         WebBrowser1.Document.ExecCommand("SaveAs", True, Nothing)
     End Sub
     

@@ -358,6 +358,19 @@ Friend Module UI_Helpers
                     theGrid.CurrentCell = theGrid.Rows(theGrid.RowCount - 1).Cells(0)
                 End If
             End Sub
+        ' Mono's list cells write the text shown; the value of the item showing that text is kept.
+        AddHandler theGrid.CellValueChanged,
+            Sub(sender As Object, e As DataGridViewCellEventArgs)
+                If e.RowIndex < 0 OrElse e.ColumnIndex < 0 Then Return
+                Dim col = TryCast(theGrid.Columns(e.ColumnIndex), DataGridViewComboBoxColumn)
+                If col Is Nothing OrElse col.ValueMember = "" OrElse col.DataSource Is Nothing Then Return
+                Dim cell = theGrid.Rows(e.RowIndex).Cells(e.ColumnIndex)
+                Dim items = CType(col.DataSource, IEnumerable).Cast(Of Object)()
+                Dim member = Function(item As Object, name As String) TypeDescriptor.GetProperties(item)(name).GetValue(item)
+                If items.Any(Function(i) Equals(member(i, col.ValueMember), cell.Value)) Then Return
+                Dim shown = items.FirstOrDefault(Function(i) CStr(member(i, col.DisplayMember)) = CStr(cell.Value))
+                If shown IsNot Nothing Then cell.Value = member(shown, col.ValueMember)
+            End Sub
     End Sub
 
     Public Sub ShowAkWarmHelp(sender As Object, hlpevent As HelpEventArgs, hp As HelpProvider)

@@ -58,6 +58,13 @@ Public Class DistributionListControl
                 ' wide with margins of 3 gives 448.
                 aFurnaceControl.Width = (MainFlowLayoutPanel.ClientSize.Width - aFurnaceControl.Margin.Left) - aFurnaceControl.Margin.Right
                 MainFlowLayoutPanel.Controls.Add(aFurnaceControl)
+                ' Mono leaves the plant load sums (inside the plants' split panels) unbound in a
+                ' control added once the form is shown; adding their bindings again binds them.
+                For Each sumLabel In {aFurnaceControl.HeatPlantLoadSumLabel, aFurnaceControl.CoolPlantLoadSumLabel}
+                    Dim sumBinding As Binding = sumLabel.DataBindings(0)
+                    sumLabel.DataBindings.Remove(sumBinding)
+                    sumLabel.DataBindings.Add(sumBinding)
+                Next
             Next
 
             'Bring the Selected Distribution Control into view.  We need to reset the scroll-position to the correct

@@ -79,6 +79,35 @@ Public Class BuildingFormTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' What the Building form works out from its inputs shows there: the sample's heating plant
+    ''' load sum, and a new fuel record's annual quantity once two months are entered.
+    ''' </summary>
+    <Fact>
+    Public Sub SumsAndTotalsFollowTheirInputs()
+        Using main As New AkWarmUI.MDImain
+            main.Show()
+            Dim sample = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Sample Files", "Sample Building.hmc")
+            Dim b = Assert.IsType(Of AkWarmUI.Building)(main.OpenFile(sample))
+            Application.DoEvents()
+            Assert.Equal("Sum: 100", b.Controls.Find("HeatPlantLoadSumLabel", True).First.Text)
+
+            Dim fuelList = Member(Of Control)(b, "FuelUseListControl")
+            Dim fuelTab = Member(Of TabPage)(b, "TabFuelUse")
+            CType(fuelTab.Parent, TabControl).SelectedTab = fuelTab
+            Application.DoEvents()
+            Member(Of ToolStripButton)(fuelList, "BindingNavigatorAddNewItem").PerformClick()
+            Application.DoEvents()
+            For Each m As String In {"January", "March"}
+                Dim qty = HomeFormTests.Find(Of AkWarmUI.NumericTextBox)(fuelList, "NumTextBoxQty" & m)
+                qty.Value = 1000
+                HomeFormTests.Leave(qty)
+            Next
+            Assert.Equal(2000D, CDec(HomeFormTests.Find(Of AkWarmUI.NumericTextBox)(fuelList, "NumTextBoxQtyAnnual").Value))
+            b.ThisAkWarmProject.UpdateLastSavedXML()
+        End Using
+    End Sub
+
     Private Shared Function Member(Of T)(o As Object, name As String) As T
         Return CType(o.GetType().GetProperty(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).GetValue(o), T)
     End Function

@@ -141,11 +141,6 @@ Public Class BaseUserControl
                 ' For this control only the bound member is validated, so errors on other
                 ' properties of the same object are left as they are.
                 If TypeOf e.Binding.Control IsNot ArithExpressionControl Then
-                    ' The inputs worked out from this one, such as an annual total, are shown again
-                    ' (Mono's binding source doesn't refresh them itself).
-                    For Each b As Binding In e.Binding.BindingManagerBase.Bindings
-                        If b IsNot e.Binding Then b.ReadValue()
-                    Next
                     ValidateControlInputs(e.Binding.DataSource)
                 Else
                     ' Special handling for ArithExpressionControl

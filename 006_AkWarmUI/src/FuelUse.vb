@@ -41,6 +41,11 @@ Public Class FuelUse
         InitializeComponent()
 
         SetupHandlers()
+        ' The annual totals are worked out from the months, and Mono's binding source doesn't show
+        ' them again once a month is written.
+        For Each box As NumericTextBox In Controls.OfType(Of NumericTextBox)()
+            AddHandler box.Validated, Sub() Array.ForEach({NumTextBoxQtyAnnual, NumTextBoxkWDemandAnnual, NumTextBoxCostAnnual}, Sub(total As NumericTextBox) total.DataBindings(0).ReadValue())
+        Next
 
         DefaultHelpTopic = "actual-fuel-utility-expenses"
     End Sub

@@ -55,8 +55,10 @@ Public Class PumpFanControl
     Private Sub AddRow(caption As String, input As Control, boundProperty As String, member As String, hint As String)
         Dim lbl As New Label With {.Text = caption, .AutoSize = True, .Anchor = AnchorStyles.Left}
         input.Anchor = AnchorStyles.Left Or AnchorStyles.Right
-        Table.Controls.Add(lbl)
-        Table.Controls.Add(input)
+        ' Each row's cells are named: under Mono an error mark takes the table's next free cell, which
+        ' put the rows after a marked input out of step (labels on the right of their inputs).
+        Table.Controls.Add(lbl, 0, Rows.Count)
+        Table.Controls.Add(input, 1, Rows.Count)
         Rows(input) = lbl
         input.DataBindings.Add(boundProperty, PumpFanBindingSource, member, True, DataSourceUpdateMode.OnValidation)
         ToolTipHints.SetToolTip(input, hint)

@@ -31,9 +31,6 @@ Public Class PumpFanControl
         BorderStyle = BorderStyle.FixedSingle
         Font = New Font("Tahoma", 9.0!)
 
-        UI_Helpers.ListControl_SetEnumDatasource(ComboBoxType, GetType(PumpFan.AuxType))
-        UI_Helpers.ListControl_SetEnumDatasource(ComboBoxControl, GetType(PumpFan.FanPumpControl))
-        UI_Helpers.ListControl_SetEnumDatasource(ComboBoxVaryLoadType, GetType(PumpFan.LoadType))
 
         AddRow("Type:", ComboBoxType, "SelectedValue", "AuxiliaryType", "Pump or fan.")
         AddRow("Description:", New TextBox, "Text", "Description", "Describe the pump or fan, e.g. its service.")
@@ -47,6 +44,11 @@ Public Class PumpFanControl
         AddRow("Load Varies with:", ComboBoxVaryLoadType, "SelectedValue", "VaryLoadType", "The load the pump or fan follows.")
         AddRow("Average Load, %:", NumericTextBoxVaryLoad, "Value", "VaryLoad", "Average percent of full power while the load lasts.")
         AddRow("Notes:", New TextBox With {.Multiline = True, .Height = 40}, "Text", "Notes", "Notes about this pump or fan.")
+        ' The lists are set once the combo boxes are in this control: Mono fills a combo box's items
+        ' from its data source only when it has a binding context.
+        UI_Helpers.ListControl_SetEnumDatasource(ComboBoxType, GetType(PumpFan.AuxType))
+        UI_Helpers.ListControl_SetEnumDatasource(ComboBoxControl, GetType(PumpFan.FanPumpControl))
+        UI_Helpers.ListControl_SetEnumDatasource(ComboBoxVaryLoadType, GetType(PumpFan.LoadType))
         Height = Table.PreferredSize.Height + 4
         SetupHandlers()
         DefaultHelpTopic = "pumps-and-fans"

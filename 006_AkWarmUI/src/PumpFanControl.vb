@@ -31,9 +31,6 @@ Public Class PumpFanControl
         BorderStyle = BorderStyle.FixedSingle
         Font = New Font("Tahoma", 9.0!)
 
-        UI_Helpers.ListControl_SetEnumDatasource(ComboBoxType, GetType(PumpFan.AuxType))
-        UI_Helpers.ListControl_SetEnumDatasource(ComboBoxControl, GetType(PumpFan.FanPumpControl))
-        UI_Helpers.ListControl_SetEnumDatasource(ComboBoxVaryLoadType, GetType(PumpFan.LoadType))
 
         AddRow("Type:", ComboBoxType, "SelectedValue", "AuxiliaryType", "Pump or fan.")
         AddRow("Description:", New TextBox, "Text", "Description", "Describe the pump or fan, e.g. its service.")
@@ -47,6 +44,11 @@ Public Class PumpFanControl
         AddRow("Load Varies with:", ComboBoxVaryLoadType, "SelectedValue", "VaryLoadType", "The load the pump or fan follows.")
         AddRow("Average Load, %:", NumericTextBoxVaryLoad, "Value", "VaryLoad", "Average percent of full power while the load lasts.")
         AddRow("Notes:", New TextBox With {.Multiline = True, .Height = 40}, "Text", "Notes", "Notes about this pump or fan.")
+        ' The lists are set once the combo boxes are in this control: Mono fills a combo box's items
+        ' from its data source only when it has a binding context.
+        UI_Helpers.ListControl_SetEnumDatasource(ComboBoxType, GetType(PumpFan.AuxType))
+        UI_Helpers.ListControl_SetEnumDatasource(ComboBoxControl, GetType(PumpFan.FanPumpControl))
+        UI_Helpers.ListControl_SetEnumDatasource(ComboBoxVaryLoadType, GetType(PumpFan.LoadType))
         Height = Table.PreferredSize.Height + 4
         SetupHandlers()
         DefaultHelpTopic = "pumps-and-fans"
@@ -55,8 +57,10 @@ Public Class PumpFanControl
     Private Sub AddRow(caption As String, input As Control, boundProperty As String, member As String, hint As String)
         Dim lbl As New Label With {.Text = caption, .AutoSize = True, .Anchor = AnchorStyles.Left}
         input.Anchor = AnchorStyles.Left Or AnchorStyles.Right
-        Table.Controls.Add(lbl)
-        Table.Controls.Add(input)
+        ' Each row's cells are named: under Mono an error mark takes the table's next free cell, which
+        ' put the rows after a marked input out of step (labels on the right of their inputs).
+        Table.Controls.Add(lbl, 0, Rows.Count)
+        Table.Controls.Add(input, 1, Rows.Count)
         Rows(input) = lbl
         input.DataBindings.Add(boundProperty, PumpFanBindingSource, member, True, DataSourceUpdateMode.OnValidation)
         ToolTipHints.SetToolTip(input, hint)

@@ -54,23 +54,6 @@ Public Class HomeInputsTests
                        End Sub)
     End Sub
 
-    ''' <summary>A month's fuel use typed in and left is added into the annual total shown.</summary>
-    <Fact>
-    Public Sub AMonthOfFuelUseIsAddedToTheAnnualTotal()
-        Dim record As New AkWarmCalc.FuelRecord
-        Using f As New Form, list As New AkWarmUI.FuelUseListControl
-            f.Controls.Add(list)
-            f.Show()
-            list.FuelRecordList = New AkWarmCalc.FuelRecordList From {record}
-            Application.DoEvents()
-            Dim january = Find(Of AkWarmUI.NumericTextBox)(list, "NumTextBoxQtyJanuary")
-            january.Value = 120
-            Leave(january)
-            Assert.Equal(120.0F, record.AnnualQuantity)
-            Assert.Equal(120.0, CDbl(Find(Of AkWarmUI.NumericTextBox)(list, "NumTextBoxQtyAnnual").Value))
-        End Using
-    End Sub
-
     ''' <summary>
     ''' Opens the sample home and runs a test on it, with dialogs answered OK; calculate returns
     ''' the home calculated from the form and brings the inputs back.

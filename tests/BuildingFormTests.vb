@@ -108,6 +108,36 @@ Public Class BuildingFormTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' A refrigeration load added on the Building form takes the annual kWh typed into its editor,
+    ''' which works out its watts and clears its mark.
+    ''' </summary>
+    <Fact>
+    Public Sub ARefrigerationLoadTakesItsAnnualKWH()
+        Using main As New AkWarmUI.MDImain
+            main.Show()
+            Dim sample = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Sample Files", "Sample Building.hmc")
+            Dim b = Assert.IsType(Of AkWarmUI.Building)(main.OpenFile(sample))
+            Dim tab = Member(Of TabPage)(b, "TabPageElectricalLoads")
+            CType(tab.Parent, TabControl).SelectedTab = tab
+            Application.DoEvents()
+            Dim loads = Member(Of Control)(b, "ElectricalLoadsControlHome")
+            Dim field = Function(n As String) loads.GetType.GetField(n, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(loads)
+            CType(field("ButtonAdd"), ToolStripDropDownButton).DropDownItems(1).PerformClick()
+            Application.DoEvents()
+            Dim kwh = HomeFormTests.Find(Of AkWarmUI.NumericTextBox)(loads, "NumericTextBoxAnnualKWH")
+            Dim marks = Member(Of ErrorProvider)(field("_Editor"), "ErrorProviderElectricalLoad")
+            Assert.NotEqual("", marks.GetError(kwh))
+            kwh.Value = 8766
+            HomeFormTests.Leave(kwh)
+            Dim load = Assert.IsType(Of AkWarmCalc.RefrigerationLoad)(b.ThisAkWarmProject.Bldg.BldgInputs.ElectricalLoads.Last.ExistingLoad)
+            Assert.Equal(8766.0F, load.AnnualKWH)
+            Assert.Equal("1,000", HomeFormTests.Find(Of AkWarmUI.NumericTextBox)(loads, "NumericTextBoxWatts").Text)
+            Assert.Equal("", marks.GetError(kwh))
+            b.ThisAkWarmProject.UpdateLastSavedXML()
+        End Using
+    End Sub
+
     Private Shared Function Member(Of T)(o As Object, name As String) As T
         Return CType(o.GetType().GetProperty(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).GetValue(o), T)
     End Function

@@ -3,7 +3,8 @@ Imports AkWarmCalc
 ''' <summary>
 ''' A building's electrical loads (lighting, refrigeration, other hourly and cycling loads): a list
 ''' with Add and Delete, and the editor for the selected load (LightingLoadControl for lighting,
-''' ElectricalHourlyLoadControl for other hourly loads, ElectricalLoadControl for cycling loads).
+''' RefrigerationLoadControl for refrigeration, ElectricalHourlyLoadControl for other hourly loads,
+''' ElectricalLoadControl for cycling loads).
 ''' </summary>
 Public Class ElectricalLoadsControl
     Inherits UserControl
@@ -80,6 +81,8 @@ Public Class ElectricalLoadsControl
         If load Is Nothing Then Return
         If TypeOf load.ExistingLoad Is LightingLoad Then
             _Editor = New LightingLoadControl(load)
+        ElseIf TypeOf load.ExistingLoad Is RefrigerationLoad Then
+            _Editor = New RefrigerationLoadControl(load)
         ElseIf TypeOf load.ExistingLoad Is HourlyLoad Then
             _Editor = New ElectricalHourlyLoadControl(load)
         Else

@@ -110,7 +110,7 @@ Public Class BuildingFormTests
 
     ''' <summary>
     ''' A refrigeration load added on the Building form takes the annual kWh typed into its editor,
-    ''' which works out its watts and clears its mark.
+    ''' which works out its watts and clears its mark, and the savings typed into its controls.
     ''' </summary>
     <Fact>
     Public Sub ARefrigerationLoadTakesItsAnnualKWH()
@@ -134,6 +134,12 @@ Public Class BuildingFormTests
             Assert.Equal(8766.0F, load.AnnualKWH)
             Assert.Equal("1,000", HomeFormTests.Find(Of AkWarmUI.NumericTextBox)(loads, "NumericTextBoxWatts").Text)
             Assert.Equal("", marks.GetError(kwh))
+            Dim shutdown = HomeFormTests.Find(Of AkWarmUI.LightingControlControl)(loads, "LightingControlControlSeasonalShutdownSavings")
+            HomeFormTests.Find(Of CheckBox)(shutdown, "CheckBoxIsUsed").Checked = True
+            Dim lowTime = HomeFormTests.Find(Of AkWarmUI.NumericTextBox)(shutdown, "NumericTextBoxLowUsePctTimeReduction")
+            lowTime.Value = 40
+            HomeFormTests.Leave(lowTime)
+            Assert.Equal(60.0F, load.LowUse_PctOn, 3)
             b.ThisAkWarmProject.UpdateLastSavedXML()
         End Using
     End Sub

@@ -55,6 +55,20 @@ Public Class ElectricalHourlyLoadControl
                                "Percentage of the maximum load that is used during 'Low Use' on periods",
                                "LowUse_PctLoad", "", "", "")
 
+        ' Each control savings of the load gets its inputs in the Controls group, bound to the load
+        ' property that holds it (the lighting editor places its own).
+        Dim load = TryCast(BindingToElectricalLoad.DataSource, HourlyLoad)
+        If load Is Nothing OrElse TypeOf load Is LightingLoad Then Return
+        For Each savings In load.LoadControls
+            Dim member = load.GetType.GetProperties.First(Function(p) p.PropertyType Is GetType(LoadControlSavings) AndAlso p.GetValue(load) Is savings)
+            Dim input = TryCast(FlowPanelControlControls.Controls("LightingControlControl" & member.Name), LightingControlControl)
+            If input Is Nothing Then
+                input = New LightingControlControl With {.Name = "LightingControlControl" & member.Name}
+                FlowPanelControlControls.Controls.Add(input)
+            End If
+            SetControlProperties(input, savings.ControlType & " Control Inputs", member.Name, "", "", "")
+        Next
+
     End Sub
 
     ''' <summary>

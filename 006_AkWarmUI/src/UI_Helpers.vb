@@ -371,6 +371,16 @@ Friend Module UI_Helpers
                 Dim shown = items.FirstOrDefault(Function(i) CStr(member(i, col.DisplayMember)) = CStr(cell.Value))
                 If shown IsNot Nothing Then cell.Value = member(shown, col.ValueMember)
             End Sub
+        ' Mono's list cells show their value; the text of the item holding that value is shown.
+        AddHandler theGrid.CellFormatting,
+            Sub(sender As Object, e As DataGridViewCellFormattingEventArgs)
+                If e.RowIndex < 0 OrElse e.ColumnIndex < 0 Then Return
+                Dim col = TryCast(theGrid.Columns(e.ColumnIndex), DataGridViewComboBoxColumn)
+                If col Is Nothing OrElse col.ValueMember = "" OrElse col.DataSource Is Nothing Then Return
+                Dim member = Function(item As Object, name As String) TypeDescriptor.GetProperties(item)(name).GetValue(item)
+                Dim shown = CType(col.DataSource, IEnumerable).Cast(Of Object)().FirstOrDefault(Function(i) Equals(member(i, col.ValueMember), e.Value))
+                If shown IsNot Nothing Then e.Value = member(shown, col.DisplayMember) : e.FormattingApplied = True
+            End Sub
     End Sub
 
     Public Sub ShowAkWarmHelp(sender As Object, hlpevent As HelpEventArgs, hp As HelpProvider)

@@ -64,6 +64,24 @@ Public Class HomeFormTests
         End Using
     End Sub
 
+    ''' <summary>A consumption grid's fuel cell shows, and opens on, the name of the item's fuel.</summary>
+    <Fact>
+    Public Sub AConsumptionGridShowsTheItemsFuel()
+        Dim items As New System.ComponentModel.BindingList(Of AkWarmCalc.LightOrApplianceConsumption)
+        items.Add(New AkWarmCalc.LightOrApplianceConsumptionPerTimePeriod With {.CommodityType = "Natural_Gas"})
+        Using f As New Form
+            f.Controls.Add(New AkWarmUI.LightOrApplianceConsumptionPerTimePeriodInputsControl(items))
+            f.Show()
+            Dim grid = Find(Of DataGridView)(f, "DataGridViewConsumptionDetails")
+            grid.CurrentCell = grid.Rows(0).Cells("ColumnCommodity")
+            grid.BeginEdit(True)
+            Assert.Equal("Natural Gas", grid.EditingControl.Text)
+            grid.CurrentCell = grid.Rows(0).Cells("ColumnUnits")
+            Assert.Equal("Natural Gas", grid.Rows(0).Cells("ColumnCommodity").FormattedValue)
+            Assert.Equal("Natural_Gas", items(0).CommodityType)
+        End Using
+    End Sub
+
     Friend Shared Function Find(Of T As Control)(form As Control, name As String) As T
         Return CType(form.Controls.Find(name, True).Single, T)
     End Function

@@ -371,6 +371,12 @@ Friend Module UI_Helpers
                 Dim shown = items.FirstOrDefault(Function(i) CStr(member(i, col.DisplayMember)) = CStr(cell.Value))
                 If shown IsNot Nothing Then cell.Value = member(shown, col.ValueMember)
             End Sub
+        ' Mono's list cells open on the first or last picked item; the item holding the cell's value is selected.
+        AddHandler theGrid.EditingControlShowing,
+            Sub(sender As Object, e As DataGridViewEditingControlShowingEventArgs)
+                Dim col = TryCast(theGrid.CurrentCell.OwningColumn, DataGridViewComboBoxColumn)
+                If col IsNot Nothing AndAlso col.ValueMember <> "" AndAlso theGrid.CurrentCell.Value IsNot Nothing Then CType(e.Control, ComboBox).SelectedValue = theGrid.CurrentCell.Value
+            End Sub
         ' Mono's list cells show their value; the text of the item holding that value is shown.
         AddHandler theGrid.CellFormatting,
             Sub(sender As Object, e As DataGridViewCellFormattingEventArgs)

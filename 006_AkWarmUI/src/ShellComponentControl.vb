@@ -153,9 +153,9 @@ Public Class ShellComponentControl
         Dim BindingForThisControl = New Binding(theBoundProperty, Me.BindingToShellComponent, theDatabindingMember, True, DataSourceUpdate)
         ' BindingComplete drives the error icons, revalidation and ShellInputsChanged.
         AddHandler BindingForThisControl.BindingComplete, AddressOf Control_BindingComplete
-        ' Mono raises no BindingComplete: the control's validated write is followed up the same way
-        ' (not when Mono validates an editor being taken off its form).
-        AddHandler theControl.Validated, Sub(c, e) If CType(c, Control).FindForm() IsNot Nothing Then Control_BindingComplete(BindingForThisControl, New BindingCompleteEventArgs(BindingForThisControl, BindingCompleteState.Success, BindingCompleteContext.DataSourceUpdate))
+        ' Mono's Binding drops the formatting its constructor is given, and without it raises no
+        ' BindingComplete.
+        BindingForThisControl.FormattingEnabled = True
         theControl.DataBindings.Add(BindingForThisControl)
 
     End Sub

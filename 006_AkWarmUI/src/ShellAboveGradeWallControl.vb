@@ -26,16 +26,16 @@ Public Class ShellAboveGradeWallControl
         AddRadios(RadioGroupBoxStudSpacing, {"16", "24"}, {"16""", "24"""})
         AddRadios(RadioGroupBoxQuality, {"0", "1", "2"}, {"OK", "Damaged", "Very Damaged"})
         RadioButtonQualityVeryDamaged = RadioGroupBoxQuality.Controls.OfType(Of RadioButton).Last
-        AddRow("", ButtonStandardWalls)
-        AddRow("Wall Type:", ComboBoxWallType)
-        AddRow("Siding:", ComboBoxSiding)
-        AddRow("Frame Type:", ComboBoxFrameType)
-        AddRow("", RadioGroupBoxStudSpacing)
-        AddRow("Cavity Insulation:", InsulationInputControlCavity)
-        AddRow("Insul. Sheathing:", InsulationInputControlSheathing)
-        AddRow("", CheckBoxHeaderInsul)
-        AddRow("", CheckBoxHasWindowsDoors)
-        AddRow("", RadioGroupBoxQuality)
+        AddRow(Table, "", ButtonStandardWalls)
+        AddRow(Table, "Wall Type:", ComboBoxWallType)
+        AddRow(Table, "Siding:", ComboBoxSiding)
+        AddRow(Table, "Frame Type:", ComboBoxFrameType)
+        AddRow(Table, "", RadioGroupBoxStudSpacing)
+        AddRow(Table, "Cavity Insulation:", InsulationInputControlCavity)
+        AddRow(Table, "Insul. Sheathing:", InsulationInputControlSheathing)
+        AddRow(Table, "", CheckBoxHeaderInsul)
+        AddRow(Table, "", CheckBoxHasWindowsDoors)
+        AddRow(Table, "", RadioGroupBoxQuality)
         Table.Width = Width - 6
         Controls.Add(Table)
         Height = 160 + Table.PreferredSize.Height + 6
@@ -50,14 +50,6 @@ Public Class ShellAboveGradeWallControl
             box.Controls.Add(rb)
             x += rb.PreferredSize.Width + 20
         Next
-    End Sub
-
-    Private Sub AddRow(caption As String, input As Control)
-        input.Anchor = AnchorStyles.Left Or AnchorStyles.Right
-        ' Each in its own cell: Mono's error icon joins the table's controls and would move them.
-        Dim row = Table.Controls.Count \ 2
-        Table.Controls.Add(New Label With {.Text = caption, .AutoSize = True, .Anchor = AnchorStyles.Left}, 0, row)
-        Table.Controls.Add(input, 1, row)
     End Sub
 
     Protected Overrides Sub Handle_DataSourceChanged()

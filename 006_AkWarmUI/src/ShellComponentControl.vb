@@ -137,6 +137,17 @@ Public Class ShellComponentControl
         End If
 
     End Sub
+    ''' <summary>
+    ''' A caption and its input as the next row of an editor's table, each in a cell of its own:
+    ''' Mono's error icon joins the table's controls and would move them.
+    ''' </summary>
+    Protected Shared Sub AddRow(table As TableLayoutPanel, caption As String, input As Control)
+        input.Anchor = AnchorStyles.Left Or AnchorStyles.Right
+        Dim row = table.Controls.Count \ 2
+        table.Controls.Add(New Label With {.Text = caption, .AutoSize = True, .Anchor = AnchorStyles.Left}, 0, row)
+        table.Controls.Add(input, 1, row)
+    End Sub
+
     Protected Sub AddDatabinding(ByRef theControl As Control, ByVal theBoundProperty As String, ByVal theDatabindingMember As String, Optional ByVal ClearAllFirst As Boolean = False)
 
         If (ClearAllFirst) Then

@@ -13,21 +13,13 @@ Public Class ShellDoorControl
     Public Sub New()
         Table.ColumnStyles.Add(New ColumnStyle(SizeType.AutoSize))
         Table.ColumnStyles.Add(New ColumnStyle(SizeType.Percent, 100))
-        AddRow("Door Type:", ComboBoxDoorType)
-        AddRow("Air Leakage:", ComboBoxLeakage)
-        AddRow("", CheckBoxStormDoor)
-        AddRow("Certified U-Value (0 if unknown):", NumericTextBoxUValue)
+        AddRow(Table, "Door Type:", ComboBoxDoorType)
+        AddRow(Table, "Air Leakage:", ComboBoxLeakage)
+        AddRow(Table, "", CheckBoxStormDoor)
+        AddRow(Table, "Certified U-Value (0 if unknown):", NumericTextBoxUValue)
         Table.Width = Width - 6
         Controls.Add(Table)
         Height = 160 + Table.PreferredSize.Height + 6
-    End Sub
-
-    Private Sub AddRow(caption As String, input As Control)
-        input.Anchor = AnchorStyles.Left Or AnchorStyles.Right
-        ' Each in its own cell: Mono's error icon joins the table's controls and would move them.
-        Dim row = Table.Controls.Count \ 2
-        Table.Controls.Add(New Label With {.Text = caption, .AutoSize = True, .Anchor = AnchorStyles.Left}, 0, row)
-        Table.Controls.Add(input, 1, row)
     End Sub
 
     Protected Overrides Sub Handle_DataSourceChanged()

@@ -23,28 +23,20 @@ Public Class ShellWindowControl
     Public Sub New()
         Table.ColumnStyles.Add(New ColumnStyle(SizeType.AutoSize))
         Table.ColumnStyles.Add(New ColumnStyle(SizeType.Percent, 100))
-        AddRow("Orientation:", ComboBoxOrientation)
-        AddRow("Outside Shading:", ComboBoxShading)
-        AddRow("Glass:", ComboBoxGlass)
-        AddRow("Frame:", ComboBoxFrame)
-        AddRow("Gap Width:", ComboBoxGap)
-        AddRow("Gas Fill:", ComboBoxGas)
-        AddRow("Air Leakage:", ComboBoxLeakage)
-        AddRow("Certified U-Value (0 if unknown):", NumericTextBoxUValue)
-        AddRow("Certified SHGC (0 if unknown):", NumericTextBoxSHGC)
-        AddRow("Interior Shading, Heating Season:", NumericTextBoxShadeHeating)
-        AddRow("Interior Shading, Cooling Season:", NumericTextBoxShadeCooling)
+        AddRow(Table, "Orientation:", ComboBoxOrientation)
+        AddRow(Table, "Outside Shading:", ComboBoxShading)
+        AddRow(Table, "Glass:", ComboBoxGlass)
+        AddRow(Table, "Frame:", ComboBoxFrame)
+        AddRow(Table, "Gap Width:", ComboBoxGap)
+        AddRow(Table, "Gas Fill:", ComboBoxGas)
+        AddRow(Table, "Air Leakage:", ComboBoxLeakage)
+        AddRow(Table, "Certified U-Value (0 if unknown):", NumericTextBoxUValue)
+        AddRow(Table, "Certified SHGC (0 if unknown):", NumericTextBoxSHGC)
+        AddRow(Table, "Interior Shading, Heating Season:", NumericTextBoxShadeHeating)
+        AddRow(Table, "Interior Shading, Cooling Season:", NumericTextBoxShadeCooling)
         Table.Width = Width - 6
         Controls.Add(Table)
         Height = 160 + Table.PreferredSize.Height + 6
-    End Sub
-
-    Private Sub AddRow(caption As String, input As Control)
-        input.Anchor = AnchorStyles.Left Or AnchorStyles.Right
-        ' Each in its own cell: Mono's error icon joins the table's controls and would move them.
-        Dim row = Table.Controls.Count \ 2
-        Table.Controls.Add(New Label With {.Text = caption, .AutoSize = True, .Anchor = AnchorStyles.Left}, 0, row)
-        Table.Controls.Add(input, 1, row)
     End Sub
 
     Protected Overrides Sub Handle_DataSourceChanged()

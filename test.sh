@@ -22,6 +22,9 @@ runner=$(find "${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9
 # The runner runs from the tests' folder, so that the program folder the code reads
 # (My.Application.Info.DirectoryPath: report templates, snippets) is the one the build filled.
 cp "$(dirname "$runner")"/xunit.* tests/bin/Release/
+# The tests run as a user of their own (a fresh home folder), so what an earlier run left in the
+# per-user folders (a same-named energy library, the file dialog's last folder) is not read.
+export HOME="$(mktemp -d)"
 rc=0
 xvfb-run -a mono tests/bin/Release/xunit.console.exe tests/bin/Release/AkWarmTests.dll -noappdomain -xml tests/bin/Release/results.xml || rc=$?
 python3 - <<'PY' || true

@@ -142,24 +142,31 @@ Public Class ShellTests
     End Sub
 
     ''' <summary>
-    ''' The area calculator measures the shape drawn: side B of the rectangle typed as 30 gives
-    ''' 10 x 30 = 300, leaving the sides given as "Same as" unchanged, and without its last two
-    ''' sides it is a right triangle of 150.
+    ''' The area calculator measures the shape drawn: sides A and B of the rectangle typed as 40
+    ''' and 25 give 1000, leaving the sides given as "Same as" unchanged, and without its last two
+    ''' sides it is a right triangle of 500. Each side typed rebuilds the side boxes.
     ''' </summary>
     <Fact>
     Public Sub TheAreaCalculatorMeasuresTheShapeDrawn()
         Using calc As New AkWarmUI.AreaCalculator2
             calc.Show()
-            Dim b = HomeFormTests.Find(Of AkWarmUI.NumericTextBox)(calc, "LineText1")
-            b.Value = 30
-            HomeFormTests.Leave(b)
-            Assert.Equal("300", HomeFormTests.Find(Of TextBox)(calc, "TextBoxTotalArea").Text)
+            ' Each side is entered, typed (the text changes and is marked as modified) and left
+            ' with Tab, the next side box taking the focus.
+            For Each side In {"LineText0 40", "LineText1 25"}
+                Dim box = HomeFormTests.Find(Of AkWarmUI.NumericTextBox)(calc, side.Split(" "c)(0))
+                box.Focus()
+                box.Text = side.Split(" "c)(1)
+                box.Modified = True
+                calc.SelectNextControl(box, True, True, True, True)
+                Application.DoEvents()
+            Next
+            Assert.Equal("1000", HomeFormTests.Find(Of TextBox)(calc, "TextBoxTotalArea").Text)
             ' Mono validates the disabled box of a side given as "Same as" too.
             HomeFormTests.Leave(HomeFormTests.Find(Of AkWarmUI.NumericTextBox)(calc, "LineText3"))
             Assert.Equal("Same as: B", calc.CurrentShape(3).SegmentLengthExpression)
             calc.CurrentShape.RemoveAt(3)
             calc.CurrentShape.RemoveAt(2)
-            Assert.Equal(150.0, calc.CurrentShape.FullArea)
+            Assert.Equal(500.0, calc.CurrentShape.FullArea)
         End Using
     End Sub
 

@@ -105,8 +105,9 @@ Public Class NumericTextBox
         End If
 
         ' Selected once the click or key that brought the focus is done (waiting for it with
-        ' DoEvents here re-entered the focus change and lost the next click).
-        BeginInvoke(New MethodInvoker(AddressOf SelectAll))
+        ' DoEvents here re-entered the focus change and lost the next click). A box whose window
+        ' is not made yet, such as one just rebuilt, selects at once.
+        If IsHandleCreated Then BeginInvoke(New MethodInvoker(AddressOf SelectAll)) Else SelectAll()
     End Sub
 
     Private Sub Handle_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Leave

@@ -82,6 +82,26 @@ Public Class HomeFormTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' The BEES checklist: Down pressed three times in provision 4's status list moves within that
+    ''' list, and Enter gives provision 4 alone "Does not comply"; the rows below keep theirs.
+    ''' </summary>
+    <Fact>
+    Public Sub ArrowKeysInAStatusListSetThatProvisionAlone()
+        Dim items = CalcTests.MakeHome().Hm.HmInputs.BEES_MandatoryItems
+        Using dialog As New AkWarmUI.DialogChecklistBEES(items)
+            dialog.Show()
+            Dim grid = Find(Of DataGridView)(dialog, "DataGridViewChecklist")
+            grid.CurrentCell = grid.Rows(3).Cells("StatusDataGridViewTextBoxColumn")
+            ' Each key as the grid receives it (WM_KEYDOWN).
+            For Each key In {Keys.Down, Keys.Down, Keys.Down, Keys.Enter}
+                GetType(DataGridView).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(grid, {Message.Create(grid.Handle, &H100, New IntPtr(key), IntPtr.Zero)})
+            Next
+            Dim s = AkWarmCalc.BEES_ChecklistItem.StatusValue.Not_Verified
+            Assert.Equal({s, s, s, AkWarmCalc.BEES_ChecklistItem.StatusValue.Does_Not_Comply, s, s}, items.Select(Function(i) i.Status).ToArray)
+        End Using
+    End Sub
+
     Friend Shared Function Find(Of T As Control)(form As Control, name As String) As T
         Return CType(form.Controls.Find(name, True).Single, T)
     End Function

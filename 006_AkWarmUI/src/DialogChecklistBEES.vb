@@ -60,6 +60,21 @@ Public Class DialogChecklistBEES
         End Function
     End Class
 
+    ''' <summary>
+    ''' The checklist's grid. Mono hands a key to the editing control and then moves the current
+    ''' cell with it as well; a key that the editing control takes, such as Down in the status
+    ''' list, stays with that control, as under .NET.
+    ''' </summary>
+    Private Class ChecklistGrid
+        Inherits DataGridView
+
+        Protected Overrides Function ProcessDataGridViewKey(e As KeyEventArgs) As Boolean
+            If IsCurrentCellInEditMode AndAlso TypeOf EditingControl Is IDataGridViewEditingControl AndAlso
+                CType(EditingControl, IDataGridViewEditingControl).EditingControlWantsInputKey(e.KeyData, False) Then Return False
+            Return MyBase.ProcessDataGridViewKey(e)
+        End Function
+    End Class
+
     Private Sub DataGridViewChecklist_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridViewChecklist.CellContentClick
 
         With Me.DataGridViewChecklist
@@ -187,6 +202,8 @@ Public Class DialogChecklistBEES
             .NotifyCurrentCellDirty(True)
             .CommitEdit(DataGridViewDataErrorContexts.Commit)
             SetRowStyle(.CurrentRow)
+            ' Mono does not repaint a row for a new style by itself.
+            .InvalidateRow(.CurrentRow.Index)
         End With
     End Sub
 

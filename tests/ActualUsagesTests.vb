@@ -23,7 +23,7 @@ Public Class ActualUsagesTests
                                     End Sub
             answer.Start()
             main.Show()
-            Dim home = CType(main.OpenFile(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Sample Files", "Sample Home.hm2")), AkWarmUI.Home)
+            Dim home = CType(main.OpenFile(ShellTests.Sample("Sample Home.hm2")), AkWarmUI.Home)
             HomeFormTests.Find(Of TabControl)(home, "TabControlHomeInputs").SelectedTab = HomeFormTests.Find(Of TabPage)(home, "TabActualsRenewables")
             HomeFormTests.Find(Of TabControl)(home, "TabControlActualsRenewables").SelectedTab = HomeFormTests.Find(Of TabPage)(home, "TabPageActualConsumption")
             Application.DoEvents()

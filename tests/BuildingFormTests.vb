@@ -15,7 +15,7 @@ Public Class BuildingFormTests
         Using main As New AkWarmUI.MDImain
             main.Show()
             Application.DoEvents()
-            Dim sample = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Sample Files", "Sample Building.hmc")
+            Dim sample = ShellTests.Sample("Sample Building.hmc")
             Dim b = Assert.IsType(Of AkWarmUI.Building)(main.OpenFile(sample))
             Application.DoEvents()
             Dim bi = b.ThisAkWarmProject.Bldg.BldgInputs
@@ -87,7 +87,7 @@ Public Class BuildingFormTests
     Public Sub SumsAndTotalsFollowTheirInputs()
         Using main As New AkWarmUI.MDImain
             main.Show()
-            Dim sample = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Sample Files", "Sample Building.hmc")
+            Dim sample = ShellTests.Sample("Sample Building.hmc")
             Dim b = Assert.IsType(Of AkWarmUI.Building)(main.OpenFile(sample))
             Application.DoEvents()
             Assert.Equal("Sum: 100", b.Controls.Find("HeatPlantLoadSumLabel", True).First.Text)
@@ -116,7 +116,7 @@ Public Class BuildingFormTests
     Public Sub ARefrigerationLoadTakesItsAnnualKWH()
         Using main As New AkWarmUI.MDImain
             main.Show()
-            Dim sample = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Sample Files", "Sample Building.hmc")
+            Dim sample = ShellTests.Sample("Sample Building.hmc")
             Dim b = Assert.IsType(Of AkWarmUI.Building)(main.OpenFile(sample))
             Dim tab = Member(Of TabPage)(b, "TabPageElectricalLoads")
             CType(tab.Parent, TabControl).SelectedTab = tab

@@ -4,7 +4,7 @@ Imports Xunit
 ''' <summary>The Home form closed and typed into as a user does it, under Mono.</summary>
 Public Class FormFocusAndCloseTests
 
-    Private Shared ReadOnly Sample As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Sample Files", "Sample Home.hm2")
+    Private Shared ReadOnly Sample As String = ShellTests.Sample("Sample Home.hm2")
 
     ''' <summary>
     ''' A changed home with an empty Application # and no gas utility closes through its own

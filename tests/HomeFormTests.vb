@@ -21,7 +21,7 @@ Public Class HomeFormTests
                                     End Sub
             answer.Start()
             main.Show()
-            Dim sample = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Sample Files", "Sample Home.hm2")
+            Dim sample = ShellTests.Sample("Sample Home.hm2")
             Dim home = CType(main.OpenFile(sample), AkWarmUI.Home)
             Application.DoEvents()
             Assert.True(home IsNot Nothing, String.Join(vbLf, dialogs))

@@ -67,7 +67,7 @@ Public Class HomeInputsTests
                                     End Sub
             answer.Start()
             main.Show()
-            Dim home = CType(main.OpenFile(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Sample Files", "Sample Home.hm2")), AkWarmUI.Home)
+            Dim home = CType(main.OpenFile(ShellTests.Sample("Sample Home.hm2")), AkWarmUI.Home)
             Application.DoEvents()
             Dim calculate = Function()
                                 Dim button = Find(Of Button)(home, "btnCalculate")

@@ -22,7 +22,7 @@ Public Class StartTests
             Assert.Same(main, building.MdiParent)
             Assert.NotNull(building.ThisAkWarmProject.Bldg)
 
-            Dim sample = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Sample Files", "Sample Home.hm2")
+            Dim sample = ShellTests.Sample("Sample Home.hm2")
             Dim opened = Assert.IsType(Of AkWarmUI.Home)(main.OpenFile(sample))
             Assert.Equal(sample, opened.ThisAkWarmProject.FileName)
             ' A file already open is brought forward, not opened twice.

@@ -295,7 +295,7 @@ Partial Public Class HPXML
                         Dim enumerableObj As System.Collections.IEnumerable = nextProp
                         For Each enumberableObj_obj In enumerableObj
                             ' Primitive items inside mixed collections are skipped individually.
-                            If enumberableObj_obj.GetType.IsPrimitive = False Then
+                            If enumberableObj_obj IsNot Nothing AndAlso enumberableObj_obj.GetType.IsPrimitive = False Then
                                 AllIDsList.AddRange(AllIDs(enumberableObj_obj))
                             End If
                         Next

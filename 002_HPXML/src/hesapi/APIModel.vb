@@ -1,3 +1,4 @@
+Imports System.Xml
 Imports System.Xml.Serialization
 Imports HPXML.hesapi
 
@@ -1701,8 +1702,19 @@ Namespace hesapi
         ''' </summary>
         Public Property value As Decimal
 
-        <XmlElement(DataType:="time")>
+        <XmlIgnore()>
         Public Property time As TimeSpan
+
+        <XmlElement("time")>
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Property time_text As String
+            Get
+                Return Me.time.ToString("hh\:mm\:ss")
+            End Get
+            Set(text As String)
+                Me.time = XmlConvert.ToDateTime(text, XmlDateTimeSerializationMode.Unspecified).TimeOfDay
+            End Set
+        End Property
 
         Public Property percent As Decimal
 

@@ -1,6 +1,7 @@
 ''' <summary>
 ''' Width and Thickness are Nothing, not zero, when no value was recorded.
 ''' </summary>
+<Serializable()>
 Public Class Framing
     Inherits EnergyLibraryObject
 

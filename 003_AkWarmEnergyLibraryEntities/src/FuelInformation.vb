@@ -1,6 +1,7 @@
 ''' <summary>
 ''' Both fields are Nothing when no value was recorded.
 ''' </summary>
+<Serializable()>
 Public Class FuelInformation
     Inherits EnergyLibraryObject
 

@@ -31,7 +31,7 @@ Public Class SpaceHeatingEquipment
             ElseIf EnergyLibraryDate = #4/11/2014# Then
                 ' Each degree of ground temperature away from 50 shifts the result by 1.1%.
                 ' For example, AFUE 300 at ground 40 gives 300 * 0.95 * 0.89 = 253.65.
-                Result = Me.AFUE * 0.85 * (1 + 0.011 * (GroundTemp - 50))
+                Result = Me.AFUE * 0.95 * (1 + 0.011 * (GroundTemp - 50))
                 Return Result
             Else
                 Result = Me.AFUE * 0.95 * (1 + 0.011 * (GroundTemp - 50))

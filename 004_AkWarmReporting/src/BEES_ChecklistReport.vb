@@ -8,6 +8,9 @@ Public Class BEES_ChecklistReport
 
     Dim _HomeInputs As HomeInputs = Nothing
     Dim _Checklist As BEES_Checklist = Nothing
+    ' Made once per report, not per item; the rich text box keeps drawing with the fonts it is given.
+    Dim _StatusFont As New Font("Arial", 6, FontStyle.Bold Or FontStyle.Italic, GraphicsUnit.Point)
+    Dim _GlyphFont As New Font("Wingdings", 12, FontStyle.Bold, GraphicsUnit.Point)
 
     Public Sub New(ByVal HomeInputs As HomeInputs)
         MyBase.New("BEES Checklist", "Prints the BEES Checklist.", "")
@@ -74,10 +77,10 @@ Public Class BEES_ChecklistReport
     Private Sub PrintChecklistItem(ByVal ChecklistItem As BEES_ChecklistItem)
         With RichTextControl
             .SelectedText = vbNewLine
-            .SelectionFont = New Font("Arial", 6, FontStyle.Bold Or FontStyle.Italic, GraphicsUnit.Point)
+            .SelectionFont = _StatusFont
             .SelectedText = GetEnumDescription(ChecklistItem.Status) & vbNewLine
             .SelectionHangingIndent = 50
-            .SelectionFont = New Font("Wingdings", 12, FontStyle.Bold, GraphicsUnit.Point)
+            .SelectionFont = _GlyphFont
             Select Case ChecklistItem.Status
                 ' Yes and Note items get one Wingdings glyph and all other statuses get the other.
                 Case BEES_ChecklistItem.StatusValue.Complies, BEES_ChecklistItem.StatusValue.Certified_by_Other

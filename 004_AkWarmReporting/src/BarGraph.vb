@@ -123,8 +123,9 @@ Public Class BarGraph
 
         'Optionally draw the axis.
         If DrawAxis Then
-            Dim pAxis As New Pen(Color.Black, 0.014F)
-            g.DrawLine(pAxis, T1, 0, T1, mGroupHeight * Categories.Count)
+            Using pAxis As New Pen(Color.Black, 0.014F)
+                g.DrawLine(pAxis, T1, 0, T1, mGroupHeight * Categories.Count)
+            End Using
         End If
 
         'Draw category labels.

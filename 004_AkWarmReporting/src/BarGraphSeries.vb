@@ -155,13 +155,14 @@ Public Class BarGraphSeries
         End If
 
         'Draw the outline.
-        Dim pBar As New Pen(BarBorderColor, PEN_WIDTH)
+        Using pBar As New Pen(BarBorderColor, PEN_WIDTH)
         ' A leftward negative bar keeps w negative, so its outline starts at xPos + w.
         If w >= 0 Then
             G.DrawRectangle(pBar, xPos, yPos, w, BarHeight)
         Else
             G.DrawRectangle(pBar, xPos + w, yPos, -w, BarHeight)
         End If
+        End Using
 
         ' The label shows the signed value even when the bar is mirrored. Math.Max keeps a
         ' leftward bar's label just right of xPos.
@@ -189,11 +190,13 @@ Public Class BarGraphSeries
         If Not MeasureOnly Then
             ' The swatch always uses BarBrush, so negative bars have no legend entry.
             G.FillRectangle(BarBrush, xPos, yPos, 0.37F, BarHeight)
-            Dim pLgd As New Pen(BarBorderColor, PEN_WIDTH)
+            Using pLgd As New Pen(BarBorderColor, PEN_WIDTH)
             G.DrawRectangle(pLgd, xPos, yPos, 0.37F, BarHeight)
+            End Using
             G.DrawPageString(Name, CaptionFont, Brushes.Black, xPos + 0.37F + LegendHgt, yPos + (BarHeight - captionSize.Height) / 2)
         End If
 
+        CaptionFont.Dispose()
         DrawLegend = LegendWid
     End Function
 

@@ -188,6 +188,11 @@ Public Class CombustionSafetyFailureReport
             "This report is intended for informational purposes only; determination to take action and the course of such action is the sole responsibility of the homeowner."
         DrawAndMeasureString(t7, DisclaimerFont, New RectangleF(0, bottom + 0.1, 6.5, 6),
                                  StringAlignment.Near, StringAlignment.Near, bottom, right)
+        BoldFont.Dispose()
+        RegularFont.Dispose()
+        DisclaimerFont.Dispose()
+        TemperaturePen.Dispose()
+        ThinPen.Dispose()
 
     End Sub
     ''' <summary>

@@ -19,7 +19,7 @@ Public Class EnergyRatingExporter
         ' At 150 dpi this gives 1275 × 1650 pixels.
         Dim DPWd As Integer = CInt(ImageWidth * Ddpi)
         Dim DPHt As Integer = CInt(ImageHeight * Ddpi)
-        Dim BmMain As Bitmap = New Bitmap(DPWd, DPHt)
+        Using BmMain As Bitmap = New Bitmap(DPWd, DPHt)
         ' Set the resolution (dpi).
         BmMain.SetResolution(Ddpi, Ddpi)
         Using GrMain As Graphics = Graphics.FromImage(BmMain)
@@ -34,6 +34,7 @@ Public Class EnergyRatingExporter
         Using stream As IO.MemoryStream = New IO.MemoryStream()
             BmMain.Save(stream, System.Drawing.Imaging.ImageFormat.Png)
             Return stream.ToArray()
+        End Using
         End Using
     End Function
 

@@ -73,13 +73,13 @@ Public MustInherit Class HtmlReport
         HtmlTextWriter.Write("H2 { font-weight: bold; text-align: left; font-size: 12pt; }")
         HtmlTextWriter.Write("TD { text-align:right; vertical-align:top; text-indent:2px; font-size: 10pt; }")
         HtmlTextWriter.Write("P { margin-left: 30px; margin-right: 30px; }")
-        HtmlTextWriter.Write(".Bold { font:bolder; }")
+        HtmlTextWriter.Write(".Bold { font-weight:bolder; }")
         HtmlTextWriter.Write(".Underline { text-decoration:underline; }")
-        HtmlTextWriter.Write(".Header { font:bolder;background-color: #CCCCCC; }")
+        HtmlTextWriter.Write(".Header { font-weight:bolder;background-color: #CCCCCC; }")
         HtmlTextWriter.Write(".Header td { text-align:center; border-bottom: 1px solid gray; vertical-align:bottom; }")
         HtmlTextWriter.Write(".TDNumber { text-align:right; }")
         HtmlTextWriter.Write(".TDString { text-align:left; }")
-        HtmlTextWriter.Write(".Footer { font:bolder; }")
+        HtmlTextWriter.Write(".Footer { font-weight:bolder; }")
         HtmlTextWriter.Write(".Footer td { border-top: 1px solid gray; }")
 
         ' A full label line takes 320px for the label, 55px for the value and 10+100px for the
@@ -141,11 +141,10 @@ Public MustInherit Class HtmlReport
         HtmlTextWriter.RenderBeginTag(HtmlTextWriterTag.Div)
 
         If pUseShorterLabelWidth Then
-            HtmlTextWriter.AddAttribute(HtmlTextWriterAttribute.Class, "ShortLabelDiv")
+            HtmlTextWriter.AddAttribute(HtmlTextWriterAttribute.Class, "ShortLabelDiv" & If(pBoldLabel, " Bold", ""))
         Else
-            HtmlTextWriter.AddAttribute(HtmlTextWriterAttribute.Class, "LabelDiv")
+            HtmlTextWriter.AddAttribute(HtmlTextWriterAttribute.Class, "LabelDiv" & If(pBoldLabel, " Bold", ""))
         End If
-        If pBoldLabel Then HtmlTextWriter.AddAttribute(HtmlTextWriterAttribute.Class, "Bold")
         HtmlTextWriter.RenderBeginTag(HtmlTextWriterTag.Div)
         HtmlTextWriter.Write(pLabel)
         HtmlTextWriter.RenderEndTag()

@@ -113,12 +113,12 @@ Public Class PUR101_InputsForm
             'temporarily change selectedindex so that selectedValueChanged event is raised
             If theListControl.SelectedIndex <> 0 Then
                 theListControl.SelectedIndex = 0
-                'the event is raised - write the data value to the control's databinding
-                'NOTE: at this point, binding event already reset datavalue to nothing
-                'NOTE: need to write value, because selectedindex is already zero (does not automatically raise event)
-                If theListControl.DataBindings.Count > 0 Then
-                    theListControl.DataBindings(0).WriteValue()
-                End If
+            End If
+            'the event is raised - write the data value to the control's databinding
+            'NOTE: at this point, binding event already reset datavalue to nothing
+            'NOTE: need to write value, because selectedindex is already zero (does not automatically raise event)
+            If theListControl.DataBindings.Count > 0 Then
+                theListControl.DataBindings(0).WriteValue()
             End If
         End If
 

@@ -120,7 +120,7 @@ Public Class PrintPreview
 
         ' Pages are numbered from 0, so the last is PageCount - 1. With 3 pages Next is disabled
         ' at StartPage 2; with 0 pages it is always disabled.
-        If prnPvwCtl.StartPage >= Report.PageCount - 1 Then
+        If Report Is Nothing OrElse prnPvwCtl.StartPage >= Report.PageCount - 1 Then
             btnNextPage.Enabled = False
         Else
             btnNextPage.Enabled = True
@@ -137,6 +137,7 @@ Public Class PrintPreview
         Else
             Return MyBase.ProcessCmdKey(msg, keyData)
         End If
+        Return True
 
     End Function
 
@@ -144,7 +145,7 @@ Public Class PrintPreview
 
         Dim dialog As New SaveFileDialog()
         dialog.Title = "Save report as (" & Me.Text & ") as:"
-        dialog.DefaultExt = ".rft"
+        dialog.DefaultExt = ".rtf"
         dialog.Filter = "Rich Text Files (*.rtf)|*.rtf"
         If dialog.ShowDialog() = DialogResult.OK Then
             ' The cast holds because Export is shown only for an RtfReport.

@@ -145,7 +145,9 @@ Public Class ReportAuditWord
 
                                 Try
                                     If IsPathInsideFolder(customimagepath, customImageFolder) Then
-                                        System.Drawing.Image.FromStream(customImageMS).Save(customimagepath)
+                                        Using customImage As System.Drawing.Image = System.Drawing.Image.FromStream(customImageMS)
+                                            customImage.Save(customimagepath)
+                                        End Using
                                         .GoTo(What:=WdGoToItem.wdGoToBookmark, Name:="ImageLinks")
                                         .InlineShapes.AddPicture(customimagepath)
                                     End If
@@ -481,8 +483,8 @@ Public Class ReportAuditWord
 
                     ' This must stay last, since every step above navigates by bookmark; it leaves
                     ' no bookmarks in the saved report.
-                    For Each bookmark In WD.ActiveDocument.Bookmarks
-                        bookmark.Delete()
+                    For bookmarkIndex As Integer = WD.ActiveDocument.Bookmarks.Count To 1 Step -1
+                        WD.ActiveDocument.Bookmarks(bookmarkIndex).Delete()
                     Next
 
 

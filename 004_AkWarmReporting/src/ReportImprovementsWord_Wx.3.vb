@@ -464,19 +464,19 @@ Public Class ReportImprovementsWord_Wx
             Try
                 ' Read-only protection with a random password. The two ranges added below (-1 is
                 ' wdEditorEveryone) stay editable, which leaves only the summary table locked.
-                word.ActiveDocument.Protect(WdProtectionType.wdAllowOnlyReading, False, RandomPassword(), False, False)
                 ' This needs the SummaryFooterRow bookmark, so bookmarks are deleted only after
                 ' this step.
                 Dim table_range As Object = word.ActiveDocument.Bookmarks("SummaryFooterRow").Range.Tables(1).Range
                 word.ActiveDocument.Range(Start:=0, End:=table_range.Start).Editors.Add(-1)
                 word.ActiveDocument.Range(Start:=table_range.End, End:=word.ActiveDocument.Range.End).Editors.Add(-1)
+                word.ActiveDocument.Protect(WdProtectionType.wdAllowOnlyReading, False, RandomPassword(), False, False)
             Catch ex As Exception
             End Try
 
             'Remove the bookmarks
-            For Each bmark As Object In word.ActiveDocument.Bookmarks
+            For i As Integer = word.ActiveDocument.Bookmarks.Count To 1 Step -1
                 ' Bookmarks are removed only once all content has been placed.
-                bmark.Delete()
+                word.ActiveDocument.Bookmarks(i).Delete()
             Next
 
             'Clean up the word object

@@ -16,7 +16,15 @@ Public Class ReportListControl
             End If
             With PanelReports
                 ' The element list is rebuilt from scratch on every assignment.
+                Dim OldElements(.Controls.Count - 1) As Control
+                .Controls.CopyTo(OldElements, 0)
                 .Controls.Clear()
+                For Each OldElement As ReportListElementControl In OldElements
+                    RemoveHandler OldElement.ReportSelected, AddressOf ReportSelected
+                    RemoveHandler OldElement.DoubleClick, AddressOf Report_DoubleClick
+                    RemoveHandler OldElement.HelpRequested, AddressOf Me.ReportListControl_HelpRequested
+                    OldElement.Dispose()
+                Next
                 For Each Report As AkWarmReport In _Reports
                     Dim ReportElement As New ReportListElementControl(Report)
                     AddHandler ReportElement.ReportSelected, AddressOf ReportSelected
@@ -48,6 +56,8 @@ Public Class ReportListControl
             ' The first report starts selected, so the preview button has a target.
             If _Reports.Count > 0 Then
                 ReportSelected(_Reports(0), False)
+            Else
+                _SelectedReport = Nothing
             End If
         End Set
     End Property
@@ -71,6 +81,7 @@ Public Class ReportListControl
     End Sub
 
     Private Sub PreviewReport(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonPreviewReport.Click
+        If _SelectedReport Is Nothing Then Return
         ' SetUp runs before every preview, whatever the report type.
         _SelectedReport.SetUp()
         If TypeOf (_SelectedReport) Is PrintableReport Then

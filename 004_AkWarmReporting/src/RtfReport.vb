@@ -26,6 +26,7 @@ Public MustInherit Class RtfReport
     Private mRichTextPrintCtrl As New RichTextPrintCtrl.RichTextPrintCtrl
     Private mDescription As String
     Private mTitle As String
+    Private mRtfText As String = ""
     Public Property RichTextControl() As RichTextPrintCtrl.RichTextPrintCtrl
         Get
             Return mRichTextPrintCtrl
@@ -55,6 +56,7 @@ Public MustInherit Class RtfReport
         If RichTextControl.TextLength > 1 Then
             RichTextControl.Text = ""
         End If
+        If mRtfText <> "" Then RichTextControl.Rtf = mRtfText
     End Sub
     Protected Overrides Sub PrintPage(ByVal sender As Object, _
     ByVal e As System.Drawing.Printing.PrintPageEventArgs)
@@ -122,6 +124,7 @@ Public MustInherit Class RtfReport
         mTitle = ReportTitle
         mDescription = ReportDescription
         mRichTextPrintCtrl.Rtf = RtfText
+        If RtfText IsNot Nothing Then mRtfText = RtfText
     End Sub
 
 

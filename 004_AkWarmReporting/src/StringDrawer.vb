@@ -12,6 +12,8 @@ Public Class StringDrawer
     Private mCurY As Single = 0.0!
     Private mAutoIncrementLine As Boolean = False
     Private mLineSpacing As Single = 1.0!
+    ' True when mCurFont was created by this class from a style change and may be disposed here.
+    Private mOwnsCurFont As Boolean = False
 
     Public Sub New(ByVal g As Graphics, ByVal initialFont As Font)
         mG = g
@@ -30,6 +32,7 @@ Public Class StringDrawer
         End Get
         Set(ByVal Value As Font)
             mCurFont = Value
+            mOwnsCurFont = False
             ' The line height is re-measured on every font change.
             mFontHeight = mG.MeasurePageString("X", CurFont).Height
         End Set
@@ -51,7 +54,15 @@ Public Class StringDrawer
         End Set
     End Property
     Public Sub ChangeFontStyle(ByVal style As FontStyle)
-        Me.CurFont = New Font(Me.CurFont, style)
+        ApplyFontStyle(style)
+    End Sub
+    Private Sub ApplyFontStyle(ByVal style As FontStyle)
+        If mCurFont.Style = style Then Exit Sub
+        Dim oldFont As Font = mCurFont
+        Dim oldOwned As Boolean = mOwnsCurFont
+        Me.CurFont = New Font(oldFont, style)
+        mOwnsCurFont = True
+        If oldOwned Then oldFont.Dispose()
     End Sub
     Public Property CurX() As Single
         Get
@@ -91,7 +102,7 @@ Public Class StringDrawer
     End Property
     Public Sub Draw(ByVal s As String, ByVal NewStyle As FontStyle)
         ' The new style stays in effect for later draws.
-        CurFont = New Font(CurFont, NewStyle)
+        ApplyFontStyle(NewStyle)
         Me.Draw(s)
     End Sub
     Public Sub Draw(ByVal s As String)

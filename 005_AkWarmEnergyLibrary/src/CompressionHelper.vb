@@ -50,6 +50,7 @@ Public Module CompressionHelper
          If readBuffer.Length < 1 Then Exit Do
          UncompressedStream.Write(readBuffer, 0, readBuffer.Length)
       Loop
+      ZStreamReader.Close()
       UncompressedStream.Position = 0
 
       Return UncompressedStream

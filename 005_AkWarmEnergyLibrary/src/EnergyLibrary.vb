@@ -177,27 +177,27 @@ Public Class EnergyLibrary
     Public Function GetEnergyLibraryObjectAllByName(ByVal ClassName As String, ByVal IncludeTestObjects As LibraryEnumerations.IncludeTestObjectsOption) As Object
 
         Dim methCall As Reflection.MethodInfo
-        ' Type.EmptyTypes picks the parameterless overload. GetMethod by name alone would throw
+        ' The parameter type list picks the overload taking IncludeTestObjects. GetMethod by name alone would throw
         ' AmbiguousMatchException, since two overloads share the name.
-        methCall = Me.GetType.GetMethod("GetEnergyLibraryObjectAll", Type.EmptyTypes)
+        methCall = Me.GetType.GetMethod("GetEnergyLibraryObjectAll", New System.Type() {GetType(LibraryEnumerations.IncludeTestObjectsOption)})
 
         ' The instance is created only to obtain its runtime Type.
         Dim TempObject As Object = ReflectionHelper.NewObjectFromClassName(ClassName)
         Dim MyType As System.Type() = {TempObject.GetType}
 
-        Return methCall.GetGenericMethodDefinition().MakeGenericMethod(MyType).Invoke(Me, Nothing)
+        Return methCall.GetGenericMethodDefinition().MakeGenericMethod(MyType).Invoke(Me, New Object() {IncludeTestObjects})
 
     End Function
 
     Public Function GetEnergyLibraryObjectAllByVariable(ByVal Variable As Object, ByVal IncludeTestObjects As LibraryEnumerations.IncludeTestObjectsOption) As Object
 
         Dim methCall As Reflection.MethodInfo
-        methCall = Me.GetType.GetMethod("GetEnergyLibraryObjectAll", Type.EmptyTypes)
+        methCall = Me.GetType.GetMethod("GetEnergyLibraryObjectAll", New System.Type() {GetType(LibraryEnumerations.IncludeTestObjectsOption)})
         ' The runtime type is used, so a subclass instance selects the subclass's cache key. A
         ' Nothing argument throws.
         Dim MyType As System.Type() = {Variable.GetType}
 
-        Return methCall.GetGenericMethodDefinition().MakeGenericMethod(MyType).Invoke(Me, Nothing)
+        Return methCall.GetGenericMethodDefinition().MakeGenericMethod(MyType).Invoke(Me, New Object() {IncludeTestObjects})
 
     End Function
 

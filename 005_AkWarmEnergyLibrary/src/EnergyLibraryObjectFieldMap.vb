@@ -52,7 +52,8 @@ Public Class EnergyLibraryObjectFieldMap
    Public ReadOnly Property CodeDatatypeName As String
       Get
          Dim TypeName As String
-         If _isNullable Then
+         Dim SystemType As Type = Type.GetType("System." & _databaseDatatypeName)
+         If _isNullable AndAlso (SystemType Is Nothing OrElse SystemType.IsValueType) Then
             TypeName = "Nullable(Of %T%)"
          Else
             TypeName = "%T%"

@@ -23,8 +23,10 @@ Public Class AddShellComponentDialog2
                                                    New PointF(90, 128), _
                                                    New PointF(414, 128)}
 
-        g.DrawLines(New System.Drawing.Pen(System.Drawing.Color.Green, 4), _
-            myPoints)
+        Using outlinePen As New System.Drawing.Pen(System.Drawing.Color.Green, 4)
+            g.DrawLines(outlinePen, _
+                myPoints)
+        End Using
 
     End Sub
 

@@ -75,6 +75,7 @@ Public Class BoilerplateSelectionControl
                 If .Columns(e.ColumnIndex).Name = "ColumnCheckboxSelected" Then
                     Dim selectedRow As DataGridViewRow = .Rows(e.RowIndex)
                     If selectedRow.Cells("ColumnCheckboxSelected").Value = True Then
+                        If SelectedBoilerplate Is Nothing Then mSelectedBoilerplate = New List(Of String)
                         SelectedBoilerplate.Add(selectedRow.Cells("ColumnBoilerplateID").Value)
                     ElseIf Not SelectedBoilerplate Is Nothing Then
                         ' RemoveAll drops every copy of the ID, not just the first.

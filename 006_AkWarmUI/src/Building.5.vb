@@ -98,6 +98,7 @@ Partial Public Class Building
             reader.MoveToContent()
         Catch ex As Exception
             MsgBox("Error reading file: " & ex.Message)
+            If reader IsNot Nothing Then reader.Close()
             Return
         End Try
         ' Only a file whose root element is BuildingInputs is imported.
@@ -147,6 +148,8 @@ Partial Public Class Building
                             Else
                                 CType(member, System.Reflection.FieldInfo).SetValue(ThisAkWarmProject.Bldg.BldgInputs, System.Convert.ChangeType(reader.ReadElementContentAsString, memberType))
                             End If
+                        Else
+                            reader.Skip()
                         End If
                     Else
                         reader.Read()    'ignore anything else (Our node types are element and whitespace)

@@ -127,6 +127,9 @@ Partial Public Class Building
             If ComponentID < 0 Then
                 'Selected Category row, deselect
                 .ClearSelection()
+                While PanelShellInputs.Controls.Count <> 0
+                    PanelShellInputs.Controls(0).Dispose()
+                End While
                 PanelShellInputs.Controls.Clear()
                 ' With no editor shown, the component list takes the whole tab. Showing an editor
                 ' shrinks it back to the placeholder size.

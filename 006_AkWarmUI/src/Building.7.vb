@@ -127,7 +127,7 @@ Partial Public Class Building
     End Sub
 
     Private Sub ExpandRetroHeatingCoolingDescrButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExpandRetroHeatingCoolingDescrButton.Click
-        Dim frmTextEdit As New EditTextPopup
+        Using frmTextEdit As New EditTextPopup
         'set this to be one level before the actual textbox, because when this is CLOSED it will set the TextBoxControl text equal to the Popup EditTextBox.Text
         'we want the BindinContext to come back to here, and not get OVER written by the popup
         frmTextEdit.TextBoxControl = RetrofitDescriptionHeatingCoolingTextBox
@@ -137,6 +137,7 @@ Partial Public Class Building
             'so we will have to do binding here as it is like a POST binding event for this textbox
             RetrofitDescriptionHeatingCoolingTextBox.DataBindings.Item(0).WriteValue()
         End If
+        End Using
     End Sub
 
     Private Sub PanelHVACRetrofitInfo_Layout(ByVal sender As Object, ByVal e As System.Windows.Forms.LayoutEventArgs) Handles PanelHVACRetrofitInfo.Layout

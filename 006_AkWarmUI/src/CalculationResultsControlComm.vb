@@ -22,6 +22,9 @@ Public Class CalculationResultsControlComm
 
                 ' Assigning a project rebuilds this panel from scratch. Without the clear, each
                 ' assignment would add another copy of every grid and chart.
+                For i As Integer = FlowLayoutPanelSummaryGraphs.Controls.Count - 1 To 0 Step -1
+                    FlowLayoutPanelSummaryGraphs.Controls(i).Dispose()
+                Next
                 FlowLayoutPanelSummaryGraphs.Controls.Clear()
 
                 ' The order of the adds sets the flow order: fuel use grid, three charts, then the
@@ -433,9 +436,10 @@ Public Class CalculationResultsControlComm
                 Next
                 ' The parameterless UTF8Encoding writes no byte order mark. Passing False
                 ' overwrites any existing file.
-                Dim sw As New IO.StreamWriter(fname, False, New System.Text.UTF8Encoding())
-                sw.Write(exportableProject.ToXML_UTF8())
-                sw.Close()
+                Using sw As New IO.StreamWriter(fname, False, New System.Text.UTF8Encoding())
+                    sw.Write(exportableProject.ToXML_UTF8())
+                    sw.Close()
+                End Using
             Catch ex As Exception
                 MsgBox("An error occurred writing the file.", MsgBoxStyle.Exclamation, "File Error")
             Finally

@@ -26,6 +26,7 @@ Public Class CalculationResultsImprovementsControl2
                         .DataSource = ImprovementAnalyzer.Improvements
                         .DataMember = ""
                     Catch ex As Exception
+                        MsgBox("Couldn't bind improvements: " & ex.Message)
 
                     End Try
 
@@ -186,6 +187,7 @@ Public Class CalculationResultsImprovementsControl2
             SetControlProperties(Me.BoilerplateSelectionControlMisc, "Select any general boilerplate items that should be included in the report for this home")
             ' Bound to the analyzer rather than the row source, because general boilerplate
             ' belongs to the home and must not change with the selected row.
+            Me.BoilerplateSelectionControlMisc.DataBindings.Clear()
             Me.BoilerplateSelectionControlMisc.DataBindings.Add("SelectedBoilerplate", Me.ImprovementAnalyzer, "Home.SelectedGeneralBoilerplate")
 
             Me.UpdateImprovementsTotals()

@@ -214,6 +214,8 @@ Partial Public Class DesignHeatLossControl
         ' hand here.
         If DesignHeatLossObject.MechanicalVentilationFlowValueOption = DesignHeatLoss.ValueOptions.Use_Library_Value Then
             MechanicalVentilationFlowNumericTextBox.Value = DesignHeatLossObject.CalcMechanicalVentilationFlow
+        Else
+            MechanicalVentilationFlowNumericTextBox.DataBindings.Item(0).ReadValue()
         End If
         HeatingSystemDistributionEfficiencyNumericTextBox.DataBindings.Item(0).ReadValue()
         GargageTempTextBox.DataBindings.Item(0).ReadValue()

@@ -78,7 +78,7 @@ Public Class DialogChecklistBEES
     Private Sub DataGridViewChecklist_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridViewChecklist.CellContentClick
 
         With Me.DataGridViewChecklist
-            If e.ColumnIndex = Me.NotesButtonColumn.Index Then
+            If e.ColumnIndex = Me.NotesButtonColumn.Index AndAlso e.RowIndex >= 0 Then
                 Dim TextBoxControl As New TextBox
                 TextBoxControl.Multiline = True
                 ' EditTextPopup edits this TextBox, and its text is written back to the cell after
@@ -90,6 +90,8 @@ Public Class DialogChecklistBEES
 
 
                 .Rows(e.RowIndex).Cells(e.ColumnIndex).Value = TextBoxControl.Text
+                EditForm.Dispose()
+                TextBoxControl.Dispose()
             End If
         End With
     End Sub
@@ -217,7 +219,7 @@ Public Class DialogChecklistBEES
         Dim addedText As New List(Of String)
         If originalText IsNot Nothing Then
 
-            For Each line In originalText.Split(New Char() {CChar(Environment.NewLine), ControlChars.Cr, ControlChars.Cr, ControlChars.Lf})
+            For Each line In originalText.Split(New String() {Environment.NewLine, ControlChars.Cr, ControlChars.Lf}, StringSplitOptions.None)
                 Dim newLine As New List(Of String)
                 Dim runningLength As Integer = 0
                 For Each word In line.Split(" "c)
@@ -246,6 +248,7 @@ Public Class DialogChecklistBEES
         PreviewDialog.Report = ChecklistReport
         PreviewDialog.Zoom = 0.85
         PreviewDialog.ShowDialog()
+        PreviewDialog.Dispose()
     End Sub
 
     Private Sub DataGridViewChecklist_CellEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridViewChecklist.CellEnter

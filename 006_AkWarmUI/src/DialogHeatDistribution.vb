@@ -62,9 +62,9 @@ Public Class DialogHeatDistribution
             ' from 20 to 15. That change re-enters this handler, which stores the new
             ' semi-conditioned share.
             If sender Is NumericUpDownUnconditionedPct Then
-                NumericUpDownSemiConditionedPct.Value = 100 - (NumericUpDownConditionedPct.Value + NumericUpDownUnconditionedPct.Value)
+                NumericUpDownSemiConditionedPct.Value = 100 - NumericUpDownUnconditionedPct.Value
             Else
-                NumericUpDownUnconditionedPct.Value = 100 - (NumericUpDownConditionedPct.Value + NumericUpDownSemiConditionedPct.Value)
+                NumericUpDownUnconditionedPct.Value = 100 - NumericUpDownSemiConditionedPct.Value
             End If
         End If
         ' Only the box the user moved is stored here. The box adjusted above is stored when its

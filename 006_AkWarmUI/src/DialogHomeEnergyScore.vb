@@ -128,7 +128,9 @@ Public Class DialogHomeEnergyScore
                     .status = HES_API.result.HES_API_Status.errors
                     .message = ex.Message
                     .details = ex.Message
+                    HesApiStatusControlConnect.UpdateStatus()
                 End With
+                UpdateResultsDisplay()
                 Cursor.Current = Cursors.Default
                 Exit Sub
             End Try

@@ -201,6 +201,8 @@ Public Class ElectricalLoadControl
         'Set tooltip and status bar message.
         If CaptionText <> "" Then
             Me.ToolTipElectricalLoad.SetToolTip(TheControl, CaptionText)
+            RemoveHandler TheControl.Enter, AddressOf UpdateStatusOnControlEnter
+            RemoveHandler TheControl.Leave, AddressOf UpdateStatusOnControlLeave
             AddHandler TheControl.Enter, AddressOf UpdateStatusOnControlEnter
             AddHandler TheControl.Leave, AddressOf UpdateStatusOnControlLeave  'Call the same sub for 'Leave'.
         End If
@@ -400,7 +402,7 @@ Public Class ElectricalLoadControl
     ''===========================================================================
     Private Sub BindingToElectricalLoad_DataError(ByVal sender As Object, ByVal e As BindingManagerDataErrorEventArgs) _
                     Handles BindingToElectricalLoad.DataError
-        Debugger.Break()
+        If Debugger.IsAttached Then Debugger.Break() Else MsgBox("Data error: " & e.Exception.Message)
     End Sub
 
     ''===========================================================================
@@ -635,6 +637,7 @@ Public Class ElectricalLoadControl
                 ' not cancel and focus can leave a load that is being deleted.
                 ReturnedMessageList.Clear()  ' Suppress validation error.
             End If
+            MessageDialog.Dispose()
         End If
 
         'Return True if there are no errors.

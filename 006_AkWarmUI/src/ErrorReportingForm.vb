@@ -56,7 +56,8 @@ Public Class ErrorReportingForm
     ' ********** btnSendFile_Click ******************************************
     Private Sub btnSendFile_Click(sender As Object, e As EventArgs) Handles btnSendFile.Click
         Dim theFileBuffer() As Byte
-        Dim thePath As String
+        Dim thePath As String = Nothing
+        Dim theTempFile As String = Nothing
         Dim theFileStream As System.IO.FileStream
         Dim cURL As String = My.Settings.ErrorReportUploadUrl
 
@@ -68,7 +69,8 @@ Public Class ErrorReportingForm
         Try
             ' The extension added below marks the file type: .hm2 for a Project, .hmc for anything
             ' else, which is cast to ProjectComm.
-            thePath = IO.Path.GetTempFileName()
+            theTempFile = IO.Path.GetTempFileName()
+            thePath = theTempFile
             If TypeOf AkWarmProject Is Project Then
                 With DirectCast(AkWarmProject, Project)
                     ' Stamped before ToByteArray so the sent file records the version that wrote
@@ -110,6 +112,12 @@ Public Class ErrorReportingForm
             }
             EmailFileForm.ShowDialog()
             Me.Close()
+        Finally
+            Try
+                If theTempFile IsNot Nothing Then IO.File.Delete(theTempFile)
+                If thePath IsNot Nothing Then IO.File.Delete(thePath)
+            Catch
+            End Try
         End Try
     End Sub
 

@@ -132,7 +132,7 @@ Public Class FuelPrices
         With DataGridViewPrices
             'Allow only the ability to edit the price on this form.  Don't want the pesky user
             'deleting rows when the mouse moves over it.
-            If .CurrentCell.ColumnIndex <> .Columns.Item("UserPriceColumn").Index Then
+            If .CurrentCell IsNot Nothing AndAlso .CurrentCell.ColumnIndex <> .Columns.Item("UserPriceColumn").Index Then
                 .CurrentCell = .CurrentRow.Cells("UserPriceColumn")
             End If
 

@@ -90,8 +90,6 @@ Friend Class GarageWizard
     End Sub
     Private Sub cmdOK_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdOK.Click
 
-        Me.UseWaitCursor = True
-
         'read garage options
         Dim theSize As Short
         If optSize1.Checked Then
@@ -144,6 +142,8 @@ Friend Class GarageWizard
             MsgBox("No ceiling exposure option checked")
             Exit Sub
         End If
+
+        Me.UseWaitCursor = True
 
         'create the 4 components always present in a garage
         Dim grgPerim As New Sh_BelowFloorPerim

@@ -51,6 +51,9 @@ Public Class GenericLoadHeatLossControl
     ''' </summary>
     Private Sub UpdatePanel()
         'Clear the flow panel
+        Do While HeatLossFlowPanel.Controls.Count > 0
+            HeatLossFlowPanel.Controls(0).Dispose()
+        Loop
         HeatLossFlowPanel.Controls.Clear()
 
         Dim aButton As New Button
@@ -103,6 +106,7 @@ Public Class GenericLoadHeatLossControl
         ' step.
         DataSource.Remove(sender.DataSource)
         sender.Dispose()
+        RaiseInputsChangedEvent()
 
     End Sub
 

@@ -20,8 +20,12 @@ Public Class HealthSafetyApplianceListControl
         End Get
         Set(ByVal hsal As HealthSafetyApplianceList)
             _HealthSafetyApplianceList = hsal
+            For i As Integer = Me.FlowLayoutPanel.Controls.Count - 1 To 0 Step -1
+                Me.FlowLayoutPanel.Controls(i).Dispose()
+            Next
             ' Builds one appliance control per entry in the new list.
             InitializeApplianceListControls()
+            UpdateRequiredTestsGrid()
         End Set
     End Property
 

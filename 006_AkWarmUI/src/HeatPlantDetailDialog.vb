@@ -38,6 +38,7 @@ Public Class HeatPlantDetailDialog
             ' Cancel is disabled so the message dialog offers only a return to editing.
             oErrMsgDialog.Cancel_Button.Enabled = False
             oErrMsgDialog.ShowDialog()
+            oErrMsgDialog.Dispose()
             Return False
         End If
 

@@ -24,7 +24,7 @@ Public Class HeatPlantListControl
     Private Sub RefreshView(Optional ByVal SelectItemIx As Integer = 0)
         If (Not HeatPlantList Is Nothing) Then
             MainFlowLayoutPanel.Visible = False
-            MainFlowLayoutPanel.Controls.Clear()
+            ClearCards()
             'Add one control per Input item in the List
             For Each heatPlantItem As AkWarmCalc.HeatPlant In HeatPlantList
                 Dim HPC As New HeatPlantControl
@@ -71,7 +71,7 @@ Public Class HeatPlantListControl
                 If MsgBox("Do you want to Delete the highlighted " & ctrl.DescriptionTextBox.Text & " plant?", MsgBoxStyle.OkCancel, "Delete Plant") = MsgBoxResult.Ok Then
                     ' The cards are cleared before the plant is removed so no card stays showing a
                     ' plant that has left the list.
-                    MainFlowLayoutPanel.Controls.Clear()
+                    ClearCards()
                     Me.HeatPlantList.RemoveAt(ctrlIx)
                     ' Redisplay the list with the item before the deleted one selected.
                     RefreshView(Math.Max(ctrlIx - 1, 0))
@@ -96,6 +96,18 @@ Public Class HeatPlantListControl
 
     Private Sub HandleStatusText(ByVal statusText As String)
         RaiseEvent UpdateStatusText(statusText)
+    End Sub
+
+    Private Sub ClearCards()
+        Dim oldCards(MainFlowLayoutPanel.Controls.Count - 1) As Control
+        MainFlowLayoutPanel.Controls.CopyTo(oldCards, 0)
+        MainFlowLayoutPanel.Controls.Clear()
+        For Each oldCard As Control In oldCards
+            Dim HPC As HeatPlantControl = DirectCast(oldCard, HeatPlantControl)
+            RemoveHandler HPC.DescriptionChanged, AddressOf ListChangedEventTrigger
+            RemoveHandler HPC.UpdateStatusText, AddressOf HandleStatusText
+            HPC.Dispose()
+        Next
     End Sub
 
 End Class

@@ -629,7 +629,7 @@ Public Class HeaterControl
         CheckedListBoxHeaterInstalledUpgrades.SelectedIndex = -1 'Disable the selected item highlight
     End Sub
     Private Sub ButtonEditHeatDistribution_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonEditHeatDistribution.Click
-        Dim theDialog As New DialogHeatDistribution
+        Using theDialog As New DialogHeatDistribution
         theDialog.Distribution = _Datasource.Distribution
         ' The heater's distribution is replaced, and the summary updated, only when the user
         ' clicks OK.
@@ -638,6 +638,7 @@ Public Class HeaterControl
             _Datasource.Distribution = theDialog.Distribution
             SetHeatDistributionSummary()
         End If
+        End Using
     End Sub
     ''' <summary>
     ''' This produces text such as "30% in Unconditioned Space, Insulated". Duct lines are added
@@ -786,7 +787,7 @@ Public Class HeaterControl
     ''' unchanged.
     ''' </summary>
     Private Function ShowHeaterUpgradeImprovementsDialog(ByVal theUpgradeType As HtrUpgradeDevice.Upgrade, ByVal EvaluateSelected As Boolean) As Boolean
-        Dim theDialog As New ImprovementInputsDialog
+        Using theDialog As New ImprovementInputsDialog
         'a) Setup primary screen fields
         With theDialog
             UI_Helpers.ListControl_SetEnumDatasource(.ImprovementInputsControl1, GetType(UI_Helpers.UI_YesNo), "", Nothing, True, Nothing, Nothing)
@@ -814,6 +815,7 @@ Public Class HeaterControl
         Else
             Return EvaluateSelected
         End If
+        End Using
     End Function
 
 End Class

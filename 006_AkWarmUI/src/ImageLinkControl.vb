@@ -81,6 +81,7 @@ Public Class ImageLinkControl
     ''' <remarks></remarks>
     Public Sub UpdateThumbNail()
         Dim img As Image = Nothing
+        Dim oldThumb As Image = ThumbNailPictureBox.Image
         Try
             If ImageLink.ImageType = ImageLink.ImageTypes.Pdf Then
                 img = Image.FromFile(IO.Path.Combine(My.Application.Info.DirectoryPath, "Icons\pdficon.png"))
@@ -96,10 +97,10 @@ Public Class ImageLinkControl
                 Dim aspectRatio As Double = CDbl(img.Width) / CDbl(img.Height)
                 Dim newWidth As Integer
                 Dim newHeight As Integer
-                If aspectRatio > 1.0 Then ' width > height
+                If aspectRatio > CDbl(ThumbNailPictureBox.Width) / CDbl(ThumbNailPictureBox.Height) Then ' wider than the box
                     newWidth = ThumbNailPictureBox.Width
                     newHeight = CInt(ThumbNailPictureBox.Width / aspectRatio)
-                Else ' height > or = width
+                Else ' as tall as or taller than the box
                     newHeight = ThumbNailPictureBox.Height
                     newWidth = CInt(ThumbNailPictureBox.Height * aspectRatio)
                 End If
@@ -116,6 +117,9 @@ Public Class ImageLinkControl
         Catch ex As Exception
             ' This covers a missing pdficon.png or bytes that are not a readable image.
             ThumbNailPictureBox.Image = ThumbNailPictureBox.ErrorImage
+        Finally
+            If img IsNot Nothing Then img.Dispose()
+            If oldThumb IsNot Nothing AndAlso oldThumb IsNot ThumbNailPictureBox.ErrorImage AndAlso oldThumb IsNot ThumbNailPictureBox.Image Then oldThumb.Dispose()
         End Try
     End Sub
 
@@ -144,8 +148,9 @@ Public Class ImageLinkControl
                 'For Images We know that the Extension is valid for .net image classes, so we can use the Image object to (re)map the bytearr to the path with the correct filename extension.
                 Dim imageMem As New System.IO.MemoryStream(ImageLink.ImageByteArr)
                 'Now that we have our images and memory stream created lets save them to our file
-                Dim img As Image = Drawing.Image.FromStream(imageMem)
-                img.Save(tempFilePath)
+                Using img As Image = Drawing.Image.FromStream(imageMem)
+                    img.Save(tempFilePath)
+                End Using
             End If
 
             ''Execute the associated application for viewing (or editing) the files

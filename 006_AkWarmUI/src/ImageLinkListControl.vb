@@ -48,7 +48,7 @@ Public Class ImageLinkListControl
             AddNewItem(lnk, Me.AvailableAttachmentTypes)
         Next
         FlowLayoutPanel.Visible = True
-        SelectItem(ImageLinkList.Count - 1)
+        SelectItem(SelectItemIx)
         ReCalcNumberOfImages()
     End Sub
 
@@ -151,6 +151,7 @@ Public Class ImageLinkListControl
             ReCalcNumberOfImages()
             SelectItem(ImageLinkList.Count - 1)
         End If
+        ofd.Dispose()
     End Sub
 
     Private Sub FlowLayoutPanel_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles FlowLayoutPanel.Resize

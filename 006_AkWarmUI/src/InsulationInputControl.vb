@@ -216,7 +216,7 @@ Public Class InsulationInputControl
             ElseIf SelectedInsulation.IsLoose And mInsulCategory = InsulCategories.Cavity And mCavityThickness > 0 Then
                 NumericUpDownInches.Value = CDec(mCavityThickness)
                 NumericUpDownInches.Enabled = False
-            ElseIf (NumericUpDownInches.Value <= 0 Or Convert.ToSingle(NumericUpDownInches.Value) > mCavityThickness) Then
+            ElseIf (NumericUpDownInches.Value <= 0 Or (mCavityThickness > 0 And mInsulCategory <> InsulCategories.Middle And Convert.ToSingle(NumericUpDownInches.Value) > mCavityThickness)) Then
                 NumericUpDownInches.Value = CDec(mCavityThickness)
                 NumericUpDownInches.Enabled = True
             Else

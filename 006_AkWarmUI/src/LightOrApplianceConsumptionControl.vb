@@ -47,13 +47,13 @@ Public Class LightOrApplianceConsumptionControl
 
     Private Sub UpdateInputsDisplay()
         Dim inputsType As Type = Nothing
+        While PanelConsumptionInputs.Controls.Count > 0
+            ' Disposing a child removes it from the panel, so index 0 always reaches the next
+            ' one and the loop ends.
+            PanelConsumptionInputs.Controls(0).Dispose()
+        End While
+        PanelConsumptionInputs.Controls.Clear()
         If DataSource IsNot Nothing Then
-            While PanelConsumptionInputs.Controls.Count > 0
-                ' Disposing a child removes it from the panel, so index 0 always reaches the next
-                ' one and the loop ends.
-                PanelConsumptionInputs.Controls(0).Dispose()
-            End While
-            PanelConsumptionInputs.Controls.Clear()
             If RadioButtonAnnualEntry.Checked Then
                 inputsType = GetType(LightOrApplianceConsumptionPerTimePeriodInputsControl)
             ElseIf RadioButtonHourlyEntry.Checked Then

@@ -155,6 +155,7 @@ Public Class LightOrApplianceConsumptionPerTimePeriodInputsControl
 
     Private Sub DataGridViewConsumptionDetails_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles DataGridViewConsumptionDetails.EditingControlShowing
         'Incorporate DEL key.
+        RemoveHandler e.Control.KeyDown, AddressOf DataGridViewConsumptionDetailsEditingControl_KeyDown
         AddHandler e.Control.KeyDown, AddressOf DataGridViewConsumptionDetailsEditingControl_KeyDown
     End Sub
 

@@ -162,6 +162,7 @@ Public Class LightOrApplianceConsumptionPerUseInputsControl
     ' For Checking for delete when clicking delete while editing a cell (one click) 
     Private Sub DataGridViewConsumptionDetails_EditingControlShowing(sender As Object, e As DataGridViewEditingControlShowingEventArgs) Handles DataGridViewConsumptionDetails.EditingControlShowing
         ' For detecting the delete key
+        RemoveHandler e.Control.KeyDown, AddressOf DataGridViewConsumptionDetailsEditingControl_KeyDown
         AddHandler e.Control.KeyDown, AddressOf DataGridViewConsumptionDetailsEditingControl_KeyDown
     End Sub
 

@@ -62,7 +62,7 @@ Public Class LightOrApplianceControl
         AutoSizeControl(ComboBoxLocation, LabelLocation, True, Me.ErrorProviderBase)
         AutoSizeControl(NumericTextBoxRetrofitCost, LabelRetrofitCost, False, Me.ErrorProviderBase)
         AutoSizeControl(NumericTextBoxRetrofitLife, LabelRetrofitLife, False, Me.ErrorProviderBase)
-        AutoSizeControl(LabelRetrofitLifeYears, NumericTextBoxRetrofitCost, False, Me.ErrorProviderBase)
+        AutoSizeControl(LabelRetrofitLifeYears, NumericTextBoxRetrofitLife, False, Me.ErrorProviderBase)
         Me.ResumeLayout()
     End Sub
 

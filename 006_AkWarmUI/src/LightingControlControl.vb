@@ -28,6 +28,7 @@ Public Class LightingControlControl
     End Property
 
     Private Sub CheckBoxIsUsed_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBoxIsUsed.CheckedChanged
+        If _Value Is Nothing Then Return
         _Value.ControlIsUsed = CheckBoxIsUsed.Checked
 
         ' Pushes Value back to the bound source. Only the first binding is written.
@@ -41,6 +42,7 @@ Public Class LightingControlControl
     Private Sub NumericTextBox_Validated(sender As Object, e As EventArgs) Handles NumericTextBoxHighUsePctLoadReduction.Validated, NumericTextBoxHighUsePctTimeReduction.Validated, NumericTextBoxLowUsePctLoadReduction.Validated, NumericTextBoxLowUsePctTimeReduction.Validated
         ' All four are copied whichever box fired, so one Validated event keeps the object in
         ' step.
+        If _Value Is Nothing Then Return
         _Value.HighUsePctLoadReduction = NumericTextBoxHighUsePctLoadReduction.Value
         _Value.HighUsePctTimeReduction = NumericTextBoxHighUsePctTimeReduction.Value
         _Value.LowUsePctLoadReduction = NumericTextBoxLowUsePctLoadReduction.Value

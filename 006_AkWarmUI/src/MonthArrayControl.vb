@@ -189,7 +189,7 @@ Public Class MonthArrayControl
                         ' box raises an ArgumentException.
                         .DataBindings.Clear()
                         ' The total box is included, so index 0 is rebound too.
-                        .DataBindings.Add("Value", _datasource, CType(.Tag, String))
+                        If value IsNot Nothing Then .DataBindings.Add("Value", _datasource, CType(.Tag, String))
                     End With
                 End If
             Next
@@ -366,7 +366,7 @@ Public Class MonthArrayControl
         'this code replaces Proxy.vb to prevent incorrect design-time value presetting
         Private _BoundMonthArray As MonthArray
         ''' <summary>
-        ''' Raised only from the Val setters. UpdateTotal does not raise it.
+        ''' Raised only from the Val setters. UpdateTotal raises it through the Val0 setter.
         ''' </summary>
         Public Event PropertyChanged As PropertyChangedEventHandler Implements INotifyPropertyChanged.PropertyChanged
 
@@ -460,8 +460,8 @@ Public Class MonthArrayControl
                 If Not BoundMonthArray(1) = value Then
                     BoundMonthArray(1) = value
                     NotifyPropertyChanged("Val1")
-                    ' UpdateTotal writes index 0 directly rather than through Val0, so no "Val0"
-                    ' change event is raised here.
+                    ' UpdateTotal writes index 0 through Val0, so a "Val0" change event is
+                    ' raised when the total changes.
                     UpdateTotal()
                 End If
             End Set
@@ -725,7 +725,7 @@ Public Class MonthArrayControl
         ''' <remarks></remarks>
         Public Sub UpdateTotal()
             ' When UpdateTotalOnChange is False, index 0 keeps whatever value it already held.
-            If Me.UpdateTotalOnChange Then BoundMonthArray(0) = BoundMonthArray.Total
+            If Me.UpdateTotalOnChange Then Val0 = BoundMonthArray.Total
         End Sub
 #End Region
     End Class

@@ -33,7 +33,7 @@ Public Class NameAddrControl
                                         Handles addrBinding.Format, notesBinding.Format
         'Ensure getting proper carriage returns into Multi-line textbox.
         If TypeOf e.Value Is String Then _
-            e.Value = CStr(e.Value).Replace(vbLf, System.Environment.NewLine)
+            e.Value = CStr(e.Value).Replace(vbCrLf, vbLf).Replace(vbLf, System.Environment.NewLine)
     End Sub
 
 #End Region

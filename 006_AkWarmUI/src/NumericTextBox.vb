@@ -112,6 +112,14 @@ Public Class NumericTextBox
 
     Private Sub Handle_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Leave
         _HasFocus = False
+        ' A partial entry left on its own is treated like an empty box.
+        If TypeOf mValue Is String AndAlso (CStr(mValue) = "." OrElse CStr(mValue) = "-") Then
+            If mAllowNull Then
+                mValue = ""
+            Else
+                mValue = 0
+            End If
+        End If
         DisplayFormattedValue()
         SelectionLength = 0     'Make sure no value is selected (avoid appearance of selection rectangle)
     End Sub
@@ -133,7 +141,8 @@ Public Class NumericTextBox
                 Text = "Error"
             End If
         Catch ex As Exception
-            Debugger.Break()
+            Text = "Error"
+            Trace.WriteLine(ex.ToString())
         End Try
     End Sub
 

@@ -97,7 +97,7 @@ Public Class PlantLoadingsControl
     Private Sub GridView_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles PlantLoadsGridView.SelectionChanged
         Dim GridView As DataGridView = CType(sender, DataGridView)
         ' Keeps the current cell on the editable percent column and never on the read-only name.
-        If GridView.CurrentCell.ColumnIndex <> LoadPercentDataGridViewTextBoxColumn.Index Then
+        If GridView.CurrentCell IsNot Nothing AndAlso GridView.CurrentCell.ColumnIndex <> LoadPercentDataGridViewTextBoxColumn.Index Then
             GridView.CurrentCell = GridView.CurrentRow.Cells(LoadPercentDataGridViewTextBoxColumn.Index)
         End If
         If GridView.SelectedCells.Count > 0 Then

@@ -81,6 +81,7 @@ Partial Public Class RenewableElectricityProducerControl
         popup.TextBoxControl = TextBoxNotes
 
         popup.ShowDialog()
+        popup.Dispose()
     End Sub
 
     Private Sub ComboBoxStatus_SelectedValueChanged(sender As Object, e As EventArgs) Handles ComboBoxStatus.SelectedValueChanged

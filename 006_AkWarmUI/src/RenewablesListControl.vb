@@ -17,6 +17,9 @@ Public Class RenewablesListControl
         End Set
     End Property
     Private Sub RefreshAllControls()
+        For i As Integer = FlowLayoutPanel.Controls.Count - 1 To 0 Step -1
+            FlowLayoutPanel.Controls(i).Dispose()
+        Next
         FlowLayoutPanel.Controls.Clear()
         For Each record In _RenewablesList
             AddControl(record)
@@ -56,6 +59,10 @@ Public Class RenewablesListControl
         For Each renewable As Control In FlowLayoutPanel.Controls
             If TypeOf renewable Is RenewableHeatProducerControl Then
                 If CType(renewable, RenewableHeatProducerControl).Datasource Is renewableRecord Then
+                    renewable.Focus()
+                End If
+            ElseIf TypeOf renewable Is RenewableElectricityProducerControl Then
+                If CType(renewable, RenewableElectricityProducerControl).Datasource Is renewableRecord Then
                     renewable.Focus()
                 End If
             End If

@@ -24,6 +24,7 @@ Public Class RepairMeasuresControl
         DataGridViewIRMs.EditingControlShowing
         ' With EditOnEnter a cell is almost always in edit mode, so keystrokes reach the editing
         ' control rather than the grid.
+        RemoveHandler e.Control.KeyDown, AddressOf Control_KeyDown
         AddHandler e.Control.KeyDown, AddressOf Control_KeyDown
     End Sub
 

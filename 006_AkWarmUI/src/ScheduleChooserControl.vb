@@ -94,8 +94,10 @@ Public Class ScheduleChooserControl
                 ListControl_SetSelectedValue(ComboBoxScheduleList, _Schedule)
                 .ValueMember = "Value"
             Else
-                .ValueMember = "Value"
+                .ValueMember = "ValueNothing"
                 .DataSource = DropdownList
+                .SelectedIndex = -1
+                .ValueMember = "Value"
             End If
         End With
     End Sub
@@ -163,6 +165,7 @@ Public Class ScheduleChooserControl
                             ClearSelection()
                             ButtonDetails.Enabled = False
                         End If
+                        Dialog.Dispose()
                     Else
                         Schedule = CType(ComboBoxScheduleList.SelectedValue, UsageSchedule)
                         ' A schedule the user picks is written at once: under Mono, leaving this

@@ -27,7 +27,7 @@ Public Class ScheduleDetailsForm
     Private Sub ButtonSaveAs_Click(sender As Object, e As EventArgs) Handles ButtonSaveAs.Click
         Dim SaveDialog As New SaveFileDialog
         With SaveDialog
-            .Title = "Save current schedule (" & Name & ") as:"
+            .Title = "Save current schedule (" & ActiveSchedule.Name & ") as:"
             .InitialDirectory = My.Settings.AkWarmHomeFileDirectory
             .DefaultExt = UsageSchedule.DefaultFileExtension()
             .Filter = "Usage Schedules (*" & UsageSchedule.DefaultFileExtension() & ")|*" & UsageSchedule.DefaultFileExtension()
@@ -40,6 +40,7 @@ Public Class ScheduleDetailsForm
                 MsgBox("Error saving the usage schedule:" & ex.ToString)
             End Try
         End If
+        SaveDialog.Dispose()
     End Sub
 
     Private Sub ScheduleDetailsForm_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed

@@ -148,14 +148,17 @@ Public Class ScheduleSeasonControl
 
     Private Sub DateTimePickerFrom_Enter(sender As Object, e As EventArgs) Handles DateTimePickerFrom.Enter
         ' Bounds come from the bound dates on focus, so the start cannot pass the end and both
-        ' stay within the current year.
+        ' stay within the current year. The bounds are widened first and never exclude the date
+        ' shown, so setting them neither throws nor clamps a stored date.
+        Me.DateTimePickerFrom.MinDate = DateTimePicker.MinimumDateTime
+        Me.DateTimePickerFrom.MaxDate = If(Me.DataSource.EndDate < Me.DataSource.StartDate, Me.DataSource.StartDate, Me.DataSource.EndDate)
         Me.DateTimePickerFrom.MinDate = New Date(Now.Year, 1, 1)
-        Me.DateTimePickerFrom.MaxDate = Me.DataSource.EndDate
     End Sub
 
 
     Private Sub DateTimePickerTo_Enter(sender As Object, e As EventArgs) Handles DateTimePickerTo.Enter
-        Me.DateTimePickerTo.MinDate = Me.DataSource.StartDate
+        Me.DateTimePickerTo.MaxDate = DateTimePicker.MaximumDateTime
+        Me.DateTimePickerTo.MinDate = If(Me.DataSource.StartDate > Me.DataSource.EndDate, Me.DataSource.EndDate, Me.DataSource.StartDate)
         Me.DateTimePickerTo.MaxDate = New Date(Now.Year, 12, 31)
     End Sub
 End Class

@@ -95,7 +95,7 @@ Public Class ScheduleTimesControl
         Next
 
         'check if there was a selected time before
-        If theComboBox.SelectedIndex > 0 Then
+        If theComboBox.SelectedIndex >= 0 Then
             ' Replacing DataSource resets the selection, so the earlier value is read first and
             ' reapplied.
             Dim SelectedValue As Single = theComboBox.SelectedValue

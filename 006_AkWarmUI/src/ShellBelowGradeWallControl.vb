@@ -71,8 +71,10 @@ Public Class ShellBelowGradeWallControl
             RadioButtonTopOnGrade.Checked = True
         ElseIf dist > 0 Then
             RadioButtonTopAboveGrade.Checked = True
+            PanelDistToGrade.Visible = True
         ElseIf dist < 0 Then
             RadioButtonTopBelowGrade.Checked = True
+            PanelDistToGrade.Visible = True
         End If
         cevent.Value = Math.Abs(cevent.Value).ToString
     End Sub

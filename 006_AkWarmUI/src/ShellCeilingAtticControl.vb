@@ -69,6 +69,7 @@ Public Class ShellCeilingAtticControl
             Dim expr_nosizelimit As String = expr.Expression.Trim("~"c)
             If expr_nosizelimit.Count(Function(x) CStr(x) = "~") > 0 Then MsgBox("Please Note: The multiplier was applied to every line in the expression box.")
         End If
+        convertFlatToSloped.Dispose()
     End Sub
 #End Region
 

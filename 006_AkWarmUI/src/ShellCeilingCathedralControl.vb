@@ -36,7 +36,7 @@ Public Class ShellCeilingCathedralControl
     End Sub
 
     Private Sub ButtonStandardCeilingWizard_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonStandardCeilingWizard.Click
-        Dim wizard As New CathedralCeilingWizard
+        Using wizard As New CathedralCeilingWizard
         Dim result As DialogResult = wizard.ShowDialog()
         If result = System.Windows.Forms.DialogResult.OK Then
             ' Every readable and writable property of the chosen ceiling is copied except these
@@ -62,6 +62,7 @@ Public Class ShellCeilingCathedralControl
             ' show them in the controls.
             BindingToShellComponent.ResetBindings(True)
         End If
+        End Using
     End Sub
 
     Private Sub ButtonConvertFlatToSloped_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonConvertFlatToSloped.Click
@@ -71,7 +72,7 @@ Public Class ShellCeilingCathedralControl
             MsgBox("Please enter a value for the Gross Area before using this wizard.")
             Exit Sub
         End If
-        Dim slopeMultiplierForm As New FlatToSlopedCalculator
+        Using slopeMultiplierForm As New FlatToSlopedCalculator
         Dim result As DialogResult = slopeMultiplierForm.ShowDialog()
         If result = System.Windows.Forms.DialogResult.OK Then
             Dim arithExpr As AkWarmCalc.ArithExpression = CType(ArithExpressionControlSize.ArithExpression, AkWarmCalc.ArithExpression)
@@ -84,6 +85,7 @@ Public Class ShellCeilingCathedralControl
                 MsgBox("Please Note: The multiplier was applied to every line in the expression box.")
             End If
         End If
+        End Using
     End Sub
 
     ''' <summary>

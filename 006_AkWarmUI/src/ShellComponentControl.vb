@@ -46,6 +46,8 @@ Public Class ShellComponentControl
         If (CaptionText <> "") Then
             Me.ToolTipShellComponent.SetToolTip(TheControl, CaptionText)
             'add the mouse enter event
+            RemoveHandler TheControl.Enter, AddressOf UpdateStatusOnControlEnter
+            RemoveHandler TheControl.Leave, AddressOf UpdateStatusOnControlLeave
             AddHandler TheControl.Enter, AddressOf UpdateStatusOnControlEnter
             AddHandler TheControl.Leave, AddressOf UpdateStatusOnControlLeave
         End If
@@ -183,9 +185,11 @@ Public Class ShellComponentControl
 
     Private Sub Control_BindingComplete(ByVal sender As Object, ByVal e As System.Windows.Forms.BindingCompleteEventArgs)
         ' An error is set only when the control shows none yet, so the first error text stays. A
-        ' failed update on a control that already shows an error falls to the Else branch.
-        If (Not e.BindingCompleteState = BindingCompleteState.Success) AndAlso (Me.ErrorProviderShellComponent.GetError(e.Binding.Control) = "") Then
-            Me.ErrorProviderShellComponent.SetError(e.Binding.Control, e.ErrorText)
+        ' failed update on a control that already shows an error changes nothing.
+        If (Not e.BindingCompleteState = BindingCompleteState.Success) Then
+            If (Me.ErrorProviderShellComponent.GetError(e.Binding.Control) = "") Then
+                Me.ErrorProviderShellComponent.SetError(e.Binding.Control, e.ErrorText)
+            End If
         Else
             If e.BindingCompleteContext = BindingCompleteContext.DataSourceUpdate Then
                 If Not (TypeOf e.Binding.Control Is ArithExpressionControl) Then
@@ -426,6 +430,7 @@ Public Class ShellComponentControl
                     End If
                 End If
             End If
+            ShellError.Dispose()
         End If
 
         ' True only when no messages remain, either none were found or the component was deleted.

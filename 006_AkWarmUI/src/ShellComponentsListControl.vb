@@ -228,6 +228,7 @@ Public Class ShellComponentsListControl
             If frm.ShowDialog = Windows.Forms.DialogResult.OK Then
                 NewShellComponent = CreateNewShellComponentObject(frm.ComponentType)
             End If
+            frm.Dispose()
         End If
         AddShellComponent(NewShellComponent)
     End Sub
@@ -308,6 +309,7 @@ Public Class ShellComponentsListControl
             Next
             ShellComponentsGridRefresh()
         End If
+        wiz.Dispose()
     End Sub
 
     Private Sub ShowShellComponentControlOfAppropriateType(SelectedShellComponent As ShellComponent)
@@ -466,6 +468,7 @@ Public Class ShellComponentsListControl
 
             'Display dialog
             uxMessages.ShowDialog()
+            uxMessages.Dispose()
 
             'Cancel out
             e.Cancel = True

@@ -125,6 +125,7 @@ Partial Public Class SpotVentilationControl
     End Sub
 
     Private Sub DataGridViewSpotVentilation_EditingControlShowing(sender As Object, e As DataGridViewEditingControlShowingEventArgs) Handles DataGridViewSpotVentilation.EditingControlShowing
+        RemoveHandler e.Control.KeyDown, AddressOf Control_KeyDown
         AddHandler e.Control.KeyDown, AddressOf Control_KeyDown
     End Sub
 

@@ -516,20 +516,24 @@ Friend Module UI_Helpers
     ''' </summary>
     Public Class AkWarmListboxValueConverter
         Inherits TypeConverter
-        Public Function CanConvertTo(destinationType As Type) As Boolean
+        Public Overloads Function CanConvertTo(destinationType As Type) As Boolean
+            Return CanConvertTo(Nothing, destinationType)
+        End Function
+
+        Public Overrides Function CanConvertTo(context As ITypeDescriptorContext, destinationType As Type) As Boolean
             Select Case destinationType.Name
-                Case "Integer", "Short", "String", "Boolean"
+                Case "Int32", "Int16", "String", "Boolean"
                     Return True
                 Case Else
-                    Return MyBase.CanConvertTo(destinationType)
+                    Return MyBase.CanConvertTo(context, destinationType)
             End Select
         End Function
 
         Public Overrides Function ConvertTo(context As ITypeDescriptorContext, culture As Globalization.CultureInfo, value As Object, destinationType As Type) As Object
             Select Case destinationType.Name
-                Case "Integer"
+                Case "Int32"
                     Return CType(value, AkWarmListboxValue).ValueInteger
-                Case "Short"
+                Case "Int16"
                     Return CType(value, AkWarmListboxValue).ValueShort
                 Case "Boolean" 'This treats the list as an Enum.YesNo type and returns boolean as specified there
                     ' Any non-zero value is True, matching UI_YesNo where Yes is -1.

@@ -174,6 +174,7 @@ Public Class UpdateGargageShellComponents
     Private Sub UpdateGargageShellComponents_HelpButtonClicked(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.HelpButtonClicked
         ' The title-bar help button and F1 open the same topic.
         UI_Helpers.ShowAkWarmHelp("garage-by-component")
+        e.Cancel = True
     End Sub
 
     Private Sub UpdateGargageShellComponents_HelpRequested(ByVal sender As Object, ByVal hlpevent As System.Windows.Forms.HelpEventArgs) Handles Me.HelpRequested

@@ -188,7 +188,7 @@ Public Class ActualUsages
 			End If
 			startDate = endDate
 
-		Loop While startDate.AddMonths(1) <= Me.Items(Me.Count - 1).ReadDate
+		Loop While startDate.AddMonths(1) <= lastReadDate
 
 		Return yearlyArrayDict
 	End Function

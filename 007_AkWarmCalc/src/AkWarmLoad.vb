@@ -208,14 +208,14 @@ Public Class AkWarmLoad
         outText &= vbTab & "----------" & vbTab & "----------" & vbTab & "--------" & vbCr
         'Annual energy
         intPercent = -(_ExistingLoad.AnnualConsumption - _RetrofitLoad.AnnualConsumption) / _ExistingLoad.AnnualConsumption
-        If Double.IsNaN(intPercent) Then intPercent = 0.0
+        If Double.IsNaN(intPercent) OrElse Double.IsInfinity(intPercent) Then intPercent = 0.0
         outText &= "Annual Energy Use (kWh)" & vbTab & _
         _ExistingLoad.AnnualConsumption.ToString("#,##0.0") & vbTab & _
         _RetrofitLoad.AnnualConsumption.ToString("#,##0.0") & vbTab & intPercent.ToString("0.0%") & vbCr
         'Hourly only Power
         If TypeOf ExistingLoad Is HourlyLoad Then
             intPercent = -(CType(_ExistingLoad, HourlyLoad).TotalWattage - CType(_RetrofitLoad, HourlyLoad).TotalWattage) / CType(_ExistingLoad, HourlyLoad).TotalWattage
-            If Double.IsNaN(intPercent) Then intPercent = 0.0
+            If Double.IsNaN(intPercent) OrElse Double.IsInfinity(intPercent) Then intPercent = 0.0
             outText &= "Power Consumption (W)" & vbTab & _
             CType(_ExistingLoad, HourlyLoad).TotalWattage.ToString("#,##0.0") & vbTab & _
             CType(_RetrofitLoad, HourlyLoad).TotalWattage.ToString("#,##0.0") & vbTab & intPercent.ToString("0.0%") & vbCr
@@ -223,7 +223,7 @@ Public Class AkWarmLoad
 
         If TypeOf ExistingLoad Is LightingLoad Then
             intPercent = -(CType(_ExistingLoad, LightingLoad).TotalMeanLightOutput - CType(_RetrofitLoad, LightingLoad).TotalMeanLightOutput) / CType(_ExistingLoad, LightingLoad).TotalMeanLightOutput
-            If Double.IsNaN(intPercent) Then intPercent = 0.0
+            If Double.IsNaN(intPercent) OrElse Double.IsInfinity(intPercent) Then intPercent = 0.0
             outText &= "Light Output (lm)" & vbTab & _
             CType(_ExistingLoad, LightingLoad).TotalMeanLightOutput.ToString("#,##0.0") & vbTab & _
             CType(_RetrofitLoad, LightingLoad).TotalMeanLightOutput.ToString("#,##0.0") & vbTab & intPercent.ToString("0.0%") & vbCr

@@ -83,7 +83,7 @@ Public Class AnyFuelLoad
     ' auxiliary power below.
     Dim OffLoad = PLdict.Clone
     Dim OnUB, OffUB As Single
-    OnUB = FuelUsageOn : OffUB = FuelUsageOff
+    OnUB = FuelUsageOn * Quantity : OffUB = FuelUsageOff * Quantity
     If Fuel = FuelType.Electric Then
 
       ' Convert watts to BTUs when Electricity "Fuel Usage" is entered as watts. 

@@ -182,6 +182,7 @@ Imports System.Drawing.Drawing2D
             End If
         End If
         aPath.CloseFigure()
+        If mPath IsNot Nothing Then mPath.Dispose()
         mPath = aPath
 
         'Define a pen to use to find the perimiter area
@@ -196,15 +197,22 @@ Imports System.Drawing.Drawing2D
         Else
             aPerimeterPath.Widen(aPen)
         End If
+        aPen.Dispose()
 
         Dim PerimeterRegion As Region = New Region(aPerimeterPath)
         ' Only the half of the band inside the outline is kept.
-        PerimeterRegion.Intersect(New Region(aPath))
+        Using aPathRegion As New Region(aPath)
+            PerimeterRegion.Intersect(aPathRegion)
+        End Using
+        aPerimeterPath.Dispose()
+        If mPerimeterRegion IsNot Nothing Then mPerimeterRegion.Dispose()
         mPerimeterRegion = PerimeterRegion
 
         ' A 10 by 10 square gives about 100 full, 96 perimeter and 4 center. The center area is
         ' the difference of the two rounded values.
-        mFullArea = Math.Round(GetRegionArea(New Region(aPath)), 1)
+        Using aFullRegion As New Region(aPath)
+            mFullArea = Math.Round(GetRegionArea(aFullRegion), 1)
+        End Using
         ' Where the region can't be measured (libgdiplus refuses a large scaled region), the
         ' outline's own area is taken.
         If mFullArea = 0 AndAlso aPath.PointCount > 2 Then mFullArea = Math.Round(GetPolygonArea(aPath.PathPoints), 1)
@@ -259,7 +267,6 @@ Imports System.Drawing.Drawing2D
                             Else
                                 aFinalExp = aFinalExp.Replace(aName, "1")
                                 MsgBox("There is a recursive reference in the segment length expression.")
-                                dCalculationLevel -= 1
                                 Exit For
                             End If
                         End If
@@ -269,7 +276,7 @@ Imports System.Drawing.Drawing2D
                 aCalc.Expression = aFinalExp
                 aValue = aCalc.Value
             Catch ex As Exception
-                MsgBox("Error: There is an invalid recursive reference in the segment length expression." & vbCrLf & ex.InnerException.ToString)
+                MsgBox("Error: There is an invalid recursive reference in the segment length expression." & vbCrLf & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString, ex.Message))
                 aValue = 0
             End Try
             dCalculationLevel -= 1
@@ -350,6 +357,7 @@ Imports System.Drawing.Drawing2D
             For Each aScan In theRegion.GetRegionScans(aMatrix)
                 TotalArea += ((aScan.Width / Scalar) * (aScan.Height / Scalar))
             Next
+            aMatrix.Dispose()
         End If
         Return TotalArea
     End Function

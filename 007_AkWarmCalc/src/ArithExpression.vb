@@ -262,7 +262,7 @@ Imports System.Xml.Serialization
             ' Without a colon IndexOf gives -1, so the whole piece is checked and the
             ' parenthesis goes at its start.
             If Trim(Mid(strExpressions(i), strExpressions(i).IndexOf(":") + 2)) <> "" Then
-                strExpressions(i) = strExpressions(i).Insert(strExpressions(i).IndexOf(":") + 1, "(") & ") * " & MultiplierValue.ToString("#.###")
+                strExpressions(i) = strExpressions(i).Insert(strExpressions(i).IndexOf(":") + 1, "(") & ") * " & MultiplierValue.ToString("0.###")
             End If
 
 

@@ -9,10 +9,10 @@ Imports DataAttributes
 #Region "Data"
 
     ''' <summary>   Sensible occupant Heat Gain per Person </summary>
-    Private _SensibleGainPerPerson As Single
+    Private _SensibleGainPerPerson As Single = 247.5
 
     ''' <summary> Latent occupant Heat Gain per Person  </summary>
-    Private _LatentGainPerPerson As Single
+    Private _LatentGainPerPerson As Single = 177.5
 
     ''' <summary> Name of the Space </summary>
     Private _Description As String = ""
@@ -124,9 +124,9 @@ Imports DataAttributes
             Return _SpaceUsage
         End Get
         Set(ByVal value As SpaceUse)
-            ' The per-person gains are set only by this setter. The field default of Other
-            ' does not pass through it, so both gains stay zero until SpaceUsage is assigned.
-            ' Calculate divides latent by sensible gain, so assign this before calculating.
+            ' The per-person gains are set by this setter. The field default of Other
+            ' does not pass through it, so the gain fields start at the Other values.
+            ' Calculate divides latent by sensible gain, which is nonzero for every usage.
             _SpaceUsage = value
 
             'Setup SensibleHeat Gain 'sensibleheat per person based on calling program
@@ -445,8 +445,8 @@ Imports DataAttributes
         HourlyLatentPerimeterOccupants = HourlyPerimeterOccupants.Clone()
         ' Latent gain is the sensible series scaled by the latent-to-sensible ratio, which
         ' keeps the same perimeter and core split. For Office the ratio is 177.5 / 247.5,
-        ' about 0.717. It needs a nonzero sensible gain, which only the SpaceUsage setter
-        ' provides.
+        ' about 0.717. It needs a nonzero sensible gain, which the field defaults and the
+        ' SpaceUsage setter provide.
         HourlyLatentPerimeterOccupants.MultiplyScalar(_LatentGainPerPerson / _SensibleGainPerPerson)
         Dim HourlyLatentCoreOccupants As MonthArrayOfTypicalWeek
         HourlyLatentCoreOccupants = HourlyCoreOccupants.Clone()

@@ -98,7 +98,9 @@ Implements IHeatProducer
             End If
 
             ' Floor area weighted: 1000 at 75 and 500 at 78 gives 76.
-            _AvgCoolingSetpointOccupied = _AvgCoolingSetpointOccupied / SpcAreaTotal
+            If SpcAreaTotal > 0 Then
+                _AvgCoolingSetpointOccupied = _AvgCoolingSetpointOccupied / SpcAreaTotal
+            End If
         End With
 
     End Sub

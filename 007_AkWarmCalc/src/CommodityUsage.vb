@@ -168,7 +168,7 @@ Public Class CommodityUsage
     ''' <summary>
     ''' Builds a cumulative monthly curve that starts at 0 at the first month's start. It fits a
     ''' natural cubic spline to it and returns, for each record, the spline's rise between FromDate
-    ''' and ToDate divided by 24.
+    ''' and ToDate divided by the number of days in the record.
     ''' </summary>
     Public Function InterpolateFromMonthArray(values As MonthArray) As List(Of Double)
         'Get the data extended by one month wherein the last value of Y will include the value for the first day of the next month
@@ -194,7 +194,7 @@ Public Class CommodityUsage
         Dim Spline = MathNet.Numerics.Interpolation.CubicSpline.InterpolateNaturalSorted(X, Y)
         Dim DailyValues As New List(Of Double)
         For Each item In _ListForRegression
-            DailyValues.Add(MathNet.Numerics.Integration.DoubleExponentialTransformation.Integrate(Function(t) Spline.Differentiate(t), (item.FromDate - DataStart).TotalHours, (item.ToDate - DataStart).TotalHours, 0.01) / 24)
+            DailyValues.Add(MathNet.Numerics.Integration.DoubleExponentialTransformation.Integrate(Function(t) Spline.Differentiate(t), (item.FromDate - DataStart).TotalHours, (item.ToDate - DataStart).TotalHours, 0.01) / (item.ToDate - item.FromDate).TotalDays)
         Next
         Return DailyValues
     End Function

@@ -193,15 +193,15 @@ End Class
     ''' <summary> The element's library object </summary>
     Public ReadOnly Property LibraryObject() As Insulation
         Get
-            ' Returns Nothing both when there is no insulation and when the library lookup
-            ' throws, so callers cannot tell the two cases apart.
+            ' Returns Nothing when there is no insulation; a failed library lookup is passed
+            ' on to the caller.
             If NoneOrMissing(InsulID) Then
                 Return Nothing
             Else
                 Try
                     Return EnergyUtil.EnergyLibrary.GetEnergyLibraryObject(Of Insulation)(CType(InsulID, Integer))
                 Catch
-                    Return Nothing
+                    Throw
                 End Try
             End If
         End Get

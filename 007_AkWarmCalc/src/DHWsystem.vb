@@ -73,7 +73,7 @@ Imports AkWarmCalc.EnergyCalcComm
                 msgs.AddMessage("CirculationHours", "Please enter DHW Circulation Hours greater than 0 and less than or equal to 24 hours.", True, ValidationMessage.SeverityLevel.WarningError)
             End If
             If CircSupplyLength <= 0 Then
-                msgs.AddMessage("CircSupplyDiameter", "Please enter a Length of Supply circulation pipe.", True, ValidationMessage.SeverityLevel.WarningError)
+                msgs.AddMessage("CircSupplyLength", "Please enter a Length of Supply circulation pipe.", True, ValidationMessage.SeverityLevel.WarningError)
             End If
             If CircReturnLength <= 0 Then
                 msgs.AddMessage("CircReturnLength", "Please enter a Length of Return circulation pipe.", True, ValidationMessage.SeverityLevel.WarningError)

@@ -144,12 +144,13 @@ Imports AkWarmCalc.EnergyCalcComm
     End Function
 
     ''' <summary>
-    ''' -99 means the sum over all plants. Any other PlantID must have been in HeatPlantLoads at the
-    ''' last Calculate, or the dictionary lookup throws KeyNotFoundException.
+    ''' -99 means the sum over all plants. A PlantID that was not in HeatPlantLoads at the last
+    ''' Calculate gets a zero load.
     ''' </summary>
     Public Function MonthlyHeatingPlantLoad(Optional ByVal PlantID As Integer = -99) As MonthArray
         If (PlantID <> -99) Then
             ' get heating load for specific plant
+            If Not _heatPlantLoadsByPlant.ContainsKey(PlantID) Then Return New MonthArray(True)
             Return _heatPlantLoadsByPlant(PlantID)
         Else
             ' add loads from all plants
@@ -166,6 +167,7 @@ Imports AkWarmCalc.EnergyCalcComm
     ''' </summary>
     Public Function MonthlyCoolingPlantLoad(Optional ByVal PlantID As Integer = -99) As MonthArray
         If (PlantID <> -99) Then
+            If Not _coolPlantLoadsByPlant.ContainsKey(PlantID) Then Return New MonthArray(True)
             Return _coolPlantLoadsByPlant(PlantID)
         Else
             Dim myVal As New MonthArray(True)

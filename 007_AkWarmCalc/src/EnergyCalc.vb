@@ -490,10 +490,11 @@ Public Class EnergyCalc
 
         ' Clear values from last calculations
         mIntGainGr.SetAllValues(0)
-        ' These three are only ever added to, so they must be cleared on each run; other results
+        ' These four are only ever added to, so they must be cleared on each run; other results
         ' are overwritten or reset in their own step.
         mFuel.SetAllValues(0)
         mAppFuel.SetAllValues(0)
+        mRenewablesCalculationWarnings = ""
 
         ' Run calculations of Home (heating and cooling load information)
         Hm0 = hm

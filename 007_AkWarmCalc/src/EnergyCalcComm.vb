@@ -541,6 +541,7 @@ Implements IEnergyCalculator
             Next
 
             _NatInfil = .AirLeakageInfo.CalculateInfiltration(AvgSpacHeatTemp, Wx, SpacAreaMult)
+            _WindMult = .AirLeakageInfo.SiteWindMult()
             ' Ventilation is calculated from natural infiltration, so it must follow
             ' CalculateInfiltration.
             .VentSysPrePost.ActiveSystem.Calculate(_NatInfil)

@@ -156,7 +156,7 @@ Public Class HeatLoser
             Else
                 ' Reached only when a needed temperature is missing, which ValidateData reports.
                 ' The array is returned as constructed.
-                Debugger.Break()
+                If Debugger.IsAttached Then Debugger.Break()
             End If
 
         End If
@@ -178,7 +178,7 @@ Public Class HeatLoser
             ElseIf Me.ExternalTemp.HasValue And Me.InternalTempWhenOff.HasValue Then
                 returnVal.SetAllValues(Me.HeatLossWhenOff * (Me.InternalTempWhenOff - Me.ExternalTemp))
             Else
-                Debugger.Break()
+                If Debugger.IsAttached Then Debugger.Break()
             End If
         End If
         Return returnVal

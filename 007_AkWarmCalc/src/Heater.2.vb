@@ -535,7 +535,7 @@ Public Class Heater : Inherits SmartObject : Implements IHasLibraryImprovementCo
     Public Sub Calculate()
         ' Without a fuel or equipment, every output is set to the -99 sentinel and nothing is
         ' calculated.
-        If Me.Fuel = EnergyUtil.FuelType.None Or Me.Equip = -99 Then
+        If Me.Fuel = EnergyUtil.FuelType.None Or Me.Equip = -99 OrElse Me.LibraryInfo Is Nothing Then
             With Me.Output
                 .AFUEdefault = -99
                 .AuxPowerPct = -99
@@ -743,7 +743,7 @@ Public Class Heater : Inherits SmartObject : Implements IHasLibraryImprovementCo
         Select Case hpType
             Case 2 'heat pump - Heating Output may be a function of OAT for older entries without Rated COP data.
                 'base output & effic can be modified for MAT different than DAT
-                resultPlantEfficiency = mEfficiencyPlant
+                resultPlantEfficiency = Me.EfficiencyPlant
                 ' A missing output rating yields infinite capacity, and the positive factors below
                 ' keep it infinite.
                 resultCapacity = mOutputRating.GetValueOrDefault(Single.PositiveInfinity)
@@ -784,7 +784,7 @@ Public Class Heater : Inherits SmartObject : Implements IHasLibraryImprovementCo
             Case Else
                 ' else not a heat pump modeled using steady state efficiency.
                 'current temp is not used for resistance heating or fossil fuel heating
-                resultPlantEfficiency = mEfficiencyPlant
+                resultPlantEfficiency = Me.EfficiencyPlant
                 resultCapacity = mOutputRating.GetValueOrDefault(Single.PositiveInfinity)
         End Select
         'Include effect of heating distribution efficiency and auxiliary power.

@@ -1632,9 +1632,9 @@ Public Class HomeInputs
                     ' The start entry must come after Sort and be inserted at index 0 so it stays
                     ' first. Aum and u are the same list. Working back from a January 31 23:59:59
                     ' read gives a start of January 1 at 00:00:00.
-                    D = u(0).ReadDate
+                    D = u(0).ReadDate.AddSeconds(1)
                     D = D.AddMonths(-1)
-                    StartReadDateAum.ReadDate = D.AddSeconds(1)
+                    StartReadDateAum.ReadDate = D
                     ' The start entry only marks where the first read period begins. It is flagged
                     ' invalid so it adds no usage of its own.
                     StartReadDateAum.IsInvalid = True

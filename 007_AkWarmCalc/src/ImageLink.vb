@@ -86,13 +86,16 @@ Public Class ImageLink
 
                 ' The resize draws from the original image, so the stream is only replaced
                 ' after this.
-                PassedImage = ResizeImage(PassedImage, tempWidth, tempHeight)
+                Dim resizedImage As System.Drawing.Image = ResizeImage(PassedImage, tempWidth, tempHeight)
+                PassedImage.Dispose()
+                PassedImage = resizedImage
                 ' write the resized image to a new stream
                 imageStream = New System.IO.MemoryStream()
 
                 PassedImage.Save(imageStream, System.Drawing.Imaging.ImageFormat.Jpeg)
 
             End If
+            PassedImage.Dispose()
         End If
         ' Images that were not resized keep their original bytes and format, while ImageType
         ' stays JPG.
@@ -113,6 +116,7 @@ Public Class ImageLink
 
         ' The source is stretched to fill exactly width by height.
         tempGraphic.DrawImage(originalImage, statementRectangle)
+        tempGraphic.Dispose()
         Return returnImage
     End Function
     Public Property Path() As String

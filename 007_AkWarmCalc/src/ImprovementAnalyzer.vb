@@ -126,7 +126,7 @@ Public Class ImprovementAnalyzer
                 .EnergyCost = imp.EnergyCost
                 .InstallCost += imp.Costs.Installed
                 .MaintCostPV += imp.Costs.MaintPV
-                .MaintSavingsAnnual = imp.Costs.MaintAnnual
+                .MaintSavingsAnnual += imp.Costs.MaintAnnual
                 .RatingPoints = imp.RatingPoints
                 .RatingPtIncrease += imp.RatingPtIncrease
                 .RatingStars = imp.RatingStars
@@ -298,6 +298,7 @@ Public Class ImprovementAnalyzer
         OptimizeLevels(baseECalc)
 
         Dim ceCaptured As Boolean = False
+        _CostEffectiveCalc = Nothing
 
         ' Greedy ranking. Each pass recalculates every remaining improvement against the home as
         ' improved so far and implements the one with the highest BC ratio. Each pass marks one

@@ -41,6 +41,7 @@ Public Class ImprovementAnalyzerComm
 
     _ImprovedCalc = _BaseCalc.CloneNoImages
     Improvements.Clear()
+    _CostEffectiveCalc = Nothing
 
     Dim bldg As BuildingInputs = _ImprovedCalc.Building
     Dim CityCostLevel As Integer = EnergyUtil.EnergyLibrary.GetEnergyLibraryObject(Of AkWarmEnergyLibraryEntities.City)(bldg.ReferenceCity).ImprovementCostLevel.Value
@@ -256,15 +257,21 @@ Public Class ImprovementItemResultsList
         .ImproveCat = ImprovementItemResults.ImproveCategory.Other
         .ImproveSubCat = "Totals"
         .InstallCost = Me.Sum(Function(x) x.InstallCost)
-        .EnergyCost = Me.Sum(Function(x) x.EnergyCost)
+        .EnergyCost = Me(Me.Count - 1).EnergyCost
         .MaintSavingsAnnual = Me.Sum(Function(x) x.MaintSavingsAnnual)
         .MaintCostPV = Me.Sum(Function(x) x.MaintCostPV)
         .SavingsAnnual = Me.Sum(Function(x) x.SavingsAnnual)
         .SavingsPV = Me.Sum(Function(x) x.SavingsPV)
-        .CO2 = Me.Sum(Function(x) x.CO2)
+        .CO2 = Me(Me.Count - 1).CO2
         .CO2savings = Me.Sum(Function(x) x.CO2savings)
         .Life = Me.Average(Function(x) x.Life)
-        .BCratio = (.SavingsPV - .MaintCostPV) / .InstallCost
+        If .InstallCost <> 0 Then
+          .BCratio = (.SavingsPV - .MaintCostPV) / .InstallCost
+        ElseIf .SavingsPV <> 0 Then
+          .BCratio = 999999
+        Else
+          .BCratio = 0
+        End If
         .EnergySavingsAnnual = Me.Sum(Function(x) x.EnergySavingsAnnual)
       End With
     End If

@@ -135,7 +135,7 @@ Public Class LibraryUtil
         With EnergyLibraryList()
             ' For one fixed requested date with an application version starting with "1", a
             ' fixed replacement library is used instead of the normal search.
-            If RequestedLibraryDate = #2/9/2009# And Mid(AkWarmVersion, 1, 1) = "1" Then
+            If (RequestedLibraryDate = #2/9/2009# And Mid(AkWarmVersion, 1, 1) = "1") AndAlso .Exists(Function(x As EnergyLibraryInfo) x.LibDate = #3/13/2009#) Then
                 BestAvailableLibrary = .Find(Function(x As EnergyLibraryInfo) x.LibDate = #3/13/2009#)
                 BestAvailableLibrary.MatchQuality = LibMatch.BestButNotExact
             ElseIf RequestedLibraryDate > .Last.LibDate Then
@@ -193,7 +193,8 @@ Public Class LibraryUtil
         Dim libVersion As String
         Dim lineDelimiters() As Char = {vbTab, " "c}
 
-        While f_sr.Peek > 0
+        Try
+        While Not f_sr.EndOfStream
             lin = f_sr.ReadLine
             ' Each line holds a file name, then an optional minimum application version,
             ' separated by tabs or spaces. Blank lines and lines starting with # are skipped.
@@ -224,7 +225,9 @@ Public Class LibraryUtil
                 End If
             End If
         End While
-        f.Close()
+        Finally
+            f_sr.Close()
+        End Try
 
         'notify user if there are files to disable 
         If PromptBeforeChanges Then

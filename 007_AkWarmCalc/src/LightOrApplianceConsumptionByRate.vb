@@ -94,6 +94,7 @@ Public Class LightOrApplianceConsumptionByRate
         Else
             ConvertLoadBtuToUnits = 0.000001
         End If
+        If TimePeriodsPerYear(_TimePeriod) = 0 Then Return NewConsumption
         For i As Integer = 0 To NewConsumption.Count - 1
             'I'd have lliked to call this consumption per monthly hours for this month  
             Dim ConsumptionPerMonthlyHours As Single = MonthArray.HoursInMonth(0) / TimePeriodsPerYear(_TimePeriod)

@@ -362,6 +362,8 @@ Public Class LightingLoad
                         totalLoad += BallastPower(lampCount)
                     Next
 
+                    totalLoad *= (1.0F - PercentBurnedOut / 100.0F)
+
                     ' Declare that the recalculation is complete
                     _WattageNeedsRecalculation = False
 
@@ -744,6 +746,7 @@ Public Class LightingLoad
             If FixtureType <> fromLightingLoad.FixtureType Then FixtureType = fromLightingLoad.FixtureType
             If LampType <> fromLightingLoad.LampType Then LampType = fromLightingLoad.LampType
             If LampsPerFixture <> fromLightingLoad.LampsPerFixture Then LampsPerFixture = fromLightingLoad.LampsPerFixture
+            If PercentBurnedOut <> fromLightingLoad.PercentBurnedOut Then PercentBurnedOut = fromLightingLoad.PercentBurnedOut
             If BallastType <> fromLightingLoad.BallastType Then BallastType = fromLightingLoad.BallastType
             If BallastOutput <> fromLightingLoad.BallastOutput Then BallastOutput = fromLightingLoad.BallastOutput
             If StartMethod <> fromLightingLoad.StartMethod Then StartMethod = fromLightingLoad.StartMethod

@@ -155,15 +155,15 @@ Public Class NameAddress
     ''' </summary>
     <CheckData()>
     Public Sub ValidateData(ByVal msgs As DataAttributes.MessageList)
-        ' And does not short-circuit, so Length is read even when the field is not required.
-        ' These fields must not be Nothing.
-        If _NameReqd And FullName.Length = 0 Then msgs.AddMessage("FullName", _
+        ' AndAlso short-circuits, so Length is read only when the field is required.
+        ' A required field must not be Nothing.
+        If _NameReqd AndAlso FullName.Length = 0 Then msgs.AddMessage("FullName", _
           String.Format("Please Enter a Name for {0}.", _Subject), True, ValidationMessage.SeverityLevel.Error)
-        If _OrgReqd And Organization.Length = 0 Then msgs.AddMessage("Organization", _
+        If _OrgReqd AndAlso Organization.Length = 0 Then msgs.AddMessage("Organization", _
           String.Format("Please Enter a Organization for {0}.", _Subject), True, ValidationMessage.SeverityLevel.Error)
-        If _Phone1Reqd And Phone1.Length = 0 Then msgs.AddMessage("Phone1", _
+        If _Phone1Reqd AndAlso Phone1.Length = 0 Then msgs.AddMessage("Phone1", _
           String.Format("Please Enter a Phone 1 for {0}.", _Subject), True, ValidationMessage.SeverityLevel.Error)
-        If _EmailReqd And Email.Length = 0 Then msgs.AddMessage("Email", _
+        If _EmailReqd AndAlso Email.Length = 0 Then msgs.AddMessage("Email", _
           String.Format("Please Enter a Email for {0}.", _Subject), True, ValidationMessage.SeverityLevel.Error)
     End Sub
 

@@ -49,22 +49,25 @@ Public Class PresentValueCalc
         ' Array of factors to be applied for "Life" years
         Dim NomEsc(Life - 1) As Single?
         ' Array of Escalation factors. Make sure that "Life" includes inflation
-        Dim mult As Single?() = _EscalationFactors.ConvertAll(Converter).Where(Function(x) x.HasValue).ToArray
+        ' Years before the first valued one are dropped, so a series that starts later (CO2 costs at
+        ' their own base year) begins at index 0.
+        Dim mult As Single?() = _EscalationFactors.ConvertAll(Converter).SkipWhile(Function(x) Not x.HasValue).ToArray
+        Dim valued As Single?() = mult.Where(Function(x) x.HasValue).ToArray
         ' Offset between base year and calculation start year
         Dim CalcOffset As Integer = Math.Max(CalcStartYear - CType(BaseYear, Short), 0)
         ' Offset between base year and first cost
         Dim BaseOffset As Integer = Math.Max(CType(BaseYear, Short) - CalcStartYear, 0)
         ' Transfer multipliers from mult to NomEsc array
         Dim MaxXfer As Integer = Math.Min(mult.Length - CalcOffset, Life - BaseOffset)
-        ' Entries without a value were already dropped from mult, so offsets count only valued
-        ' years. E.g. base 2020, start 2023, Life 30 and 25 factors: mult(3..24) fills years 1 to
+        ' Later entries without a value stay in mult as empty years, so offsets count every
+        ' library year. E.g. base 2020, start 2023, Life 30 and 25 factors: mult(3..24) fills years 1 to
         ' 22, and the rest stay empty.
         If MaxXfer > 0 Then Array.Copy(mult, CalcOffset, NomEsc, BaseOffset, MaxXfer)
         ' Initialize cumulative past present value (PPV) and nominal multiplier (nm)
         Dim nm As Single = 1, PPV As Single = 0
         ' Set initial escalation (ie), which is the ratio of the 1st year multiplier to present value, ie the ratio to April in Fairbanks.
         Dim ie As Single = If(NomEsc(0).HasValue, NomEsc(0).Value,
-                              If(mult.Length = 0, 1, If(CalcStartYear < BaseYear, mult(0).Value, mult(mult.GetUpperBound(0)).Value)))
+                              If(valued.Length = 0, 1, If(CalcStartYear < BaseYear, valued(0).Value, valued(valued.GetUpperBound(0)).Value)))
         ' Apply factors to get PV of year Calc.StartYear dollar. (If PV period begins before base year,
         ' then the end of the base year multiplier is the first year nominal inflation multiplier is 1.)
         For Each m In NomEsc
@@ -72,8 +75,8 @@ Public Class PresentValueCalc
             ' 1/1.0609, about 1.913.
             nm *= (1.0F + _DiscountRate)
             ' Empty years reuse the previous factor. The first one defaults to 1 when there are no
-            ' factors, to mult(0) when starting before the base year, and otherwise to the last
-            ' factor.
+            ' factors, to the first valued factor when starting before the base year, and otherwise
+            ' to the last valued factor.
             ie = If(m, ie)
             PPV += ie / nm
         Next
@@ -82,7 +85,7 @@ Public Class PresentValueCalc
 
     ''' <summary>
     ''' District heating uses the mean of Oil1 and Coal. If either is missing the year yields
-    ''' Nothing and is dropped from the factors.
+    ''' Nothing and is treated as an empty year.
     ''' </summary>
     Private Function FuelEscalationValue(ByVal AnnualEscalation As AkWarmEnergyLibraryEntities.FuelEscalation, ByVal FuelType As EnergyUtil.FuelType) As Single?
         Select Case FuelType

@@ -92,7 +92,7 @@ Public Class PumpFan
 
                 _HourlyElectricUse.SetAllValues(avgPower) '10.4 T Flag - Energy calculations for fixed duty cycle do not change with controls.
                 ' Peak is the full FixedPower draw, not the duty-cycled average.
-                _ElectricPeakLoad.SetAllValues(FixedPower.Value) '12.0 New peak load calculation.
+                _ElectricPeakLoad.SetAllValues(FixedPower.Value / 1000.0 * EnergyUtil.FuelData(EnergyUtil.FuelType.Electric).BtuPerUnit) '12.0 New peak load calculation.
 
             Case FanPumpControl.Varies_With_Load
 

@@ -36,6 +36,7 @@ Public Class Section
     End Property
 
     Public Sub AddR(moreR As Single)
+        If RValue = Single.MaxValue Then RValue = 0
         RValue += moreR
     End Sub
 

@@ -399,7 +399,7 @@ Public Class Sh_BelowWall
                     HPXML.HPXML.AddToArray(.Layer, InsulSheathing.AsHPXML_FoundationWallInsulationLayer(HPXML.InstallationType_simple.continuous))
                 End If
                 If Not Constants.NoneOrMissing(FrameSection.Insulation.InsulID) Then
-                    HPXML.HPXML.AddToArray(.Layer, FrameSection.Insulation.AsHPXML_FoundationWallInsulationLayer(HPXML.InstallationType_simple.continuous))
+                    HPXML.HPXML.AddToArray(.Layer, FrameSection.Insulation.AsHPXML_FoundationWallInsulationLayer(HPXML.InstallationType_simple.cavity))
                 End If
                 If Not Constants.NoneOrMissing(Masonry) Then
                     Dim Mas As AkWarmEnergyLibraryEntities.Masonry = EnergyUtil.EnergyLibrary.GetEnergyLibraryObject(Of AkWarmEnergyLibraryEntities.Masonry)(Masonry)

@@ -26,9 +26,9 @@ Public Class Sh_CeilingCathedral
         'set up the joist assembly -- the framing is sitting on the roof decking
         Dim FramingFraction As Single
         If FrameType = FramingType.Advanced Then
-            FramingFraction = 1.5
-        Else
             FramingFraction = 0.4
+        Else
+            FramingFraction = 1.5
         End If
         ' Unlike the raised floor, spacing comes from FrameSpacing and the widths are
         ' 0.535/0.5.

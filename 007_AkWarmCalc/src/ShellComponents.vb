@@ -184,7 +184,7 @@ Imports DataAttributes
 			msgs.AddMessage("CertSHGC", "Please enter the certified SHGC value.", True, ValidationMessage.SeverityLevel.Error)
 		End If
 		If CertifiedUValue = 0 And Not CertSHGC = 0 And EnergyLibraryVersion() > New DateTime(2014, 11, 1) Then
-			msgs.AddMessage("CertUValue", "Please enter the certified U-value.", True, ValidationMessage.SeverityLevel.Error)
+			msgs.AddMessage("CertifiedUValue", "Please enter the certified U-value.", True, ValidationMessage.SeverityLevel.Error)
 		End If
 	End Sub
 

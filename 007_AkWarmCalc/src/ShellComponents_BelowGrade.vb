@@ -254,7 +254,7 @@ Public Class Sh_BelowFloorPerim
         End If
 
         If (Insul_2to4.InsulID <> -9) And (Insul_2to4.Thickness <= 0.0) Then
-            msgs.AddMessage("Insul_2to4.InsulID", "Please Enter an Insulation Layer Thickness Greater than 0 for the 2' - 4' Section.", True, DataAttributes.ValidationMessage.SeverityLevel.Error)
+            msgs.AddMessage("Insul_2to4.Thickness", "Please Enter an Insulation Layer Thickness Greater than 0 for the 2' - 4' Section.", True, DataAttributes.ValidationMessage.SeverityLevel.Error)
         End If
     End Sub ' ValidateData
 

@@ -88,6 +88,7 @@ Imports System.Linq
 
         For Each member As String In dataMembers
 
+            If retData Is Nothing Then Return ""
             dataType = retData.GetType
             ' Only public members match, case-sensitively, and a property wins over a field
             ' with the same name.
@@ -106,6 +107,7 @@ Imports System.Linq
         Next
 
 
+        If retData Is Nothing Then Return ""
         If precBoundary < 0 Then
             Return retData.ToString
         Else
@@ -141,7 +143,7 @@ Imports System.Linq
                     If rng.Value2 IsNot Nothing Then
                         entryData = rng.Value2.ToString
 
-                        If entryData.Substring(0, 1) = "[" And entryData.Substring(entryData.Length - 1, 1) = "]" Then
+                        If entryData.Length > 0 AndAlso (entryData.Substring(0, 1) = "[" And entryData.Substring(entryData.Length - 1, 1) = "]") Then
                             dataName = entryData.Substring(1, entryData.Length - 2)
 
                             dataValue = GetDataByName(dataName, ".")

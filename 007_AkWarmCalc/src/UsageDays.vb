@@ -117,7 +117,7 @@ Imports System.ComponentModel
         Set(ByVal value As Boolean)
             For d As Integer = 1 To 5
                 DaysOfWeek(d) = value
-                NotifyPropertyChanged("Weekdays")
+                NotifyPropertyChanged(CType(d, DayOfWeek).ToString())
             Next
         End Set
     End Property
@@ -126,7 +126,8 @@ Imports System.ComponentModel
             ' Sunday and Saturday.
             DaysOfWeek(0) = value
             DaysOfWeek(6) = value
-            NotifyPropertyChanged("Weekends")
+            NotifyPropertyChanged("Sunday")
+            NotifyPropertyChanged("Saturday")
         End Set
     End Property
 #End Region

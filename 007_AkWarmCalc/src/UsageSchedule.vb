@@ -38,6 +38,8 @@ Imports DataAttributes
         End Get
         Set(value As BindingList(Of UsageSeason))
             _UsageSeasons = value
+            _NeedsCacheUpdate = True
+            RaiseValidateEvent()
         End Set
     End Property
     ''' <summary>

@@ -518,7 +518,7 @@ Public Class Weather
         Select Case SolarOrientation
             Case SolarParameter.South_Vertical : SolarDirectFrac = 0.36
             Case SolarParameter.North_Vertical : SolarDirectFrac = 0.1
-            Case SolarParameter.East_Vertical : SolarDirectFrac = 0.1
+            Case SolarParameter.East_Vertical : SolarDirectFrac = 0.42
             Case SolarParameter.West_Vertical : SolarDirectFrac = 0.42
             Case SolarParameter.Horizontal : SolarDirectFrac = 0.28
         End Select

@@ -188,7 +188,7 @@ Public Class Sh_AboveWall
                 needSheathing = True
                 needMainWall = True
                 needMidWall = True
-                needOtherWall = False
+                needOtherWall = True
                 needOther = False
                 needMasonry = False
             Case AboveWallType.Standoff

@@ -355,22 +355,22 @@ Public Class ReportImprovementsWord_Rate : Inherits WordReport : Implements IImp
 
 
             Try
-                ' The whole document is made read-only, and then everyone is given editing rights
-                ' before and after the summary table. This leaves only that table locked. A
+                ' Everyone is given editing rights before and after the summary table, and then
+                ' the whole document is made read-only. This leaves only that table locked. A
                 ' failure here is ignored so the report is still finalized.
-                wrdObject.ActiveDocument.Protect(WdProtectionType.wdAllowOnlyReading, False, RandomPassword(), False, False)
                 With wrdObject.ActiveDocument.Bookmarks("SummaryFooterRow").Range.Tables(1).Range
                     Dim table_range As Object = wrdObject.ActiveDocument.Range(Start:=0, End:=.Start)
                     table_range.Editors.Add(-1)
                     table_range = wrdObject.ActiveDocument.Range(Start:=.End, End:=wrdObject.ActiveDocument.Range.End)
                     table_range.Editors.Add(-1)
                 End With
+                wrdObject.ActiveDocument.Protect(WdProtectionType.wdAllowOnlyReading, False, RandomPassword(), False, False)
             Catch ex As Exception
             End Try
 
             ' remove all of the bookmarks
-            For Each bk In wrdObject.ActiveDocument.Bookmarks
-                Call bk.Delete
+            For bkIndex As Integer = wrdObject.ActiveDocument.Bookmarks.Count To 1 Step -1
+                Call wrdObject.ActiveDocument.Bookmarks(bkIndex).Delete
             Next
             r = Nothing
         Finally

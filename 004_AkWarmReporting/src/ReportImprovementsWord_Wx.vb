@@ -463,10 +463,9 @@ Public Class ReportImprovementsWord_Wx
 
                 'Add protection, leaving the text before and after the summary table editable
                 Try
-                    ' The document is made read-only with a random password. The ranges before
-                    ' and after the table that contains SummaryFooterRow are then opened to
-                    ' everyone.
-                    wordApp.ActiveDocument.Protect(WordReport.WdProtectionType.wdAllowOnlyReading, False, RandomPassword(), False, False)
+                    ' The ranges before and after the table that contains SummaryFooterRow are
+                    ' opened to everyone, and then the document is made read-only with a random
+                    ' password.
                     ' This needs the SummaryFooterRow bookmark, so it must run before the
                     ' bookmarks are deleted below.
                     With wordApp.ActiveDocument.Bookmarks("SummaryFooterRow").Range.Tables(1).Range
@@ -474,13 +473,14 @@ Public Class ReportImprovementsWord_Wx
                         wordApp.ActiveDocument.Range(Start:=0, End:=.Start).Editors.Add(-1)
                         wordApp.ActiveDocument.Range(Start:=.End, End:=wordApp.ActiveDocument.Range.End).Editors.Add(-1)
                     End With
+                    wordApp.ActiveDocument.Protect(WordReport.WdProtectionType.wdAllowOnlyReading, False, RandomPassword(), False, False)
                 Catch ex As Exception
                     'just do what you can here
                 End Try
 
                 'Delete all of the bookmarks
-                For Each bkmk In wordApp.ActiveDocument.Bookmarks
-                    bkmk.Delete()
+                For bkmkIndex As Integer = wordApp.ActiveDocument.Bookmarks.Count To 1 Step -1
+                    wordApp.ActiveDocument.Bookmarks(bkmkIndex).Delete()
                 Next
 
                 wdApp = Nothing

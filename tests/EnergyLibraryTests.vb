@@ -28,7 +28,8 @@ Public Class EnergyLibraryTests
             New City With {.ID = 1, .Name = "Anchorage", .Active = True, .WeatherID = 7, .Oil1Price = 4.25F},
             New City With {.ID = 2, .Name = "Bethel", .Active = False},
             New City With {.ID = 3, .Name = "Cordova", .Active = True, .FuelRefer = True, .FuelCityID = 1}}
-        cache("Weather") = New List(Of Weather) From {New Weather With {.ID = 7, .Name = "Anchorage Intl", .DegreeDays = 10470}}
+        cache("Weather") = New List(Of Weather) From {New Weather With {.ID = 7, .Name = "Anchorage Intl", .DegreeDays = 10470},
+            New Weather With {.ID = 8, .Name = "Test station", .IsTestObject = True}}
         Dim dir = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(dir)
         Dim file = Path.Combine(dir, "2026-06-30" & ext)
@@ -42,6 +43,8 @@ Public Class EnergyLibraryTests
         Assert.Equal(10470.0F, elib.GetEnergyLibraryObject(Of Weather)(anchorage.WeatherID).DegreeDays)
         Dim active As List(Of City) = elib.GetEnergyLibraryObjects("City", "Active = true", "Name desc")
         Assert.Equal({"Cordova", "Anchorage"}, active.Select(Function(c) c.Name).ToArray)
+        ' Listing by class name includes test records, as GetEnergyLibraryObjects asks.
+        Assert.Equal(2, CType(elib.GetEnergyLibraryObjects("Weather"), List(Of Weather)).Count)
         Directory.Delete(dir, True)
     End Sub
 

@@ -386,6 +386,7 @@ Partial Public Class Building
             ' box to validate.
             RetrofitDescriptionVentilationTextBox.DataBindings(0).WriteValue()
         End If
+        EditTextPopup.Dispose()
     End Sub
     Private Sub RetrofitInfoPanel_Layout(ByVal sender As Object, ByVal e As System.Windows.Forms.LayoutEventArgs) Handles RetrofitInfoPanel.Layout
         'space for and label the units suffix after the text box ends, based on the label width

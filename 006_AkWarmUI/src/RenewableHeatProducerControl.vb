@@ -69,6 +69,7 @@ Public Class RenewableHeatProducerControl
         ' The popup is handed the notes text box itself rather than a copy of its text.
         myPopup.TextBoxControl = TextBoxNotes
         myPopup.ShowDialog()
+        myPopup.Dispose()
 
     End Sub
 

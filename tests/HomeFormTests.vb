@@ -102,6 +102,22 @@ Public Class HomeFormTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' The heat distribution dialog: with 60% unconditioned, 30% semi-conditioned and 10%
+    ''' conditioned, typing 100 unconditioned leaves nothing to the other two.
+    ''' </summary>
+    <Fact>
+    Public Sub RaisingOneDistributionShareTakesTheExcessFromTheOther()
+        Dim dist As New AkWarmCalc.HtrDistribution With {.LocationPctUnCondx = 60, .LocationPctSemiCondx = 30}
+        Using dialog As New AkWarmUI.DialogHeatDistribution
+            dialog.Distribution = dist
+            Find(Of NumericUpDown)(dialog, "NumericUpDownUnconditionedPct").Value = 100
+            Assert.Equal(0D, Find(Of NumericUpDown)(dialog, "NumericUpDownSemiConditionedPct").Value)
+            Assert.Equal(0D, Find(Of NumericUpDown)(dialog, "NumericUpDownConditionedPct").Value)
+            Assert.Equal({100.0F, 0.0F}, {dist.LocationPctUnCondx, dist.LocationPctSemiCondx})
+        End Using
+    End Sub
+
     Friend Shared Function Find(Of T As Control)(form As Control, name As String) As T
         Return CType(form.Controls.Find(name, True).Single, T)
     End Function

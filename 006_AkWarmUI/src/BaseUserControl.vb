@@ -54,9 +54,11 @@ Public Class BaseUserControl
 
         ' Loops through all child controls and set up handlers to update the statusStrip during Enter and Leave events
         For Each ctl In UI_Helpers.GetAllChildControls(Me)
-            ' Only controls with a tooltip update the status bar. Each call attaches the handlers
-            ' again, so repeated calls run every handler once per call.
+            ' Only controls with a tooltip update the status bar. Handlers from an earlier call are
+            ' taken off first, so repeated calls leave one of each.
             If ToolTipHints.GetToolTip(ctl) <> "" Then
+                RemoveHandler ctl.Enter, AddressOf UpdateStatusOnControlEnter
+                RemoveHandler ctl.Leave, AddressOf UpdateStatusOnControlLeave
                 ' Add handler to update status bar with tooltip text
                 AddHandler ctl.Enter, AddressOf UpdateStatusOnControlEnter
                 AddHandler ctl.Leave, AddressOf UpdateStatusOnControlLeave

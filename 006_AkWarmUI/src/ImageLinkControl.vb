@@ -61,6 +61,7 @@ Public Class ImageLinkControl
             My.Settings.LastUsedImagePath = System.IO.Path.GetDirectoryName(ofd.FileName)
             SetImage(ofd.FileName)
         End If
+        ofd.Dispose()
     End Sub
 
     ''' <summary>

@@ -118,6 +118,26 @@ Public Class HomeFormTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' A list of attachments given to its list control opens on the first: its entry has the focus,
+    ''' so Delete takes that one.
+    ''' </summary>
+    <Fact>
+    Public Sub AnAttachmentListOpensOnItsFirstEntry()
+        Using f As New Form, links As New AkWarmUI.ImageLinkListControl With {.Dock = DockStyle.Fill}
+            f.Controls.Add(links)
+            f.Show()
+            Dim list As New AkWarmCalc.ImageLinkList
+            list.Add(New AkWarmCalc.ImageLink With {.Notes = "first"})
+            list.Add(New AkWarmCalc.ImageLink With {.Notes = "second"})
+            links.ImageLinkList = list
+            Application.DoEvents()
+            Dim entries = Find(Of FlowLayoutPanel)(links, "FlowLayoutPanel").Controls.OfType(Of AkWarmUI.ImageLinkControl).ToList
+            Assert.True(entries(0).ContainsFocus)
+            Assert.False(entries(1).ContainsFocus)
+        End Using
+    End Sub
+
     Friend Shared Function Find(Of T As Control)(form As Control, name As String) As T
         Return CType(form.Controls.Find(name, True).Single, T)
     End Function

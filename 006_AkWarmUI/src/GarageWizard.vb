@@ -395,6 +395,7 @@ Friend Class GarageWizard
     ''' </summary>
     Private Sub GarageWizard_HelpButtonClicked(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.HelpButtonClicked
         ShowAkWarmHelp("garage-wizard")
+        e.Cancel = True
     End Sub
 
     Private Sub GarageWizard_HelpRequested(ByVal sender As Object, ByVal hlpevent As System.Windows.Forms.HelpEventArgs) Handles Me.HelpRequested

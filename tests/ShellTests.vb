@@ -111,6 +111,34 @@ Public Class ShellTests
     End Sub
 
     ''' <summary>
+    ''' A number that can't be read keeps its error mark when another such entry follows, and the
+    ''' stored value is left as it was.
+    ''' </summary>
+    <Fact>
+    Public Sub AnUnreadableEntryKeepsItsErrorMark()
+        NewKind = "btnBelowWall"
+        Using main As New AkWarmUI.MDImain, answer As New Timer With {.Interval = 200}
+            AddHandler answer.Tick, AddressOf AnswerDialogs
+            answer.Start()
+            main.Show()
+            Dim home = CType(main.OpenFile(Sample("Sample Home.hm2")), AkWarmUI.Home)
+            HomeFormTests.Find(Of TabControl)(home, "TabControlHomeInputs").SelectedTab = HomeFormTests.Find(Of TabPage)(home, "TabShell")
+            Application.DoEvents()
+            HomeFormTests.Find(Of Button)(home, "ButtonAddNewShellComponent").PerformClick()
+            Dim editor = HomeFormTests.Find(Of Panel)(home, "PanelShellInputs").Controls.OfType(Of AkWarmUI.ShellBelowGradeWallControl).Single
+            Dim errors = CType(GetType(AkWarmUI.ShellComponentControl).GetProperty("ErrorProviderShellComponent", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(editor), ErrorProvider)
+            Dim height = HomeFormTests.Find(Of TextBox)(editor, "TextBoxAverageHeight")
+            For Each typed In {"8", "eight", "8 ft"}
+                height.Text = typed
+                HomeFormTests.Leave(height)
+            Next
+            Assert.Equal(8.0F, CType(editor.DataSource, Sh_BelowWall).WallHeight)
+            Assert.NotEqual("", errors.GetError(height))
+            home.ThisAkWarmProject.UpdateLastSavedXML()
+        End Using
+    End Sub
+
+    ''' <summary>
     ''' Find Garage Components: the door moved to the garage list takes the garage's temperature
     ''' on OK, and moved back, the living space's.
     ''' </summary>

@@ -264,7 +264,9 @@ Public Class GenericLoadPrePost
         ' The monthly average heating load is scaled by this plant's loading percent. For example,
         ' 1,000 at 40% gives 400.
         Dim returnMonthArray As MonthArray = Me.ActiveSystem.HeatingLoad.AverageToMonthArray
-        Dim loadPctBySystemToPlant As Single = Me.ActiveSystem.HeatPlantLoads(PlantType).Find(Function(x) x.PlantID = PlantID).LoadPercent
+        Dim plantLoad As PlantLoadPercent = Me.ActiveSystem.HeatPlantLoads(PlantType).Find(Function(x) x.PlantID = PlantID)
+        If plantLoad Is Nothing Then Return New MonthArray(True)
+        Dim loadPctBySystemToPlant As Single = plantLoad.LoadPercent
         returnMonthArray.MultiplyScalar(loadPctBySystemToPlant / 100.0F)
         Return returnMonthArray
 

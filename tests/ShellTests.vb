@@ -198,6 +198,27 @@ Public Class ShellTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' An attic's top layer has no cavity: the thickness typed for blown cellulose is kept when the
+    ''' layer is changed to blown fiberglass.
+    ''' </summary>
+    <Fact>
+    Public Sub ALayerWithoutACavityKeepsItsThickness()
+        Dim folder = Path.GetDirectoryName(GetType(ShellTests).Assembly.Location)
+        EnergyUtil.SetEnergyLibrary(New AkWarmEnergyLibrary.EnergyLibrary(Path.Combine(folder, "LibraryFiles", "2026-07-02.lib")))
+        Using f As New Form, layer As New AkWarmUI.InsulationInputControl
+            f.Controls.Add(layer)
+            f.Show()
+            layer.LoadDropDown(AkWarmUI.InsulationInputControl.InsulCategories.Any)
+            Dim combo = HomeFormTests.Find(Of ComboBox)(layer, "ComboBoxInsulationLayer")
+            Dim inches = HomeFormTests.Find(Of NumericUpDown)(layer, "NumericUpDownInches")
+            combo.SelectedIndex = combo.FindStringExact("Blown cellulose")
+            inches.Value = 12
+            combo.SelectedIndex = combo.FindStringExact("Blown fiberglass")
+            Assert.Equal(12D, inches.Value)
+        End Using
+    End Sub
+
     Friend Shared Function Sample(name As String) As String
         Return Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Sample Files", name)
     End Function

@@ -144,6 +144,32 @@ Public Class BuildingFormTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' A schedule chooser whose load has no schedule picks none by itself: taking the focus opens
+    ''' no New schedule dialog, and given the building's schedules it leaves none chosen.
+    ''' </summary>
+    <Fact>
+    Public Sub AScheduleChooserPicksNoScheduleByItself()
+        Dim opened = 0
+        Dim schedules As New AkWarmCalc.UsageSchedulesList
+        schedules.Add(New AkWarmCalc.UsageSchedule With {.Name = "Office hours"})
+        Using f As New Form, chooser As New AkWarmUI.ScheduleChooserControl, answer As New Timer With {.Interval = 200}
+            AddHandler answer.Tick, Sub()
+                                        For Each d In Application.OpenForms.OfType(Of AkWarmUI.ScheduleDetailsForm).ToList
+                                            opened += 1 : d.DialogResult = DialogResult.Cancel
+                                        Next
+                                    End Sub
+            answer.Start()
+            f.Controls.Add(chooser)
+            f.Show()
+            chooser.ScheduleList = schedules
+            Application.DoEvents()
+            Assert.Equal(0, opened)
+            Assert.Null(chooser.Schedule)
+            Assert.Equal(-1, HomeFormTests.Find(Of ComboBox)(chooser, "ComboBoxScheduleList").SelectedIndex)
+        End Using
+    End Sub
+
     Private Shared Function Member(Of T)(o As Object, name As String) As T
         Return CType(o.GetType().GetProperty(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).GetValue(o), T)
     End Function

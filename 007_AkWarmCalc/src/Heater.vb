@@ -1,807 +1,813 @@
-Imports AkWarmEnergyLibraryEntities
-Imports System.Math
-Imports MathNet.Numerics
+Imports System.ComponentModel
+Imports DataAttributes
 
-''' <summary>
-''' This class holds inputs for Domestic Hot Water Heater
-''' </summary>
-''' <remarks></remarks>
-<Serializable()> _
-Public Class DHWheater
-    Inherits SmartObject
-    Implements IHasLibraryImprovementCosts
-
-    Public Sub New()
-        ' Set the ImproveID to reflect that this is an unused heater (used for checking to see if heater is in use)
-        mImprovementNew.ImproveID = -9
-    End Sub
-    Public Enum DHWlocation
-        <DataAttributes.EnumDescription("Conditioned Space, > 60 deg F")> Conditioned ' formerly called "huge"
-        <DataAttributes.EnumDescription("Semi-Conditioned Space, 50-60 deg F")> Semi_Conditioned
-        <DataAttributes.EnumDescription("Un-Conditioned Space, < 50 deg F")> Unconditioned ' formerly called "small"
-    End Enum
-
+<Serializable()>
+Public Class Heater : Inherits SmartObject : Implements IHasLibraryImprovementCosts, INotifyPropertyChanged
 
     ''' <summary>
-    ''' Fuel Used
+    ''' Keeps event subscribers out of the serialized state.
     ''' </summary>
-    ''' <remarks></remarks>
-    ''' 
-    <DataAttributes.InvalidValueAttribute(-99, _
-    Message:="Please enter the Fuel Type of the Domestic Hot Water Heater.")> _
-    Public Property Fuel() As EnergyUtil.FuelType
+    <NonSerialized>
+    Public Event PropertyChanged As PropertyChangedEventHandler Implements INotifyPropertyChanged.PropertyChanged
+    ''' <summary>
+    ''' CallerMemberName fills in the calling property's name, so setters pass no argument.
+    ''' </summary>
+    Protected Sub RaisePropertyChanged(<Runtime.CompilerServices.CallerMemberName> Optional ByVal propertyName As String = Nothing)
+        RaiseEvent PropertyChanged(Me, New PropertyChangedEventArgs(propertyName))
+    End Sub
+    Private mFuel As EnergyUtil.FuelType = EnergyUtil.FuelType.Missing
+    <InvalidValue(-99, Message:="Please enter the Fuel Type for the Space Heating System.")> Public Property Fuel As EnergyUtil.FuelType
         Get
             Return mFuel
         End Get
-        Set(ByVal Value As EnergyUtil.FuelType)
-            mFuel = Value
+        Set(value As EnergyUtil.FuelType)
+            If mFuel <> value Then
+                mFuel = value
+                RaisePropertyChanged()
+            End If
         End Set
     End Property
-    Private mFuel As EnergyUtil.FuelType = EnergyUtil.FuelType.Missing
+    Private mEquip As Short = -99
+    Public Property Equip As Short
+        Get
+            Return mEquip
+        End Get
+        Set(value As Short)
+            If mEquip <> value Then
+                mEquip = value
+                RaisePropertyChanged()
+            End If
+        End Set
+    End Property
+    Private mModelName As String = ""
+    Public Property ModelName As String
+        Get
+            Return mModelName
+        End Get
+        Set(value As String)
+            If mModelName <> value Then
+                mModelName = value
+                RaisePropertyChanged()
+            End If
+        End Set
+    End Property
+    Private mOutputRating As Single? = Nothing
+    'Maximum output capacity (BTU/hr) of the heating system.
+    <ValidNumberRange(1000, 10000000, Message:="Please enter a heating system output rating (between 1,000 and 10,000,000 BTU/hr).")> Property OutputRating As Single?
+        Get
+            Return mOutputRating
+        End Get
+        Set(value As Single?)
+            If Not Nullable.Equals(mOutputRating, value) Then
+                mOutputRating = value
+                RaisePropertyChanged()
+            End If
+        End Set
+    End Property
+    Private mMinOutput As Single? = Nothing
+    'Minimum output capacity (BTU/hr) of a modulating heating system.
+    <ValidNumberRange(0, 10000000, Message:="Please enter the heating system minimum output rating (between 0 and 10,000,000 BTU/hr).")> Property MinOutput As Single?
+        Get
+            ' A non-modulating system reports its maximum output as its minimum.
+            If IsModulating Then
+                Return mMinOutput
+            Else
+                Return OutputRating
+            End If
+        End Get
+        Set(value As Single?)
+            If Not Nullable.Equals(mMinOutput, value) Then
+                mMinOutput = value
+                RaisePropertyChanged()
+            End If
+        End Set
+    End Property
+    Private mIsModulating As Boolean = False
+    Public Property IsModulating As Boolean
+        Get
+            Return mIsModulating
+        End Get
+        Set(value As Boolean)
+            If mIsModulating <> value Then
+                mIsModulating = value
+                RaisePropertyChanged()
+            End If
+            ' Runs on every assignment of False, not only on a change, so MinOutput is cleared
+            ' whenever modulation is off.
+            If Not value Then
+                MinOutput = Nothing
+            End If
+        End Set
+    End Property
+    Private mAFUE As Single = 0
+    Public Property AFUE As Single
+        Get
+            Return mAFUE
+        End Get
+        Set(ByVal value As Single)
+            If mAFUE <> value Then
+                mAFUE = value
+                RaisePropertyChanged()
+            End If
+        End Set
+    End Property
+    Private mCombustEffic As Single = 0
+    'Combustion efficiency measured by a pro
+    Public Property CombustEffic As Single
+        Get
+            Return mCombustEffic
+        End Get
+        Set(ByVal value As Single)
+            If mCombustEffic <> value Then
+                mCombustEffic = value
+                RaisePropertyChanged()
+            End If
+        End Set
+    End Property
+    Private mUpgradeDevices As New List(Of HtrUpgradeDevice)
+    Public Property UpgradeDevices As List(Of HtrUpgradeDevice)
+        Get
+            Return mUpgradeDevices
+        End Get
+        Set(ByVal value As List(Of HtrUpgradeDevice))
+            mUpgradeDevices = value
+        End Set
+    End Property
+    Public Enum HeaterUse
+        <EnumDescription("Small (10%)")> Low
+        <EnumDescription("Some (25%)")> Some
+        <EnumDescription("Moderate (40%)")> Moderate
+    End Enum
+    Private mUse As HeaterUse = HeaterUse.Some
+    Public Property Use As HeaterUse
+        Get
+            Return mUse
+        End Get
+        Set(value As HeaterUse)
+            mUse = value
+        End Set
+    End Property
+    Public Enum HeaterUsageCase
+        <EnumDescription("Essential for heating a portion of the home's floor space")> Essential
+        <EnumDescription("Voluntarily operated (e.g. fireplace or wood stove)")> Voluntary
+    End Enum
+    Private mUsageCase As HeaterUsageCase = HeaterUsageCase.Voluntary
+    Public Property UsageCase As HeaterUsageCase
+        Get
+            Return mUsageCase
+        End Get
+        Set(value As HeaterUsageCase)
+            If mUsageCase <> value Then
+                mUsageCase = value
+                RaisePropertyChanged()
+            End If
+        End Set
+    End Property
+    Private mFractionLoadServed As Single?
+    Public Property FractionLoadServed As Single?
+        Get
+            Return mFractionLoadServed
+        End Get
+        Set(ByVal value As Single?)
+            If Not Nullable.Equals(mFractionLoadServed, value) Then
+                mFractionLoadServed = value
+                RaisePropertyChanged()
+            End If
+        End Set
+    End Property
+    Private mActsAsBackupForOtherSystems As Boolean = True
+    Public Property ActsAsBackupForOtherSystems As Boolean
+        Get
+            Return mActsAsBackupForOtherSystems
+        End Get
+        Set(ByVal value As Boolean)
+            If mActsAsBackupForOtherSystems <> value Then
+                mActsAsBackupForOtherSystems = value
+                RaisePropertyChanged()
+            End If
+        End Set
+    End Property
+    Private mHeatPumpRatedHSPF As Single?
+    <ValidNumberRange(5, 20, Message:="Please enter a HSPF value (between 5 and 20).")> Public Property HeatPumpRatedHSPF As Single?
+        Get
+            Return mHeatPumpRatedHSPF
+        End Get
+        Set(ByVal value As Single?)
+            If Not Nullable.Equals(mHeatPumpRatedHSPF, value) Then
+                mHeatPumpRatedHSPF = value
+                RaisePropertyChanged()
+            End If
+        End Set
+    End Property
+    Private mHeatPumpRatedCOP As Single?
+    <ValidNumberRange(1.0, 6.0, Message:="Please enter a Heat Pump COP (between 1 and 6).")> Public Property HeatPumpRatedCOP As Single?
+        Get
+            Return mHeatPumpRatedCOP
+        End Get
+        Set(ByVal value As Single?)
+            If Not Nullable.Equals(mHeatPumpRatedCOP, value) Then
+                mHeatPumpRatedCOP = value
+                RaisePropertyChanged()
+            End If
+        End Set
+    End Property
+    Enum HeatPumpRating
+        <EnumDescription("HSPF2 Region V (preferred)")> HSPF2_RegionV
+        <EnumDescription("HSPF2 Region IV")> HSPF2_RegionIV
+        <EnumDescription("HSPF (Legacy)")> HSPF
+        <EnumDescription("COP at 5°F Outside Air Temp.")> COP_5F_OAT
+        <EnumDescription("COP at 32°F Entering Water Temp.")> COP_32F_EWT
+    End Enum
+    Private mHeatPumpRatingType As HeatPumpRating?
+    Public Property HeatPumpRatingType As HeatPumpRating?
+        Get
+            Return mHeatPumpRatingType
+        End Get
+        Set(ByVal value As HeatPumpRating?)
+            If Not Nullable.Equals(mHeatPumpRatingType, value) Then
+                mHeatPumpRatingType = value
+                RaisePropertyChanged()
+            End If
+        End Set
+    End Property
+
     ''' <summary>
-    ''' Type of water hater
+    ''' Returns Nothing when no rating or no rating type is set, and also for the COP rating types.
+    ''' Callers must handle a missing value.
     ''' </summary>
-    ''' <remarks></remarks>
-    Public Property EquipType() As Short
+    Private ReadOnly Property HeatPumpHSPF2regV As Single?
         Get
-            Return mEquipType
+            If Me.HeatPumpRatedHSPF Is Nothing Then
+                Return Nothing
+            ElseIf Me.HeatPumpRatingType Is Nothing Then
+                Return Nothing
+            Else
+                Select Case Me.HeatPumpRatingType
+                    Case HeatPumpRating.HSPF2_RegionV
+                        Return Me.HeatPumpRatedHSPF
+                    Case HeatPumpRating.HSPF2_RegionIV
+                        ' Converts a Region IV rating to its Region V equivalent, e.g. 8.0 becomes
+                        ' 8.0 * 0.991 - 1.7 = 6.228.
+                        Return CType((Me.HeatPumpRatedHSPF * 0.991) - 1.7, Single?)
+                    Case HeatPumpRating.HSPF
+                        ' Converts legacy HSPF to HSPF2 Region V, e.g. 10 becomes 11.78 - 4.9 =
+                        ' 6.88.
+                        Return CType((Me.HeatPumpRatedHSPF * 1.178) - 4.9, Single?)
+                    Case Else
+                        Return Nothing
+                End Select
+            End If
         End Get
-        Set(ByVal Value As Short)
-            mEquipType = Value
-        End Set
-    End Property
-    Private mEquipType As Short = -99
-    ''' <summary>
-    ''' Water heater Energy Factor
-    ''' </summary>
-    ''' <remarks></remarks>
-    Public Property EnergyFactor() As Single
-        Get
-            Return mEnergyFactor
-        End Get
-        Set(ByVal Value As Single)
-            mEnergyFactor = Value
-        End Set
-    End Property
-    Private mEnergyFactor As Single = 0
-
-    Public Property EnergyFactorJustification() As String
-        Get
-            Return mEnergyFactorJustification
-        End Get
-        Set(ByVal Value As String)
-            mEnergyFactorJustification = Value
-        End Set
-    End Property
-    Private mEnergyFactorJustification As String
-
-
-    ''' <summary>
-    ''' Determines if Tank has a Blanket
-    ''' </summary>
-    ''' <remarks></remarks>
-    Public Property Blanket() As Boolean
-        Get
-            Return mBlanket
-        End Get
-        Set(ByVal Value As Boolean)
-            mBlanket = Value
-        End Set
-    End Property
-    Private mBlanket As Boolean = False
-    ''' <summary>
-    ''' Where is the hot Water heater located
-    ''' </summary>
-    ''' <remarks></remarks>
-    Public Property Location() As DHWlocation
-        Get
-            Return mLocation
-        End Get
-        Set(ByVal Value As DHWlocation)
-            mLocation = Value
-        End Set
-    End Property
-    Private mLocation As DHWlocation = DHWlocation.Semi_Conditioned
-
-    Public Property ImprovementNew() As ImprovementInputs
-        Get
-            Return mImprovementNew
-        End Get
-        Set(ByVal Value As ImprovementInputs)
-            mImprovementNew = Value
-        End Set
     End Property
 
-    Private mImprovementNew As New ImprovementInputs
+    Private ReadOnly Property HeatPumpHSPFlegacy As Single?
+        Get
+            If Me.HeatPumpRatedHSPF Is Nothing Then
+                Return Nothing
+            ElseIf Me.HeatPumpRatingType Is Nothing Then
+                Return Nothing
+            Else
+                Select Case Me.HeatPumpRatingType
+                    Case HeatPumpRating.HSPF2_RegionV
+                        ' These constants are 1/1.178 and 4.9/1.178, the inverse of the
+                        ' legacy-to-HSPF2 conversion. A legacy rating passed through both
+                        ' conversions comes back unchanged.
+                        Return CType(((Me.HeatPumpRatedHSPF * 0.8488964346349746) + 4.159592529711376), Single?)
+                    Case HeatPumpRating.HSPF2_RegionIV
+                        ' A Region IV rating is first mapped to Region V, then to legacy.
+                        Return CType(((((Me.HeatPumpRatedHSPF * 0.991) - 1.7) * 0.8488964346349746) + 4.159592529711376), Single?)
+                    Case HeatPumpRating.HSPF
+                        Return Me.HeatPumpRatedHSPF
+                    Case Else
+                        Return Nothing
+                End Select
+            End If
+        End Get
+    End Property
 
-
-    ''' <summary>
-    ''' if Efficiency has been manually set by the user, default calulations will be ignored.
-    ''' </summary>
-    ''' <remarks></remarks>
-    Public Property EfficManuallySet() As Boolean
+    Private mEfficManuallySet As Boolean = False
+    Public Property EfficManuallySet As Boolean
         Get
             Return mEfficManuallySet
         End Get
-        Set(ByVal Value As Boolean)
-            mEfficManuallySet = Value
+        Set(value As Boolean)
+            mEfficManuallySet = value
         End Set
     End Property
-    Private mEfficManuallySet As Boolean = False
-    ''' <summary>
-    ''' Name of this hotwater heater
-    ''' </summary>
-    ''' <value></value>
-    ''' <returns></returns>
-    ''' <remarks></remarks>
+    Private mDistribution As New HtrDistribution
+    Public Property Distribution As HtrDistribution
+        Get
+            Return mDistribution
+        End Get
+        Set(value As HtrDistribution)
+            mDistribution = value
+        End Set
+    End Property
+
+    Enum HtrImproveType
+        None
+        Uprade_Existing
+        New_System
+    End Enum
+    Private mImproveType As HtrImproveType = HtrImproveType.None
+    Public Property ImproveType As HtrImproveType
+        Get
+            Return mImproveType
+        End Get
+        Set(value As HtrImproveType)
+            mImproveType = value
+        End Set
+    End Property
+    Private mImprovementNew As New ImprovementInputs
+    Public Property ImprovementNew As ImprovementInputs
+        Get
+            Return mImprovementNew
+        End Get
+        Set(value As ImprovementInputs)
+            mImprovementNew = value
+        End Set
+    End Property
+    Private mImprovementNewFuel As EnergyUtil.FuelType = EnergyUtil.FuelType.Missing
+    Public Property ImprovementNewFuel As EnergyUtil.FuelType
+        Get
+            ' A missing or None replacement fuel falls back to the current fuel.
+            If Constants.NoneOrMissing(CInt(mImprovementNewFuel)) Then
+                Return mFuel
+            Else
+                Return mImprovementNewFuel
+            End If
+        End Get
+        Set(value As EnergyUtil.FuelType)
+            mImprovementNewFuel = value
+        End Set
+    End Property
+    Property HasOSAandTightDampers As Boolean = False
+    Property IsSmallestSizeAvailable As Boolean = False
+
+
+    Public Output As New Heater_out
+
     Public ReadOnly Property Name As String
         Get
-            ' A missing library entry gives "[Missing]" rather than an error.
-            Dim DHWequip As DHWEquipment = EnergyUtil.EnergyLibrary.GetEnergyLibraryObject(Of DHWEquipment)(EquipType)
-            If DHWequip IsNot Nothing Then
-                Return DHWequip.Name
+            Dim Equipment = LibraryInfo
+            If Equipment IsNot Nothing Then
+                Return Equipment.Name
             Else
+                ' Shown when the equipment ID has no library entry.
                 Return "[Missing]"
             End If
         End Get
     End Property
-    Public ReadOnly Property NeedsCombustionTest() As Boolean
+    Public ReadOnly Property NeedsOSAandTightDampers As Boolean
         Get
-            ' A missing library entry means no combustion test is needed.
-            Dim DHWequip As DHWEquipment = EnergyUtil.EnergyLibrary.GetEnergyLibraryObject(Of DHWEquipment)(EquipType)
-            If DHWequip IsNot Nothing Then
-                Return DHWequip.NeedsCombustionTest
+            Dim equipment = Me.LibraryInfo
+            If equipment IsNot Nothing Then
+                Return equipment.OSAandTightDampersRequired
             Else
                 Return False
             End If
         End Get
     End Property
 
-    Public ReadOnly Property IsComboSpaceDHW() As Boolean
+    Public ReadOnly Property LibraryInfo As AkWarmEnergyLibraryEntities.SpaceHeatingEquipment
         Get
-            Dim DHWequip As DHWEquipment = EnergyUtil.EnergyLibrary.GetEnergyLibraryObject(Of DHWEquipment)(EquipType)
-            If DHWequip IsNot Nothing AndAlso DHWequip.IsComboSpaceDHW() Then
-                Return True
-            Else
-                Return False
-            End If
+            Dim result = EnergyUtil.EnergyLibrary.GetEnergyLibraryObject(Of AkWarmEnergyLibraryEntities.SpaceHeatingEquipment)(CInt(Equip))
+            Return If(result IsNot Nothing, result, Nothing)
         End Get
     End Property
 
-    Public Output As New DHWheater_out
-
-    ''' <summary>
-    ''' Validate Water Heater Information
-    ''' </summary>
-    ''' <remarks></remarks>
-    <DataAttributes.CheckDataAttribute()> _
-    Public Sub ValidateDataDHW(ByVal msgs As DataAttributes.MessageList)
-        ' Fuel None exempts the heater from needing an equipment type.
-        If Fuel <> EnergyUtil.FuelType.None And EquipType = -99 Then
-            msgs.AddMessage("EquipType", "Please Select the Type of Hot Water Heater.", True, DataAttributes.ValidationMessage.SeverityLevel.Error)
-        End If
-        ' Electric units are exempt from the 0.999 cap, so they can enter a factor above 1.
-        If Fuel <> EnergyUtil.FuelType.Electric And EnergyFactor > 0.999F Then
-            msgs.AddMessage("EnergyFactor", "Please enter an Energy Factor less than 0.999 or enter 0 if no Certified Energy Factor is available.", True, DataAttributes.ValidationMessage.SeverityLevel.Error)
-        End If
-        ' Overriding the combo default requires a written justification.
-        If IsComboSpaceDHW And EnergyFactor <> 0 And EnergyFactorJustification = "" Then
-            ' Energy factor is set for Combo Space DHW system that is not using the default value 
-            msgs.AddMessage("EnergyFactorJustification", "Please describe why you have overridden the default Energy Factor for combo systems (Heating System AFUE - 5%).", True, DataAttributes.ValidationMessage.SeverityLevel.Error)
-        End If
-    End Sub
-    ''' <summary>
-    ''' Find the  efficiency for a specific water heater ID or conditions
-    ''' </summary>
-    ''' <param name="HeatingSystemAFUE"></param>
-    ''' <remarks></remarks>
-    Public Sub Calculate(ByVal HeatingSystemAFUE As Single)
-        ' With a manual efficiency nothing in Output is refreshed, including HasTank, TankR and
-        ' HPType; the values from the last run stand.
-        If EfficManuallySet = True Then
-            ' Don't recalculate this efficiency.
-        Else
-            ' Get the default EF from the energy library
-            Dim EquipDefault As DHWEquipment = EnergyUtil.EnergyLibrary.GetEnergyLibraryObject(Of DHWEquipment)(EquipType)
-            With Output
-                ' A missing library entry leaves -99 markers and HasTank False, so no storage loss
-                ' is modelled for it.
-                If EquipDefault Is Nothing Then
-                    .EFDefault = -99
-                    .HasTank = False
-                    .HPType = Heater_out.HeatPumpType.Missing
-                    .RecoveryEffic = -99
-                    .TankR = -99
+    <CheckData()>
+    Public Sub ValidateData(msgs As MessageList)
+        ' A fuel of None skips every check.
+        If Me.Fuel <> EnergyUtil.FuelType.None Then
+            ' Both -99 and -9 count as no equipment selected.
+            If Me.Equip = -99 Or Me.Equip = -9 Then
+                msgs.AddMessage("Equip", "Please select the type of Space Heating System.", True)
+            Else
+                'a specific equipment is selected
+                Dim equipment = Me.LibraryInfo
+                If equipment Is Nothing Then
+                    msgs.AddMessage("Equip", "Please select a valid Space Heating System.", True)
+                ElseIf equipment.Active = False Then
+                    msgs.AddMessage("Equip", "Please select a valid Space Heating System. The selected equipment <" & equipment.Name & "> is no longer supported.", True)
                 Else
-                    Output.HasTank = EquipDefault.HasTank
-                    Output.HPType = CType(EquipDefault.HeatPump, Heater_out.HeatPumpType)
-                    ' A null library TankR becomes -99.
-                    Output.TankR = CSng(EnergyUtil.ChgNull(EquipDefault.TankR, -99S))
-                    ' The combo default only applies to newer library versions; older ones use the
-                    ' library Energy Factor directly.
-                    If IsComboSpaceDHW AndAlso EnergyUtil.EnergyLibraryVersion() > New Date(2018, 1, 1) Then
-                        ' Set the following:
-                        '      EF_DHW = EF_Space - 0.05
-                        '
-                        .EFDefault = HeatingSystemAFUE - 0.05F
-                        ' The combo default is AFUE minus 0.05, and the library recovery loss is
-                        ' scaled by the ratio of loss fractions. RecoveryEffic stays in percent,
-                        ' like the other branch, because CalcEnergyUse divides it by 100. Example:
-                        ' AFUE 0.85 gives EFDefault 0.80 (loss 0.20); library EF 0.75 (loss 0.25)
-                        ' gives ratio 0.8; library RE 80 becomes (1 - 0.8*0.2)*100 = 84.
-                        Dim EF_decimal As Single = 1.0F - Output.EFDefault
-                        Dim HeatingSys_efficiency As Single? = 1 - EquipDefault.EnergyFactor
-                        Dim EFSpace As Single? = EF_decimal / HeatingSys_efficiency
-
-                        .RecoveryEffic = ((1 - EFSpace * (1 - (EquipDefault.RecoveryEffic / 100))) * 100)
-
-                    Else
-                        .EFDefault = EquipDefault.EnergyFactor
-                        ' Stored as a percent; CalcEnergyUse converts it to a fraction.
-                        .RecoveryEffic = EquipDefault.RecoveryEffic
+                    ' Rating checks apply only to heat pump types above 1, and only for library
+                    ' versions newer than the cutoff.
+                    If equipment.HeatPump > 1 AndAlso EnergyUtil.EnergyLibraryVersion > #7/1/2026# Then
+                        ' Validation also clears the rating field that the chosen rating type does
+                        ' not use, so only the matching value remains.
+                        Select Case Me.HeatPumpRatingType
+                            Case HeatPumpRating.COP_32F_EWT, HeatPumpRating.COP_5F_OAT
+                                'heat pump using the new COP ratings
+                                If Me.HeatPumpRatedHSPF IsNot Nothing Then
+                                    Me.HeatPumpRatedHSPF = Nothing
+                                End If
+                                If Me.HeatPumpRatedCOP Is Nothing Then
+                                    msgs.AddMessage("HeatPumpRatedCOP", "Please enter the Heat Pump rated efficiency.", True)
+                                End If
+                            Case HeatPumpRating.HSPF2_RegionV, HeatPumpRating.HSPF2_RegionIV, HeatPumpRating.HSPF
+                                'heat pump not using the new COP ratings
+                                If Me.HeatPumpRatedCOP IsNot Nothing Then
+                                    Me.HeatPumpRatedCOP = Nothing
+                                End If
+                                If Me.HeatPumpRatedHSPF Is Nothing Then
+                                    msgs.AddMessage("HeatPumpRatedHSPF", "Please enter the Heat Pump rated efficiency.", True)
+                                End If
+                            ' Every rating type is listed above, so this branch runs only when no
+                            ' type is chosen.
+                            Case Else
+                                If Me.HeatPumpRatingType Is Nothing Then
+                                    msgs.AddMessage("HeatPumpRatingType", "Please enter the Heat Pump rated efficiency.", True)
+                                End If
+                        End Select
                     End If
                 End If
-            End With
-        End If
-    End Sub
-
-    ''' <summary>
-    ''' Calculate the current energy usage
-    ''' </summary>
-    ''' <param name="Occupants"></param>
-    ''' <param name="HouseType"></param>
-    ''' <param name="NumBedrooms"></param>
-    ''' <param name="IECCassumptions"></param>
-    ''' <param name="FuelUse"></param>
-    ''' <param name="IntGain"></param>
-    ''' <param name="CombinedLoad"></param>
-    ''' <remarks></remarks>
-    Public Sub CalcEnergyUse(ByVal Occupants As Single, ByVal HouseType As HomeInputs.HomeType, ByVal NumBedrooms As Integer, ByVal IECCassumptions As Boolean, ByRef FuelUse As Single, ByRef IntGain As Single, ByRef CombinedLoad As Single, ByVal RenewablesProduction As MonthArray, ByRef CalculationWarnings As String)
-        Dim FactorF, BTUperDayPerPerson As Single
-        Dim ResultEF As Single
-        Dim ResultRE As Single
-        Dim StorageLoss As Single
-        Dim PipeLoss As Single
-        Dim StorVol As Single
-        Dim StorR As Single
-        Dim LoadCalc As Single
-        Dim DHWsetpoint As Single
-        Dim TankTemp As Single
-
-        FuelUse = 0
-        IntGain = 0
-
-        ' If we have no water heat no heat will we lost.
-        If Fuel = EnergyUtil.FuelType.None Then Exit Sub
-
-        BTUperDayPerPerson = 15.2
-        ' Older library versions use 20 instead of 15.2, so the library version changes results
-        ' for the same inputs.
-        If EnergyUtil.EnergyLibraryVersion() < New Date(2015, 3, 17) Then BTUperDayPerPerson = 20
-
-        ' An Energy Factor of 0 or less means "use the library default"; validation asks for 0
-        ' when no certified value exists.
-        If EnergyFactor > 0 Then
-            ResultEF = EnergyFactor
-            ' FactorF compares the entered loss fraction with the default one and scales the
-            ' default recovery loss to match. Example: EF 0.62, default 0.58, RecoveryEffic 76
-            ' gives FactorF 0.38/0.42 = 0.905 and RE = 1 - 0.905*0.24 = 0.783.
-            FactorF = (1 - EnergyFactor) / (1 - Output.EFDefault)
-            If EnergyUtil.EnergyLibraryVersion() > New Date(2016, 1, 1) Then
-                ' in the 2016 version, I have adjusted the RecoveryEfficiency to match the new formula used for calculating EF_DHW
-                ResultRE = (1 - FactorF * (1 - (Output.RecoveryEffic / 100)))
-            Else
-                ResultRE = Output.RecoveryEffic / 100
             End If
-        Else
-            ResultEF = Output.EFDefault
-            ResultRE = Output.RecoveryEffic / 100
-        End If
-
-        If HouseType <> HomeInputs.HomeType.Multi_Family_Whole_Building Then
-            ' Making sure recovery effic is more than energy factor
-            If ResultRE < ResultEF + 0.01F Then ResultRE = ResultEF + 0.01F
-            ' Calculating load
-            LoadCalc = 1710.4266F
-            ' Compensating for Recovery efficiency is more than energy factor
-            FuelUse = LoadCalc / ResultEF
-            If Output.HasTank = True Then
-                ' Fixed 30 volume units, with R 0.68 added to the library tank R. Example: TankR
-                ' 10 gives StorR 10.68 and a storage loss of 30/10.68*60 = 168.5.
-                StorVol = 30
-                StorR = 0.68F + Output.TankR
-                StorageLoss = (StorVol / StorR) * 60
-            Else
-                StorageLoss = 0
-            End If
-            PipeLoss = (FuelUse * ResultRE) - LoadCalc - StorageLoss
-            ' A negative pipe loss means the rated fuel input cannot cover the load plus the
-            ' assumed standby loss. The deficit comes out of storage loss, and volume and R are
-            ' both scaled by the square root of the ratio, so that Vol/R shrinks by exactly that
-            ' ratio (Vol*a / (R/a) = Vol/R * a^2). Example: storage 168.5, pipe -40 gives 128.5,
-            ' ratio 0.763, a 0.873.
-            If PipeLoss < 0 Then
-                Dim PipeLoad As Single = StorageLoss
-                StorageLoss = PipeLoad + PipeLoss
-                Dim AdjFactor As Single = Sqrt(StorageLoss / PipeLoad)
-                StorVol = StorVol * AdjFactor
-                StorR = StorR / AdjFactor
-                PipeLoss = 0
-            End If
-
-            If IECCassumptions Then
-                DHWsetpoint = 120
-            Else
-                DHWsetpoint = 135
-            End If
-
-            If IECCassumptions Then
-                ' Gallons per day spread over 24 hours, times 8.33 lb per gallon, times the rise
-                ' from 45 deg F, gives Btu/hr. Example: 3 bedrooms at 120 deg F gives
-                ' 60/24*8.33*75 = 1561.9 Btu/hr.
-                LoadCalc = CSng(30.0 + (10.0 * NumBedrooms)) / 24 * 8.33F * (DHWsetpoint - 45)
-            Else
-                ' BTUperDayPerPerson is used here as a daily volume per occupant. Example: 3
-                ' occupants, 15.2, 135 deg F gives 45.6/24*8.33*90 = 1424.4 Btu/hr.
-                LoadCalc = BTUperDayPerPerson * Occupants / 24 * 8.33F * (DHWsetpoint - 45)
-            End If
-
-            ' Tank heat loss.
-            If Output.HasTank Then
-                Select Case Location
-                    Case DHWheater.DHWlocation.Conditioned
-                        TankTemp = 71
-                    Case DHWheater.DHWlocation.Semi_Conditioned
-                        TankTemp = 57
-                    Case DHWheater.DHWlocation.Unconditioned
-                        TankTemp = 40
-                End Select
-                ' Adjust tank heat loss for blankets, etc.
-                If Blanket Then
-                    ' The blanket is taken to cover 90% of the tank and add R-6 there; the
-                    ' remaining 10% keeps the bare tank R.
-                    StorageLoss = ((StorVol * 0.9F / (StorR + 6)) + (StorVol * (1 - 0.9F) / StorR)) * (DHWsetpoint - TankTemp)
-                Else
-                    StorageLoss = StorVol / StorR * (DHWsetpoint - TankTemp)
+            If Me.IsModulating Then
+                'has output range
+                If Me.OutputRating IsNot Nothing AndAlso Me.MinOutput Is Nothing Then
+                    msgs.AddMessage("MinOutput", "Minimum output rating is required for modulating heating systems.", True)
                 End If
-
-            Else
-                StorageLoss = 0
             End If
-
-            CombinedLoad = LoadCalc + StorageLoss + PipeLoss
-            ' Divides by recovery efficiency, not Energy Factor, because standby and pipe losses
-            ' are already explicit in CombinedLoad. The renewable offset is applied to the load
-            ' before the division.
-            FuelUse = LoadWithRenewablesOffset(CombinedLoad, RenewablesProduction, CalculationWarnings) / ResultRE
-
-            If Fuel = EnergyUtil.FuelType.Electric Then
-                IntGain = StorageLoss + PipeLoss
-                ' For electric units all standby and pipe losses count as indoor gain. A recovery
-                ' efficiency of 1 or more adds no conversion loss.
-                If ResultRE < 1 Then
-                    IntGain = IntGain + ((1 - ResultRE) * (CombinedLoad / ResultRE))
-                End If
-            Else
-                ' Waste heat is proportional to pipe loss AND direct waste power.
-                ' Note the total of more or less waste will be FuelUse*(1-RE) and this doesn't account for pipe length.
-                ' Recovery efficiency should be the independent variable.
-                IntGain = StorageLoss + PipeLoss * 0.2F
+            ' If either value is Nothing the comparison yields Nothing, which If treats as False,
+            ' so no message is added.
+            If Me.MinOutput > Me.OutputRating Then
+                msgs.AddMessage("MinOutput", "Minimum output rating must not be greater than the maximum output rating.", True)
             End If
-        Else
-            ' this is for huge buildings
-            LoadCalc = BTUperDayPerPerson * Occupants / 24 * 8.33F * 90
-            ' Compensating for Recovery efficiency is more than energy factor
-            PipeLoss = ((ResultRE * LoadCalc) / ResultEF) - LoadCalc
-            CombinedLoad = LoadCalc + PipeLoss
-            FuelUse = LoadWithRenewablesOffset(CombinedLoad, RenewablesProduction, CalculationWarnings) / ResultRE
-
-            ' The gain method depends on the library version or on any renewable production.
-            ' Switching libraries changes results for unchanged inputs.
-            If EnergyUtil.EnergyLibraryVersion() > New Date(2016, 1, 1) OrElse RenewablesProduction.Total <> 0 Then
-                If Fuel = EnergyUtil.FuelType.Electric Then
-                    IntGain = PipeLoss
-                    If ResultRE < 1 Then
-                        IntGain = IntGain + ((1 - ResultRE) * (CombinedLoad / ResultRE))
+            Select Case Me.Fuel
+                Case EnergyUtil.FuelType.Electric
+                    ' Electric systems carry no AFUE or combustion efficiency, so any entered
+                    ' value is zeroed.
+                    If Me.AFUE > 0 Then Me.AFUE = 0
+                    If Me.CombustEffic > 0 Then Me.CombustEffic = 0
+                Case Else
+                    If Me.AFUE > 99.9 Then
+                        msgs.AddMessage("AFUE", "Please enter an AFUE of 99.9% or less, or enter 0 if no Certified AFUE is available.", True)
                     End If
-                ElseIf Output.HasTank Then
-                    IntGain = 0.6F * PipeLoss
-                Else
-                    IntGain = 0.2F * PipeLoss
-                End If
-            Else
-                If Fuel = EnergyUtil.FuelType.Electric Then
-                    IntGain = LoadCalc / ResultEF - LoadCalc
-                Else
-                    IntGain = 0.5F * (LoadCalc / ResultEF - LoadCalc)
-                End If
-            End If
-        End If
-
-        ' The Math of this is obscure. We have to account for any heat that returns to the
-        ' conditioned space and what portion doesn't return. Many people assume because the
-        ' efficiency is high then the physics are somehow caused by the efficiency,
-        ' recovery efficiency, etc.. That is not the case. The three selectors that change
-        ' the math here account for how the space conditions, heating system type etc., cause
-        ' the math to change.
-
-        Select Case Location
-            Case DHWheater.DHWlocation.Conditioned
-                ' Location scaling: conditioned keeps all of the gain, semi-conditioned keeps 65%,
-                ' and unconditioned drops everything before the 3% term below.
-                IntGain = IntGain * 1.0F
-            Case DHWheater.DHWlocation.Semi_Conditioned
-                IntGain = IntGain * 0.65F
-            Case DHWheater.DHWlocation.Unconditioned
-                IntGain = IntGain * 0.0F
-        End Select
-
-        ' This is added after the location scaling, so even an unconditioned heater contributes 3%
-        ' of the delivered load. LoadCalc here is the occupancy or bedroom load, not the
-        ' calibration value.
-        IntGain += LoadCalc * 0.03F
-
-    End Sub
-    ''' <summary>
-    ''' Apply renewables offset and return the average post-offset load in Btu/hr used to run system.
-    ''' </summary>
-    ''' <param name="AverageLoad">Btu/hr average uninsulated load the water heater is subject to</param>
-    ''' <param name="RenewableProduction"></param>
-    ''' <param name="CalculationWarnings"></param>
-    ''' <returns>Post offset averaged load in Btu/hr</returns>
-    ''' <remarks></remarks>
-    Private Function LoadWithRenewablesOffset(ByVal AverageLoad As Single, ByVal RenewableProduction As MonthArray, ByRef CalculationWarnings As String) As Single
-        Dim TotalOffsetLoad As Double = 0
-        Dim OffsetLoad As Double
-
-        For Month As Short = 1 To 12
-            ' Each month's offset is capped at the average load. Any excess is only reported in
-            ' the warnings and is never carried to other months.
-            If RenewableProduction.Item(Month) <= AverageLoad Then
-                OffsetLoad = RenewableProduction.Item(Month)
-            Else
-                OffsetLoad = AverageLoad
-                CalculationWarnings += String.Format("Ignoring {0:N0} Btu/hr excess renewable DHW heat for {1}. ", _
-                                          RenewableProduction.Item(Month) - OffsetLoad, MonthArray.MonthAbbrev(Month))
-            End If
-            ' Remaining load is weighted by the hours in each month and divided by
-            ' HoursInMonth(0). Example: load 2000 with 500 produced every month leaves 1500 when
-            ' HoursInMonth(0) is the sum of the months.
-            TotalOffsetLoad += (AverageLoad - OffsetLoad) * MonthArray.HoursInMonth(Month)
-        Next
-        Return CSng(TotalOffsetLoad / MonthArray.HoursInMonth(0))
-    End Function
-    ''' <summary>
-    ''' Return a list of LevelInfo object with all upgrade levels for the specified heater
-    ''' </summary>
-    ''' <param name="cityCostLevel">number representing the distance of labor costs from base city</param>
-    ''' <returns></returns>
-    ''' <remarks></remarks>
-    Public Function GetLevels(ByVal cityCostLevel As Integer) As List(Of EfficiencyLevelInfo) Implements IHasLibraryImprovementCosts.GetLevels
-        Dim levels As New List(Of EfficiencyLevelInfo)
-        ' Only one level is returned: the replacement package picked by ImprovementNew.ImproveID.
-        ' LowCost and HighCost must have values.
-        Dim dhwPackage As DHWReplacement = EnergyUtil.EnergyLibrary.GetEnergyLibraryObject(Of DHWReplacement)(ImprovementNew.ImproveID).Clone()
-        Dim levelInfo As New EfficiencyLevelInfo
-        levelInfo.ID = dhwPackage.ID
-        levelInfo.DIYadjustment = CSng(EnergyUtil.ChgNull(dhwPackage.DIYAdjustment, 0.0))
-        levelInfo.LevelDescription = dhwPackage.Name
-        With dhwPackage
-            ' Cost is interpolated between the low and high library costs using the city cost
-            ' level. The low cost serves as the sort key.
-            levelInfo.InitialCost = EnergyUtil.InterpolatedCost(.LowCost.Value, .HighCost.Value, cityCostLevel)
-            levelInfo.EfficiencySortKey = dhwPackage.LowCost.Value
-        End With
-        levels.Add(levelInfo)
-        Return levels
-    End Function
-    ''' <summary>
-    ''' Report a resonable decsription of the DHW heater
-    ''' </summary>
-    ''' <returns></returns>
-    ''' <remarks></remarks>
-    Public Function Description() As String
-
-        Dim s As String = ""
-
-        s = "Fuel Type: " & DataAttributes.Utilities.GetEnumDescription(Fuel) & vbCrLf
-        s += "Location: " & DataAttributes.Utilities.GetEnumDescription(Location) & vbCrLf
-
-        ' A user Energy Factor above 0 is shown; otherwise the library default is labelled as
-        ' assumed.
-        If EnergyFactor > 0 Then
-            s += "Energy Factor: " & Format(EnergyFactor, "0.000") & vbCrLf
-        Else
-            s += "Assumed Energy Factor: " & Format(Output.EFDefault, "0.000") & vbCrLf
-        End If
-
-        If Output.HasTank Then
-            s += "Tank R-Value: " & Format(Output.TankR, "0.0") & vbCrLf
-        End If
-
-        Return s
-
-    End Function
-
-
-End Class
-''' <summary>
-''' a List of Dghwaterheaters.
-''' </summary>
-''' <remarks></remarks>
-<Serializable()> _
-Public Class DHWheaterList
-    Inherits List(Of DHWheater)
-
-    Public Sub New(ByVal AddDefaultDHWHeaters As Boolean)
-        If AddDefaultDHWHeaters Then CreateDefaultDHWHeaters()
-    End Sub
-    Public Sub New()
-    End Sub
-    Public Sub CreateDefaultDHWHeaters()
-        ' Create a default hotwater heater if none exist
-        If Me.Count = 0 Then Me.Add(New DHWheater)
-    End Sub
-End Class
-''' <summary>
-''' Score Output data in the DHW object based heater features
-''' </summary>
-''' <remarks></remarks>
-<Serializable()> _
-Public Class DHWheater_out
-    Inherits SmartObject
-    Public Sub New()
-    End Sub
-    ''' <summary>
-    ''' Energy Factor is the ratio of energy delivered by the water heater to the heater divided by the energy required to operate it. 
-    ''' </summary>
-    ''' <remarks></remarks>
-    Public EFDefault As Single = 0
-    ''' <summary>
-    ''' Recovery efficiency is a measure of how efficiently the system transfers heat to the water. It takes no account of storage losses.
-    ''' For example 95% Recovery efficiency means the heater delivers 95 Btu to the water for every 100 Btu consumed.
-    ''' </summary>
-    ''' <remarks></remarks>
-    Public RecoveryEffic As Single = 0
-    ''' <summary>
-    ''' Whether the water heater has a storage tank
-    ''' </summary>
-    ''' <remarks></remarks>
-    Public HasTank As Boolean = True
-    ''' <summary>
-    ''' The heat resistance of the water heater tank
-    ''' </summary>
-    ''' <remarks></remarks>
-    Public TankR As Single = 0
-    ''' <summary>
-    ''' The Hot water heater is it a Heat Pump Water Heater if so what type.
-    ''' </summary>
-    ''' <remarks></remarks>
-    Public HPType As Heater_out.HeatPumpType = Heater_out.HeatPumpType.Missing
-End Class
-
-    <Serializable()>
-    Public Class AkWarmLoadImprovement
-        Implements IImprovement
-
-        Public Enum ElectricalRetrofitCategory
-            PowerRetrofit
-            ControlsRetrofit
-            CombinedRetrofit
-        End Enum
-
-        Private _ParentLoad As AkWarmLoad
-        Private _ImprovementCategory As ElectricalRetrofitCategory
-        Private _Applied As Boolean = False
-
-        Public Sub New(ByVal ParentLoad As AkWarmLoad, ByVal ImprovementCategory As ElectricalRetrofitCategory)
-            _ParentLoad = ParentLoad
-            _ImprovementCategory = ImprovementCategory
-        End Sub
-
-        Public Function Available() As Boolean Implements IImprovement.Available
-            ' When retrofits are linked only the combined item is offered. The separate items
-            ' appear only when unlinked and different from existing. Combined needs at least one
-            ' part to differ.
-            Select Case _ImprovementCategory
-                Case ElectricalRetrofitCategory.PowerRetrofit
-                    Available = Not _ParentLoad.PowerRetrofitSameAsExisting And Not _ParentLoad.RetrofitsAreLinked
-                Case ElectricalRetrofitCategory.ControlsRetrofit
-                    Available = Not _ParentLoad.ControlsRetrofitSameAsExisting And Not _ParentLoad.RetrofitsAreLinked
-                Case ElectricalRetrofitCategory.CombinedRetrofit
-                    Available = _ParentLoad.RetrofitsAreLinked And (Not _ParentLoad.PowerRetrofitSameAsExisting Or Not _ParentLoad.ControlsRetrofitSameAsExisting)
+                    If Me.CombustEffic > 99.9 Then
+                        msgs.AddMessage("CombustEffic", "Please enter a Combustion Efficiency of 99.9% or less, or enter 0 if a Combustion Efficiency test was not done.", True)
+                    End If
+                    ' Heat pump ratings are cleared for every fuel other than electric.
+                    If Me.HeatPumpRatedHSPF IsNot Nothing Then
+                        Me.HeatPumpRatedHSPF = Nothing
+                    End If
+                    If Me.HeatPumpRatedCOP IsNot Nothing Then
+                        Me.HeatPumpRatedCOP = Nothing
+                    End If
+                    Select Case Me.Fuel
+                        Case EnergyUtil.FuelType.Birch, EnergyUtil.FuelType.Spruce, EnergyUtil.FuelType.Coal,
+                             EnergyUtil.FuelType.Wood_Pellets
+                            ' Zero means no value was entered, so only nonzero values below the
+                            ' minimum are flagged.
+                            If (Me.AFUE <> 0) And (Me.AFUE < 5) Then
+                                msgs.AddMessage("AFUE", "Please enter an AFUE of 5% or greater or enter 0 if no Certified AFUE is available.", True)
+                            End If
+                            If (Me.CombustEffic <> 0) And (Me.CombustEffic < 5) Then
+                                msgs.AddMessage("CombustEffic", "Please enter a Combustion Efficiency of 5% or greater or enter 0 if a Combustion Efficiency test was not done.", True)
+                            End If
+                        Case Else
+                            If (Me.AFUE <> 0) And (Me.AFUE < 25) Then
+                                msgs.AddMessage("AFUE", "Please enter an AFUE of 25% or greater or enter 0 if no Certified AFUE is available.", True)
+                            End If
+                            If (Me.CombustEffic <> 0) And (Me.CombustEffic < 25) Then
+                                msgs.AddMessage("CombustEffic", "Please enter a Combustion Efficiency of 25% or greater or enter 0 if a Combustion Efficiency test was not done.", True)
+                            End If
+                    End Select
             End Select
-        End Function
-
-        Public Property Applied() As Boolean Implements IImprovement.Applied
-            Get
-                Return _Applied
-            End Get
-            Set(ByVal value As Boolean)
-                _Applied = value
-            End Set
-        End Property
-
-        Public Function Description() As String Implements IImprovement.Description
-            Description = ""
-
-            If _ImprovementCategory = ElectricalRetrofitCategory.PowerRetrofit Or _ImprovementCategory = ElectricalRetrofitCategory.CombinedRetrofit Then
-                Description = "Replace with "
-                If _ParentLoad.RetrofitLoad.NumberOfUnits > 1 Then
-                    Description = Description & _ParentLoad.RetrofitLoad.NumberOfUnits & " "
-                End If
-                Description = Description & _ParentLoad.RetrofitLoad.EquipmentType
+            If Me.ImproveType = HtrImproveType.New_System And Me.ImprovementNew.ImproveID = -99 Then
+                msgs.AddMessage("ImprovementNew.ImproveID", "Please select a New Heating System to Evaluate, or select the 'None' option for 'Improvement Type to Evaluate'.", True)
             End If
-
-            If _ImprovementCategory = ElectricalRetrofitCategory.ControlsRetrofit Or _ImprovementCategory = ElectricalRetrofitCategory.CombinedRetrofit Then
-                Dim ExistingControls As List(Of LoadControlSavings) = _ParentLoad.ExistingLoad.LoadControls
-                Dim RemoveControls As String = ""
-                Dim AddControls As String = ""
-                Dim ImproveControls As String = ""
-
-                For Each RetrofitControl As LoadControlSavings In _ParentLoad.RetrofitLoad.LoadControls
-                    Dim ControlType = RetrofitControl.ControlType
-                    Dim FoundControl As LoadControlSavings = ExistingControls.Find(Function(x As LoadControlSavings) x.ControlType = ControlType)
-
-                    'does the extant load contain this control type
-                    'if not, will we be adding one
-                    'does the existing control differ from the proposed control?
-                    'is it being removed or changed?
-
-                    If Not FoundControl.IsIdenticalTo(RetrofitControl) Then
-                        If FoundControl.ControlIsUsed AndAlso Not RetrofitControl.ControlIsUsed Then
-
-                            ' Every name is added with a leading ", " that Substring(2) strips
-                            ' when the text is built.
-                            RemoveControls = RemoveControls & ", " & ControlType
-                        ElseIf RetrofitControl.ControlIsUsed AndAlso Not FoundControl.ControlIsUsed Then
-
-                            AddControls = AddControls & ", " & ControlType
-                        Else
-                            ImproveControls = ImproveControls & ", " & ControlType
-                        End If
+            If Me.ImproveType = HtrImproveType.Uprade_Existing Then
+                Dim found = False
+                For Each item In PossibleHeaterUpradeDevices()
+                    ' An ImproveID other than 0 counts as a selected upgrade.
+                    If UpgradeDeviceFromType(item.UpgradeType).ImprovementInfo.ImproveID <> 0 Then
+                        found = True
                     End If
                 Next
-
-                Dim ControlsDescription As String = ""
-                If RemoveControls <> "" Then
-                    ControlsDescription = ControlsDescription & "Remove " & RemoveControls.Substring(2)
-                End If
-                If AddControls <> "" Then
-                    If ControlsDescription <> "" Then ControlsDescription = ControlsDescription & " and "
-                    ControlsDescription = ControlsDescription & "Add new " & AddControls.Substring(2)
-                End If
-                If ImproveControls <> "" Then
-                    If ControlsDescription <> "" Then ControlsDescription = ControlsDescription & " and "
-                    ControlsDescription = ControlsDescription & "Improve " & ImproveControls.Substring(2)
-                End If
-                ' All retrofit controls match the existing ones, so generic text is used.
-                If ControlsDescription = "" Then
-                    ControlsDescription = "Controls retrofit"
-                End If
-
-                If _ImprovementCategory = ElectricalRetrofitCategory.ControlsRetrofit Then
-                    Description = ControlsDescription
-                ElseIf _ImprovementCategory = ElectricalRetrofitCategory.CombinedRetrofit Then
-                    Description = Description & " and " & ControlsDescription
+                If Not found Then
+                    msgs.AddMessage("ImproveType", "Please select at least one Heater Upgrade to Evaluate, or select the 'None' option for 'Improvement Type to Evaluate'.", True)
                 End If
             End If
-        End Function
+        End If
+    End Sub
 
-        Public Function Category() As ImprovementItemResults.ImproveCategory Implements IImprovement.Category
-            ' The category follows the type of the existing load; anything other than lighting or
-            ' refrigeration counts as other electrical.
-            If TypeOf _ParentLoad.ExistingLoad Is LightingLoad Then
-                Category = ImprovementItemResults.ImproveCategory.Lighting
-            ElseIf TypeOf _ParentLoad.ExistingLoad Is RefrigerationLoad Then
-                Category = ImprovementItemResults.ImproveCategory.Refrigeration
+    ''' <summary>
+    ''' Holds -99 until CalcPlantEfficiency or SetEfficiencyPlant assigns a value.
+    ''' </summary>
+    Private mEfficiencyPlant As Single = -99
+    Public ReadOnly Property EfficiencyPlant As Single
+        Get
+            ' High-temperature hydronic systems get limited efficiencies. An electric value above
+            ' 1.0 is cut by 10% (COP 3.0 becomes 2.7), gas and LP are capped at 0.87, and other
+            ' fuels at 0.91. The -99 sentinel passes through unchanged.
+            If Me.Distribution.DistribType = HtrDistribution.DistributionType.Hydronic And Me.Distribution.DistribTemperature = HtrDistribution.DistributionTemperature.High_Temp Then
+                Select Case Fuel
+                    Case EnergyUtil.FuelType.Electric
+                        If mEfficiencyPlant > 1.0 Then
+                            Return CSng(mEfficiencyPlant * 0.9) 'fraction of electricity generated to improve Plant effic.
+                        Else
+                            Return mEfficiencyPlant
+                        End If
+                    Case EnergyUtil.FuelType.Natural_Gas, EnergyUtil.FuelType.Propane
+                        Return CSng(Math.Min(mEfficiencyPlant, 0.87))
+                    Case Else
+                        Return CSng(Math.Min(mEfficiencyPlant, 0.91))
+                End Select
             Else
-                Category = ImprovementItemResults.ImproveCategory.Other_Electrical
+                Return mEfficiencyPlant
             End If
-        End Function
+        End Get
+    End Property
+    Public Sub SetEfficiencyPlant(ByVal effic As Single)
+        mEfficiencyPlant = effic
+    End Sub
+    Private mAuxPowerPct As Single = -99
+    Public ReadOnly Property AuxPowerPct As Single
+        Get
+            Return mAuxPowerPct
+        End Get
+    End Property
+    Public Sub SetAuxPowerPct(ByVal pct As Single)
+        mAuxPowerPct = pct
+    End Sub
 
-        Public Function SubCategory() As String Implements IImprovement.SubCategory
-            If _ImprovementCategory = ElectricalRetrofitCategory.ControlsRetrofit Then
-                SubCategory = "Controls Retrofit"
-            ElseIf _ImprovementCategory = ElectricalRetrofitCategory.PowerRetrofit Then
-                SubCategory = "Power Retrofit"
-            ElseIf _ImprovementCategory = ElectricalRetrofitCategory.CombinedRetrofit Then
-                SubCategory = "Combined Retrofit"
-            Else
-                SubCategory = ""
+    Public Sub Calculate()
+        ' Without a fuel or equipment, every output is set to the -99 sentinel and nothing is
+        ' calculated.
+        If Me.Fuel = EnergyUtil.FuelType.None Or Me.Equip = -99 OrElse Me.LibraryInfo Is Nothing Then
+            With Me.Output
+                .AFUEdefault = -99
+                .AuxPowerPct = -99
+                .HPType = Heater_out.HeatPumpType.Missing
+                .EfficiencyDistribution = -99
+                .EfficiencyPlant = -99
+                .EfficiencyTotal = -99
+            End With
+            Exit Sub
+        End If
+        ' With a manually set efficiency, the stored plant efficiency, aux power, AFUEdefault and
+        ' HPType keep their earlier values.
+        If Not Me.EfficManuallySet Then
+            'get steady state efficiency
+            CalcPlantEfficiency()
+        End If
+        'Get distribution efficiency
+        Me.Distribution.Calculate()
+        'Transfer results to output. 
+        TransferToOutput()
+    End Sub
+
+    Private Sub CalcPlantEfficiency()
+        'Get Specific Equipment Information from the Energy Library
+        Dim EnergyLibrary = EnergyUtil.EnergyLibrary
+        Dim Weather As New Weather(EnergyUtil.Location.CityID)
+        ' This local shadows the Equip property; the library entry is looked up by that property's
+        ' ID.
+        Dim Equip = EnergyLibrary.GetEnergyLibraryObject(Of AkWarmEnergyLibraryEntities.SpaceHeatingEquipment)(CInt(Me.Equip))
+
+        Dim effic, SteadyAdjust As Single
+
+        'Determine SteadyAdjust
+        SteadyAdjust = CSng(Equip.SteadyAdjust / 100)
+
+        'Get SteadyEfficiency
+        If Me.CombustEffic > 0 And Me.Fuel <> EnergyUtil.FuelType.Electric Then
+            ''measured combustion efficiency
+            effic = Me.CombustEffic / 100 - SteadyAdjust
+            ' Floors the result at half the measured value, so a large SteadyAdjust cannot drive
+            ' efficiency to zero or below. Example: 80% measured and SteadyAdjust 0.05 give 0.75,
+            ' and the floor is 0.40.
+            effic = CSng(Math.Max(effic, Me.CombustEffic / 100.0 / 2))
+        ElseIf Me.LibraryInfo.HeatPump = 2 AndAlso EnergyUtil.EnergyLibraryVersion > #7/1/2026# AndAlso Me.HeatPumpRatedCOP IsNot Nothing Then
+            ''water to air heat pump with a rated COP
+            'Adjust for ground temp
+            Dim ConvertedGrndTemp As Double = Weather.GroundTemperature
+            ' Ground temperature is lowered by 6 degrees before the COP correction. Each degree
+            ' above 32 then adds 1.13% to the rated COP. Example: ground 40 becomes 34, and a
+            ' rated COP of 4.0 becomes 4.0 * 1.0226, about 4.09.
+            ConvertedGrndTemp -= 6.0
+            effic = CSng(Me.HeatPumpRatedCOP * (1.0 + 0.0113 * (ConvertedGrndTemp - 32)))
+        ElseIf Me.AFUE > 0 Then
+            effic = Me.AFUE / 100
+            Dim maxAllowedEffic As Single = 0.999
+            ' Older library versions use the lower cap of 0.97.
+            If EnergyUtil.EnergyLibraryVersion < New Date(2016, 8, 9) Then
+                maxAllowedEffic = 0.97F
             End If
-        End Function
-
-        Public Function ExistingSysDescription() As String Implements IImprovement.ExistingSysDescription
-            ExistingSysDescription = ""
-
-            If _ParentLoad.ExistingLoad.NumberOfUnits > 1 Then
-                ExistingSysDescription = _ParentLoad.ExistingLoad.NumberOfUnits & " "
+            'Adjust for combustion efficiency greater than allowed 
+            If Me.Fuel <> EnergyUtil.FuelType.Electric And effic + SteadyAdjust > maxAllowedEffic Then
+                ' Shrinks SteadyAdjust so that AFUE plus the adjustment cannot exceed the cap.
+                ' Example: AFUE 95 and SteadyAdjust 0.06 sum to 1.01, so SteadyAdjust becomes
+                ' 0.999 - 0.95 = 0.049.
+                SteadyAdjust = maxAllowedEffic - effic
             End If
-            ExistingSysDescription = ExistingSysDescription & _ParentLoad.ExistingLoad.EquipmentType
+        Else
+            ''Estimate efficiency from equipment type
+            effic = Equip.AdjustedEfficiency(Weather.HtDesignTemp, Weather.GroundTemperature, EnergyUtil.EnergyLibraryVersion) / 100
+        End If
 
-            Dim ControlDescription As String = ""
-            For Each ExistingControl As LoadControlSavings In _ParentLoad.ExistingLoad.LoadControls
-                If ExistingControl.ControlIsUsed Then
-                    ControlDescription = ControlDescription & ", " & ExistingControl.ControlType
-                End If
+        'Generic upgrades - Subtracts from SteadyAdjust
+        Dim PLpctReduction As Single = 1 'The product of all of the PLpctReductions
+        Dim PLabsReduction As Single = 0 'The sum of all of the PLabsReductions
+        Dim SSabsIncrease As Single = 0
+        For Each device In PossibleHeaterUpradeDevices()
+            If UpgradeDeviceFromType(device.UpgradeType).Installed Then
+                ' Percentage reductions compound multiplicatively, so 20% and 10% give 0.8 * 0.9 =
+                ' 0.72, not 0.70.
+                PLpctReduction *= (1 - (device.PLpctReduction / 100))
+                PLabsReduction += device.PLabsReduction / 100
+                SSabsIncrease += device.SSabsIncrease / 100
+            End If
+        Next
+        'Determine autovariable to add to SteadyAdjust (PkAdjust will be subtracted from Peak Efficiency)
+        Dim saVar As Single = SteadyAdjust
+        ' PkAdjust is the part of SteadyAdjust left after the installed upgrades. With none
+        ' installed it equals SteadyAdjust and the net gain below is zero. Example: SteadyAdjust
+        ' 0.05 and one device with PLabsReduction 2 and PLpctReduction 20 give (0.05 - 0.02) * 0.8
+        ' = 0.024.
+        Dim PkAdjust As Single = (saVar - PLabsReduction) * PLpctReduction
+        If PkAdjust < 0 Then PkAdjust = 0
+        ' Efficiency rises by the steady-state increase plus the share of SteadyAdjust removed by
+        ' upgrades. In the example above that share is 0.05 - 0.024 = 0.026. Clamping PkAdjust at
+        ' zero caps the share at the whole SteadyAdjust.
+        effic = effic + SSabsIncrease + (saVar - PkAdjust)
+
+        'Set Heat System Outputs
+        mEfficiencyPlant = effic
+        mAuxPowerPct = Equip.AuxPowerPct
+
+        With Me.Output
+            ' AFUEdefault stays in percent, unlike the fractional plant efficiency.
+            .AFUEdefault = Equip.AdjustedEfficiency(Weather.HtDesignTemp, Weather.GroundTemperature, EnergyUtil.EnergyLibraryVersion)
+            .HPType = CType(Equip.HeatPump, Heater_out.HeatPumpType)
+        End With
+
+    End Sub
+    Private Sub TransferToOutput()
+        With Output
+            ' Reads the property rather than the field, so the hydronic limits reach the output.
+            .EfficiencyPlant = Me.EfficiencyPlant
+            .EfficiencyDistribution = Me.Distribution.Efficiency
+            ' Example: plant 0.85 and distribution 0.9 give 0.765.
+            .EfficiencyTotal = .EfficiencyPlant * .EfficiencyDistribution
+            .AuxPowerPct = Me.AuxPowerPct
+        End With
+    End Sub
+
+    Public Structure UpgradeInfo
+        Public UpgradeType As HtrUpgradeDevice.Upgrade
+        Public PLpctReduction As Single
+        Public PLabsReduction As Single
+        Public SSabsIncrease As Single
+    End Structure
+    Public Function PossibleHeaterUpradeDevices() As List(Of UpgradeInfo)
+        Dim result As New List(Of UpgradeInfo)
+        ' With no fuel, no upgrades are offered.
+        If Me.Fuel = EnergyUtil.FuelType.None Then Return result
+        Dim [lib] = EnergyUtil.EnergyLibrary.GetEnergyLibraryObjectAll(Of AkWarmEnergyLibraryEntities.HeaterUpgradeDevice)()
+        ' Only devices listed for the selected equipment ID are included.
+        For Each replace As AkWarmEnergyLibraryEntities.HeaterUpgradeDevice In [lib].FindAll(Function(d) d.HeaterID = Equip)
+            Dim newItem As New UpgradeInfo
+            newItem.UpgradeType = CType(replace.DeviceID, HtrUpgradeDevice.Upgrade)
+            ' Null library values become 0, which leaves the efficiency calculation unchanged.
+            newItem.PLpctReduction = CType(EnergyUtil.ChgNull(replace.PLpctReduction, 0F), Single)
+            newItem.PLabsReduction = CType(EnergyUtil.ChgNull(replace.PLabsReduction, 0F), Single)
+            newItem.SSabsIncrease = CType(EnergyUtil.ChgNull(replace.SSabsIncrease, 0F), Single)
+            result.Add(newItem)
+        Next
+        Return result
+    End Function
+    ''' <summary>
+    ''' Returns Nothing when the list holds no device of that type.
+    ''' </summary>
+    Public Function UpgradeDeviceFromType(ByVal deviceType As HtrUpgradeDevice.Upgrade) As HtrUpgradeDevice
+        Return UpgradeDevices.Find(Function(d) d.UpgradeType = deviceType)
+    End Function
+
+    Public Sub New(ByVal PerformInitialization As Boolean)
+        If PerformInitialization Then
+            ' -99 marks that no replacement is selected, which validation reports for a new
+            ' system.
+            Me.ImprovementNew.ImproveID = -99
+            Dim newDevice As HtrUpgradeDevice
+            ' Creates one device for every Upgrade value, so UpgradeDeviceFromType finds each
+            ' type.
+            For Each upgrade As HtrUpgradeDevice.Upgrade In [Enum].GetValues(GetType(HtrUpgradeDevice.Upgrade))
+                newDevice = New HtrUpgradeDevice()
+                newDevice.UpgradeType = upgrade
+                Me.UpgradeDevices.Add(newDevice)
             Next
+        End If
+    End Sub
+    ''' <summary>
+    ''' Leaves UpgradeDevices empty and does not set ImproveID to -99.
+    ''' </summary>
+    Public Sub New()
+    End Sub
 
-            If ControlDescription <> "" Then
-                ExistingSysDescription = ExistingSysDescription & " with " & ControlDescription.Substring(2)
-            End If
+    Public Function GetLevels(ByVal cityCostLevel As Integer) As List(Of EfficiencyLevelInfo) Implements IHasLibraryImprovementCosts.GetLevels
+        Dim result As New List(Of EfficiencyLevelInfo)
+        ' No selected replacement gives an empty list.
+        If Constants.NoneOrMissing(Me.ImprovementNew.ImproveID) Then Return result
+        Dim Replacement As AkWarmEnergyLibraryEntities.HeaterReplacement = EnergyUtil.EnergyLibrary.GetEnergyLibraryObject(Of AkWarmEnergyLibraryEntities.HeaterReplacement)(Me.ImprovementNew.ImproveID).Clone
+        Replacement.FillLevels(EnergyUtil.EnergyLibrary.GetEnergyLibraryObjectAll(Of AkWarmEnergyLibraryEntities.HeaterReplacementLevel)())
+        Dim newLevel As EfficiencyLevelInfo
+        For Each lvl In Replacement.Levels
+            newLevel = New EfficiencyLevelInfo
+            newLevel.ID = lvl.ID
+            newLevel.DIYadjustment = EnergyUtil.ChgNull(lvl.DIYAdjustment, 0.0)
+            newLevel.LevelDescription = lvl.LevelText
+            With newLevel
+                ' Cost is interpolated between the library's low and high costs by the city's cost
+                ' level.
+                .InitialCost = EnergyUtil.InterpolatedCost(lvl.LowCost, lvl.HighCost, cityCostLevel)
+                .EfficiencySortKey = lvl.AFUE
+                result.Add(newLevel)
+            End With
+        Next lvl
+        result.Sort()
+        Return result
+    End Function
 
-        End Function
+    'output capacity BTU/hr to be used in air infiltration calc
+    Public Function PlantEfficiencyAndCapacity(ByVal OutdoorTemperature As Single, Optional IndoorTemperature As Single = 70.0F) As (Single, Single)
+        Dim resultPlantEfficiency As Single
+        Dim resultCapacity As Single
+        Dim hpType As Integer? = Nothing
+        ' Only electric equipment with a library entry is checked for a heat pump type. Every
+        ' other system takes the Case Else path.
+        If Fuel = EnergyUtil.FuelType.Electric And LibraryInfo IsNot Nothing Then
+            hpType = LibraryInfo.HeatPump
+        End If
+        Select Case hpType
+            Case 2 'heat pump - Heating Output may be a function of OAT for older entries without Rated COP data.
+                'base output & effic can be modified for MAT different than DAT
+                resultPlantEfficiency = Me.EfficiencyPlant
+                ' A missing output rating yields infinite capacity, and the positive factors below
+                ' keep it infinite.
+                resultCapacity = mOutputRating.GetValueOrDefault(Single.PositiveInfinity)
+                'use COP to provide efficiency.
+                If HeatPumpRatedCOP IsNot Nothing Then
+                    ' Capacity scales by the ground-adjusted efficiency over the rated COP. An
+                    ' adjusted 3.6 against a rated 4.0 gives 90% of the output rating.
+                    resultCapacity = resultCapacity * (resultPlantEfficiency / HeatPumpRatedCOP)
+                End If
+            Case 4 'heat pump - mini split
+                'base output & effic can be modified for MAT different than DAT
+                Dim OATtoCOPmultiple As Func(Of Single, Single) = Function(OutdoorTemp As Single)
+                                                                      ' The COP multiple falls linearly with outdoor
+                                                                      ' temperature: 1.775 at 5°F and 2.825 at 47°F.
+                                                                      Return OutdoorTemp * 0.025 + 1.65
+                                                                  End Function
+                ' Stays 1.0 when neither an HSPF rating nor a 5°F COP is available, as with a 32°F
+                ' entering-water COP rating.
+                Dim BaseCOP As Single = 1.0
+                If HeatPumpHSPF2regV IsNot Nothing Then
+                    ' An HSPF2 of 8 gives a BaseCOP of 1.0, and 10 gives about 1.118.
+                    BaseCOP = CSng((HeatPumpHSPF2regV / 8.0) ^ 0.5)
+                ElseIf Me.HeatPumpRatingType = HeatPumpRating.COP_5F_OAT AndAlso HeatPumpRatedCOP IsNot Nothing Then
+                    ' Dividing by the 5°F multiple (1.775) makes the model reproduce the rated COP
+                    ' at 5°F.
+                    BaseCOP = HeatPumpRatedCOP / OATtoCOPmultiple(5) 'OAT=5
+                End If
+                ' An indoor temperature above 70 is treated as an equally colder outdoor
+                ' temperature. For example, 20°F outside with 75 inside is modeled as 15°F.
+                Dim MATtoOATadjustment As Double = OutdoorTemperature - (IndoorTemperature - 70.0)
+                'Adjust the efficiency for the temperature difference between the heating and outside
+                resultPlantEfficiency = CSng(Math.Max(OATtoCOPmultiple(MATtoOATadjustment) * BaseCOP, 1))
+                'adjust the capacity for operating temperature.
+                resultCapacity = CSng(OutputRating.GetValueOrDefault(Single.PositiveInfinity))
+                ' Capacity is scaled relative to operation at 5°F, so the output rating applies at
+                ' 5°F. At 47°F with BaseCOP 1 it rises by 2.825 / 1.775, about 1.59.
+                resultCapacity *= resultPlantEfficiency / (OATtoCOPmultiple(5) * BaseCOP) 'OAT = 5
+            Case Else
+                ' else not a heat pump modeled using steady state efficiency.
+                'current temp is not used for resistance heating or fossil fuel heating
+                resultPlantEfficiency = Me.EfficiencyPlant
+                resultCapacity = mOutputRating.GetValueOrDefault(Single.PositiveInfinity)
+        End Select
+        'Include effect of heating distribution efficiency and auxiliary power.
+        resultCapacity *= (1 - (1 / mDistribution.Efficiency - 1))
+        ' Auxiliary power adds to delivered heat, e.g. 5% gives a factor of 1.05.
+        resultCapacity *= (1 + mAuxPowerPct / 100)
+        Return (resultPlantEfficiency, resultCapacity)
+    End Function
 
-        ''' <summary>
-        ''' City cost level is not used; costs come straight from the parent load.
-        ''' </summary>
-        Public Function InitialCost(ByVal CityCostLevel As Integer) As Single Implements IImprovement.InitialCost
-            Select Case _ImprovementCategory
-                Case ElectricalRetrofitCategory.PowerRetrofit
-                    Return CSng(_ParentLoad.PowerRetrofitCost)
-                Case ElectricalRetrofitCategory.ControlsRetrofit
-                    Return CSng(_ParentLoad.ControlsRetrofitCost)
-                Case ElectricalRetrofitCategory.CombinedRetrofit
-                    Return CSng(_ParentLoad.PowerRetrofitCost + _ParentLoad.ControlsRetrofitCost)
-            End Select
-        End Function
+    Public Function Description() As String
+        ' Recalculates first, so calling this overwrites Output.
+        Me.Calculate()
+        Dim result As String = vbCrLf
+        Return "Name: " & Me.Name & result _
+        & "Fuel Type: " & Utilities.GetEnumDescription(Me.Fuel) & result _
+        & "Distribution Type: " & Utilities.GetEnumDescription(Me.Distribution.DistribType) & result _
+        & "Plant Efficiency: " & Output.EfficiencyPlant.ToString("P1") & result _
+        & "Distribution Efficiency: " & Output.EfficiencyDistribution.ToString("P1") & result
+    End Function
 
-        Public Function Life() As Integer Implements IImprovement.Life
-            Select Case _ImprovementCategory
-                Case ElectricalRetrofitCategory.PowerRetrofit
-                    Return CInt(_ParentLoad.PowerRetrofitLife)
-                Case ElectricalRetrofitCategory.ControlsRetrofit
-                    Return CInt(_ParentLoad.ControlsRetrofitLife)
-                Case ElectricalRetrofitCategory.CombinedRetrofit
-                    ' Life is the cost-weighted average of the two lives. Example: power 1000 at
-                    ' 10 years and controls 250 at 20 years give (10000 + 5000)/1250 = 12. CInt
-                    ' rounds the result.
-                    Return CInt(((_ParentLoad.PowerRetrofitCost * _ParentLoad.PowerRetrofitLife) + (_ParentLoad.ControlsRetrofitCost * _ParentLoad.ControlsRetrofitLife)) / (_ParentLoad.PowerRetrofitCost + _ParentLoad.ControlsRetrofitCost))
-            End Select
-        End Function
+    Enum HeatingEffic
+        Plant
+        Distribution
+    End Enum
 
-        Public Function MaintenanceCost(ByVal CityCostLevel As Integer) As Single Implements IImprovement.MaintenanceCost
-            Select Case _ImprovementCategory
-                Case ElectricalRetrofitCategory.PowerRetrofit
-                    ' Maintenance savings are returned as a negative cost.
-                    Return CSng(-1 * _ParentLoad.PowerRetrofitMaintenanceSavings)
-                Case ElectricalRetrofitCategory.ControlsRetrofit
-                    Return CSng(-1 * _ParentLoad.ControlsRetrofitMaintenanceSavings)
-                Case ElectricalRetrofitCategory.CombinedRetrofit
-                    Return CSng(-1 * (_ParentLoad.PowerRetrofitMaintenanceSavings + _ParentLoad.ControlsRetrofitMaintenanceSavings))
-            End Select
-        End Function
-
-        Public Function DescriptionFile() As String Implements IImprovement.DescriptionFile
-            DescriptionFile = ""
-        End Function
-
-        ''' <summary>
-        ''' -99 marks an improvement that is not taken from the library.
-        ''' </summary>
-        Public Function ImproveID() As Short Implements IImprovement.ImproveID
-            ImproveID = -99
-        End Function
-
-        Public Function OptimalID() As Short Implements IImprovement.OptimalID
-            OptimalID = -99
-        End Function
-
-        Public Function Location() As String Implements IImprovement.Location
-            Location = _ParentLoad.ExistingLoad.UserDescription
-        End Function
-
-        Public Function Note() As String Implements IImprovement.Note
-            Note = _ParentLoad.RetrofitLoad.Notes
-        End Function
-
-        Public Function SelectedBoilerplate() As List(Of String) Implements IImprovement.SelectedBoilerplate
-            SelectedBoilerplate = New List(Of String)
-        End Function
-
-        Public Sub OptimizeEfficiencyLevel(energyCalculator As IEnergyCalculator, cityCostLevel As Integer) Implements IImprovement.OptimizeEfficiencyLevel
-
-        End Sub
-
-    End Class
+End Class

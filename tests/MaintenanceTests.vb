@@ -88,11 +88,11 @@ Public Class MaintenanceTests
         home.SaveToFile(Path.Combine(dir, "home.hom"))
         Dim here = Path.GetDirectoryName(GetType(MaintenanceTests).Assembly.Location)
         Dim root = New DirectoryInfo(here)
-        Do Until Directory.Exists(Path.Combine(root.FullName, "006_AkWarmUI"))
+        Do Until Directory.Exists(Path.Combine(root.FullName, "AkWarmUI"))
             root = root.Parent
         Loop
         Dim output As String = Nothing, ignored As String = Nothing
-        Dim code = Run(Path.Combine(root.FullName, "006_AkWarmUI", "src", "bin", "Release", "AkWarm.exe"), output, "--batch", home.FileName, Path.Combine(dir, "batch.xml"), "Newest", "-ExportHPXML")
+        Dim code = Run(Path.Combine(root.FullName, "AkWarmUI", "src", "bin", "Release", "AkWarm.exe"), output, "--batch", home.FileName, Path.Combine(dir, "batch.xml"), "Newest", "-ExportHPXML")
         Assert.Equal(Run(Path.Combine(here, "AkWarmCL.exe"), ignored, home.FileName, Path.Combine(dir, "cl.xml")), code)
         Assert.Contains("Finished: CalculatedWithValidationErrors", output)
         Dim batch = XDocument.Load(Path.Combine(dir, "batch.xml")).Root, cl = XDocument.Load(Path.Combine(dir, "cl.xml")).Root

@@ -156,12 +156,12 @@ Public Class BarGraphSeries
 
         'Draw the outline.
         Using pBar As New Pen(BarBorderColor, PEN_WIDTH)
-        ' A leftward negative bar keeps w negative, so its outline starts at xPos + w.
-        If w >= 0 Then
-            G.DrawRectangle(pBar, xPos, yPos, w, BarHeight)
-        Else
-            G.DrawRectangle(pBar, xPos + w, yPos, -w, BarHeight)
-        End If
+            ' A leftward negative bar keeps w negative, so its outline starts at xPos + w.
+            If w >= 0 Then
+                G.DrawRectangle(pBar, xPos, yPos, w, BarHeight)
+            Else
+                G.DrawRectangle(pBar, xPos + w, yPos, -w, BarHeight)
+            End If
         End Using
 
         ' The label shows the signed value even when the bar is mirrored. Math.Max keeps a
@@ -191,7 +191,7 @@ Public Class BarGraphSeries
             ' The swatch always uses BarBrush, so negative bars have no legend entry.
             G.FillRectangle(BarBrush, xPos, yPos, 0.37F, BarHeight)
             Using pLgd As New Pen(BarBorderColor, PEN_WIDTH)
-            G.DrawRectangle(pLgd, xPos, yPos, 0.37F, BarHeight)
+                G.DrawRectangle(pLgd, xPos, yPos, 0.37F, BarHeight)
             End Using
             G.DrawPageString(Name, CaptionFont, Brushes.Black, xPos + 0.37F + LegendHgt, yPos + (BarHeight - captionSize.Height) / 2)
         End If

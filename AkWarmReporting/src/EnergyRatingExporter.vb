@@ -20,16 +20,16 @@ Public Class EnergyRatingExporter
         Dim DPWd As Integer = CInt(ImageWidth * Ddpi)
         Dim DPHt As Integer = CInt(ImageHeight * Ddpi)
         Using BmMain As Bitmap = New Bitmap(DPWd, DPHt)
-        ' Set the resolution (dpi).
-        BmMain.SetResolution(Ddpi, Ddpi)
-        Using GrMain As Graphics = Graphics.FromImage(BmMain)
-            ' Drawing is in inches. SetResolution must match Ddpi so that one inch equals 150
-            ' pixels.
-            GrMain.PageUnit = GraphicsUnit.Inch
-            GrMain.Clear(Color.White)
+            ' Set the resolution (dpi).
+            BmMain.SetResolution(Ddpi, Ddpi)
+            Using GrMain As Graphics = Graphics.FromImage(BmMain)
+                ' Drawing is in inches. SetResolution must match Ddpi so that one inch equals 150
+                ' pixels.
+                GrMain.PageUnit = GraphicsUnit.Inch
+                GrMain.Clear(Color.White)
 
-            ' Draw the rating certificate.
-            _report.PrintRatingCertificate(GrMain, True, ExcludePII)
+                ' Draw the rating certificate.
+                _report.PrintRatingCertificate(GrMain, True, ExcludePII)
         End Using
         Using stream As IO.MemoryStream = New IO.MemoryStream()
             BmMain.Save(stream, System.Drawing.Imaging.ImageFormat.Png)

@@ -128,15 +128,15 @@ Partial Public Class Building
 
     Private Sub ExpandRetroHeatingCoolingDescrButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExpandRetroHeatingCoolingDescrButton.Click
         Using frmTextEdit As New EditTextPopup
-        'set this to be one level before the actual textbox, because when this is CLOSED it will set the TextBoxControl text equal to the Popup EditTextBox.Text
-        'we want the BindinContext to come back to here, and not get OVER written by the popup
-        frmTextEdit.TextBoxControl = RetrofitDescriptionHeatingCoolingTextBox
-        ' The popup sets the text box's Text when it closes, but the binding is not written by
-        ' that, so it is pushed to the data source here.
-        If frmTextEdit.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            'so we will have to do binding here as it is like a POST binding event for this textbox
-            RetrofitDescriptionHeatingCoolingTextBox.DataBindings.Item(0).WriteValue()
-        End If
+            'set this to be one level before the actual textbox, because when this is CLOSED it will set the TextBoxControl text equal to the Popup EditTextBox.Text
+            'we want the BindinContext to come back to here, and not get OVER written by the popup
+            frmTextEdit.TextBoxControl = RetrofitDescriptionHeatingCoolingTextBox
+            ' The popup sets the text box's Text when it closes, but the binding is not written by
+            ' that, so it is pushed to the data source here.
+            If frmTextEdit.ShowDialog() = Windows.Forms.DialogResult.OK Then
+                'so we will have to do binding here as it is like a POST binding event for this textbox
+                RetrofitDescriptionHeatingCoolingTextBox.DataBindings.Item(0).WriteValue()
+            End If
         End Using
     End Sub
 

@@ -630,14 +630,14 @@ Public Class HeaterControl
     End Sub
     Private Sub ButtonEditHeatDistribution_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonEditHeatDistribution.Click
         Using theDialog As New DialogHeatDistribution
-        theDialog.Distribution = _Datasource.Distribution
-        ' The heater's distribution is replaced, and the summary updated, only when the user
-        ' clicks OK.
-        If theDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
-            'Update the data source and the summary
-            _Datasource.Distribution = theDialog.Distribution
-            SetHeatDistributionSummary()
-        End If
+            theDialog.Distribution = _Datasource.Distribution
+            ' The heater's distribution is replaced, and the summary updated, only when the user
+            ' clicks OK.
+            If theDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
+                'Update the data source and the summary
+                _Datasource.Distribution = theDialog.Distribution
+                SetHeatDistributionSummary()
+            End If
         End Using
     End Sub
     ''' <summary>
@@ -788,33 +788,33 @@ Public Class HeaterControl
     ''' </summary>
     Private Function ShowHeaterUpgradeImprovementsDialog(ByVal theUpgradeType As HtrUpgradeDevice.Upgrade, ByVal EvaluateSelected As Boolean) As Boolean
         Using theDialog As New ImprovementInputsDialog
-        'a) Setup primary screen fields
-        With theDialog
-            UI_Helpers.ListControl_SetEnumDatasource(.ImprovementInputsControl1, GetType(UI_Helpers.UI_YesNo), "", Nothing, True, Nothing, Nothing)
-        End With
-        'b) Get the simulation data
-        Dim TheDeviceInfo As HtrUpgradeDevice = _Datasource.UpgradeDevices.Find(Function(x) x.UpgradeType = theUpgradeType)
-        Dim TheImprovementInputs As ImprovementInputs = TheDeviceInfo.ImprovementInfo
-        ' CShort(True) is -1 and CShort(False) is 0, the same values CellValueChanged writes when
-        ' the Evaluate box is ticked or cleared.
-        TheImprovementInputs.ImproveID = CShort(EvaluateSelected)
-        theDialog.ImprovementInputsControl1.ImprovementInputs = TheImprovementInputs
-        theDialog.ImprovementInputsControl1.LocationProvider = _LocationProvider
-        theDialog.ImprovementInputsControl1.LibraryCostsProvider = TheDeviceInfo
+            'a) Setup primary screen fields
+            With theDialog
+                UI_Helpers.ListControl_SetEnumDatasource(.ImprovementInputsControl1, GetType(UI_Helpers.UI_YesNo), "", Nothing, True, Nothing, Nothing)
+            End With
+            'b) Get the simulation data
+            Dim TheDeviceInfo As HtrUpgradeDevice = _Datasource.UpgradeDevices.Find(Function(x) x.UpgradeType = theUpgradeType)
+            Dim TheImprovementInputs As ImprovementInputs = TheDeviceInfo.ImprovementInfo
+            ' CShort(True) is -1 and CShort(False) is 0, the same values CellValueChanged writes when
+            ' the Evaluate box is ticked or cleared.
+            TheImprovementInputs.ImproveID = CShort(EvaluateSelected)
+            theDialog.ImprovementInputsControl1.ImprovementInputs = TheImprovementInputs
+            theDialog.ImprovementInputsControl1.LocationProvider = _LocationProvider
+            theDialog.ImprovementInputsControl1.LibraryCostsProvider = TheDeviceInfo
 
-        'Customize labels and matching help
-        theDialog.ImprovementInputsControl1.IDLabel = "Evaluate installing a " & theUpgradeType.ToString & "?" 'Customize the label to the specific device
-        theDialog.ImprovementInputsControl1.BoilerplateCategory = "htgupgrade"
+            'Customize labels and matching help
+            theDialog.ImprovementInputsControl1.IDLabel = "Evaluate installing a " & theUpgradeType.ToString & "?" 'Customize the label to the specific device
+            theDialog.ImprovementInputsControl1.BoilerplateCategory = "htgupgrade"
 
-        'Process the dialog result
-        If theDialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            ' On OK, the device's improvement inputs are replaced with the dialog's result, and a
-            ' nonzero ImproveID means it is to be evaluated.
-            _Datasource.UpgradeDevices.Find(Function(x) x.UpgradeType = theUpgradeType).ImprovementInfo = CType(theDialog.ImprovementInputsControl1.ImprovementInputs, ImprovementInputs)
-            Return CType(theDialog.ImprovementInputsControl1.ImprovementInputs, ImprovementInputs).ImproveID <> 0
-        Else
-            Return EvaluateSelected
-        End If
+            'Process the dialog result
+            If theDialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
+                ' On OK, the device's improvement inputs are replaced with the dialog's result, and a
+                ' nonzero ImproveID means it is to be evaluated.
+                _Datasource.UpgradeDevices.Find(Function(x) x.UpgradeType = theUpgradeType).ImprovementInfo = CType(theDialog.ImprovementInputsControl1.ImprovementInputs, ImprovementInputs)
+                Return CType(theDialog.ImprovementInputsControl1.ImprovementInputs, ImprovementInputs).ImproveID <> 0
+            Else
+                Return EvaluateSelected
+            End If
         End Using
     End Function
 

@@ -37,31 +37,31 @@ Public Class ShellCeilingCathedralControl
 
     Private Sub ButtonStandardCeilingWizard_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonStandardCeilingWizard.Click
         Using wizard As New CathedralCeilingWizard
-        Dim result As DialogResult = wizard.ShowDialog()
-        If result = System.Windows.Forms.DialogResult.OK Then
-            ' Every readable and writable property of the chosen ceiling is copied except these
-            ' names, which stay as they are on the current component. Names are matched as plain
-            ' strings, so a renamed property would no longer be skipped.
-            For Each propInfo As Reflection.PropertyInfo In wizard.SelectedCeiling.GetType.GetProperties
-                If propInfo.Name <> "ID" And propInfo.Name <> "IDname" And _
-                    propInfo.Name <> "Size" And propInfo.Name <> "Temp" And _
-                    propInfo.Name <> "ShellImprovement" And _
-                    propInfo.Name <> "CompTypeID" And _
-                    propInfo.Name <> "Shape" Then
-                    Dim propertyItem As Reflection.PropertyInfo = propInfo
-                    ' DataSource must have the same type as SelectedCeiling, because the
-                    ' properties come from that type.
-                    If propertyItem.CanRead And propertyItem.CanWrite Then
-                        propertyItem.SetValue(DataSource, _
-                                          propertyItem.GetValue(wizard.SelectedCeiling, Nothing), _
-                                          Nothing)
+            Dim result As DialogResult = wizard.ShowDialog()
+            If result = System.Windows.Forms.DialogResult.OK Then
+                ' Every readable and writable property of the chosen ceiling is copied except these
+                ' names, which stay as they are on the current component. Names are matched as plain
+                ' strings, so a renamed property would no longer be skipped.
+                For Each propInfo As Reflection.PropertyInfo In wizard.SelectedCeiling.GetType.GetProperties
+                    If propInfo.Name <> "ID" And propInfo.Name <> "IDname" And _
+                        propInfo.Name <> "Size" And propInfo.Name <> "Temp" And _
+                        propInfo.Name <> "ShellImprovement" And _
+                        propInfo.Name <> "CompTypeID" And _
+                        propInfo.Name <> "Shape" Then
+                        Dim propertyItem As Reflection.PropertyInfo = propInfo
+                        ' DataSource must have the same type as SelectedCeiling, because the
+                        ' properties come from that type.
+                        If propertyItem.CanRead And propertyItem.CanWrite Then
+                            propertyItem.SetValue(DataSource, _
+                                              propertyItem.GetValue(wizard.SelectedCeiling, Nothing), _
+                                              Nothing)
+                        End If
                     End If
-                End If
-            Next
-            ' The values were written straight into the data source, so the bindings are reset to
-            ' show them in the controls.
-            BindingToShellComponent.ResetBindings(True)
-        End If
+                Next
+                ' The values were written straight into the data source, so the bindings are reset to
+                ' show them in the controls.
+                BindingToShellComponent.ResetBindings(True)
+            End If
         End Using
     End Sub
 
@@ -73,18 +73,18 @@ Public Class ShellCeilingCathedralControl
             Exit Sub
         End If
         Using slopeMultiplierForm As New FlatToSlopedCalculator
-        Dim result As DialogResult = slopeMultiplierForm.ShowDialog()
-        If result = System.Windows.Forms.DialogResult.OK Then
-            Dim arithExpr As AkWarmCalc.ArithExpression = CType(ArithExpressionControlSize.ArithExpression, AkWarmCalc.ArithExpression)
-            ' The slope multiplier is applied to the expression text, not to its computed total.
-            arithExpr.Expression = arithExpr.GetMultipliedExpressionText(slopeMultiplierForm.SlopeMultiplier)
-            ArithExpressionControlSize.ArithExpression = arithExpr
-            ' Trimming the end "~" characters leaves only inner separators. For example, "100~50"
-            ' still holds one "~" and shows the note, while "100~" trims to "100" and does not.
-            If arithExpr.Expression.Trim("~"c).Count(Function(x As Char) (CStr(x) = "~")) > 0 Then
-                MsgBox("Please Note: The multiplier was applied to every line in the expression box.")
+            Dim result As DialogResult = slopeMultiplierForm.ShowDialog()
+            If result = System.Windows.Forms.DialogResult.OK Then
+                Dim arithExpr As AkWarmCalc.ArithExpression = CType(ArithExpressionControlSize.ArithExpression, AkWarmCalc.ArithExpression)
+                ' The slope multiplier is applied to the expression text, not to its computed total.
+                arithExpr.Expression = arithExpr.GetMultipliedExpressionText(slopeMultiplierForm.SlopeMultiplier)
+                ArithExpressionControlSize.ArithExpression = arithExpr
+                ' Trimming the end "~" characters leaves only inner separators. For example, "100~50"
+                ' still holds one "~" and shows the note, while "100~" trims to "100" and does not.
+                If arithExpr.Expression.Trim("~"c).Count(Function(x As Char) (CStr(x) = "~")) > 0 Then
+                    MsgBox("Please Note: The multiplier was applied to every line in the expression box.")
+                End If
             End If
-        End If
         End Using
     End Sub
 

@@ -156,10 +156,10 @@ Public Class BuildingInputs
     Private mLivingUnits As Short = 0
     Property LivingUnits() As Short
         Get
-            Return CType(mLivingUnits, Short)
+            Return mLivingUnits
         End Get
         Set(ByVal Value As Short)
-            mLivingUnits = CType(Value, Short)
+            mLivingUnits = Value
         End Set
     End Property
 

@@ -2317,13 +2317,13 @@ Public Class HomeInputs
             Case Improvement.ImproveCategory.Setback_Thermostat
                 Return HtgSetpoint.ImpTherm
             Case Improvement.ImproveCategory.Space_Heating_Upgrade
-                Return SpaceHeaters(CShort(AppliedTo)).UpgradeDeviceFromType(CType(ImprovementID, HtrUpgradeDevice.Upgrade)).ImprovementInfo
+                Return SpaceHeaters(AppliedTo).UpgradeDeviceFromType(CType(ImprovementID, HtrUpgradeDevice.Upgrade)).ImprovementInfo
             Case Improvement.ImproveCategory.Space_Heating_Replacement
-                Return SpaceHeaters(CShort(AppliedTo)).ImprovementNew
+                Return SpaceHeaters(AppliedTo).ImprovementNew
             Case Improvement.ImproveCategory.Ventilation
                 Return VentilationSys.VentImprovement
             Case Improvement.ImproveCategory.Renewables
-                Return RenewableProduction(CShort(AppliedTo)).ImprovementInputs
+                Return RenewableProduction(AppliedTo).ImprovementInputs
             Case Else
                 Return Nothing
         End Select

@@ -1661,7 +1661,7 @@ Public Class EnergyCalc
 
         ' Part 2: Calculate total air changes per hour and impact of any heat recovery.
 
-        Dim householume As Single = input.EnVolumeExpression
+        Dim houseVolume As Single = input.EnVolumeExpression
         Dim coolVolumeOS As Single
         Dim GarageAreaOS As Single
         Dim garageVolume As Single
@@ -1671,7 +1671,7 @@ Public Class EnergyCalc
         If input.ShellComponents.FindAll(Function(sh) sh.Temp = ShellComponent.IndoorTemp.Cool).Count > 0 Then
             ' Cool-zone volume by garage floor share. Example: 16,000 ft³ with 1,600 ft² and 400
             ' ft² gives 3,200 ft³. Cooled floor and ceiling areas are used next, then Coolfrac.
-            coolVolumeOS = householume * input.GarageArea / (input.FloorArea + input.GarageArea)
+            coolVolumeOS = houseVolume * input.GarageArea / (input.FloorArea + input.GarageArea)
             If coolVolumeOS = 0 Then
                 GarageAreaOS = 0
                 For Each shcomp As ShellComponent In input.ShellComponents
@@ -1684,17 +1684,17 @@ Public Class EnergyCalc
                         End Select
                     End If
                 Next shcomp
-                coolVolumeOS = householume * GarageAreaOS / (input.FloorArea + GarageAreaOS)
+                coolVolumeOS = houseVolume * GarageAreaOS / (input.FloorArea + GarageAreaOS)
             End If
             If coolVolumeOS = 0 Then
-                coolVolumeOS = householume * Coolfrac
+                coolVolumeOS = houseVolume * Coolfrac
             End If
         Else
             coolVolumeOS = 0
         End If
 
         garageVolume = coolVolumeOS
-        mainHouseVolume = householume - coolVolumeOS
+        mainHouseVolume = houseVolume - coolVolumeOS
 
         _DesignSpaceHeatingLoad.MainHomeLoads.TotalAirACH = _DesignSpaceHeatingLoad.MainHomeLoads.TotalAirFlow * 60 / mainHouseVolume
 

@@ -63,15 +63,15 @@ Public Class DHWstorage
 	''' </summary>
 	Public Function EstimatedSurfaceArea() As Single
 		' Gallons to cubic feet, at 7.481 gallons per cubic foot.
-		Dim height As Single = StorageSize / 7.481F 'ft3
+		Dim tankVolume As Single = StorageSize / 7.481F 'ft3
 		Dim radius As Single = 2 / 3
-		Dim diem As Single
-		' Starting from an 8-inch radius, the radius grows an inch at a time until diem is at
-		' most 6 and at most 5 radii. A 50-gallon tank (6.68 ft³) stops at 10 inches with diem
+		Dim tankHeight As Single
+		' Starting from an 8-inch radius, the radius grows an inch at a time until tankHeight is at
+		' most 6 and at most 5 radii. A 50-gallon tank (6.68 ft³) stops at 10 inches with tankHeight
 		' about 3.06. Zero gallons keeps the starting radius.
 		While True
-			diem = height / (PI * radius ^ 2)
-			If diem > 6 Or diem / radius > 5 Then
+			tankHeight = tankVolume / (PI * radius ^ 2)
+			If tankHeight > 6 Or tankHeight / radius > 5 Then
 				radius += 1 / 12
 			Else
 				Exit While
@@ -80,9 +80,9 @@ Public Class DHWstorage
 		' Insulation is taken as R-5 per inch, so R-10 adds 2 inches.
 		Dim t As Single = InsulationRvalue / 5 / 12 'insulation thickness ft
 		radius += t / 2
-		diem += t
+		tankHeight += t
 		' The side of a cylinder plus its two ends.
-		Return 2 * PI * radius * (radius + diem)
+		Return 2 * PI * radius * (radius + tankHeight)
 	End Function
 
 	Public Function HourlyHeatLoss(ByVal WaterTemp As Single, ByVal SpaceTemp As Single) As Single

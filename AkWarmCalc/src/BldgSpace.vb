@@ -498,9 +498,9 @@ Imports DataAttributes
         '	based on the coping limit for the heat gain
         Dim EstTavg As New MonthArray(True)
 
-        Dim Days As Single
+        Dim outdoorTemp As Single
         Dim Table As Single(,)
-        Dim HuX As Single
+        Dim hourTarget As Single
         Dim Tc As Single 'coping capacity limit
         Dim Tz As Single 'space temperature
         Dim Th As Single
@@ -508,7 +508,7 @@ Imports DataAttributes
         'Setback parameters
         Dim SetbackTemp As Single = CType(IIf(Applied, HtgSetbackTemp, HeatingSetpointUnoccupied), Single)
         ' This is the same low end as in Calculate: the setback temperature when applied,
-        ' otherwise the unoccupied setpoint. HuX below is each hour's target, running from
+        ' otherwise the unoccupied setpoint. hourTarget below is each hour's target, running from
         ' this low end up to the occupied setpoint.
         Dim SetbackDelta As Single = HeatingSetpointOccupied - SetbackTemp
         Dim CoolNormTemp As Single = CoolingSetpointUnoccupied
@@ -523,7 +523,7 @@ Imports DataAttributes
         For j As Integer = 1 To 12
 
             Table = _HourlyOccupiedFrac(j).Values
-            Days = outdoorT(j)
+            outdoorTemp = outdoorT(j)
             ' Tc is thermal mass over the month's UA, and a larger Tc slows the unoccupied
             ' drift. A mass of 3,500 over a UA of 350 gives a Tc of 10.
             Tc = CType(ThermalMass() / UA(j), Single)
@@ -531,10 +531,10 @@ Imports DataAttributes
 
                 For k As Integer = 0 To 23
 
-                    HuX = Table(I, k) * SetbackDelta + SetbackTemp
+                    hourTarget = Table(I, k) * SetbackDelta + SetbackTemp
 
                     'During occupied period & setback
-                    Select Case HuX
+                    Select Case hourTarget
 
                         ' An exact match with last hour's temperature holds it there, with no
                         ' recovery term.
@@ -546,12 +546,12 @@ Imports DataAttributes
                             'Unoccupied period at setback temp
                             If Table(I, k) = 0 Then
                                 'Unoccupied
-                                Tz = NetDeltaTemp - (NetDeltaTemp - Days - 5) / Tc
+                                Tz = NetDeltaTemp - (NetDeltaTemp - outdoorTemp - 5) / Tc
                                 ' The space drifts a 1/Tc share of the way toward five degrees
                                 ' above outdoor, but never below the hour's target. From 65
                                 ' with 10 outdoors and a Tc of 10, it falls to 65 - 50/10 =
                                 ' 60; with a target of 62 it is held at 62.
-                                Tz = Math.Max(Tz, HuX)
+                                Tz = Math.Max(Tz, hourTarget)
                                 Th = 0
                             Else
                                 'Recovery
@@ -566,8 +566,8 @@ Imports DataAttributes
                             ' A rising target is reached within the hour, and half the rise is
                             ' added to that hour's total. Going from 60 to 70 counts the hour
                             ' as 75.
-                            Tz = HuX
-                            Th = 0.5 * (HuX - NetDeltaTemp)
+                            Tz = hourTarget
+                            Th = 0.5 * (hourTarget - NetDeltaTemp)
 
                     End Select
 

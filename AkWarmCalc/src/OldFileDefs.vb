@@ -263,7 +263,7 @@ Public Class OldFileDefs
                 '---- Now, the shell component information (throw most of it away)
                 Dim shellItems As Integer = FGetShort(fh)
                 For i As Integer = 1 To shellItems
-                    Dim ssshort1 As Short = FGetShort(fh)
+                    Dim compID As Short = FGetShort(fh)
                     Dim CompType As ShellComponent.ShellCompType = FGetShort(fh)
                     Dim shellItem As ShellComponent = Nothing
                     Select Case CompType
@@ -302,7 +302,7 @@ Public Class OldFileDefs
                     End Select
                     ' The common header comes before the type-specific fields in each record.
                     With shellItem
-                        .ID = ssshort1
+                        .ID = compID
                         .CompTypeID = CompType
                         .IDname = FGetString(fh)
                         .Temp = FGetShort(fh)

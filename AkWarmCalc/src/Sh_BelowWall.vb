@@ -352,8 +352,8 @@ Public Class Sh_BelowWall
             Enclosure.FoundationWalls.FoundationWall = {}
         End If
         ' Unlike doors, the id carries no temperature text.
-        Dim KbwID As String = "ShellComp-" & ID & "-" & IDname_for_XML & "-FoundationWall"
-        Dim FW As New HPXML.EnclosureFoundationWallsFoundationWall With {.SystemIdentifier = New HPXML.SystemIdentifiersInfoType() With {.id = KbwID}}
+        Dim wallID As String = "ShellComp-" & ID & "-" & IDname_for_XML & "-FoundationWall"
+        Dim FW As New HPXML.EnclosureFoundationWallsFoundationWall With {.SystemIdentifier = New HPXML.SystemIdentifiersInfoType() With {.id = wallID}}
 
         'Attach it to one of the foundations (but not always the first one)
         Dim fdn As HPXML.EnclosureFoundationsFoundation
@@ -364,7 +364,7 @@ Public Class Sh_BelowWall
         Else
             fdn = Enclosure.Foundations.Foundation(0)
         End If
-        HPXML.HPXML.AddToArray(fdn.AttachedToFoundationWall, New HPXML.LocalReference() With {.idref = KbwID})
+        HPXML.HPXML.AddToArray(fdn.AttachedToFoundationWall, New HPXML.LocalReference() With {.idref = wallID})
         With FW
             .extension = HPXML.HPXML.GenerateExtensionNameElement(IDname)
             .Area = New HPXML.SurfaceArea With {.Value = GrossArea}
@@ -390,7 +390,7 @@ Public Class Sh_BelowWall
             End Select
             ' Inside this With, .SystemIdentifier is the wall's own id, so the insulation id is
             ' the wall id plus "-Insulation".
-            Dim insul As New HPXML.FoundationWallInsulationInfo() With {.SystemIdentifier = New HPXML.SystemIdentifiersInfoType() With {.id = KbwID & "-Insulation"}}
+            Dim insul As New HPXML.FoundationWallInsulationInfo() With {.SystemIdentifier = New HPXML.SystemIdentifiersInfoType() With {.id = wallID & "-Insulation"}}
             ' This is the TotalR from UpdateTotalR, so it includes the ground path, rounded to 2
             ' places.
             insul.AssemblyEffectiveRValue = New HPXML.RValueGreaterThanZero With {.Value = Math.Round(TotalR, 2)}

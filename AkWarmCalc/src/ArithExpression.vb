@@ -38,7 +38,7 @@ Imports System.Xml.Serialization
             Dim expn As String
             Dim stExpns() As String
             Dim thisExpn As String
-            Dim valence As Integer
+            Dim quoteIndex As Integer
             Dim readVal As Integer
             Dim TmpStr As String
             Dim endSlice As Integer
@@ -98,16 +98,16 @@ Imports System.Xml.Serialization
 
                     ' locate the " character because that is the character that immediately follows the number of inches that
                     ' needs to be converted to feet for evaluation purposes
-                    valence = thisExpn.IndexOf(Chr(34))
+                    quoteIndex = thisExpn.IndexOf(Chr(34))
 
                     ' conversion from Inches to Feet requires that the Inches value be broken into a number of separate characters
                     ' to be contacentated back into a new string prior to insertion into the partially evaluated string
                     endSlice = 0
                     tmpStr = ""
-                    readVal = valence + 1
+                    readVal = quoteIndex + 1
 
                     ' remove the " character to prevent the do until loop from cycling forever
-                    thisExpn = thisExpn.Remove(valence, 1)
+                    thisExpn = thisExpn.Remove(quoteIndex, 1)
 
                     ' there may not be a one to one correspondence of numeric characters to the inches value therefore the search
                     ' for the start of the inches vlaue must be made expicitly until a numeric character is no longer found

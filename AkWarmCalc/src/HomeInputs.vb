@@ -2225,12 +2225,12 @@ Public Class HomeInputs
                 End If
                 mUndoValue = SpaceHeaters.Item(CShort(imp.AppliedToID)).Clone
                 HeatReplace = DirectCast(imp.EnergyLibObject, AkWarmEnergyLibraryEntities.HeaterReplacement)
-                Dim ItSkin As AkWarmEnergyLibraryEntities.HeaterReplacementLevel = HeatReplace.SelectedLevel
+                Dim replacementLevel As AkWarmEnergyLibraryEntities.HeaterReplacementLevel = HeatReplace.SelectedLevel
                 With SpaceHeaters(CShort(imp.AppliedToID))
                     .Fuel = CType(HeatReplace.FuelTypeId, EnergyUtil.FuelType)
                     ' AFUE is a percentage in the library and a fraction here; 95 becomes 0.95.
-                    .SetEfficiencyPlant(ItSkin.AFUE / 100)
-                    .SetAuxPowerPct(ItSkin.AuxiliaryPowerPercent)
+                    .SetEfficiencyPlant(replacementLevel.AFUE / 100)
+                    .SetAuxPowerPct(replacementLevel.AuxiliaryPowerPercent)
 
                     'Added the following statement to update Heater object so that the equipment number gets 
                     'changed to the ImprovementNewEquip number
@@ -2238,14 +2238,14 @@ Public Class HomeInputs
                         ' Only electric replacements under newer libraries get a new equipment
                         ' code: 212 or 213 for ASHP depending on distribution, and 209 to 211 for
                         ' GSHP. Any other HeatPump value leaves Equip unchanged.
-                        Select Case ItSkin.HeatPump
+                        Select Case replacementLevel.HeatPump
                             Case 2 'ASHP
                                 If HeatReplace.DistributionType = 2 Then
                                     .Equip = 212
                                 Else
                                     .Equip = 213
                                 End If
-                                .AFUE = ItSkin.AFUE
+                                .AFUE = replacementLevel.AFUE
                                 .HeatPumpRatingType = Nothing
                             Case 3 'GSHP
                                 Select Case HeatReplace.DistributionType
@@ -2256,7 +2256,7 @@ Public Class HomeInputs
                                     Case Else
                                         .Equip = 209
                                 End Select
-                                .AFUE = ItSkin.AFUE
+                                .AFUE = replacementLevel.AFUE
                                 .HeatPumpRatingType = Nothing
                         End Select
                     End If

@@ -527,8 +527,7 @@ Public Class Weather
         ' gives 1000 + 1000 × 0.2 × 0.36 = 1072. A multiplier below 1 that drives the result
         ' negative is clamped to 0.
         Dim CitySolar = StationSolar + StationSolar * (CityDirectNormalMultiplier - 1.0) * SolarDirectFrac
-        Dim RetVal = If(CitySolar > 0, CitySolar, 0)
-        Return RetVal
+        Return If(CitySolar > 0, CitySolar, 0)
     End Function
 
 End Class

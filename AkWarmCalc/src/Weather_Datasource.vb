@@ -24,9 +24,7 @@ Public Class Weather_Datasource
   ''' leaves the list empty or holding only the rows read before it.
   ''' </summary>
   Public Shared Function GetWeatherData(sensor As String, from_date As String, to_date As String) As List(Of KeyValuePair(Of Date, Double?))
-    Dim temps = LoadBMONReadings(sensor, from_date, to_date).GetAwaiter().GetResult()
-
-    Return temps
+    Return LoadBMONReadings(sensor, from_date, to_date).GetAwaiter().GetResult()
 
   End Function
 

@@ -14,9 +14,9 @@ Public Class DryerControl
     End Sub
 
     Private Sub FuelComboBox_SelectedIndexChanged(sender As Object, e As EventArgs) Handles FuelComboBox.SelectedIndexChanged
-        ' Any fuel value other than 1 takes the gas/propane branch, so a newly added fuel type
+        ' Any fuel value other than Electric takes the gas/propane branch, so a newly added fuel type
         ' would show Btu/hour and the ignition checkbox.
-        If CType(FuelComboBox.SelectedValue, Integer) = 1 Then
+        If CType(FuelComboBox.SelectedValue, Integer) = FuelType.Electric Then
             'Electric
             FuelUsageLabel.Text = "kW"
             ' kW keeps two decimals, while Btu/hour shows whole numbers such as 5,000.

@@ -105,7 +105,7 @@ Public Class UpdateGargageShellComponents
                 End Try
                 ' The category cell holds -99 on component rows, so only header rows carry a
                 ' category. The two leading spaces indent the row under its header.
-                Dim componentRow As Object() = {sc.ID, CShort(-99), CStr("  ") & UI_Helpers.GetEnumDescription(sc.CompTypeID) & ": " & UI_Helpers.GetEnumDescription(sc.Temp), sc.IDname, sc.GrossArea}
+                Dim componentRow As Object() = {sc.ID, CShort(-99), "  " & UI_Helpers.GetEnumDescription(sc.CompTypeID) & ": " & UI_Helpers.GetEnumDescription(sc.Temp), sc.IDname, sc.GrossArea}
                 ShellComponentLivingDataGridView.Rows.Add(componentRow)
                 sc = Nothing
             Next
@@ -131,7 +131,7 @@ Public Class UpdateGargageShellComponents
                     'in this event, set the total R to 0
                     sc.SetTotalR(0)
                 End Try
-                Dim componentRow As Object() = {sc.ID, CShort(-99), CStr("  ") & UI_Helpers.GetEnumDescription(sc.CompTypeID) & ": " & UI_Helpers.GetEnumDescription(sc.Temp), sc.IDname, sc.GrossArea}
+                Dim componentRow As Object() = {sc.ID, CShort(-99), "  " & UI_Helpers.GetEnumDescription(sc.CompTypeID) & ": " & UI_Helpers.GetEnumDescription(sc.Temp), sc.IDname, sc.GrossArea}
                 ShellComponentGarageDataGridView.Rows.Add(componentRow)
                 sc = Nothing
             Next

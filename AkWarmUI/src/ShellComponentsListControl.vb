@@ -90,9 +90,9 @@ Public Class ShellComponentsListControl
             ' -99 in the ID column marks a category header row. SelectionChanged treats any
             ' negative ID as a header, and ShellComponentsGridUpdate skips -99 rows when
             ' recalculating.
-            Dim idf As Short = -99 'items are always sorted in this order when this routine is called.
+            ' Items are always sorted in this order when this routine is called.
             ' The category description gets an "s" so it reads as a plural heading.
-            DataGridViewShellComponentsByCategory.Rows.Add(New Object() {idf, category, UI_Helpers.GetEnumDescription(category) + "s", "", "", _
+            DataGridViewShellComponentsByCategory.Rows.Add(New Object() {-99S, category, UI_Helpers.GetEnumDescription(category) + "s", "", "", _
                 ShellComponentsList.AreaSummary.Item(category)})
             DataGridViewShellComponentsByCategory.Rows.Item(DataGridViewShellComponentsByCategory.Rows.Count - 1).DefaultCellStyle.BackColor = Color.LightGray
             For Each tempShellComponent As ShellComponent In ShellComponentsList.FindAll(Function(s) s.ShellCateg = category)

@@ -85,33 +85,33 @@ Public Class RenewablesListControl
 
     Private Sub BindingNavigatorDeleteItem_Click(sender As Object, e As EventArgs) Handles BindingNavigatorDeleteItem.Click
         Dim counter As Integer = 0
-        For Each heatItem In FlowLayoutPanel.Controls
-            Dim heatControl As UserControl = heatItem
+        For Each entry In FlowLayoutPanel.Controls
+            Dim entryControl As UserControl = entry
             ' The entry to delete is the one whose child controls hold the focus, and only the
             ' first such entry is handled.
-            If heatControl.ContainsFocus Then
+            If entryControl.ContainsFocus Then
                 ' Keep the original colour so it can be restored if the user cancels.
-                Dim myColor As Color = heatControl.BackColor
-                heatControl.BackColor = Color.LightPink
+                Dim myColor As Color = entryControl.BackColor
+                entryControl.BackColor = Color.LightPink
                 If MsgBox("Do you want to Delete the highlighted record?", MsgBoxStyle.OkCancel, "Delete Record") = MsgBoxResult.Ok Then
-                    FlowLayoutPanel.Controls.Remove(heatControl)
-                    If TypeOf heatControl Is RenewableHeatProducerControl Then
+                    FlowLayoutPanel.Controls.Remove(entryControl)
+                    If TypeOf entryControl Is RenewableHeatProducerControl Then
                         ' Find uses Is, so only this exact record object is removed, not another
                         ' entry with equal values.
-                        _RenewablesList.Remove(_RenewablesList.Find(Function(x) x Is CType(heatControl, RenewableHeatProducerControl).Datasource))
-                    ElseIf TypeOf heatControl Is RenewableElectricityProducerControl Then
-                        _RenewablesList.Remove(_RenewablesList.Find(Function(x) x Is CType(heatControl, RenewableElectricityProducerControl).Datasource))
+                        _RenewablesList.Remove(_RenewablesList.Find(Function(x) x Is CType(entryControl, RenewableHeatProducerControl).Datasource))
+                    ElseIf TypeOf entryControl Is RenewableElectricityProducerControl Then
+                        _RenewablesList.Remove(_RenewablesList.Find(Function(x) x Is CType(entryControl, RenewableElectricityProducerControl).Datasource))
                     Else
                         MsgBox("Unexpected control type found", MsgBoxStyle.OkOnly, "RenewablesListControl")
                         System.Diagnostics.Debugger.Break()
                     End If
                     ' Removing a control from the panel does not dispose it, so that is done here.
-                    heatControl.Dispose()
+                    entryControl.Dispose()
                     ' Leave straight away: the loop is enumerating the Controls collection that
                     ' was just changed.
                     Exit Sub
                 Else
-                    heatControl.BackColor = myColor
+                    entryControl.BackColor = myColor
                 End If
                 ' Exiting here also skips the "select a record" warning after a cancel.
                 Exit Sub

@@ -255,7 +255,7 @@ Partial Public Class Building
             FlatErrors &= CrazyPathToObject & e.Message & vbCrLf
         Next
 
-        'Show the list of errors in a dianluge.
+        'Show the list of errors in a dialog.
         If ShowMessageListDialog And Errors.Count > 0 Then
             For i = 0 To Errors.Count - 1
                 Dim ParentObject = Errors(i).ParentObject

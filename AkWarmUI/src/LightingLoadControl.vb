@@ -95,7 +95,7 @@ Public Class LightingLoadControl
         Dim fixtureCategory As String = ""
         Dim fixtureCategoryNode As TreeNode = Nothing
         Dim fixtureNode As TreeNode = Nothing
-        Dim fixtureCollection As Object = EnergyUtil.EnergyLibrary().GetEnergyLibraryObjectAllByName("LightFixture", CType(1, AkWarmEnergyLibrary.LibraryEnumerations.IncludeTestObjectsOption))
+        Dim fixtureCollection As Object = EnergyUtil.EnergyLibrary().GetEnergyLibraryObjectAllByName("LightFixture", AkWarmEnergyLibrary.LibraryEnumerations.IncludeTestObjectsOption.ExcludeTestObjects)
 
         ' The sort by FixtureCategory, then Order, is needed for the grouping loop below.
         EnergyUtil.EnergyLibrary().SortAndFilterList(fixtureCollection, "", "FixtureCategory, Order")
@@ -147,7 +147,7 @@ Public Class LightingLoadControl
         Dim lampCategory As String = ""
         Dim lampCategoryNode As TreeNode = Nothing
         Dim lampNode As TreeNode = Nothing
-        Dim lampCollection As Object = EnergyUtil.EnergyLibrary().GetEnergyLibraryObjectAllByName("Lamp", CType(1, AkWarmEnergyLibrary.LibraryEnumerations.IncludeTestObjectsOption))
+        Dim lampCollection As Object = EnergyUtil.EnergyLibrary().GetEnergyLibraryObjectAllByName("Lamp", AkWarmEnergyLibrary.LibraryEnumerations.IncludeTestObjectsOption.ExcludeTestObjects)
 
 
         ' The filter is built from the selected lighting type. The caller only gets here after

@@ -96,7 +96,7 @@ Friend Module UI_Helpers
     ''' See {ListControl_SetListDatasource} if you already have the list object.
     ''' </remarks>
     Public Sub ListControl_SetLibraryDatasource(ByRef theListControl As Object, ByRef theEnergyLibrary As AkWarmEnergyLibrary.EnergyLibrary, LibraryClassName As String, Optional match As Object = Nothing, Optional ValueMember As String = "ValueShort", Optional IncludeNoneChoice As String = "")
-        Dim theList As Object = theEnergyLibrary.GetEnergyLibraryObjectAllByName(LibraryClassName, CType(1, AkWarmEnergyLibrary.LibraryEnumerations.IncludeTestObjectsOption))
+        Dim theList As Object = theEnergyLibrary.GetEnergyLibraryObjectAllByName(LibraryClassName, AkWarmEnergyLibrary.LibraryEnumerations.IncludeTestObjectsOption.ExcludeTestObjects)
         ListControl_SetListDatasource(theListControl, theList, match, ValueMember, IncludeNoneChoice)
     End Sub
 
@@ -111,7 +111,7 @@ Friend Module UI_Helpers
                                                 Optional theOrderByClause As String = "", Optional ValueMember As String = "ValueShort",
                                                 Optional IncludeNoneChoice As String = "",
                                                 Optional CurrentValue As Object = Nothing)
-        Dim theLibrary As Object = AkWarmCalc.EnergyUtil.EnergyLibrary.GetEnergyLibraryObjectAllByName(theClassName, CType(1, AkWarmEnergyLibrary.LibraryEnumerations.IncludeTestObjectsOption))
+        Dim theLibrary As Object = AkWarmCalc.EnergyUtil.EnergyLibrary.GetEnergyLibraryObjectAllByName(theClassName, AkWarmEnergyLibrary.LibraryEnumerations.IncludeTestObjectsOption.ExcludeTestObjects)
         Dim CurrentValueObject As Object = Nothing
         ' The current record is looked up before filtering, because the filter may drop it from
         ' the list.

@@ -419,8 +419,7 @@ Public Class ReportAuditWord
                             .MoveRight(Unit:=WdUnits.wdCell)
                             .TypeText(imProv.Description)
                             .MoveRight(Unit:=WdUnits.wdCell)
-                            ' 2 is Word's right alignment for paragraphs.
-                            .ParagraphFormat.Alignment = 2
+                            .ParagraphFormat.Alignment = WdParagraphAlignment.wdAlignParagraphRight
                             .TypeText(Format(imProv.SavingsAnnual, "$#,##0"))
 
                             If imProv.MaintSavingsAnnual > 0 Then
@@ -429,15 +428,15 @@ Public Class ReportAuditWord
                             End If
                             .TypeText(vbVerticalTab & "/ " & Format(imProv.EnergySavingsAnnual, "#0.0") & " MMBTU")
                             .MoveRight(Unit:=WdUnits.wdCell)
-                            .ParagraphFormat.Alignment = 2
+                            .ParagraphFormat.Alignment = WdParagraphAlignment.wdAlignParagraphRight
                             .TypeText(Format(imProv.InstallCost, "$#,##0"))
                             .MoveRight(Unit:=WdUnits.wdCell)
-                            .ParagraphFormat.Alignment = 2
+                            .ParagraphFormat.Alignment = WdParagraphAlignment.wdAlignParagraphRight
                             ' BCratio fills the savings-to-investment ratio column.
                             .TypeText(String.Format("{0:0.00}", imProv.BCratio))
 
                             .MoveRight(Unit:=WdUnits.wdCell)
-                            .ParagraphFormat.Alignment = 2
+                            .ParagraphFormat.Alignment = WdParagraphAlignment.wdAlignParagraphRight
                             .TypeText(Math.Round(imProv.SimplePaybackYears, 1).ToString)
 
                             ' Energy-cost savings and maintenance savings are totalled separately;
@@ -547,11 +546,11 @@ Public Class ReportAuditWord
             WD.TypeText(improvementitem.Description)
 
             WD.MoveRight(Unit:=WdUnits.wdCell)
-            WD.ParagraphFormat.Alignment = 2
+            WD.ParagraphFormat.Alignment = WdParagraphAlignment.wdAlignParagraphRight
             WD.TypeText(Format(improvementitem.InstallCost, "$#,##0"))
 
             WD.MoveRight(Unit:=WdUnits.wdCell)
-            WD.ParagraphFormat.Alignment = 2
+            WD.ParagraphFormat.Alignment = WdParagraphAlignment.wdAlignParagraphRight
             WD.TypeText(Format(improvementitem.SavingsAnnual, "$#,##0"))
             If improvementitem.MaintSavingsAnnual > 0 Then
                 WD.TypeText(vbVerticalTab & "+ " & Format(improvementitem.MaintSavingsAnnual, "$#,##0") & " Maint. Savings")

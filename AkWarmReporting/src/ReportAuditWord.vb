@@ -520,7 +520,7 @@ Public Class ReportAuditWord
                                           ByVal pBookMark As String,
                                           ByVal pShowLocationAndExisting As Boolean)
 
-        Dim WD As Object = pWD.Selection
+        Dim sel As Object = pWD.Selection
 
         Dim curImpItemNumber As Integer
         Dim improvementitem As ImprovementItemResults
@@ -529,43 +529,43 @@ Public Class ReportAuditWord
             ' Numbers are positions in the full improvement list, so they match the priority table
             ' and may skip, for example 2, 5, 7.
             curImpItemNumber = mProj.ImprovementAnalyzer.Improvements.IndexOf(improvementitem) + 1
-            WD.GoTo(What:=WdGoToItem.wdGoToBookmark, Name:=pBookMark)
-            WD.InsertRowsAbove(1)
-            WD.ClearFormatting()
-            WD.TypeText(curImpItemNumber.ToString)
+            sel.GoTo(What:=WdGoToItem.wdGoToBookmark, Name:=pBookMark)
+            sel.InsertRowsAbove(1)
+            sel.ClearFormatting()
+            sel.TypeText(curImpItemNumber.ToString)
 
             If pShowLocationAndExisting Then
-                WD.MoveRight(Unit:=WdUnits.wdCell)
-                WD.TypeText(improvementitem.Location)
+                sel.MoveRight(Unit:=WdUnits.wdCell)
+                sel.TypeText(improvementitem.Location)
 
-                WD.MoveRight(Unit:=WdUnits.wdCell)
-                WD.TypeText(improvementitem.ExistingSysDescription)
+                sel.MoveRight(Unit:=WdUnits.wdCell)
+                sel.TypeText(improvementitem.ExistingSysDescription)
             End If
 
-            WD.MoveRight(Unit:=WdUnits.wdCell)
-            WD.TypeText(improvementitem.Description)
+            sel.MoveRight(Unit:=WdUnits.wdCell)
+            sel.TypeText(improvementitem.Description)
 
-            WD.MoveRight(Unit:=WdUnits.wdCell)
-            WD.ParagraphFormat.Alignment = WdParagraphAlignment.wdAlignParagraphRight
-            WD.TypeText(Format(improvementitem.InstallCost, "$#,##0"))
+            sel.MoveRight(Unit:=WdUnits.wdCell)
+            sel.ParagraphFormat.Alignment = WdParagraphAlignment.wdAlignParagraphRight
+            sel.TypeText(Format(improvementitem.InstallCost, "$#,##0"))
 
-            WD.MoveRight(Unit:=WdUnits.wdCell)
-            WD.ParagraphFormat.Alignment = WdParagraphAlignment.wdAlignParagraphRight
-            WD.TypeText(Format(improvementitem.SavingsAnnual, "$#,##0"))
+            sel.MoveRight(Unit:=WdUnits.wdCell)
+            sel.ParagraphFormat.Alignment = WdParagraphAlignment.wdAlignParagraphRight
+            sel.TypeText(Format(improvementitem.SavingsAnnual, "$#,##0"))
             If improvementitem.MaintSavingsAnnual > 0 Then
-                WD.TypeText(vbVerticalTab & "+ " & Format(improvementitem.MaintSavingsAnnual, "$#,##0") & " Maint. Savings")
+                sel.TypeText(vbVerticalTab & "+ " & Format(improvementitem.MaintSavingsAnnual, "$#,##0") & " Maint. Savings")
 
             End If
-            WD.TypeText(vbVerticalTab & "/ " & Format(improvementitem.EnergySavingsAnnual, "#0.0") & " MMBTU")
+            sel.TypeText(vbVerticalTab & "/ " & Format(improvementitem.EnergySavingsAnnual, "#0.0") & " MMBTU")
 
         Next
 
         ' Deletes the placeholder row. With an empty list, only that row goes and the table keeps
         ' its header.
-        WD.GoTo(What:=WdGoToItem.wdGoToBookmark, Name:=pBookMark)
-        WD.Rows.Delete()
+        sel.GoTo(What:=WdGoToItem.wdGoToBookmark, Name:=pBookMark)
+        sel.Rows.Delete()
 
-        WD = Nothing
+        sel = Nothing
 
     End Sub
 

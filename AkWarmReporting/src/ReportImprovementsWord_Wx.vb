@@ -155,9 +155,9 @@ Public Class ReportImprovementsWord_Wx
                 Next
 
                 'Add points Step Summary 
-                Dim wdApp = wordApp.Selection
-                wdApp.GoTo(What:=WdGoToItem.wdGoToBookmark, Name:="AdditionalPoints")
-                wdApp.Font.Size = 8
+                Dim sel = wordApp.Selection
+                sel.GoTo(What:=WdGoToItem.wdGoToBookmark, Name:="AdditionalPoints")
+                sel.Font.Size = 8
 
                 ' Star levels are handled in tenths so the loop can step by 5, which is half a
                 ' star. A 3.5 star home starts at 35 + 5 = 40, the 4.0 level, and the loop
@@ -172,42 +172,42 @@ Public Class ReportImprovementsWord_Wx
 
                     'FYI - mintotal_pts is really the points at which the higher level is reached.
 
-                    wdApp.Font.Bold = True
+                    sel.Font.Bold = True
                     ' vbVerticalTab is a manual line break in Word, so each level goes on its
                     ' own line.
-                    wdApp.TypeText(vbVerticalTab & Format(mintotal_pts - as_is_points, "0.0"))    'Points to reach this level
-                    wdApp.Font.Bold = False
-                    wdApp.TypeText(" more points needed to reach ")
-                    wdApp.Font.Bold = True
-                    wdApp.TypeText(mRatingInfo.RatingStarsDescShort(mintotal_pts)) 'Level
-                    wdApp.Font.Bold = False
+                    sel.TypeText(vbVerticalTab & Format(mintotal_pts - as_is_points, "0.0"))    'Points to reach this level
+                    sel.Font.Bold = False
+                    sel.TypeText(" more points needed to reach ")
+                    sel.Font.Bold = True
+                    sel.TypeText(mRatingInfo.RatingStarsDescShort(mintotal_pts)) 'Level
+                    sel.Font.Bold = False
                     ' Levels up to 3.0 stars (r <= 30) need at least a 5 point gain for the
                     ' rebate. Higher levels need at least 3. The note is only added when the
                     ' gap to the level is below that minimum.
                     If r <= 30 Then
                         If mintotal_pts - as_is_points < 5 Then
-                            wdApp.TypeText(" (a minimum 5 point increase is required to receive an SOLNORIA rebate)")
+                            sel.TypeText(" (a minimum 5 point increase is required to receive an SOLNORIA rebate)")
                         End If
                     Else
                         If mintotal_pts - as_is_points < 3 Then
-                            wdApp.TypeText(" (a minimum 3 point increase is required to receive an SOLNORIA rebate)")
+                            sel.TypeText(" (a minimum 3 point increase is required to receive an SOLNORIA rebate)")
                         End If
                     End If
                 Next
 
                 If IsSectionIncluded("CO Levels") Then
-                    wdApp.GoTo(What:=WdGoToItem.wdGoToBookmark, Name:="HealthSafetyCOValues")
-                    wdApp.Font.Bold = True
-                    wdApp.TypeText(vbVerticalTab & "The maximum Carbon Monoxide (CO) leakage of a combustion appliance should be less than 25 ppm at steady state conditions.")
-                    wdApp.Font.Bold = False
+                    sel.GoTo(What:=WdGoToItem.wdGoToBookmark, Name:="HealthSafetyCOValues")
+                    sel.Font.Bold = True
+                    sel.TypeText(vbVerticalTab & "The maximum Carbon Monoxide (CO) leakage of a combustion appliance should be less than 25 ppm at steady state conditions.")
+                    sel.Font.Bold = False
 
 
                     For Each hsa As HealthSafetyAppliance In mImprovementData.Hm.HmInputs.HealthSafetyAppliances
                         ' COTestResults is shown with at most one decimal place, so 12.0 shows
                         ' as "12".
-                        wdApp.TypeText(vbVerticalTab & "The " & hsa.Description.ToString() & " test result was " & hsa.COTestResults.ToString("0.#") & " ppm.")
+                        sel.TypeText(vbVerticalTab & "The " & hsa.Description.ToString() & " test result was " & hsa.COTestResults.ToString("0.#") & " ppm.")
                     Next
-                    wdApp.TypeText(" " & vbVerticalTab)
+                    sel.TypeText(" " & vbVerticalTab)
                 End If
 
                 'energy usage table (fuel)
@@ -221,105 +221,105 @@ Public Class ReportImprovementsWord_Wx
                     If survey_fuel(key) <> 0 Or improved_fuel(key) <> 0 Then
                         ' Each row is inserted above the FuelUsed placeholder row, so rows
                         ' appear in key order with the newest one just above the placeholder.
-                        wdApp.GoTo(What:=WdGoToItem.wdGoToBookmark, Name:="FuelUsed")
-                        wdApp.InsertRowsAbove(1)
-                        wdApp.Font.Bold = False
-                        wdApp.Font.Color = WdColor.wdColorAutomatic
-                        wdApp.Shading.Texture = WdTextureIndex.wdTextureNone
-                        wdApp.Shading.ForegroundPatternColor = WdColor.wdColorAutomatic
-                        wdApp.Shading.BackgroundPatternColor = WdColor.wdColorGray15
+                        sel.GoTo(What:=WdGoToItem.wdGoToBookmark, Name:="FuelUsed")
+                        sel.InsertRowsAbove(1)
+                        sel.Font.Bold = False
+                        sel.Font.Color = WdColor.wdColorAutomatic
+                        sel.Shading.Texture = WdTextureIndex.wdTextureNone
+                        sel.Shading.ForegroundPatternColor = WdColor.wdColorAutomatic
+                        sel.Shading.BackgroundPatternColor = WdColor.wdColorGray15
 
                         Dim struc As EnergyUtil.FuelDataStruct = EnergyUtil.FuelData(key)
-                        wdApp.TypeText(struc.Name)
-                        wdApp.MoveRight(Unit:=WordReport.WdUnits.wdCell)
-                        wdApp.TypeText(String.Format("${0}/{1}", average_prices(key), struc.Unit))
-                        wdApp.MoveRight(Unit:=WordReport.WdUnits.wdCell)
+                        sel.TypeText(struc.Name)
+                        sel.MoveRight(Unit:=WordReport.WdUnits.wdCell)
+                        sel.TypeText(String.Format("${0}/{1}", average_prices(key), struc.Unit))
+                        sel.MoveRight(Unit:=WordReport.WdUnits.wdCell)
                         If survey_fuel(key) <> 0 Then
-                            wdApp.TypeText((survey_fuel(key)).ToString("#,##0.0"))
+                            sel.TypeText((survey_fuel(key)).ToString("#,##0.0"))
                         End If
-                        wdApp.MoveRight(Unit:=WordReport.WdUnits.wdCell)
+                        sel.MoveRight(Unit:=WordReport.WdUnits.wdCell)
                         If improved_fuel(key) <> 0 Then
-                            wdApp.TypeText((improved_fuel(key)).ToString("#,##0.0"))
+                            sel.TypeText((improved_fuel(key)).ToString("#,##0.0"))
                         End If
                     End If
                 Next
 
                 ' The total row is inserted after the fuel loop, so it lands below all fuel
                 ' rows and directly above the placeholder.
-                wdApp.GoTo(What:=WdGoToItem.wdGoToBookmark, Name:="FuelUsed")
-                wdApp.InsertRowsAbove(1)
-                wdApp.Font.Color = WdColor.wdColorAutomatic
-                wdApp.Shading.Texture = WdTextureIndex.wdTextureNone
-                wdApp.Shading.ForegroundPatternColor = WdColor.wdColorAutomatic
-                wdApp.Shading.BackgroundPatternColor = WdColor.wdColorGray15
-                wdApp.Font.Bold = True
-                wdApp.TypeText("Total")
-                wdApp.Font.Bold = False
-                wdApp.MoveRight(Unit:=WordReport.WdUnits.wdCell)
-                wdApp.MoveRight(Unit:=WordReport.WdUnits.wdCell)
-                wdApp.TypeText((survey_fuel.Sum).ToString("#,##0.0"))
-                wdApp.MoveRight(Unit:=WordReport.WdUnits.wdCell)
-                wdApp.TypeText((improved_fuel.Sum).ToString("#,##0.0"))
+                sel.GoTo(What:=WdGoToItem.wdGoToBookmark, Name:="FuelUsed")
+                sel.InsertRowsAbove(1)
+                sel.Font.Color = WdColor.wdColorAutomatic
+                sel.Shading.Texture = WdTextureIndex.wdTextureNone
+                sel.Shading.ForegroundPatternColor = WdColor.wdColorAutomatic
+                sel.Shading.BackgroundPatternColor = WdColor.wdColorGray15
+                sel.Font.Bold = True
+                sel.TypeText("Total")
+                sel.Font.Bold = False
+                sel.MoveRight(Unit:=WordReport.WdUnits.wdCell)
+                sel.MoveRight(Unit:=WordReport.WdUnits.wdCell)
+                sel.TypeText((survey_fuel.Sum).ToString("#,##0.0"))
+                sel.MoveRight(Unit:=WordReport.WdUnits.wdCell)
+                sel.TypeText((improved_fuel.Sum).ToString("#,##0.0"))
 
                 ' The placeholder row is deleted only after every insertion, because all of
                 ' the insertions are anchored on it.
-                wdApp.GoTo(What:=WdGoToItem.wdGoToBookmark, Name:="FuelUsed")
-                wdApp.Rows.Delete()
+                sel.GoTo(What:=WdGoToItem.wdGoToBookmark, Name:="FuelUsed")
+                sel.Rows.Delete()
 
                 For Each imp_item As ImprovementItemResults In mImprovementData.Hm.ImpResults.ImprovementList
                     ' Inserting above the footer row keeps the summary rows in ImprovementList
                     ' order.
-                    wdApp.GoTo(What:=WdGoToItem.wdGoToBookmark, Name:="SummaryFooterRow")
-                    wdApp.InsertRowsAbove(1)
+                    sel.GoTo(What:=WdGoToItem.wdGoToBookmark, Name:="SummaryFooterRow")
+                    sel.InsertRowsAbove(1)
 
-                    wdApp.Font.Color = WdColor.wdColorAutomatic
-                    wdApp.Font.Bold = False
-                    wdApp.Shading.Texture = WdTextureIndex.wdTextureNone
-                    wdApp.Shading.ForegroundPatternColor = WdColor.wdColorAutomatic
-                    wdApp.Shading.BackgroundPatternColor = WdColor.wdColorWhite
+                    sel.Font.Color = WdColor.wdColorAutomatic
+                    sel.Font.Bold = False
+                    sel.Shading.Texture = WdTextureIndex.wdTextureNone
+                    sel.Shading.ForegroundPatternColor = WdColor.wdColorAutomatic
+                    sel.Shading.BackgroundPatternColor = WdColor.wdColorWhite
 
                     'Description
-                    wdApp.TypeText(imp_item.Description & IIf(imp_item.Location.Length > 0, vbVerticalTab & "Location - " & imp_item.Location, ""))
-                    wdApp.MoveRight(Unit:=WordReport.WdUnits.wdCell)
+                    sel.TypeText(imp_item.Description & IIf(imp_item.Location.Length > 0, vbVerticalTab & "Location - " & imp_item.Location, ""))
+                    sel.MoveRight(Unit:=WordReport.WdUnits.wdCell)
 
                     'Do It?
                     If imp_item.IsCostEffective Then
-                        wdApp.TypeText("Yes")
+                        sel.TypeText("Yes")
                     Else
-                        wdApp.TypeText("No")
+                        sel.TypeText("No")
                     End If
-                    wdApp.MoveRight(Unit:=WordReport.WdUnits.wdCell)
+                    sel.MoveRight(Unit:=WordReport.WdUnits.wdCell)
 
                     'Dollar Savings 
-                    wdApp.TypeText(Format(imp_item.SavingsAnnual, "$#,##0"))
-                    wdApp.MoveRight(Unit:=WordReport.WdUnits.wdCell)
+                    sel.TypeText(Format(imp_item.SavingsAnnual, "$#,##0"))
+                    sel.MoveRight(Unit:=WordReport.WdUnits.wdCell)
 
                     'Cost, Installed 
-                    wdApp.TypeText(Format(imp_item.InstallCost, "$#,##0"))
-                    wdApp.MoveRight(Unit:=WordReport.WdUnits.wdCell)
+                    sel.TypeText(Format(imp_item.InstallCost, "$#,##0"))
+                    sel.MoveRight(Unit:=WordReport.WdUnits.wdCell)
 
                     'Break Even Cost (BC)
-                    wdApp.TypeText(Format(imp_item.BreakEvenCost, "$#,##0"))
-                    wdApp.MoveRight(Unit:=WordReport.WdUnits.wdCell)
+                    sel.TypeText(Format(imp_item.BreakEvenCost, "$#,##0"))
+                    sel.MoveRight(Unit:=WordReport.WdUnits.wdCell)
 
                     'Rating Points
-                    wdApp.TypeText(Format(imp_item.RatingPtIncrease, "0.0"))
-                    wdApp.MoveRight(Unit:=WordReport.WdUnits.wdCell)
+                    sel.TypeText(Format(imp_item.RatingPtIncrease, "0.0"))
+                    sel.MoveRight(Unit:=WordReport.WdUnits.wdCell)
 
                     'Rating Level
-                    wdApp.TypeText(RatingDesc(imp_item.RatingPoints, as_is_points))
-                    wdApp.MoveRight(Unit:=WordReport.WdUnits.wdCell)
+                    sel.TypeText(RatingDesc(imp_item.RatingPoints, as_is_points))
+                    sel.MoveRight(Unit:=WordReport.WdUnits.wdCell)
 
                     'BC Ratio
-                    wdApp.TypeText(Format(imp_item.BCratio, "0.##"))
-                    wdApp.MoveRight(Unit:=WordReport.WdUnits.wdCell)
+                    sel.TypeText(Format(imp_item.BCratio, "0.##"))
+                    sel.MoveRight(Unit:=WordReport.WdUnits.wdCell)
 
                     'Design Heat Loss
-                    wdApp.TypeText(Format(imp_item.DesignHeatLoss, "#,##0"))
-                    wdApp.MoveRight(Unit:=WordReport.WdUnits.wdCell)
+                    sel.TypeText(Format(imp_item.DesignHeatLoss, "#,##0"))
+                    sel.MoveRight(Unit:=WordReport.WdUnits.wdCell)
 
                     'Life (Years)
-                    wdApp.TypeText(imp_item.Life.ToString())
+                    sel.TypeText(imp_item.Life.ToString())
 
                 Next
 
@@ -331,75 +331,75 @@ Public Class ReportImprovementsWord_Wx
                 Dim bhd As New Dictionary(Of String, String)
                 For Each imp_item As ImprovementItemResults In mImprovementData.Hm.ImpResults.ImprovementList
 
-                    wdApp.GoTo(What:=WdGoToItem.wdGoToBookmark, Name:="ImprovementFooterRow")
-                    wdApp.InsertRowsAbove(1)
+                    sel.GoTo(What:=WdGoToItem.wdGoToBookmark, Name:="ImprovementFooterRow")
+                    sel.InsertRowsAbove(1)
 
 
-                    wdApp.Font.Color = WdColor.wdColorAutomatic
-                    wdApp.Shading.Texture = WdTextureIndex.wdTextureNone
-                    wdApp.Shading.ForegroundPatternColor = WdColor.wdColorAutomatic
-                    wdApp.Shading.BackgroundPatternColor = WdColor.wdColorGray15
+                    sel.Font.Color = WdColor.wdColorAutomatic
+                    sel.Shading.Texture = WdTextureIndex.wdTextureNone
+                    sel.Shading.ForegroundPatternColor = WdColor.wdColorAutomatic
+                    sel.Shading.BackgroundPatternColor = WdColor.wdColorGray15
 
                     'Write contents of row
                     'Description
-                    wdApp.TypeText(imp_item.Description)
-                    wdApp.MoveRight(Unit:=WordReport.WdUnits.wdCell)
+                    sel.TypeText(imp_item.Description)
+                    sel.MoveRight(Unit:=WordReport.WdUnits.wdCell)
 
                     'Location
-                    wdApp.TypeText(imp_item.Location)
-                    wdApp.MoveRight(Unit:=WordReport.WdUnits.wdCell)
+                    sel.TypeText(imp_item.Location)
+                    sel.MoveRight(Unit:=WordReport.WdUnits.wdCell)
 
                     'Do It?
                     If imp_item.IsCostEffective Then
-                        wdApp.TypeText("Yes")
+                        sel.TypeText("Yes")
                     Else
-                        wdApp.TypeText("No")
+                        sel.TypeText("No")
                     End If
-                    wdApp.MoveRight(Unit:=WordReport.WdUnits.wdCell)
+                    sel.MoveRight(Unit:=WordReport.WdUnits.wdCell)
 
                     'Dollar Savings 
-                    wdApp.TypeText(Format(imp_item.SavingsAnnual, "$#,##0"))
-                    wdApp.MoveRight(Unit:=WordReport.WdUnits.wdCell)
+                    sel.TypeText(Format(imp_item.SavingsAnnual, "$#,##0"))
+                    sel.MoveRight(Unit:=WordReport.WdUnits.wdCell)
 
                     'Rating Points
-                    wdApp.TypeText(Format(imp_item.RatingPtIncrease, "0.0"))
-                    wdApp.MoveRight(Unit:=WordReport.WdUnits.wdCell)
+                    sel.TypeText(Format(imp_item.RatingPtIncrease, "0.0"))
+                    sel.MoveRight(Unit:=WordReport.WdUnits.wdCell)
 
                     'Rating Level
-                    wdApp.TypeText(RatingDesc(imp_item.RatingPoints, as_is_points))
+                    sel.TypeText(RatingDesc(imp_item.RatingPoints, as_is_points))
 
                     'Write a note under the improvement
-                    wdApp.InsertRowsBelow(1)
+                    sel.InsertRowsBelow(1)
                     ' The note row is merged into a single cell so the note and the inserted
                     ' text span the full table width.
-                    wdApp.Cells.Merge()
-                    wdApp.Font.Color = WdColor.wdColorAutomatic
-                    wdApp.Shading.Texture = WdTextureIndex.wdTextureNone
-                    wdApp.Shading.ForegroundPatternColor = WdColor.wdColorAutomatic
-                    wdApp.Shading.BackgroundPatternColor = WdColor.wdColorWhite
-                    wdApp.ParagraphFormat.Alignment = WordReport.WdParagraphAlignment.wdAlignParagraphLeft
-                    wdApp.Font.Bold = False
+                    sel.Cells.Merge()
+                    sel.Font.Color = WdColor.wdColorAutomatic
+                    sel.Shading.Texture = WdTextureIndex.wdTextureNone
+                    sel.Shading.ForegroundPatternColor = WdColor.wdColorAutomatic
+                    sel.Shading.BackgroundPatternColor = WdColor.wdColorWhite
+                    sel.ParagraphFormat.Alignment = WordReport.WdParagraphAlignment.wdAlignParagraphLeft
+                    sel.Font.Bold = False
 
                     If imp_item.Note.Trim(" "c).Length > 0 Then
-                        wdApp.ClearFormatting()
-                        wdApp.Font.Bold = True
-                        wdApp.TypeText("Special Note: ")
-                        wdApp.Font.Bold = False
-                        wdApp.TypeText(imp_item.Note.Trim())
-                        wdApp.TypeParagraph()
-                        wdApp.TypeParagraph()
+                        sel.ClearFormatting()
+                        sel.Font.Bold = True
+                        sel.TypeText("Special Note: ")
+                        sel.Font.Bold = False
+                        sel.TypeText(imp_item.Note.Trim())
+                        sel.TypeParagraph()
+                        sel.TypeParagraph()
                     End If
 
                     'Insert the Detailed Description
                     If IsSectionIncluded("Detailed Improvement Descriptions") Then
                         If imp_item.DescriptionFile.Trim(" "c).Length > 0 Then
-                            wdApp.ClearFormatting()
+                            sel.ClearFormatting()
                             If dhd.ContainsKey(imp_item.DescriptionFile) Then
-                                wdApp.TypeText("See the Description above for the Improvement: ")
-                                wdApp.Font.Italic = True
-                                wdApp.TypeText(dhd(imp_item.DescriptionFile))
-                                wdApp.Font.Italic = False
-                                wdApp.TypeParagraph()
+                                sel.TypeText("See the Description above for the Improvement: ")
+                                sel.Font.Italic = True
+                                sel.TypeText(dhd(imp_item.DescriptionFile))
+                                sel.Font.Italic = False
+                                sel.TypeParagraph()
                             Else
                                 ' The key is recorded before the file is checked, so later
                                 ' improvements point back to this one whether or not the file
@@ -408,10 +408,10 @@ Public Class ReportImprovementsWord_Wx
 
                                 Dim fileName As String = IO.Path.Combine(My.Application.Info.DirectoryPath, "Descriptions\" & imp_item.DescriptionFile)
                                 If IO.File.Exists(fileName) Then
-                                    wdApp.InsertFile(fileName)
+                                    sel.InsertFile(fileName)
                                 Else
-                                    wdApp.TypeText("Missing Improvement Description")
-                                    wdApp.TypeParagraph()
+                                    sel.TypeText("Missing Improvement Description")
+                                    sel.TypeParagraph()
                                 End If
                             End If
                         End If
@@ -420,7 +420,7 @@ Public Class ReportImprovementsWord_Wx
                     'Pull in the needed Boilerplate
                     If IsSectionIncluded("Improvements Boilerplate") Then
                         For Each bp As String In imp_item.SelectedBoilerplate
-                            wdApp.TypeParagraph()
+                            sel.TypeParagraph()
                             Dim fileName As String = bp_lib.GetFileName(bp)
                             ' A boilerplate key with no file name is skipped without any text
                             ' being added.
@@ -428,13 +428,13 @@ Public Class ReportImprovementsWord_Wx
                                 If bhd.ContainsKey(bp) Then
                                     Dim b As New BoilerplateLib.Boilerplate
                                     b.ParseFileName(fileName)
-                                    wdApp.TypeText("See the notes above about '" & b.Title & "' for the Improvement: ")
-                                    wdApp.Font.Italic = True
-                                    wdApp.TypeText(bhd(bp))
-                                    wdApp.Font.Italic = False
-                                    wdApp.TypeParagraph()
+                                    sel.TypeText("See the notes above about '" & b.Title & "' for the Improvement: ")
+                                    sel.Font.Italic = True
+                                    sel.TypeText(bhd(bp))
+                                    sel.Font.Italic = False
+                                    sel.TypeParagraph()
                                 Else
-                                    wdApp.InsertFile(fileName)
+                                    sel.InsertFile(fileName)
                                     bhd(bp) = imp_item.Description
                                 End If
                             End If
@@ -447,14 +447,14 @@ Public Class ReportImprovementsWord_Wx
                     ' The heading is only filled when the section is selected and there is at
                     ' least one item. Otherwise it is cleared so no empty heading shows.
                     wordApp.ActiveDocument.Bookmarks("MiscInfoTitle").Range.Text = "Miscellaneous Improvements and General Information"
-                    wdApp.GoTo(What:=WdGoToItem.wdGoToBookmark, Name:="MiscInfoItems")
+                    sel.GoTo(What:=WdGoToItem.wdGoToBookmark, Name:="MiscInfoItems")
 
                     For Each br As String In mImprovementData.Hm.HmInputs.SelectedGeneralBoilerplate
-                        wdApp.TypeParagraph()
-                        wdApp.ClearFormatting()
+                        sel.TypeParagraph()
+                        sel.ClearFormatting()
                         Dim fileName As String = bp_lib.GetFileName(br)
                         If fileName.Length > 0 Then
-                            wdApp.InsertFile(fileName)
+                            sel.InsertFile(fileName)
                         End If
                     Next
                 Else
@@ -483,7 +483,7 @@ Public Class ReportImprovementsWord_Wx
                     wordApp.ActiveDocument.Bookmarks(bkmkIndex).Delete()
                 Next
 
-                wdApp = Nothing
+                sel = Nothing
             Finally
                 ' FinalizeReport runs even when filling the template throws an error.
                 FinalizeReport(wordApp, mImprovementData.FileName)

@@ -163,8 +163,8 @@ Public Class ReportImprovementsWord_Wx
                 ' star. A 3.5 star home starts at 35 + 5 = 40, the 4.0 level, and the loop
                 ' runs through the maximum level. If the home is already at the maximum, the
                 ' loop does not run.
-                Dim maxrating As Integer = CInt(mImprovementData.Hm.RateResults.RatingStars * 10) + 5
-                For r As Integer = maxrating To CInt(mRatingInfo.MaximumLevel() * 10) Step 5
+                Dim firstRatingToDisplay As Integer = CInt(mImprovementData.Hm.RateResults.RatingStars * 10) + 5
+                For r As Integer = firstRatingToDisplay To CInt(mRatingInfo.MaximumLevel() * 10) Step 5
 
                     ' r / 10 converts the tenths back to a star level. The points printed
                     ' below are the gap between this threshold and the as-is points.

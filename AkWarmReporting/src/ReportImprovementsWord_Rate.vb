@@ -140,9 +140,9 @@ Public Class ReportImprovementsWord_Rate : Inherits WordReport : Implements IImp
             Next
 
             ' create the point needs
-            Dim r As Object = wrdObject.Selection
-            Call r.GoTo(What:=WdGoToItem.wdGoToBookmark, Name:="AdditionalPoints")
-            r.Font.Size = 8
+            Dim sel As Object = wrdObject.Selection
+            Call sel.GoTo(What:=WdGoToItem.wdGoToBookmark, Name:="AdditionalPoints")
+            sel.Font.Size = 8
             ' Rating levels are handled in tenths of a star so the loop can use integers. A home
             ' at 3.5 stars gives 35 + 5 = 40, so the first level listed is 4.0 stars. Each Step 5
             ' moves up half a star, and show_rate / 10 turns it back into stars.
@@ -151,50 +151,50 @@ Public Class ReportImprovementsWord_Rate : Inherits WordReport : Implements IImp
                 Dim show_rate_points As Single = mRatingInfo.MinPointsForLevel(show_rate / 10)
                 'without the below code (and putting a CrLf in place of chr(11) caused the word document not to leave correct line spacing after this)
                 'chr(11) being a vertical tab byte code
-                r.Font.Bold = True
-                r.TypeText(vbVerticalTab & Format(show_rate_points - pre_rating_points, "0.0"))
-                r.Font.Bold = False
-                r.TypeText(" more points needed to reach ")
-                r.Font.Bold = True
-                r.TypeText(mRatingInfo.RatingStarsDescShort(show_rate_points))
-                r.Font.Bold = False
+                sel.Font.Bold = True
+                sel.TypeText(vbVerticalTab & Format(show_rate_points - pre_rating_points, "0.0"))
+                sel.Font.Bold = False
+                sel.TypeText(" more points needed to reach ")
+                sel.Font.Bold = True
+                sel.TypeText(mRatingInfo.RatingStarsDescShort(show_rate_points))
+                sel.Font.Bold = False
                 ' Levels up to 3.0 stars (30) get the 5 point rebate note. Higher levels get the 3
                 ' point note. The note appears only when the gap to that level is below the
                 ' threshold.
                 If (show_rate <= 30) Then
                     If (show_rate_points - pre_rating_points) < 5 Then
-                        r.TypeText(" (a minimum 5 point increase is required to receive an SOLNORIA rebate)")
+                        sel.TypeText(" (a minimum 5 point increase is required to receive an SOLNORIA rebate)")
                     End If
                 Else
                     If (show_rate_points - pre_rating_points) < 3 Then
-                        r.TypeText(" (a minimum 3 point increase is required to receive an SOLNORIA rebate)")
+                        sel.TypeText(" (a minimum 3 point increase is required to receive an SOLNORIA rebate)")
                     End If
                 End If
             Next
             ' add the fuel oils
-            Call r.GoTo(What:=WdGoToItem.wdGoToBookmark, Name:="FuelPrices")
-            Call r.TypeText(GetAverageFuelPrices())
+            Call sel.GoTo(What:=WdGoToItem.wdGoToBookmark, Name:="FuelPrices")
+            Call sel.TypeText(GetAverageFuelPrices())
 
             If IsSectionIncluded("CO Levels") Then
-                Call r.GoTo(What:=WdGoToItem.wdGoToBookmark, Name:="HealthSafetyCOValues")
-                r.Font.Bold = True
-                r.TypeText(vbVerticalTab &
+                Call sel.GoTo(What:=WdGoToItem.wdGoToBookmark, Name:="HealthSafetyCOValues")
+                sel.Font.Bold = True
+                sel.TypeText(vbVerticalTab &
                                 "The maximum Carbon Monoxide (CO) leakage of a combustion appliance should be less than 25 ppm at steady state conditions.")
-                r.Font.Bold = False
+                sel.Font.Bold = False
                 For Each hsa As AkWarmCalc.HealthSafetyAppliance In mImprovementData.Hm.HmInputs.HealthSafetyAppliances
-                    r.TypeText("" & vbVerticalTab &
+                    sel.TypeText("" & vbVerticalTab &
                                     "The " & hsa.Description.ToString & " test result was " &
                                     hsa.COTestResults.ToString("0.#") & " ppm.")
                 Next
-                r.TypeText(" " & vbVerticalTab)
+                sel.TypeText(" " & vbVerticalTab)
             End If
 
             For Each imp_item As AkWarmCalc.ImprovementItemResults In mImprovementData.Hm.ImpResults.ImprovementList
                 ' Each row is inserted just above the footer row, so rows come out in list order.
                 ' The selection is left in the new row, so typing starts in its first cell.
-                Call r.GoTo(What:=WdGoToItem.wdGoToBookmark, Name:="SummaryFooterRow")
-                r.InsertRowsAbove(1)
-                With r
+                Call sel.GoTo(What:=WdGoToItem.wdGoToBookmark, Name:="SummaryFooterRow")
+                sel.InsertRowsAbove(1)
+                With sel
                     .Font.Color = WdColor.wdColorAutomatic
                     .Font.Bold = False
                     .Shading.Texture = WdTextureIndex.wdTextureNone
@@ -231,9 +231,9 @@ Public Class ReportImprovementsWord_Rate : Inherits WordReport : Implements IImp
             Dim last_note_file As New Dictionary(Of String, String)
 
             For Each imp_item As AkWarmCalc.ImprovementItemResults In mImprovementData.Hm.ImpResults.ImprovementList
-                Call r.GoTo(What:=WdGoToItem.wdGoToBookmark, Name:="ImprovementFooterRow")
-                r.InsertRowsAbove(1)
-                With r
+                Call sel.GoTo(What:=WdGoToItem.wdGoToBookmark, Name:="ImprovementFooterRow")
+                sel.InsertRowsAbove(1)
+                With sel
                     .Font.Color = WdColor.wdColorAutomatic
                     .Shading.Texture = WdTextureIndex.wdTextureNone
                     .Shading.ForegroundPatternColor = WdColor.wdColorAutomatic
@@ -335,10 +335,10 @@ Public Class ReportImprovementsWord_Rate : Inherits WordReport : Implements IImp
                 ' The title is filled only when general boilerplate is printed. Otherwise it is
                 ' cleared so the heading does not appear empty.
                 wrdObject.ActiveDocument.Bookmarks("MiscInfoTitle").Range.Text = "Miscellaneous Improvements and General Information"
-                r.GoTo(What:=WdGoToItem.wdGoToBookmark, Name:="MiscInfoItems")
+                sel.GoTo(What:=WdGoToItem.wdGoToBookmark, Name:="MiscInfoItems")
 
                 For Each bpItem In mImprovementData.Hm.HmInputs.SelectedGeneralBoilerplate
-                    With r
+                    With sel
                         .TypeParagraph()
                         .ClearFormatting()
                         Dim filename As String = bo_plate_lib.GetFileName(bpItem)
@@ -372,7 +372,7 @@ Public Class ReportImprovementsWord_Rate : Inherits WordReport : Implements IImp
             For bkIndex As Integer = wrdObject.ActiveDocument.Bookmarks.Count To 1 Step -1
                 Call wrdObject.ActiveDocument.Bookmarks(bkIndex).Delete
             Next
-            r = Nothing
+            sel = Nothing
         Finally
             ' end the code
             Call FinalizeReport(wrdObject, mImprovementData.FileName)

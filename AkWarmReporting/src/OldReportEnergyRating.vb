@@ -256,12 +256,11 @@ Public Class ReportEnergyRating
 
         bg.Draw(G, 6.5, 1, 6.65)
 
-        ' YMargin is used as the starting x of each footer line.
-        Dim YMargin As Single = 0.75
+        Dim XMargin As Single = 0.75
         Dim sd As New StringDrawer(G, New Font("Times New Roman", 0.15, FontStyle.Bold, GraphicsUnit.Inch))
         With _Proj.Hm.HmInputs
             sd.CurY = 9.25
-            sd.CurX = YMargin
+            sd.CurX = XMargin
             sd.Draw("Client: ")
             sd.Draw(If(ExcludePII, "", .ClientString), FontStyle.Regular)
             sd.CurX += 0.1
@@ -273,7 +272,7 @@ Public Class ReportEnergyRating
             sd.Draw(FormatDateTime(.RatingDateTime, DateFormat.ShortDate), FontStyle.Regular)
             sd.IncrementLine(1.3)
 
-            sd.CurX = YMargin
+            sd.CurX = XMargin
             sd.Draw("Rater's City: ", FontStyle.Bold)
             sd.Draw(.Rater.CityStateZip, FontStyle.Regular)
             sd.CurX += 0.2
@@ -286,7 +285,7 @@ Public Class ReportEnergyRating
             sd.Draw(sContact, FontStyle.Regular)
         End With
         sd.IncrementLine(1)
-        sd.CurX = YMargin
+        sd.CurX = XMargin
         sd.CurFont = New Font("Times New Roman", 0.13, FontStyle.Regular, GraphicsUnit.Inch)
         Dim Rebate_Id As Integer = _Proj.Hm.HmInputs.RebateID
         Dim FName As String = If(ExcludePII, "", IO.Path.GetFileName(_Proj.FileName))
@@ -299,7 +298,7 @@ Public Class ReportEnergyRating
                 GetEnumDescription(_Proj.Hm.HmInputs.RatingType), _
                 IIf(Rebate_Id <> 0, ", Rebate ID: " & Format(Rebate_Id, "#,##0"), "")))
         ' The attestation is pinned at y = 9.95 whatever the height of the lines above it.
-        sd.CurY = 9.95 : sd.CurX = YMargin
+        sd.CurY = 9.95 : sd.CurX = XMargin
         sd.Draw("I certify that this Rating is true and correct, to the best of my knowledge and belief:")
         sd.CurX += 0.05
         Dim Ysig As Single = sd.CurY + 0.15

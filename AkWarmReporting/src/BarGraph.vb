@@ -81,9 +81,9 @@ Public Class BarGraph
         g.TranslateTransform(Xoffset, Yoffset)
 
         'Compute total group height.
-        Dim mGroupHeight As Single = BarSpacing
+        Dim groupHeight As Single = BarSpacing
         For Each s As BarGraphSeries In Series
-            mGroupHeight += s.BarHeight
+            groupHeight += s.BarHeight
         Next
 
         'Find the width of the category title area to the left of the graph.
@@ -124,7 +124,7 @@ Public Class BarGraph
         'Optionally draw the axis.
         If DrawAxis Then
             Using pAxis As New Pen(Color.Black, 0.014F)
-                g.DrawLine(pAxis, T1, 0, T1, mGroupHeight * Categories.Count)
+                g.DrawLine(pAxis, T1, 0, T1, groupHeight * Categories.Count)
             End Using
         End If
 
@@ -135,7 +135,7 @@ Public Class BarGraph
         sf.LineAlignment = StringAlignment.Center
         ' Labels are right-aligned 0.05 left of the bars, centred on their band, and rotated
         ' about that point.
-        T2 = mGroupHeight / 2
+        T2 = groupHeight / 2
         For Each c As String In Categories
             g.TranslateTransform(T1 - 0.05F, T2)
             g.RotateTransform(CategoryAngle)
@@ -143,7 +143,7 @@ Public Class BarGraph
             ' The transform is reset after each label so that translations and rotations do
             ' not accumulate.
             g.Transform = savematrix2
-            T2 += mGroupHeight
+            T2 += groupHeight
         Next
 
         'Optionally draw the series legend.
@@ -155,7 +155,7 @@ Public Class BarGraph
                 w += s.DrawLegend(g, 0, 0, True)
             Next
             T1 = (Width - w) / 2
-            T2 = Categories.Count * mGroupHeight + BarSpacing
+            T2 = Categories.Count * groupHeight + BarSpacing
             For Each s As BarGraphSeries In Series
                 T1 += s.DrawLegend(g, T1, T2) + 0.4F
             Next

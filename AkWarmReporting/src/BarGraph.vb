@@ -109,22 +109,22 @@ Public Class BarGraph
 
         'Determine value scale factor.
         Dim ScaleMult As Single = (Width - CategoryWidth - ValueSpace - 0.05F) / MaxValue
-        Dim T1 As Single = CategoryWidth + 0.05F
+        Dim x As Single = CategoryWidth + 0.05F
 
         'Draw series bars.
-        Dim T2 As Single = BarSpacing / 2
+        Dim y As Single = BarSpacing / 2
         For i As Integer = 0 To Categories.Count - 1
             For Each s As BarGraphSeries In Series
-                s.DrawBar(g, s.Values(i), ScaleMult, T1, T2)
-                T2 += s.BarHeight
+                s.DrawBar(g, s.Values(i), ScaleMult, x, y)
+                y += s.BarHeight
             Next
-            T2 += BarSpacing
+            y += BarSpacing
         Next
 
         'Optionally draw the axis.
         If DrawAxis Then
             Using pAxis As New Pen(Color.Black, 0.014F)
-                g.DrawLine(pAxis, T1, 0, T1, groupHeight * Categories.Count)
+                g.DrawLine(pAxis, x, 0, x, groupHeight * Categories.Count)
             End Using
         End If
 
@@ -135,15 +135,15 @@ Public Class BarGraph
         sf.LineAlignment = StringAlignment.Center
         ' Labels are right-aligned 0.05 left of the bars, centred on their band, and rotated
         ' about that point.
-        T2 = groupHeight / 2
+        y = groupHeight / 2
         For Each c As String In Categories
-            g.TranslateTransform(T1 - 0.05F, T2)
+            g.TranslateTransform(x - 0.05F, y)
             g.RotateTransform(CategoryAngle)
             g.DrawPageString(c, CategoryFont, Brushes.Black, 0, 0, sf)
             ' The transform is reset after each label so that translations and rotations do
             ' not accumulate.
             g.Transform = savematrix2
-            T2 += groupHeight
+            y += groupHeight
         Next
 
         'Optionally draw the series legend.
@@ -154,10 +154,10 @@ Public Class BarGraph
             For Each s As BarGraphSeries In Series
                 w += s.DrawLegend(g, 0, 0, True)
             Next
-            T1 = (Width - w) / 2
-            T2 = Categories.Count * groupHeight + BarSpacing
+            x = (Width - w) / 2
+            y = Categories.Count * groupHeight + BarSpacing
             For Each s As BarGraphSeries In Series
-                T1 += s.DrawLegend(g, T1, T2) + 0.4F
+                x += s.DrawLegend(g, x, y) + 0.4F
             Next
         End If
 

@@ -15,15 +15,15 @@ Public Class EnergyRatingExporter
         ' Create and initialize to 8.5 x 11 in.
         Dim ImageWidth As Single = 8.5
         Dim ImageHeight As Single = 11
-        Dim Ddpi As Single = 150
+        Dim Dpi As Single = 150
         ' At 150 dpi this gives 1275 × 1650 pixels.
-        Dim DPWd As Integer = CInt(ImageWidth * Ddpi)
-        Dim DPHt As Integer = CInt(ImageHeight * Ddpi)
-        Using BmMain As Bitmap = New Bitmap(DPWd, DPHt)
+        Dim PixelWidth As Integer = CInt(ImageWidth * Dpi)
+        Dim PixelHeight As Integer = CInt(ImageHeight * Dpi)
+        Using BmMain As Bitmap = New Bitmap(PixelWidth, PixelHeight)
             ' Set the resolution (dpi).
-            BmMain.SetResolution(Ddpi, Ddpi)
+            BmMain.SetResolution(Dpi, Dpi)
             Using GrMain As Graphics = Graphics.FromImage(BmMain)
-                ' Drawing is in inches. SetResolution must match Ddpi so that one inch equals 150
+                ' Drawing is in inches. SetResolution must match Dpi so that one inch equals 150
                 ' pixels.
                 GrMain.PageUnit = GraphicsUnit.Inch
                 GrMain.Clear(Color.White)

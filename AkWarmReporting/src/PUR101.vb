@@ -102,7 +102,7 @@ Public Class PUR101
         Dim top As Single = 0.0
         Dim left As Single = 0.0
         Dim prevRight As Single = 0.0
-        Dim txtSize As Single = 0.0
+        Dim txtBottom As Single = 0.0
         Dim txtRight As Single = 0.0
 
         'Logo(Right Justified):
@@ -142,7 +142,7 @@ Public Class PUR101
              fontNormalBold, _
              New RectangleF(prevRight + 0.1, top - 1, 6.5, 1), _
              StringAlignment.Near, _
-             StringAlignment.Far, txtSize, txtRight)
+             StringAlignment.Far, txtBottom, txtRight)
 
         'Building is located at:
         DrawAndMeasureString("Building is located at:", _
@@ -156,14 +156,14 @@ Public Class PUR101
               fontNormalBold, _
               New RectangleF(prevRight + 0.1, top - 1, 6.5, 1), _
               StringAlignment.Near, _
-              StringAlignment.Far, txtSize, txtRight)
+              StringAlignment.Far, txtBottom, txtRight)
         G.DrawLine(thinPen, prevRight, top, 6.5F, top)
 
         DrawAndMeasureString("(Street,  City)", _
               fontTiny, _
         New RectangleF(prevRight + 0.25, top, 6.5, 1.0), _
         StringAlignment.Near, _
-        StringAlignment.Near, txtSize, txtRight)
+        StringAlignment.Near, txtBottom, txtRight)
 
 
         'Legal Description Is . . . 
@@ -177,7 +177,7 @@ Public Class PUR101
             fontNormalBold, _
             New RectangleF(prevRight + 0.1, top - 1, 6.5, 1), _
             StringAlignment.Near, _
-            StringAlignment.Far, txtSize, txtRight)
+            StringAlignment.Far, txtBottom, txtRight)
         G.DrawLine(thinPen, prevRight, top, 6.5F, top)
 
         'Legal Description Line 2
@@ -191,7 +191,7 @@ Public Class PUR101
             fontNormalBold, _
             New RectangleF(prevRight + 0.1, top - 1, 6.5, 1), _
             StringAlignment.Near, _
-            StringAlignment.Far, txtSize, txtRight)
+            StringAlignment.Far, txtBottom, txtRight)
         G.DrawLine(thinPen, prevRight, top, 6.5F, top)
 
         'Legal Description Line 3
@@ -205,7 +205,7 @@ Public Class PUR101
             fontNormalBold, _
             New RectangleF(prevRight + 0.1, top - 1, 6.5, 1), _
             StringAlignment.Near, _
-            StringAlignment.Far, txtSize, txtRight)
+            StringAlignment.Far, txtBottom, txtRight)
         G.DrawLine(thinPen, prevRight, top, 6.5F, top)
 
         'BEES Type 
@@ -213,7 +213,7 @@ Public Class PUR101
         fontNormal, _
             New RectangleF(0.0, top + 0.3, 6.5, 1.0), _
             StringAlignment.Near, _
-            StringAlignment.Near, txtSize, prevRight)
+            StringAlignment.Near, txtBottom, prevRight)
 
 
         Dim gbEnum As Type = GetType(AkWarmCalc.HomeInputs.BEESType)
@@ -235,14 +235,14 @@ Public Class PUR101
             fontNormalBold, _
             New RectangleF(prevRight + 0.1, top - 1, 6.5, 1), _
             StringAlignment.Near, _
-            StringAlignment.Far, txtSize, txtRight)
+            StringAlignment.Far, txtBottom, txtRight)
 
         'Defined as installation of the foundation
         DrawAndMeasureString("(Defined as installation of the foundation)", _
                            fontNormal, _
                            New RectangleF(txtRight + 0.1, top - 1, 6.5 - prevRight, 1), _
                            StringAlignment.Near, _
-                           StringAlignment.Far, txtSize, left)
+                           StringAlignment.Far, txtBottom, left)
 
         ' This underline spans only the date value, from 0.1 past the label to the end of the date
         ' text. An empty date therefore gives a rule one space wide.
@@ -250,7 +250,7 @@ Public Class PUR101
 
 
         ' The caption sits under the rule, using the rule's y as its top.
-        DrawAndMeasureString("mm/dd/yyyy", fontTiny, New RectangleF(prevRight + 0.1, top, 6.5, 1), StringAlignment.Near, StringAlignment.Near, txtSize, txtRight)
+        DrawAndMeasureString("mm/dd/yyyy", fontTiny, New RectangleF(prevRight + 0.1, top, 6.5, 1), StringAlignment.Near, StringAlignment.Near, txtBottom, txtRight)
 
         'Certifiying BEES:
         DrawAndMeasureString("Certifying BEES:", _
@@ -269,12 +269,12 @@ Public Class PUR101
             fontNormalBold, _
             New RectangleF(prevRight + 0.1, top - 1, 6.5, 1), _
             StringAlignment.Near, _
-            StringAlignment.Far, txtSize, txtRight)
+            StringAlignment.Far, txtBottom, txtRight)
         DrawAndMeasureString("(YR.)", _
             fontTiny, _
             New RectangleF(prevRight + 0.1, top, 6.5, 1), _
             StringAlignment.Near, _
-            StringAlignment.Near, txtSize, txtRight)
+            StringAlignment.Near, txtBottom, txtRight)
 
         'BEES Compliance Method:
         DrawAndMeasureString("BEES Compliance Method", _
@@ -285,13 +285,13 @@ Public Class PUR101
 
 
         ' The same glyph DrawAndMeasureEnum uses for values that don't match. The bottom goes to
-        ' txtSize so the text that follows shares this row, and right becomes the start of that
+        ' txtBottom so the text that follows shares this row, and right becomes the start of that
         ' text.
         DrawAndMeasureString(Chr(168), _
              fontDingbat, _
             New RectangleF(0.0, top + 0.1, 6.5, 1.0), _
              StringAlignment.Near, _
-             StringAlignment.Near, txtSize, prevRight)
+             StringAlignment.Near, txtBottom, prevRight)
 
         'Message 3 Compliance Method
         DrawAndMeasureString("Prescriptive Method (structure meets all sections identified as 'mandatory' and 'prescriptive')", _
@@ -307,7 +307,7 @@ Public Class PUR101
              fontDingbat, _
             New RectangleF(0.0, top + 0.1, 6.5, 1.0), _
              StringAlignment.Near, _
-             StringAlignment.Near, txtSize, prevRight)
+             StringAlignment.Near, txtBottom, prevRight)
 
         'Message 4 Compliance Method
         DrawAndMeasureString("Performance* (structure meets all sections identified as 'mandatory' and the performance approach in section R405)", _
@@ -348,14 +348,14 @@ Public Class PUR101
             fontNormalBold, _
             New RectangleF(prevRight + 0.1, top - 1, 6.5, 1), _
             StringAlignment.Near, _
-            StringAlignment.Far, txtSize, txtRight)
+            StringAlignment.Far, txtBottom, txtRight)
 
         'Expiration date :
         DrawAndMeasureString("Expiration Date:", _
                              fontNormal, _
                              New RectangleF(3.89, top - 1, 6.5, 1), _
                              StringAlignment.Near, _
-                             StringAlignment.Far, txtSize, prevRight)
+                             StringAlignment.Far, txtBottom, prevRight)
 
         G.DrawLine(thinPen, prevRight, top, 6.5F, top)
 
@@ -364,7 +364,7 @@ Public Class PUR101
             fontNormalBold, _
             New RectangleF(prevRight + 0.1, top - 1, 6.5, 1), _
             StringAlignment.Near, _
-            StringAlignment.Far, txtSize, txtRight)
+            StringAlignment.Far, txtBottom, txtRight)
 
         'Name:
         DrawAndMeasureString("Name:", _
@@ -378,7 +378,7 @@ Public Class PUR101
             fontNormalBold, _
             New RectangleF(prevRight + 0.1, top - 1, 6.5, 1), _
             StringAlignment.Near, _
-            StringAlignment.Far, txtSize, txtRight)
+            StringAlignment.Far, txtBottom, txtRight)
 
         'Signature:
 
@@ -386,7 +386,7 @@ Public Class PUR101
              fontNormal, _
                  New RectangleF(2.45, top - 1, 6.5, 1), _
                  StringAlignment.Near, _
-                 StringAlignment.Far, txtSize, prevRight)
+                 StringAlignment.Far, txtBottom, prevRight)
 
         G.DrawLine(thinPen, prevRight, top, 5.35F, top)
 
@@ -395,7 +395,7 @@ Public Class PUR101
                                     fontNormal, _
                                         New RectangleF(5.45, top - 1, 6.5, 1), _
                                         StringAlignment.Near, _
-                                        StringAlignment.Far, txtSize, prevRight)
+                                        StringAlignment.Far, txtBottom, prevRight)
         G.DrawLine(thinPen, prevRight, top, 6.5F, top)
 
         ' Same footer as page two, with a smaller Bottom to make up for this page's larger
@@ -422,7 +422,7 @@ Public Class PUR101
 
         Dim top As Single = 0.0
         Dim prevRight As Single = 0.0
-        Dim txtSize As Single = 0.0
+        Dim txtBottom As Single = 0.0
         Dim txtRight As Single = 0.0
         Dim centerCol As Single = 0.0
         Dim left As Single = 0.0
@@ -598,7 +598,7 @@ Public Class PUR101
                 fontNormal, _
                 New RectangleF(colA, top, 6.5, 1), _
                 StringAlignment.Near, _
-            StringAlignment.Near, txtSize, prevRight)
+            StringAlignment.Near, txtBottom, prevRight)
 
         DrawAndMeasureString( _
                String.Format("R-{0:0.0} {1}", henr.AvgR.WallDoorR, IIf(henr.AvgR.WallHasGroundR, "*", "")), _
@@ -613,7 +613,7 @@ Public Class PUR101
                 fontNormal, _
                 New RectangleF(colA, top, 6.5, 1), _
                 StringAlignment.Near, _
-            StringAlignment.Near, txtSize, prevRight)
+            StringAlignment.Near, txtBottom, prevRight)
 
         DrawAndMeasureString( _
                 String.Format("R-{0:0.0} {1}", henr.AvgR.FloorR, IIf(henr.AvgR.FloorHasGroundR, "*", "")), _
@@ -638,7 +638,7 @@ Public Class PUR101
                 fontNormal, _
                 New RectangleF(colA, top, 6.5, 1), _
                 StringAlignment.Near, _
-            StringAlignment.Near, txtSize, prevRight)
+            StringAlignment.Near, txtBottom, prevRight)
 
         DrawAndMeasureString( _
                 String.Format("R-{0:0.0}", henr.AvgR.CeilingR), _
@@ -653,7 +653,7 @@ Public Class PUR101
                 fontNormal, _
                 New RectangleF(colA, top, 6.5, 1), _
                 StringAlignment.Near, _
-            StringAlignment.Near, txtSize, prevRight)
+            StringAlignment.Near, txtBottom, prevRight)
 
         DrawAndMeasureString( _
                 String.Format("{0:0.0} ACH(50)", inputs.EnACH), _
@@ -676,7 +676,7 @@ Public Class PUR101
                         fontNormal, _
                         New RectangleF(colA, top, 6.5, 1), _
                         StringAlignment.Near, _
-            StringAlignment.Near, txtSize, prevRight)
+            StringAlignment.Near, txtBottom, prevRight)
 
 
         DrawAndMeasureString( _
@@ -691,7 +691,7 @@ Public Class PUR101
                fontNormal, _
                New RectangleF(colA, top, 6.5, 1), _
                StringAlignment.Near, _
-            StringAlignment.Near, txtSize, prevRight)
+            StringAlignment.Near, txtBottom, prevRight)
 
 
         DrawAndMeasureString( _
@@ -707,7 +707,7 @@ Public Class PUR101
                                fontNormal, _
                                New RectangleF(colA, top, 6.5, 1), _
                                StringAlignment.Near, _
-            StringAlignment.Near, txtSize, prevRight)
+            StringAlignment.Near, txtBottom, prevRight)
 
 
         DrawAndMeasureString( _
@@ -723,7 +723,7 @@ Public Class PUR101
             fontNormal, _
             New RectangleF(colA, top, 6.5, 1), _
             StringAlignment.Near, _
-            StringAlignment.Near, txtSize, prevRight)
+            StringAlignment.Near, txtBottom, prevRight)
 
 
         DrawAndMeasureString( _
@@ -746,7 +746,7 @@ Public Class PUR101
                 fontNormal, _
                 New RectangleF(colA, top, 6.5, 1), _
                 StringAlignment.Near, _
-            StringAlignment.Near, txtSize, prevRight)
+            StringAlignment.Near, txtBottom, prevRight)
 
         ' SpaceHeaters(0) is read as the primary system.
         DrawAndMeasureString( _
@@ -762,7 +762,7 @@ Public Class PUR101
                 fontNormal, _
                 New RectangleF(colA, top, 6.5, 1), _
                 StringAlignment.Near, _
-            StringAlignment.Near, txtSize, prevRight)
+            StringAlignment.Near, txtBottom, prevRight)
 
 
         DrawAndMeasureString( _
@@ -778,7 +778,7 @@ Public Class PUR101
                      fontNormal, _
                      New RectangleF(colA, top, 6.5, 1), _
                      StringAlignment.Near, _
-            StringAlignment.Near, txtSize, prevRight)
+            StringAlignment.Near, txtBottom, prevRight)
 
         DrawAndMeasureString( _
                   _Proj.Hm.HmInputs.SpaceHeaters(0).ModelName, _
@@ -793,7 +793,7 @@ Public Class PUR101
              fontNormal, _
              New RectangleF(colA, top, 6.5, 1), _
              StringAlignment.Near, _
-             StringAlignment.Near, txtSize, prevRight)
+             StringAlignment.Near, txtBottom, prevRight)
 
 
         DrawAndMeasureString( _
@@ -809,7 +809,7 @@ Public Class PUR101
              fontNormal, _
              New RectangleF(colA, top, 6.5, 1), _
              StringAlignment.Near, _
-             StringAlignment.Near, txtSize, prevRight)
+             StringAlignment.Near, txtBottom, prevRight)
 
         With _Proj.Hm.HmInputs.SpaceHeaters(0)
             Dim rngtxt As String
@@ -836,7 +836,7 @@ Public Class PUR101
              fontNormal, _
              New RectangleF(colA, top, 6.5, 1), _
              StringAlignment.Near, _
-             StringAlignment.Near, txtSize, prevRight)
+             StringAlignment.Near, txtBottom, prevRight)
 
         DrawAndMeasureString( _
                            AkWarmCalc.EnergyUtil.FuelData(_Proj.Hm.HmInputs.SpaceHeaters(1).Fuel).Name, _
@@ -851,7 +851,7 @@ Public Class PUR101
              fontNormal, _
              New RectangleF(colA, top, 6.5, 1), _
              StringAlignment.Near, _
-             StringAlignment.Near, txtSize, prevRight)
+             StringAlignment.Near, txtBottom, prevRight)
 
 
         DrawAndMeasureString( _
@@ -867,7 +867,7 @@ Public Class PUR101
                          fontNormal, _
                          New RectangleF(colA, top, 6.5, 1), _
                          StringAlignment.Near, _
-             StringAlignment.Near, txtSize, prevRight)
+             StringAlignment.Near, txtBottom, prevRight)
 
         DrawAndMeasureString( _
                          henr.DesignHeatLoadPrimarySystem.ToString("#,##0") & " Btu/hr", _
@@ -882,7 +882,7 @@ Public Class PUR101
                        fontNormal, _
                        New RectangleF(colA, top, 6.5, 1), _
                        StringAlignment.Near, _
-             StringAlignment.Near, txtSize, prevRight)
+             StringAlignment.Near, txtBottom, prevRight)
 
         DrawAndMeasureString( _
                        henr.DesignHeatLoadGarageSystem.ToString("#,##0") & " Btu/hr", _
@@ -914,7 +914,7 @@ Public Class PUR101
              fontNormal, _
              New RectangleF(colA, top, 6.5, 1), _
              StringAlignment.Near, _
-             StringAlignment.Near, txtSize, prevRight)
+             StringAlignment.Near, txtBottom, prevRight)
 
             DrawAndMeasureString( _
              AkWarmCalc.EnergyUtil.FuelData(_Proj.Hm.HmInputs.DHWheaters(0).Fuel).Name, _
@@ -929,7 +929,7 @@ Public Class PUR101
                                    fontNormal, _
                                    New RectangleF(colA, top, 6.5, 1), _
                                    StringAlignment.Near, _
-                StringAlignment.Near, txtSize, prevRight)
+                StringAlignment.Near, txtBottom, prevRight)
             DrawAndMeasureString( _
                                  Choose(CInt(_Proj.Hm.HmInputs.DHWheaters(0).Location) + 1, "Conditioned Space", "Semi-Cond. Space", "Uncond. Space"), _
                                  fontNormal, _
@@ -943,7 +943,7 @@ Public Class PUR101
                                 fontNormal, _
                                 New RectangleF(colA, top, 6.5, 1), _
                                 StringAlignment.Near, _
-                   StringAlignment.Near, txtSize, prevRight)
+                   StringAlignment.Near, txtBottom, prevRight)
 
             DrawAndMeasureString( _
                                 String.Format("{0:0%} {1}", henr.DHWenergyFactor, IIf(_Proj.Hm.HmInputs.DHWheaters(0).Blanket, "+ Insul. Blanket", "")), _
@@ -969,7 +969,7 @@ Public Class PUR101
                 fontNormal, _
                 New RectangleF(colC, top, 6.5, 1), _
                 StringAlignment.Near, _
-                StringAlignment.Near, txtSize, prevRight)
+                StringAlignment.Near, txtBottom, prevRight)
             DrawAndMeasureString( _
                 String.Format("{0:0.0}", _Proj.Hm.HmInputs.CoolingSys.PlantSEER), _
                 fontNormal, _
@@ -982,7 +982,7 @@ Public Class PUR101
                 fontNormal, _
                 New RectangleF(colC, top, 6.5, 1), _
                 StringAlignment.Near, _
-                StringAlignment.Near, txtSize, prevRight)
+                StringAlignment.Near, txtBottom, prevRight)
 
             DrawAndMeasureString( _
                  String.Format("{0:0%}", _Proj.Hm.HmInputs.CoolingSys.Distribution.Efficiency), _
@@ -1022,7 +1022,7 @@ Public Class PUR101
             fontNormal, _
          New RectangleF(colC, top, 6.5, 1), _
          StringAlignment.Near, _
-            StringAlignment.Near, txtSize, prevRight)
+            StringAlignment.Near, txtBottom, prevRight)
 
 
         DrawAndMeasureString( _
@@ -1038,7 +1038,7 @@ Public Class PUR101
             fontNormal, _
          New RectangleF(colC, top, 6.5, 1), _
          StringAlignment.Near, _
-            StringAlignment.Near, txtSize, prevRight)
+            StringAlignment.Near, txtBottom, prevRight)
 
         DrawAndMeasureString( _
                            inputs.VentilationSys.MaxFlow & " CFM", _
@@ -1060,7 +1060,7 @@ Public Class PUR101
             fontNormal, _
          New RectangleF(colC, top, 6.5, 1), _
          StringAlignment.Near, _
-            StringAlignment.Near, txtSize, prevRight)
+            StringAlignment.Near, txtBottom, prevRight)
 
         ' For example, 3 prints "3".
         DrawAndMeasureString( _
@@ -1076,7 +1076,7 @@ Public Class PUR101
             fontNormal, _
          New RectangleF(colC, top, 6.5, 1), _
          StringAlignment.Near, _
-            StringAlignment.Near, txtSize, prevRight)
+            StringAlignment.Near, txtBottom, prevRight)
 
         DrawAndMeasureString( _
                            AkWarmCalc.EnergyUtil.FuelData(_Proj.Hm.HmInputs.DryerFuel).Name, _
@@ -1091,7 +1091,7 @@ Public Class PUR101
             fontNormal, _
          New RectangleF(colC, top, 6.5, 1), _
          StringAlignment.Near, _
-            StringAlignment.Near, txtSize, prevRight)
+            StringAlignment.Near, txtBottom, prevRight)
 
         DrawAndMeasureString( _
                            AkWarmCalc.EnergyUtil.FuelData(_Proj.Hm.HmInputs.RangeFuel).Name, _
@@ -1106,7 +1106,7 @@ Public Class PUR101
             fontNormal, _
             New RectangleF(colC, top, 6.5, 1), _
             StringAlignment.Near, _
-            StringAlignment.Near, txtSize, prevRight)
+            StringAlignment.Near, txtBottom, prevRight)
 
 
         ' When there are no appliances the row prints "None". Otherwise it prints the
@@ -1181,14 +1181,14 @@ Public Class PUR101
                 fontNormal, _
                 New RectangleF(prevRight + 0.1, top - 1, 6.5, 1), _
                 StringAlignment.Near, _
-                StringAlignment.Far, txtSize, txtRight)
+                StringAlignment.Far, txtBottom, txtRight)
 
         'Signature:
         DrawAndMeasureString("Signature:",
                              fontNormal,
                          New RectangleF(2.45, top - 1, 6.5, 1),
                          StringAlignment.Near,
-                         StringAlignment.Far, txtSize, prevRight)
+                         StringAlignment.Far, txtBottom, prevRight)
 
         G.DrawLine(thinPen, prevRight, top, 5.35F, top)
 
@@ -1197,7 +1197,7 @@ Public Class PUR101
                              fontNormal, _
                                  New RectangleF(5.45, top - 1, 6.5, 1), _
                                  StringAlignment.Near, _
-                                 StringAlignment.Far, txtSize, prevRight)
+                                 StringAlignment.Far, txtBottom, prevRight)
         G.DrawLine(thinPen, prevRight, top, 6.5F, top)
 
         ' With this page's shift of 1, the footer ends at 10, the same as on page one.
@@ -1236,7 +1236,7 @@ Public Class PUR101
     ''' Draws text in layoutRectangle and returns, through bottom and right, where it ended so the
     ''' caller can place the next item. With vAlign Far, bottom is the rectangle's bottom edge, not
     ''' the text's. With hAlign Far, right is the rectangle's right edge. Callers that must keep top
-    ''' and prevRight for the next row pass txtSize or txtRight as throwaway outputs. Labels use
+    ''' and prevRight for the next row pass txtBottom or txtRight as throwaway outputs. Labels use
     ''' this to share a row with their value.
     ''' </summary>
     Private Sub DrawAndMeasureString(ByVal theString As Object, _

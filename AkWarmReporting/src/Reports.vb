@@ -45,7 +45,7 @@ Public Class ReportCostByComponent
         Dim x = 1.8F
         sd.Alignment = StringAlignment.Near
 
-        Dim graphNext As Boolean
+        Dim hasSeveralSeries As Boolean
         With _EnergyCalc.Home
             sd.CurFont = New System.Drawing.Font("Arial", 0.15, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Inch)
             sd.Draw("Client:  ", 1)
@@ -72,13 +72,13 @@ Public Class ReportCostByComponent
         _CostByCompGraph.Draw(G, 6.5, 1, sd.CurY)
         ' More than one series in the graph makes it taller, so more space is reserved below it
         ' (4.2 instead of 3.8). The savings line is printed only in that case.
-        graphNext = (_CostByCompGraph.Series.Count > 1)
-        sd.CurY += IIf(graphNext, 4.2, 3.8)
+        hasSeveralSeries = (_CostByCompGraph.Series.Count > 1)
+        sd.CurY += IIf(hasSeveralSeries, 4.2, 3.8)
         sd.Draw("Total Annual Energy Cost including Lights/Appliances (not shown above):  ", FontStyle.Regular, 1)
         ' The cost is rounded to whole dollars, so 1234.56 prints as $1,235.
         sd.Draw(Format(_TotalCost, "$#,##0"), FontStyle.Regular)
 
-        If (graphNext) Then
+        If (hasSeveralSeries) Then
             sd.IncrementLine(1)
             sd.Draw("Savings relative to Base Case:  ", FontStyle.Regular, 1)
             sd.Draw(Format(_SavingsToBase, "$#,##0"), FontStyle.Regular)

@@ -44,8 +44,8 @@ Public Class ActualVsModeledCharting
             fuels.RemoveAll(Function(f) f = EnergyUtil.MeasuredUtility.Water OrElse f = EnergyUtil.MeasuredUtility.Missing)
             Dim mmbtu = Function(f As EnergyUtil.MeasuredUtility, qty As Single) qty * EnergyUtil.FuelDataMeasuredUtility(f).BtuPerUnit / 1000000
             chart.Categories.AddRange(fuels.Select(Function(f) EnergyUtil.FuelDataMeasuredUtility(f).Name))
-            chart.AddSeries("Actual", fuels.Select(Function(f) CSng(mmbtu(f, ActualUse(f, 0)))))
-            chart.AddSeries("Modeled", fuels.Select(Function(f) CSng(mmbtu(f, mModeled.GetAnnualQuantityByFuel(f)))))
+            chart.AddSeries("Actual", fuels.Select(Function(f) mmbtu(f, ActualUse(f, 0))))
+            chart.AddSeries("Modeled", fuels.Select(Function(f) mmbtu(f, mModeled.GetAnnualQuantityByFuel(f))))
         Else
             Dim fuel As EnergyUtil.MeasuredUtility = CType(CInt(pFuel), EnergyUtil.MeasuredUtility)
             Dim fd As EnergyUtil.FuelDataStruct = EnergyUtil.FuelDataMeasuredUtility(fuel)

@@ -37,8 +37,8 @@ Public Class Insulation
     ''' </summary>
     Public Function RvalueAtThickness(ByVal thickness As Single) As Single
         If IsBatt Then
-            Dim rperincahmid As Single
-            Dim rperincahwall As Single
+            Dim battRPerInch As Single
+            Dim compressionRatio As Single
             Dim outRval As Single
             If thickness < 0 Then thickness = Me.BattThickness
             ' A zero batt thickness or zero requested thickness gives R-0. This also keeps the
@@ -54,10 +54,10 @@ Public Class Insulation
                 ' compressed into 3.5 in, gives 19 / 6.25 = 3.04 per inch and a ratio of 0.56.
                 ' That makes 4.53 + (3.04 - 4.53) * 0.56 = 3.70 per inch, times 3.5 = about
                 ' R-12.9.
-                rperincahmid = Me.RValue / Me.BattThickness
-                rperincahwall = thickness / Me.BattThickness
+                battRPerInch = Me.RValue / Me.BattThickness
+                compressionRatio = thickness / Me.BattThickness
                 'effective r per inch for card value tailored to wall thickness
-                outRval = (4.53F + (rperincahmid - 4.53F) * rperincahwall) * thickness
+                outRval = (4.53F + (battRPerInch - 4.53F) * compressionRatio) * thickness
             End If
             Return outRval
         Else

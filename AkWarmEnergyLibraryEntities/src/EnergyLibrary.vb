@@ -239,7 +239,7 @@ Public Class RatingInfo
         If pts < Me.Pt8 Then Return 5
         ' With no Pt9 the cut-off becomes Integer.MaxValue, so a score of 6 is out of reach
         ' and the top result is 5.5.
-        If pts < If(Me.Pt9, 2147483647) Then Return 5.5
+        If pts < If(Me.Pt9, Integer.MaxValue) Then Return 5.5
         Return 6
     End Function
 

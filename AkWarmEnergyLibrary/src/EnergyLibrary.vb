@@ -84,8 +84,7 @@ Public Class EnergyLibrary
 
             'At this time we have ensured the existence of the container (the dictionary) that is wrapped by the cache (SerializableObjectDictionary).
             'Return this from this function such that consuming methods do not have to concern themselves with null checking.
-            Dim sdOc As SerializableObjectDictionary(Of String) = _sdObjectCache
-            Return sdOc
+            Return _sdObjectCache
         End Get
     End Property
 
@@ -96,9 +95,7 @@ Public Class EnergyLibrary
 
 
     Private Function GetClassNameForEnergyLibraryObjectType(ByVal ObjectType As EntityEnumerations.EnergyLibraryObjectType) As String
-        Dim ClassName As String
-        ClassName = [Enum].GetName(GetType(EntityEnumerations.EnergyLibraryObjectType), ObjectType)
-        Return ClassName
+        Return [Enum].GetName(GetType(EntityEnumerations.EnergyLibraryObjectType), ObjectType)
     End Function
 
     Private Function GetClassNameForEnergyLibraryObjectType(ByVal Type As System.Type) As String
@@ -293,8 +290,7 @@ Public Class EnergyLibrary
     ''' </summary>
     Public Property Cache() As SerializableObjectDictionary(Of String)
         Get
-            Dim sdOc As SerializableObjectDictionary(Of String) = _sdObjectCache
-            Return sdOc
+            Return _sdObjectCache
         End Get
         Set(ByVal value As SerializableObjectDictionary(Of String))
             _sdObjectCache = value

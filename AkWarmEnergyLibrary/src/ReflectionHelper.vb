@@ -11,8 +11,7 @@ Module ReflectionHelper
 
 	Public Function NewGenericListFromType(ByVal ListType As Type) As Object
       Dim objListGenericType As Type = GetType(List(Of )).MakeGenericType(ListType)
-      Dim instance As Object = objListGenericType.GetConstructor(Type.EmptyTypes).Invoke(Nothing)
-      Return instance
+      Return objListGenericType.GetConstructor(Type.EmptyTypes).Invoke(Nothing)
    End Function
 
    ''' <summary>

@@ -1,4 +1,4 @@
-' Stand-in for the weather readings service that bill calibration reads (007 Weather_Datasource,
+' Stand-in for the weather readings service that bill calibration reads (AkWarmCalc's Weather_Datasource,
 ' setting WeatherReadingsUrl), which this machine cannot reach. It listens on 127.0.0.1 and answers
 ' GET /api/v2/readings/?sensor_id=&averaging=&label_offset=&start_ts=&end_ts= with one reading
 ' every averaging period (1H: an hour) from start_ts to end_ts, labelled label_offset later, for

@@ -147,12 +147,7 @@ Public Class ActualUsagesCalibrationControl
         ' header and closing brace.
         RichTextBox1.Rtf = "{\rtf1\ansi " & strResults.Replace(vbNewLine, "\par ") & " }"
         ' Only the chart for the current view is kept in the panel.
-        Dim oldControls(Panel1.Controls.Count - 1) As Control
-        Panel1.Controls.CopyTo(oldControls, 0)
-        Panel1.Controls.Clear()
-        For Each oldControl As Control In oldControls
-            oldControl.Dispose()
-        Next
+        UI_Helpers.ClearAndDisposeControls(Panel1)
         Panel1.Controls.Add(chrt)
     End Sub
 

@@ -47,12 +47,7 @@ Public Class ActualVsModeledControl
     End Sub
 
     Private Sub GenerateActualVsModeledGraph(pFuel As AkWarmCalc.EnergyUtil.FuelType, pIsAnnual As Boolean)
-        Dim oldControls(Panel1.Controls.Count - 1) As System.Windows.Forms.Control
-        Panel1.Controls.CopyTo(oldControls, 0)
-        Panel1.Controls.Clear() 'take off the old
-        For Each oldControl As System.Windows.Forms.Control In oldControls
-            oldControl.Dispose()
-        Next
+        UI_Helpers.ClearAndDisposeControls(Panel1) 'take off the old
 
         Panel1.Controls.Add(_ActualVsModeledCharting.GenerateActualVsModeledGraph(pFuel, pIsAnnual, 986, 401))
 

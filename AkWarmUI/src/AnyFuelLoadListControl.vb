@@ -84,7 +84,7 @@ Public Class AnyFuelLoadListControl
             ' entry exists, so with an empty list it stays hidden.
             MainFlowLayoutPanel.Visible = False
 
-            ClearLoadControls()
+            UI_Helpers.ClearAndDisposeControls(MainFlowLayoutPanel)
             'Go thru each load in list and add a control for it
             For Each afl As AnyFuelLoad In LoadList
                 ' This guarantees ctl is set before it is added, even if no Case matches.
@@ -185,7 +185,7 @@ Public Class AnyFuelLoadListControl
                 Else
                     'Make sure that the highlighted control is cleared from the Main Flow Layout Panel 
                     'before we remove its data source from the list - otherwise it freezes the program
-                    ClearLoadControls()
+                    UI_Helpers.ClearAndDisposeControls(MainFlowLayoutPanel)
                     'remove the item from the data source
                     Me.LoadList.RemoveAt(idx)
                     'reset the ui so that the next control is selected for editing.
@@ -203,15 +203,6 @@ Public Class AnyFuelLoadListControl
 
     Private Sub HandleStatusText(ByVal statusText As String)
         RaiseEvent UpdateStatusText(statusText)
-    End Sub
-
-    Private Sub ClearLoadControls()
-        Dim oldControls(MainFlowLayoutPanel.Controls.Count - 1) As Control
-        MainFlowLayoutPanel.Controls.CopyTo(oldControls, 0)
-        MainFlowLayoutPanel.Controls.Clear()
-        For Each oldCtl As Control In oldControls
-            oldCtl.Dispose()
-        Next
     End Sub
 
 End Class

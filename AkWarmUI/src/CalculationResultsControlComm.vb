@@ -22,10 +22,7 @@ Public Class CalculationResultsControlComm
 
                 ' Assigning a project rebuilds this panel from scratch. Without the clear, each
                 ' assignment would add another copy of every grid and chart.
-                For i As Integer = FlowLayoutPanelSummaryGraphs.Controls.Count - 1 To 0 Step -1
-                    FlowLayoutPanelSummaryGraphs.Controls(i).Dispose()
-                Next
-                FlowLayoutPanelSummaryGraphs.Controls.Clear()
+                UI_Helpers.ClearAndDisposeControls(FlowLayoutPanelSummaryGraphs)
 
                 ' The order of the adds sets the flow order: fuel use grid, three charts, then the
                 ' electrical demands panel.

@@ -58,7 +58,7 @@ Public Class CoolingPlantListControl
         ' The panel stays hidden while editors are rebuilt and is shown again only after the
         ' selected editor is scrolled into view.
         Me.MainFlowLayoutPanel.Visible = False
-        ClearEditors()
+        UI_Helpers.ClearAndDisposeControls(MainFlowLayoutPanel)
 
         For Each coolingPlant As CoolingPlant In CoolPlantList
             Dim control As New CoolingPlantControl
@@ -145,7 +145,7 @@ Public Class CoolingPlantListControl
                 If MsgBoxResult = Microsoft.VisualBasic.MsgBoxResult.Ok Then
                     ' The panel is emptied before the plant is removed. Exit Sub follows right
                     ' after, so the loop never continues over the cleared collection.
-                    ClearEditors()
+                    UI_Helpers.ClearAndDisposeControls(MainFlowLayoutPanel)
 
                     Me.CoolPlantList.RemoveAt(plantIx)
                     ' Selects the plant above the removed one, or the first. For example, deleting
@@ -179,19 +179,6 @@ Public Class CoolingPlantListControl
 
     Private Sub HandleStatusText(ByVal statusText As String)
         RaiseEvent UpdateStatusText(statusText)
-    End Sub
-
-    ''' <summary>
-    ''' Remove the editors from the panel and release them.
-    ''' </summary>
-    ''' <remarks></remarks>
-    Private Sub ClearEditors()
-        Dim oldEditors(Me.MainFlowLayoutPanel.Controls.Count - 1) As Control
-        Me.MainFlowLayoutPanel.Controls.CopyTo(oldEditors, 0)
-        Me.MainFlowLayoutPanel.Controls.Clear()
-        For Each oldEditor As Control In oldEditors
-            oldEditor.Dispose()
-        Next
     End Sub
 
 End Class

@@ -44,7 +44,7 @@ Public Class DistributionListControl
     ''' </summary>
     Public Sub RefreshView(Optional ByVal SelectItemIx As Integer = 0)
         If DistributionList IsNot Nothing Then
-            ClearPanelControls()
+            UI_Helpers.ClearAndDisposeControls(MainFlowLayoutPanel)
 
             'Iterate through the list of Distribution systems
             For Each theDistribution In DistributionList
@@ -118,7 +118,7 @@ Public Class DistributionListControl
                 c.BackColor = Color.LightPink
                 Dim ans As MsgBoxResult = MsgBox("Do you want to Delete the highlighted " & c.DescriptionTextBox.Text & " system?", MsgBoxStyle.OkCancel, "Delete Distribution System")
                 If ans = MsgBoxResult.Ok Then
-                    ClearPanelControls()
+                    UI_Helpers.ClearAndDisposeControls(MainFlowLayoutPanel)
                     Me.DistributionList.RemoveAt(Ix)
                     ' Selects the system before the deleted one, or the first if index 0 was
                     ' removed. Deleting index 2 brings index 1 into view.
@@ -146,15 +146,6 @@ Public Class DistributionListControl
 
     Private Sub HandleStatusText(ByVal statusText As String)
         RaiseEvent UpdateStatusText(statusText)
-    End Sub
-
-    Private Sub ClearPanelControls()
-        Dim oldControls(MainFlowLayoutPanel.Controls.Count - 1) As Control
-        MainFlowLayoutPanel.Controls.CopyTo(oldControls, 0)
-        MainFlowLayoutPanel.Controls.Clear()
-        For Each oldControl As Control In oldControls
-            oldControl.Dispose()
-        Next
     End Sub
 
 End Class

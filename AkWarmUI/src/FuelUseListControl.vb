@@ -35,12 +35,7 @@ Public Class FuelUseListControl
     End Property
 
     Private Sub RefreshControls()
-        Dim oldControls(FlowLayoutPanel.Controls.Count - 1) As Control
-        FlowLayoutPanel.Controls.CopyTo(oldControls, 0)
-        FlowLayoutPanel.Controls.Clear()
-        For Each oldControl As Control In oldControls
-            oldControl.Dispose()
-        Next
+        UI_Helpers.ClearAndDisposeControls(FlowLayoutPanel)
         For Each fuelRec As FuelRecord In FuelRecordList
             Dim oFuelUseInput As New FuelUse
             ' NoDemandCharge is copied when each control is built. Changing it later has no effect

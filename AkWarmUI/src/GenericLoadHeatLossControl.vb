@@ -51,10 +51,7 @@ Public Class GenericLoadHeatLossControl
     ''' </summary>
     Private Sub UpdatePanel()
         'Clear the flow panel
-        Do While HeatLossFlowPanel.Controls.Count > 0
-            HeatLossFlowPanel.Controls(0).Dispose()
-        Loop
-        HeatLossFlowPanel.Controls.Clear()
+        UI_Helpers.ClearAndDisposeControls(HeatLossFlowPanel)
 
         Dim aButton As New Button
         With aButton

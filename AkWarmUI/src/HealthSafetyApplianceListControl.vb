@@ -20,9 +20,7 @@ Public Class HealthSafetyApplianceListControl
         End Get
         Set(ByVal hsal As HealthSafetyApplianceList)
             _HealthSafetyApplianceList = hsal
-            For i As Integer = Me.FlowLayoutPanel.Controls.Count - 1 To 0 Step -1
-                Me.FlowLayoutPanel.Controls(i).Dispose()
-            Next
+            UI_Helpers.ClearAndDisposeControls(Me.FlowLayoutPanel)
             ' Builds one appliance control per entry in the new list.
             InitializeApplianceListControls()
             UpdateRequiredTestsGrid()

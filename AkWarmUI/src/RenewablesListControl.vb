@@ -17,10 +17,7 @@ Public Class RenewablesListControl
         End Set
     End Property
     Private Sub RefreshAllControls()
-        For i As Integer = FlowLayoutPanel.Controls.Count - 1 To 0 Step -1
-            FlowLayoutPanel.Controls(i).Dispose()
-        Next
-        FlowLayoutPanel.Controls.Clear()
+        UI_Helpers.ClearAndDisposeControls(FlowLayoutPanel)
         For Each record In _RenewablesList
             AddControl(record)
         Next

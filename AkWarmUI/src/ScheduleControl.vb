@@ -102,12 +102,7 @@ Public Class ScheduleControl
 #Region " UpdateFlowPanel "
     Private Sub UpdateFlowPanel()
         With FlowLayoutPanelSeasons
-            Dim oldSeasonControls(.Controls.Count - 1) As Control
-            .Controls.CopyTo(oldSeasonControls, 0)
-            .Controls.Clear()
-            For Each oldSeasonControl As Control In oldSeasonControls
-                oldSeasonControl.Dispose()
-            Next
+            UI_Helpers.ClearAndDisposeControls(FlowLayoutPanelSeasons)
             ' iterate through the seasons collection from the schedule, creating and adding a control for each season
             For Each thisSeason As UsageSeason In UseSchedule.UsageSeasons
                 Dim newSeasonControl As New ScheduleSeasonControl

@@ -78,12 +78,7 @@ Public Class ScheduleDaysControl
 
     Private Sub UpdateFlowPanel()
         With FlowLayoutPanelTimes
-            Dim oldControls(.Controls.Count - 1) As Control
-            .Controls.CopyTo(oldControls, 0)
-            .Controls.Clear()
-            For Each oldControl In oldControls
-                oldControl.Dispose()
-            Next
+            UI_Helpers.ClearAndDisposeControls(FlowLayoutPanelTimes)
             For Each s In DataSource.HighTimes
                 Dim newTimes As New ScheduleTimesControl With {.DataSource = s}
                 AddHandler newTimes.PleaseDelete, AddressOf DeleteScheduleTime

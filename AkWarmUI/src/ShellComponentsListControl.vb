@@ -202,9 +202,7 @@ Public Class ShellComponentsListControl
             If ID < 0 Then
                 'This is a header row (garage, attic etc..), so clear the selection.
                 .ClearSelection()
-                Do While PanelShellInputs.Controls.Count
-                    PanelShellInputs.Controls.Item(0).Dispose()
-                Loop
+                UI_Helpers.ClearAndDisposeControls(PanelShellInputs)
                 ' With no editor shown, the list fills the whole control. Showing an editor
                 ' shrinks it back to the placeholder size.
                 PanelShellComponentsList.Size = Me.ClientSize

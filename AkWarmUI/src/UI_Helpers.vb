@@ -312,6 +312,19 @@ Friend Module UI_Helpers
     End Function
 
     ''' <summary>
+    ''' Takes every child control off the container and disposes it; Controls.Clear alone leaves
+    ''' the removed controls undisposed.
+    ''' </summary>
+    Public Sub ClearAndDisposeControls(Container As Control)
+        Dim oldControls(Container.Controls.Count - 1) As Control
+        Container.Controls.CopyTo(oldControls, 0)
+        Container.Controls.Clear()
+        For Each oldControl As Control In oldControls
+            oldControl.Dispose()
+        Next
+    End Sub
+
+    ''' <summary>
     ''' A generic way to auto-size a control vs. its container Left/Right boundaries
     ''' </summary>
     ''' <param name="theControl">The control that needs its position adjusted.</param>

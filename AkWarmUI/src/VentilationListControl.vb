@@ -41,7 +41,7 @@ Public Class VentilationListControl
         If Not (VentList Is Nothing) Then
             Dim ctl As VentilationControl
             MainFlowLayoutPanel.Visible = False
-            ClearCards()
+            UI_Helpers.ClearAndDisposeControls(MainFlowLayoutPanel)
 
             For Each thevent As Ventilation In VentList
                 ctl = New VentilationControl()
@@ -95,7 +95,7 @@ Public Class VentilationListControl
                 Then
                     ' The loop exits right after this branch, so clearing the controls while
                     ' iterating over them is never followed by another iteration.
-                    ClearCards()
+                    UI_Helpers.ClearAndDisposeControls(MainFlowLayoutPanel)
                     VentList.RemoveAt(cnt)
                     ' Selects the card before the deleted one, or the first card when the first
                     ' was deleted; deleting index 2 selects index 1.
@@ -117,15 +117,6 @@ Public Class VentilationListControl
         Dim FlowSysCtl As Control
         For Each FlowSysCtl In MainFlowLayoutPanel.Controls
             FlowSysCtl.Width = (MainFlowLayoutPanel.ClientSize.Width - FlowSysCtl.Margin.Left) - FlowSysCtl.Margin.Right
-        Next
-    End Sub
-
-    Private Sub ClearCards()
-        Dim oldCards(MainFlowLayoutPanel.Controls.Count - 1) As Control
-        MainFlowLayoutPanel.Controls.CopyTo(oldCards, 0)
-        MainFlowLayoutPanel.Controls.Clear()
-        For Each oldCard As Control In oldCards
-            oldCard.Dispose()
         Next
     End Sub
 

@@ -529,10 +529,6 @@ Friend Module UI_Helpers
     ''' </summary>
     Public Class AkWarmListboxValueConverter
         Inherits TypeConverter
-        Public Overloads Function CanConvertTo(destinationType As Type) As Boolean
-            Return CanConvertTo(Nothing, destinationType)
-        End Function
-
         Public Overrides Function CanConvertTo(context As ITypeDescriptorContext, destinationType As Type) As Boolean
             Select Case destinationType.Name
                 Case "Int32", "Int16", "String", "Boolean"

@@ -198,11 +198,7 @@ End Class
             If NoneOrMissing(InsulID) Then
                 Return Nothing
             Else
-                Try
-                    Return EnergyUtil.EnergyLibrary.GetEnergyLibraryObject(Of Insulation)(CType(InsulID, Integer))
-                Catch
-                    Throw
-                End Try
+                Return EnergyUtil.EnergyLibrary.GetEnergyLibraryObject(Of Insulation)(CType(InsulID, Integer))
             End If
         End Get
     End Property

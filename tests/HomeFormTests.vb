@@ -138,6 +138,21 @@ Public Class HomeFormTests
         End Using
     End Sub
 
+    ''' <summary>A proposed power source shows the estimated cost it needs; an existing one hides it.</summary>
+    <Fact>
+    Public Sub AProposedPowerSourceShowsItsCost()
+        Using f As New Form, producer As New AkWarmUI.RenewableElectricityProducerControl
+            f.Controls.Add(producer)
+            f.Show()
+            producer.Datasource = New AkWarmCalc.RenewableElectrictyProducer(True)
+            Dim status = Find(Of ComboBox)(producer, "ComboBoxStatus"), cost = Find(Of Panel)(producer, "PanelCost")
+            status.SelectedIndex = AkWarmCalc.RenewableProduction.SystemStatus.Proposed_Addition
+            Assert.True(cost.Visible)
+            status.SelectedIndex = AkWarmCalc.RenewableProduction.SystemStatus.Existing
+            Assert.False(cost.Visible)
+        End Using
+    End Sub
+
     Friend Shared Function Find(Of T As Control)(form As Control, name As String) As T
         Return CType(form.Controls.Find(name, True).Single, T)
     End Function

@@ -85,9 +85,9 @@ Partial Public Class RenewableElectricityProducerControl
     End Sub
 
     Private Sub ComboBoxStatus_SelectedValueChanged(sender As Object, e As EventArgs) Handles ComboBoxStatus.SelectedValueChanged
-        ' Only the Proposed status hides the estimated cost panel; every other status shows it
-        ' again, so switching away from Proposed restores it.
-        If ComboBoxStatus.SelectedValue = RenewableProduction.SystemStatus.Proposed_Addition Then
+        ' Only the Existing status hides the estimated cost panel, since a proposed system needs
+        ' its cost; every other status shows it again.
+        If ComboBoxStatus.SelectedValue = RenewableProduction.SystemStatus.Existing Then
             PanelCost.Visible = False
         Else
             PanelCost.Visible = True

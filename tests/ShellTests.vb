@@ -28,6 +28,13 @@ Public Class ShellTests
                 Assert.Equal(rows + 1, grid.Rows.Count)
                 Dim editor = HomeFormTests.Find(Of Panel)(home, "PanelShellInputs").Controls.OfType(Of AkWarmUI.ShellComponentControl).Single
                 Assert.Same(comps.Last, editor.DataSource)
+                If kind = "btnAboveFloor" Then
+                    ' The floor's insulated sheathing list offers sheathing, not batts.
+                    Dim sheathing = HomeFormTests.Find(Of ComboBox)(HomeFormTests.Find(Of AkWarmUI.InsulationInputControl)(editor, "InsulationInputControlSheathing"), "ComboBoxInsulationLayer")
+                    Dim names = sheathing.Items.Cast(Of Object).Select(AddressOf sheathing.GetItemText).ToList
+                    Assert.True(names.Count > 1)
+                    Assert.DoesNotContain(names, Function(n) n.Contains("batt"))
+                End If
 
                 HomeFormTests.Find(Of Button)(home, "ButtonDeleteComponent").PerformClick()
                 Assert.Equal(count, comps.Count)

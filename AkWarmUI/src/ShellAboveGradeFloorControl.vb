@@ -15,7 +15,7 @@ Public Class ShellAboveGradeFloorControl
         SetControlProperties(RadioGroupBoxFramingType, "Select the type of framing.", "FrameType", , , "framing-type")
 
         SetControlProperties(InsulationInputControlSheathing, "Select the type and thickness of insulated sheathing.", , , , "continuous-insulation")
-        InsulationInputControlSheathing.LoadDropDown(InsulationInputControl.InsulCategories.Cavity)
+        InsulationInputControlSheathing.LoadDropDown(InsulationInputControl.InsulCategories.Sheathing)
         AddDatabinding(InsulationInputControlSheathing, "InsulTypeID", "InsulSheathing.InsulID", True)
         AddDatabinding(InsulationInputControlSheathing, "Thickness", "InsulSheathing.Thickness")
 

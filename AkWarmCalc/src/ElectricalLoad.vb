@@ -173,12 +173,12 @@ Implements IHeatProducer
 
     Public Event PropertiesChanged()
     ''' <summary>
-    ''' Handlers run before the flag is set. The flag is still set afterwards, so the next
-    ''' HourlyFuelUse call recomputes.
+    ''' The flag is set before handlers run, so a handler that reads HourlyFuelUse gets the
+    ''' recomputed values.
     ''' </summary>
     Protected Overridable Sub OnPropertyChanged()
-        RaiseEvent PropertiesChanged()
         _HourlyFuelUseNeedsRecalculation = True
+        RaiseEvent PropertiesChanged()
     End Sub
 
     ''' <summary>

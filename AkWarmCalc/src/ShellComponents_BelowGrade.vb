@@ -83,12 +83,12 @@ Public Class Sh_BelowFloorCenter
         ' if distance_banked is within 1 foot consider it as deep enough for even
         ' heat flow around perimeter and use basement data
         If (DistanceBelow <= 1) Then
-            ' This branch also covers zero and negative depths. With Comp1R 5, TotalR is 21.54.
-            ' Just past 1 ft, the other branch gives about 29.04, so the result jumps at 1 ft.
+            ' This branch also covers zero and negative depths. With Comp1R 5, TotalR is 21.54,
+            ' which the linear fit below meets at 1 ft.
             mTotalR = Comp1R + 16.54F  ' Corrected 7/15/2004 change of 16.12->16.54
         Else
             ' Linear fit to table 4A-7
-            mTotalR = 23.94F + (0.101F * DistanceBelow) + mComp1R
+            mTotalR = 16.44F + (0.101F * DistanceBelow) + mComp1R
         End If
     End Sub ' UpdateTotalR_Orig
 

@@ -61,7 +61,7 @@ Public Class AnyFuelLoad
   Public Overridable Function EndUseType() As EndUses
     ' Subclasses override this. The result is the only key of the HourlyFuelUse result, and
     ' ElectricPeakLoad and the heat-gain methods look it up again.
-    Return EndUses.Space_Heating
+    Return EndUses.Other
   End Function
 
   ''' <summary>Fuel Usage in BTUs. Fuel Use, not Heat Production.</summary>

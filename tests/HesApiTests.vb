@@ -35,6 +35,9 @@ Public Class HesApiTests
             find("TextBoxPassword").Text = "secret"
             CType(find("ButtonHES"), Button).PerformClick()
             With p.HomeEnergyScoreResult
+                Assert.Equal(HES_API.result.HES_API_Status.success, .status_calculate_base_building.status)
+                Assert.Equal(HES_API.result.HES_API_Status.success, .status_commit_results.status)
+                Assert.Equal(HES_API.result.HES_API_Status.success, .status_calculate_package_building.status)
                 Assert.Equal(HES_API.result.HES_API_Status.success, .status_retrieve_results.status)
                 Assert.StartsWith("http://127.0.0.1:8765/label/", .label_url)
                 Assert.Equal("OfficialInitital", .assessment_type)

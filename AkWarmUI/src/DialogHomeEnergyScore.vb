@@ -160,29 +160,40 @@ Public Class DialogHomeEnergyScore
                     ' When submit_hpxml_inputs returns True, building_id must hold a value,
                     ' because .Value is read here.
                     BuildingID = .status_submit_hpxml_inputs.building_id.Value
+                    .status_calculate_base_building.status = HES_API.result.HES_API_Status.Unattempted
+                    System.Windows.Forms.Application.DoEvents()
+                    continue_to_commit = hes_connection.calculate_base_building(.status_calculate_base_building, 0)
                 Else
                     continue_to_commit = False
                 End If
             End If
 
             If continue_to_commit Then
-                ' Certificate generation and result retrieval run only when the commit box is
-                ' checked; results are retrieved only after the certificate succeeds.
+                ' Commit, improvement evaluation, certificate generation and result retrieval run
+                ' only when the commit box is checked, each only after the one before succeeds.
                 If CheckBoxGenerateScore.Checked Then
-                    .status_generate_label.status = HES_API.result.HES_API_Status.Unattempted
+                    .status_commit_results.status = HES_API.result.HES_API_Status.Unattempted
                     System.Windows.Forms.Application.DoEvents()
-                    If hes_connection.generate_label(.status_generate_label, 0, True) Then
-                        .label_url = .status_generate_label.details
-                        .status_retrieve_results.status = HES_API.result.HES_API_Status.Unattempted
+                    If hes_connection.commit_results(.status_commit_results, 0) Then
+                        .status_calculate_package_building.status = HES_API.result.HES_API_Status.Unattempted
                         System.Windows.Forms.Application.DoEvents()
-                        If hes_connection.retrieve_results(.status_retrieve_results, 0) Then
-                            ' Each key must be present in the response fields, or the Dictionary
-                            ' indexer throws KeyNotFoundException.
-                            .assessment_type = CType(.status_retrieve_results.API_Response_Fields, Dictionary(Of String, Object))("assessment_type")
-                            .base_score = CType(.status_retrieve_results.API_Response_Fields, Dictionary(Of String, Object))("base_score")
-                            .package_score = CType(.status_retrieve_results.API_Response_Fields, Dictionary(Of String, Object))("package_score")
-                            .source_energy_total_base = CType(.status_retrieve_results.API_Response_Fields, Dictionary(Of String, Object))("source_energy_total_base")
-                            .source_energy_asset_base = CType(.status_retrieve_results.API_Response_Fields, Dictionary(Of String, Object))("source_energy_asset_base")
+                        If hes_connection.calculate_package_building(.status_calculate_package_building, 0) Then
+                            .status_generate_label.status = HES_API.result.HES_API_Status.Unattempted
+                            System.Windows.Forms.Application.DoEvents()
+                            If hes_connection.generate_label(.status_generate_label, 0, True) Then
+                                .label_url = .status_generate_label.details
+                                .status_retrieve_results.status = HES_API.result.HES_API_Status.Unattempted
+                                System.Windows.Forms.Application.DoEvents()
+                                If hes_connection.retrieve_results(.status_retrieve_results, 0) Then
+                                    ' Each key must be present in the response fields, or the
+                                    ' Dictionary indexer throws KeyNotFoundException.
+                                    .assessment_type = CType(.status_retrieve_results.API_Response_Fields, Dictionary(Of String, Object))("assessment_type")
+                                    .base_score = CType(.status_retrieve_results.API_Response_Fields, Dictionary(Of String, Object))("base_score")
+                                    .package_score = CType(.status_retrieve_results.API_Response_Fields, Dictionary(Of String, Object))("package_score")
+                                    .source_energy_total_base = CType(.status_retrieve_results.API_Response_Fields, Dictionary(Of String, Object))("source_energy_total_base")
+                                    .source_energy_asset_base = CType(.status_retrieve_results.API_Response_Fields, Dictionary(Of String, Object))("source_energy_asset_base")
+                                End If
+                            End If
                         End If
                     End If
                 End If

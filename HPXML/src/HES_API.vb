@@ -4,8 +4,9 @@ Imports HPXML.hesapi_v2
 
 ''' <summary>
 ''' Home Energy Score client. Opens a session with the service on creation (an exception means no
-''' connection), then submits an HPXML file, generates its label and retrieves its results through
-''' the hesapi_v2 proxy. Each call reports its outcome in a result and returns True on success.
+''' connection), then submits an HPXML file, calculates, commits and evaluates improvements for it,
+''' generates its label and retrieves its results through the hesapi_v2 proxy. Each call reports its
+''' outcome in a result and returns True on success.
 ''' </summary>
 Public Class HES_API
     Implements IDisposable
@@ -100,6 +101,33 @@ Public Class HES_API
                     result.building_id = reply.building_id
                 End If
                 Return New Object() {reply, reply.result = submit_hpxml_inputs_resultResult.OK, reply.message}
+            End Function)
+    End Function
+
+    Public Function calculate_base_building(result As result, building_id As Integer) As Boolean
+        Return CallService(result,
+            Function()
+                Dim reply = _service.calculate_base_building(New building_info With {.session_token = _session_token, .user_key = _user_key,
+                    .building_id = If(building_id = 0, _building_id, building_id)})
+                Return New Object() {reply, reply.result = calculate_resultResult.OK, reply.message}
+            End Function)
+    End Function
+
+    Public Function commit_results(result As result, building_id As Integer) As Boolean
+        Return CallService(result,
+            Function()
+                Dim reply = _service.commit_results(New building_info With {.session_token = _session_token, .user_key = _user_key,
+                    .building_id = If(building_id = 0, _building_id, building_id)})
+                Return New Object() {reply, True, "Score " & reply.base_score}
+            End Function)
+    End Function
+
+    Public Function calculate_package_building(result As result, building_id As Integer) As Boolean
+        Return CallService(result,
+            Function()
+                Dim reply = _service.calculate_package_building(New building_info With {.session_token = _session_token, .user_key = _user_key,
+                    .building_id = If(building_id = 0, _building_id, building_id)})
+                Return New Object() {reply, reply.result = calculate_resultResult.OK, reply.message}
             End Function)
     End Function
 

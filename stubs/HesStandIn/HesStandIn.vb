@@ -1,9 +1,11 @@
 ' Stand-in for the Home Energy Score SOAP service, which this machine cannot reach. It listens on
 ' 127.0.0.1 and answers the calls HPXML.HES_API makes (get_session_token, submit_hpxml_inputs,
-' generate_label, retrieve_label_results, destroy_session_token) in the service's document/literal
-' form. Scores are worked out from the HPXML it is sent: the envelope's heat loss (areas over
-' R-values, window U-factors, air leakage), the climate zone, the heating and water heating
-' efficiencies, the floor area and any solar panels. A user_key other than its own gets a fault.
+' calculate_base_building, commit_results, calculate_package_building, generate_label,
+' retrieve_label_results, destroy_session_token) in the service's document/literal form. Scores are
+' worked out from the HPXML it is sent: the envelope's heat loss (areas over R-values, window
+' U-factors, air leakage), the climate zone, the heating and water heating efficiencies, the floor
+' area and any solar panels. A user_key other than its own gets a fault, as does a commit of a
+' building not calculated, or a label or results of one not committed.
 ' Run: mono HesStandIn.exe [port [key]]   (defaults 8765 and the HES_API setting's key)
 Imports System.Globalization
 Imports System.IO
@@ -17,6 +19,8 @@ Public Class StandIn
     Private ReadOnly _base As String
     Private ReadOnly _sessions As New HashSet(Of String)
     Private ReadOnly _labels As New Dictionary(Of Integer, XElement)
+    Private ReadOnly _calculated As New HashSet(Of Integer)
+    Private ReadOnly _committed As New HashSet(Of Integer)
 
     Public Sub New(port As Integer, key As String)
         _key = key
@@ -113,14 +117,26 @@ Public Class StandIn
                 If label Is Nothing Then Return E("submit_hpxml_inputs_result", E("building_id", 0), E("result", "FAIL"), E("message", "The HPXML has no ConditionedFloorArea"))
                 _labels(id) = label
                 Return E("submit_hpxml_inputs_result", E("building_id", id), E("result", "OK"), E("message", "Building " & id & " created"))
+            Case "calculate_base_building", "calculate_package_building"
+                Dim id = CInt(F(args, "building_id"))
+                If Not _labels.ContainsKey(id) Then Throw New ArgumentException("No building " & id)
+                If op = "calculate_base_building" Then _calculated.Add(id)
+                Return E("calculate_result", E("result", "OK"), E("message", ""))
+            Case "commit_results"
+                Dim id = CInt(F(args, "building_id"))
+                If Not _calculated.Contains(id) Then Throw New ArgumentException("Building " & id & " is not calculated")
+                _committed.Add(id)
+                Return _labels(id)
             Case "generate_label"
                 Dim id = CInt(F(args, "building_id"))
                 If Not _labels.ContainsKey(id) Then Throw New ArgumentException("No building " & id)
+                If Not _committed.Contains(id) Then Throw New ArgumentException("Building " & id & " is not committed")
                 Return E("building_label_result", E("result", "OK"), E("message", ""),
                          E("file", E("type", "pdf"), E("url", _base & "label/" & id)))
             Case "retrieve_label_results"
                 Dim id = CInt(F(args, "building_id"))
                 If Not _labels.ContainsKey(id) Then Throw New ArgumentException("No building " & id)
+                If Not _committed.Contains(id) Then Throw New ArgumentException("Building " & id & " is not committed")
                 Return _labels(id)
         End Select
         Throw New ArgumentException("Operation not served: " & op)
